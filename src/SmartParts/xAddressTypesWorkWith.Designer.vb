@@ -1,0 +1,66 @@
+Imports NetAdvantage.Controls
+Imports NetAdvantage.Data
+
+Namespace SmartParts
+
+Partial Class xAddressTypesWorkWith
+    Inherits System.Windows.Forms.UserControl
+
+    'UserControl overrides dispose to clean up the component list.
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+            If Not (components Is Nothing) Then
+                components.Dispose()
+            End If
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer = Nothing
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(xAddressTypesWorkWith))
+        Me.userControlDataGridxAddressTypes = New xAddressTypesUserDataGrid()
+        Me.ultraGridPrintDocument1 = New Infragistics.Win.UltraWinGrid.UltraGridPrintDocument(Me.components)
+        Me.ultraPrintPreviewDialog1 = New Infragistics.Win.Printing.UltraPrintPreviewDialog(Me.components)
+        Me.SuspendLayout()
+        '
+        'userControlDataGridxAddressTypes
+        '
+        Me.userControlDataGridxAddressTypes.Name = "userControlDataGridxAddressTypes"
+        Me.userControlDataGridxAddressTypes.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.userControlDataGridxAddressTypes.DockPadding.All = 5
+        Me.userControlDataGridxAddressTypes.FillAtStartup = False
+        Me.userControlDataGridxAddressTypes.TabIndex = 6
+        Me.userControlDataGridxAddressTypes.Size = New System.Drawing.Size(728, 400)
+        '
+        'ultraGridPrintDocument1
+        '
+        Me.ultraGridPrintDocument1.Grid = Me.userControlDataGridxAddressTypes.DataGrid
+        '
+        'xAddressTypesWorkWith
+        '
+        Me.Controls.Add(Me.userControlDataGridxAddressTypes)
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.DockPadding.All = 5
+        Me.Name = "xAddressTypesWorkWith"
+        Me.Text = "Work With xAddressTypes"
+        AddHandler Me.Load, AddressOf Me.xAddressTypesWorkWith_Load
+        Me.ResumeLayout(False)
+
+    End Sub
+
+    Private WithEvents userControlDataGridxAddressTypes As xAddressTypesUserDataGrid
+    Private ultraGridPrintDocument1 As Infragistics.Win.UltraWinGrid.UltraGridPrintDocument
+    Private ultraPrintPreviewDialog1 As Infragistics.Win.Printing.UltraPrintPreviewDialog 
+
+End Class
+
+End Namespace

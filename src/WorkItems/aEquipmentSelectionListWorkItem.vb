@@ -1,0 +1,47 @@
+Imports Deklarit.Practices.CompositeUI.WorkItems
+Imports System.Windows.Forms
+Imports Deklarit.Resources
+Imports Deklarit.Practices.CompositeUI
+Namespace WorkItems
+Public Class aEquipmentSelectionListWorkItem
+    Inherits SelectionListWorkItemBase
+
+    Public Sub New()
+        Me.New(New NetAdvantage.SmartParts.aEquipmentWorkWith(), True)
+    End Sub
+
+    Public Sub New(ByVal filteredView As Control, ByVal addCRUDCommands As Boolean)
+        Me.New(filteredView, Nothing, addCRUDCommands)
+    End Sub
+
+    Public Sub New(ByVal filteredView As Control, ByVal unfilteredView As Control, ByVal addCrudCommands As Boolean)
+        MyBase.New(filteredView, unfilteredView)
+        If addCrudCommands Then
+            Me.UICommandDefinitionContainer.Add( _
+                New UICommandDefinition(
+                    "View", Resources.toolDisplay, Me.Site & ".Tasks", 15, Nothing, "aEquipment.Select;!aEquipment.Update"), _
+                New UICommandDefinition(
+                    "Insert", Resources.toolInsert, Me.Site & ".Tasks", 0, Keys.Insert, "aEquipment.Insert"), _
+                New UICommandDefinition(
+                    "Update", Resources.toolUpdate, Me.Site & ".Tasks", 1, Nothing, "aEquipment.Update"), _
+                New UICommandDefinition(
+                    "Delete", Resources.toolDelete, Me.Site & ".Tasks", 2, Keys.Delete, "aEquipment.Delete"), _
+                New UICommandDefinition(
+                    "Copy", Resources.toolCopy, Me.Site & ".Tasks", 12, Nothing, "aEquipment.Insert"), _
+                New UICommandDefinition(
+                    "Refresh", Resources.toolRefresh, Me.Site & ".Tasks", 3, Keys.F5, "aEquipment.Select"), _
+                New UICommandDefinition(
+                    "FillAll", Resources.toolLoadAll, Me.Site & ".Tasks", 9, Keys.F6, "aEquipment.Select"), _
+                New UICommandDefinition(
+                    "Print", Resources.toolPrint, Me.Site & ".Tasks", 5, Keys.Control Or Keys.P, "aEquipment.Select"), _
+                New UICommandDefinition(
+                    "Export", Resources.toolExport, Me.Site, False), _
+                New UICommandDefinition(
+                    "ExportExcel", Resources.toolExportExcel, Me.Site & ".Export", 8, Nothing, "aEquipment.Select"), _
+                New UICommandDefinition(
+                    "Relationships", Resources.toolRelations, Me.Site, False) _
+                )
+        End If
+    End Sub
+End Class
+End Namespace

@@ -1,0 +1,39 @@
+Imports Deklarit.Practices.CompositeUI.WorkItems
+Imports System.Windows.Forms
+Imports Deklarit.Resources
+Imports Deklarit.Practices.CompositeUI
+Namespace WorkItems
+Public Class aEquipmentWorkWithWorkItem
+    Inherits WorkWithWorkItemBase(Of NetAdvantage.SmartParts.aEquipmentWorkWith)
+
+    Public Sub New()
+        MyBase.New("aEquipment")
+        ' Set up top-level commands
+        UICommandDefinitionContainer.Add(New UICommandDefinition( _
+            "Tasks", Resources.Tasks, Site, True), _
+        New UICommandDefinition( _
+            "View", Resources.toolDisplay, Site + ".Tasks", 15, Nothing, "aEquipment.Select;!aEquipment.Update"), _
+        New UICommandDefinition( _
+            "Insert", Resources.toolInsert, Site + ".Tasks", 0, Keys.Insert, "aEquipment.Insert"), _
+        New UICommandDefinition( _
+            "Update", Resources.toolUpdate, Site + ".Tasks", 1, Nothing, "aEquipment.Update"), _
+        New UICommandDefinition( _
+            "Delete", Resources.toolDelete, Site + ".Tasks", 2, Keys.Delete, "aEquipment.Delete"), _
+        New UICommandDefinition( _
+            "Copy", Resources.toolCopy, Site + ".Tasks", 12, Nothing, "aEquipment.Insert"), _
+        New UICommandDefinition( _
+            "Refresh", Resources.toolRefresh, Site + ".Tasks", 3, Keys.F5, "aEquipment.Select"), _
+        New UICommandDefinition( _
+            "FillAll", Resources.toolLoadAll, Site + ".Tasks", 9, Keys.F6, "aEquipment.Select"), _
+        New UICommandDefinition( _
+            "Print", Resources.toolPrint, Site + ".Tasks", 5, Keys.Control Or Keys.P, "aEquipment.Select"), _
+        New UICommandDefinition( _
+            "Export", Resources.toolExport, Site, False), _
+        New UICommandDefinition( _
+            "ExportExcel", Resources.toolExportExcel, Site + ".Export", 8, Nothing, "aEquipment.Select"), _
+        New UICommandDefinition( _
+            "Relationships", Resources.toolRelations, Site, False))
+    End Sub
+
+End Class
+End Namespace

@@ -1,0 +1,50 @@
+Imports Deklarit.Practices.CompositeUI
+Imports Deklarit.Practices.CompositeUI.WorkItems
+Imports Deklarit.Practices.CompositeUI.Constants
+Imports NetAdvantage.SmartParts
+Imports Deklarit.Resources
+
+Namespace WorkItems
+    ''' <summary>
+    ''' Selection list of order jobs that can optionally carry the standard toolbar and menu
+    ''' commands.
+    ''' </summary>
+    Public Class aOrderJobsSelectionListWorkItem
+        Inherits SelectionListWorkItemBase
+        Public Sub New()
+            ' The default builds its own aOrderJobsWorkWith as the filtered view and always adds
+            ' the commands.
+            Me.New(New aOrderJobsWorkWith, True)
+        End Sub
+        Public Sub New(ByVal filteredView As System.Windows.Forms.Control, ByVal addCRUDCommands As Boolean)
+            ' Passes no unfiltered view.
+            Me.New(filteredView, Nothing, addCRUDCommands)
+        End Sub
+        Public Sub New(ByVal filteredView As System.Windows.Forms.Control, ByVal unfilteredView As System.Windows.Forms.Control, ByVal addCrudCommands As Boolean)
+            MyBase.New(filteredView, unfilteredView)
+            ' When False, this class adds no commands at all.
+            If addCrudCommands Then
+                With UICommandDefinitionContainer
+                    ' Command paths are strings: "Tasks" and "Export" items are parented by Site &
+                    ' ".Tasks" and Site & ".Export", so renaming a group means editing every child
+                    ' path. Copy needs the Insert permission because it creates a record. Only
+                    ' View pairs Select with a "!"-prefixed Update entry. Keys.Insert, Delete, F5,
+                    ' F6 and Ctrl+P are the shortcuts.
+                    .Add(New UICommandDefinition() { _
+                        New UICommandDefinition("View", Resources.toolDisplay, Site & ".Tasks", 15, Nothing, "aOrderJobs.Select;!aOrderJobs.Update"), _
+                        New UICommandDefinition("Insert", Resources.toolInsert, Site & ".Tasks", 0, Keys.Insert, "aOrderJobs.Insert"), _
+                        New UICommandDefinition("Update", Resources.toolUpdate, Site & ".Tasks", 1, Nothing, "aOrderJobs.Update"), _
+                        New UICommandDefinition("Delete", Resources.toolDelete, Site & ".Tasks", 2, Keys.Delete, "aOrderJobs.Delete"), _
+                        New UICommandDefinition("Copy", Resources.toolCopy, Site & ".Tasks", 12, Nothing, "aOrderJobs.Insert"), _
+                        New UICommandDefinition("Refresh", Resources.toolRefresh, Site & ".Tasks", 3, Keys.F5, "aOrderJobs.Select"), _
+                        New UICommandDefinition("FillAll", Resources.toolLoadAll, Site & ".Tasks", 9, Keys.F6, "aOrderJobs.Select"), _
+                        New UICommandDefinition("Print", Resources.toolPrint, Site & ".Tasks", 5, Keys.Control Or Keys.P, "aOrderJobs.Select"), _
+                        New UICommandDefinition("Export", Resources.toolExport, Site, False, True), _
+                        New UICommandDefinition("ExportExcel", Resources.toolExportExcel, Site & ".Export", 8, Nothing, "aOrderJobs.Select"), _
+                        New UICommandDefinition("Relationships", Resources.toolRelations, Site, False, True) _
+                    })
+                End With
+            End If
+        End Sub
+    End Class
+End Namespace

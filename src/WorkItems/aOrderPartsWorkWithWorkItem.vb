@@ -1,0 +1,35 @@
+Imports Deklarit.Practices.CompositeUI
+Imports Deklarit.Practices.CompositeUI.WorkItems
+Imports NetAdvantage.SmartParts
+Imports Deklarit.Resources
+Namespace WorkItems
+    ''' <summary>
+    ''' Work-with list for order parts.
+    ''' </summary>
+    Public Class aOrderPartsWorkWithWorkItem
+        Inherits WorkWithWorkItemBase(Of aOrderPartsWorkWith)
+        Public Sub New()
+            ' "aOrderParts" is the same name that prefixes every permission string below.
+            MyBase.New("aOrderParts")
+            With UICommandDefinitionContainer
+                ' Keep this list in step with aOrderPartsSelectionListWorkItem. The "Tasks" group
+                ' is declared first because most commands are parented by Site & ".Tasks". Copy
+                ' needs the Insert permission because it creates a record.
+                .Add(New UICommandDefinition() { _
+                    New UICommandDefinition("Tasks", Resources.Tasks, Site, True), _
+                    New UICommandDefinition("View", Resources.toolDisplay, Site & ".Tasks", 15, Nothing, "aOrderParts.Select;!aOrderParts.Update"), _
+                    New UICommandDefinition("Insert", Resources.toolInsert, Site & ".Tasks", 0, Keys.Insert, "aOrderParts.Insert"), _
+                    New UICommandDefinition("Update", Resources.toolUpdate, Site & ".Tasks", 1, Nothing, "aOrderParts.Update"), _
+                    New UICommandDefinition("Delete", Resources.toolDelete, Site & ".Tasks", 2, Keys.Delete, "aOrderParts.Delete"), _
+                    New UICommandDefinition("Copy", Resources.toolCopy, Site & ".Tasks", 12, Nothing, "aOrderParts.Insert"), _
+                    New UICommandDefinition("Refresh", Resources.toolRefresh, Site & ".Tasks", 3, Keys.F5, "aOrderParts.Select"), _
+                    New UICommandDefinition("FillAll", Resources.toolLoadAll, Site & ".Tasks", 9, Keys.F6, "aOrderParts.Select"), _
+                    New UICommandDefinition("Print", Resources.toolPrint, Site & ".Tasks", 5, Keys.Control Or Keys.P, "aOrderParts.Select"), _
+                    New UICommandDefinition("Export", Resources.toolExport, Site, False, True), _
+                    New UICommandDefinition("ExportExcel", Resources.toolExportExcel, Site & ".Export", 8, Nothing, "aOrderParts.Select"), _
+                    New UICommandDefinition("Relationships", Resources.toolRelations, Site, False, True) _
+                })
+            End With
+        End Sub
+    End Class
+End Namespace

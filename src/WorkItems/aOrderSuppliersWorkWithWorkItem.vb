@@ -1,0 +1,33 @@
+Imports Deklarit.Practices.CompositeUI.WorkItems
+Imports Deklarit.Practices.CompositeUI
+Imports Deklarit.Resources
+
+Namespace WorkItems
+    ''' <summary>
+    ''' Work-with screen for aOrderSuppliers. It has the same list commands as the selection list,
+    ''' plus a visible Tasks group.
+    ''' </summary>
+    Public Class aOrderSuppliersWorkWithWorkItem
+        Inherits WorkWithWorkItemBase(Of SmartParts.aOrderSuppliersWorkWith)
+
+        Public Sub New()
+            MyBase.New("aOrderSuppliers")
+            ' The Tasks entry declares the group that holds every Site & ".Tasks" command below.
+            ' View's permission string also names aOrderSuppliers.Update with a leading "!", and
+            ' Copy is gated by the Insert permission. Export is an invisible parent for
+            ' ExportExcel. Relationships is invisible and has no children here.
+            UICommandDefinitionContainer.Add(New UICommandDefinition() {New UICommandDefinition("Tasks", Resources.Tasks, Site, True), _
+                       New UICommandDefinition("View", Resources.toolDisplay, Site & ".Tasks", 15, Nothing, "aOrderSuppliers.Select;!aOrderSuppliers.Update"), _
+                               New UICommandDefinition("Insert", Resources.toolInsert, Site & ".Tasks", 0, New Keys?(Keys.Insert), "aOrderSuppliers.Insert"), _
+                                           New UICommandDefinition("Update", Resources.toolUpdate, Site & ".Tasks", 1, Nothing, "aOrderSuppliers.Update"), _
+                        New UICommandDefinition("Delete", Resources.toolDelete, Site & ".Tasks", 2, New Keys?(Keys.Delete), "aOrderSuppliers.Delete"), _
+                New UICommandDefinition("Copy", Resources.toolCopy, Site & ".Tasks", 12, Nothing, "aOrderSuppliers.Insert"), _
+               New UICommandDefinition("Refresh", Resources.toolRefresh, Site & ".Tasks", 3, New Keys?(Keys.F5), "aOrderSuppliers.Select"), _
+                                       New UICommandDefinition("FillAll", Resources.toolLoadAll, Site & ".Tasks", 9, New Keys?(Keys.F6), "aOrderSuppliers.Select"), _
+                                    New UICommandDefinition("Print", Resources.toolPrint, Site & ".Tasks", 5, New Keys?(Keys.P Or Keys.Control), "aOrderSuppliers.Select"), _
+                                    New UICommandDefinition("Export", Resources.toolExport, Site, False, True, DeklaritMode.Invisible), _
+                                           New UICommandDefinition("ExportExcel", Resources.toolExportExcel, Site & ".Export", 8, Nothing, "aOrderSuppliers.Select"), _
+                                      New UICommandDefinition("Relationships", Resources.toolRelations, Site, False, True, DeklaritMode.Invisible)})
+        End Sub
+    End Class
+End Namespace

@@ -1,0 +1,55 @@
+Imports System.Windows.Forms
+Imports Deklarit.Practices.CompositeUI
+Imports Deklarit.Practices.CompositeUI.WorkItems
+Imports DeKlarit.Resources
+Imports NetAdvantage.SmartParts
+
+
+Namespace WorkItems
+#Region "aPassesSelectionListWorkItem"
+''' <summary>
+''' Selection list for passes. It has a Relationships group entry but no relationship commands
+''' beneath it.
+''' </summary>
+Public Class aPassesSelectionListWorkItem
+    Inherits SelectionListWorkItemBase
+
+    Public Sub New()
+        ' Uses a new aPassesWorkWith as the filtered view and always registers the CRUD commands.
+        Me.New(New aPassesWorkWith, True)
+    End Sub
+
+    Public Sub New(ByVal filteredView As System.Windows.Forms.Control, ByVal addCRUDCommands As Boolean)
+        ' Passes Nothing as the unfiltered view.
+        Me.New(filteredView, Nothing, addCRUDCommands)
+    End Sub
+
+    Public Sub New(ByVal filteredView As System.Windows.Forms.Control, ByVal unfilteredView As System.Windows.Forms.Control, ByVal addCrudCommands As Boolean)
+        MyBase.New(filteredView, unfilteredView)
+
+        ' When False, this class adds no commands of its own.
+        If addCrudCommands Then
+
+            ' Child paths must match the group names "Export" and "Relationships". Ctrl+P comes
+            ' from combining the Keys.P and Keys.Control flags.
+            UICommandDefinitionContainer.Add(New UICommandDefinition() { _
+                New UICommandDefinition("View", Resources.toolDisplay, Site & ".Tasks", 15, Nothing, "aPasses.Select;!aPasses.Update"), _
+                New UICommandDefinition("Insert", Resources.toolInsert, Site & ".Tasks", 0, Keys.Insert, "aPasses.Insert"), _
+                New UICommandDefinition("Update", Resources.toolUpdate, Site & ".Tasks", 1, Nothing, "aPasses.Update"), _
+                New UICommandDefinition("Delete", Resources.toolDelete, Site & ".Tasks", 2, Keys.Delete, "aPasses.Delete"), _
+                New UICommandDefinition("Copy", Resources.toolCopy, Site & ".Tasks", 12, Nothing, "aPasses.Insert"), _
+                New UICommandDefinition("Refresh", Resources.toolRefresh, Site & ".Tasks", 3, Keys.F5, "aPasses.Select"), _
+                New UICommandDefinition("FillAll", Resources.toolLoadAll, Site & ".Tasks", 9, Keys.F6, "aPasses.Select"), _
+                New UICommandDefinition("Print", Resources.toolPrint, Site & ".Tasks", 5, Keys.P Or Keys.Control, "aPasses.Select"), _
+                New UICommandDefinition("Export", Resources.toolExport, Site, False, True, DeklaritMode.None), _
+                New UICommandDefinition("ExportExcel", Resources.toolExportExcel, Site & ".Export", 8, Nothing, "aPasses.Select"), _
+                New UICommandDefinition("Relationships", Resources.toolRelations, Site, False, True, DeklaritMode.None) _
+            })
+
+        End If
+
+    End Sub
+
+End Class
+#End Region
+End Namespace

@@ -1,0 +1,51 @@
+Imports System.Windows.Forms
+
+Namespace WorkItems
+    ''' <summary>
+    ''' Selection list for aQuoteMaterials records. Its command set is built the same way as in the
+    ''' aProcesses list, with no relation commands.
+    ''' </summary>
+    Public Class aQuoteMaterialsSelectionListWorkItem : Inherits Deklarit.Practices.CompositeUI.WorkItems.SelectionListWorkItemBase
+
+        ''' <summary>
+        ''' Defaults to the aQuoteMaterials work-with view as the filtered view, with the full
+        ''' command set.
+        ''' </summary>
+        Public Sub New()
+            Me.New(New NetAdvantage.SmartParts.aQuoteMaterialsWorkWith, True)
+        End Sub
+
+        Public Sub New(ByVal filteredView As Control, ByVal addCRUDCommands As Boolean)
+            ' This path supplies no unfiltered view.
+            Me.New(filteredView, Nothing, addCRUDCommands)
+        End Sub
+
+        Public Sub New(ByVal filteredView As Control, ByVal unfilteredView As Control, ByVal addCrudCommands As Boolean)
+            MyBase.New(filteredView, unfilteredView)
+
+            ' When False, the list gets no commands of its own.
+            If (addCrudCommands = True) Then
+                With Me.UICommandDefinitionContainer
+                    ' ExportExcel is placed under Me.Site & ".Export", which must match the Export
+                    ' group declared at Me.Site. Copy uses aQuoteMaterials.Insert because it
+                    ' creates a record. View also lists "!aQuoteMaterials.Update", which no other
+                    ' command does. Update and Copy have no shortcut, and Print's Ctrl+P is built
+                    ' by combining Keys flags.
+                    .Add(New Deklarit.Practices.CompositeUI.UICommandDefinition() { _
+                        New Deklarit.Practices.CompositeUI.UICommandDefinition("View", Deklarit.Resources.Resources.toolDisplay, Me.Site & ".Tasks", 15, Nothing, "aQuoteMaterials.Select;!aQuoteMaterials.Update"), _
+                        New Deklarit.Practices.CompositeUI.UICommandDefinition("Insert", Deklarit.Resources.Resources.toolInsert, Me.Site & ".Tasks", 0, Keys.Insert, "aQuoteMaterials.Insert"), _
+                        New Deklarit.Practices.CompositeUI.UICommandDefinition("Update", Deklarit.Resources.Resources.toolUpdate, Me.Site & ".Tasks", 1, , "aQuoteMaterials.Update"), _
+                        New Deklarit.Practices.CompositeUI.UICommandDefinition("Delete", Deklarit.Resources.Resources.toolDelete, Me.Site & ".Tasks", 2, Keys.Delete, "aQuoteMaterials.Delete"), _
+                        New Deklarit.Practices.CompositeUI.UICommandDefinition("Copy", Deklarit.Resources.Resources.toolCopy, Me.Site & ".Tasks", 12, , "aQuoteMaterials.Insert"), _
+                        New Deklarit.Practices.CompositeUI.UICommandDefinition("Refresh", Deklarit.Resources.Resources.toolRefresh, Me.Site & ".Tasks", 3, Keys.F5, "aQuoteMaterials.Select"), _
+                        New Deklarit.Practices.CompositeUI.UICommandDefinition("FillAll", Deklarit.Resources.Resources.toolLoadAll, Me.Site & ".Tasks", 9, Keys.F6, "aQuoteMaterials.Select"), _
+                        New Deklarit.Practices.CompositeUI.UICommandDefinition("Print", Deklarit.Resources.Resources.toolPrint, Me.Site & ".Tasks", 5, Keys.P Or Keys.Control, "aQuoteMaterials.Select"), _
+                        New Deklarit.Practices.CompositeUI.UICommandDefinition("Export", Deklarit.Resources.Resources.toolExport, Me.Site, False), _
+                        New Deklarit.Practices.CompositeUI.UICommandDefinition("ExportExcel", Deklarit.Resources.Resources.toolExportExcel, Me.Site & ".Export", 8, , "aQuoteMaterials.Select"), _
+                        New Deklarit.Practices.CompositeUI.UICommandDefinition("Relationships", Deklarit.Resources.Resources.toolRelations, Me.Site, False)})
+                End With
+            End If
+        End Sub
+
+    End Class
+End Namespace

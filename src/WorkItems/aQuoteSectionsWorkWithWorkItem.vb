@@ -1,0 +1,42 @@
+Imports Microsoft.Practices.CompositeUI.WorkItems
+Imports Deklarit.Practices.CompositeUI
+Imports Deklarit.Practices.CompositeUI.WinForms
+Imports Deklarit.Practices.CompositeUI.WorkItems
+Imports DeklaritLibrary.FormEventEnums
+Imports NetAdvantage.SmartParts
+Imports NetAdvantage.Resources
+
+Namespace WorkItems
+''' <summary>
+''' Work-with screen for aQuoteSections. The base name matches the prefix of its own permission
+''' strings, while the aQuotes relationship uses the aQuotes prefix.
+''' </summary>
+Public Class aQuoteSectionsWorkWithWorkItem
+    Inherits WorkWithWorkItemBase(Of aQuoteSectionsWorkWith)
+
+    Public Sub New()
+        MyBase.New("aQuoteSections")
+
+        ' Tasks, Export and Relationships are groups at Site without a permission. Child entries
+        ' locate their group by Site plus the group name, so those names must stay in step. The
+        ' aQuotes entry needs aQuotes.Select and Copy needs Insert. View pairs Select with an
+        ' Update entry prefixed by "!".
+        UICommandDefinitionContainer.Add(New UICommandDefinition() { _
+            New UICommandDefinition("Tasks", Deklarit.Resources.Resources.Tasks, Site, True), _
+            New UICommandDefinition("View", Deklarit.Resources.Resources.toolDisplay, String.Concat(Site, ".Tasks"), 15, Nothing, "aQuoteSections.Select;!aQuoteSections.Update"), _
+            New UICommandDefinition("Insert", Deklarit.Resources.Resources.toolInsert, String.Concat(Site, ".Tasks"), 0, Keys.Insert, "aQuoteSections.Insert"), _
+            New UICommandDefinition("Update", Deklarit.Resources.Resources.toolUpdate, String.Concat(Site, ".Tasks"), 1, Nothing, "aQuoteSections.Update"), _
+            New UICommandDefinition("Delete", Deklarit.Resources.Resources.toolDelete, String.Concat(Site, ".Tasks"), 2, Keys.Delete, "aQuoteSections.Delete"), _
+            New UICommandDefinition("Copy", Deklarit.Resources.Resources.toolCopy, String.Concat(Site, ".Tasks"), 12, Nothing, "aQuoteSections.Insert"), _
+            New UICommandDefinition("Refresh", Deklarit.Resources.Resources.toolRefresh, String.Concat(Site, ".Tasks"), 3, Keys.F5, "aQuoteSections.Select"), _
+            New UICommandDefinition("FillAll", Deklarit.Resources.Resources.toolLoadAll, String.Concat(Site, ".Tasks"), 9, Keys.F6, "aQuoteSections.Select"), _
+            New UICommandDefinition("Print", Deklarit.Resources.Resources.toolPrint, String.Concat(Site, ".Tasks"), 5, Keys.Control Or Keys.P, "aQuoteSections.Select"), _
+            New UICommandDefinition("Export", Deklarit.Resources.Resources.toolExport, Site, False, True, DeklaritMode.Default), _
+            New UICommandDefinition("ExportExcel", Deklarit.Resources.Resources.toolExportExcel, String.Concat(Site, ".Export"), 8, Nothing, "aQuoteSections.Select"), _
+            New UICommandDefinition("aQuotes", "aQuotes", String.Concat(Site, ".Relationships"), 11, Nothing, "aQuotes.Select"), _
+            New UICommandDefinition("Relationships", Deklarit.Resources.Resources.toolRelations, Site, False, True, DeklaritMode.Default) _
+        })
+
+    End Sub
+End Class
+End Namespace

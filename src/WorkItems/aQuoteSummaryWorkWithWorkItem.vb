@@ -1,0 +1,60 @@
+Imports Deklarit.Practices.CompositeUI
+Imports Deklarit.Practices.CompositeUI.Constants
+Imports Deklarit.Practices.CompositeUI.WorkItems
+Imports Deklarit.Resources
+Imports System.Windows.Forms
+
+
+Imports ValtatiaGeneric
+Imports StringResources
+
+
+Namespace WorkItems
+
+    ''' <summary>
+    ''' Contiene la definicion de las acciones disponibles para el formulario aQuoteSummary
+    ''' mas los de la superclase.
+    ''' </summary>
+    Public Class aQuoteSummaryWorkWithWorkItem
+        Inherits WorkWithWorkItemBase(Of NetAdvantage.SmartParts.aQuoteSummaryWorkWith)
+
+#Region " Constructors "
+
+        ''' <summary>
+        ''' The name passed to the base is the same entity name used in the permission strings
+        ''' below.
+        ''' </summary>
+        Public Sub New()
+            MyBase.New("aQuoteSummary")
+
+            ' Every access goes through DirectCast to MdiWorkItemBase, so the container and Site
+            ' used are those of that base type. "Tasks" comes first, and the commands with site
+            ' Site & ".Tasks" sit under it. ExportExcel likewise sits under Export. View needs
+            ' Select plus the !aQuoteSummary.Update term. Copy needs Insert because it creates a
+            ' record. Apart from Tasks, this list matches aQuoteSummarySelectionListWorkItem, so
+            ' change both together.
+            DirectCast(Me, MdiWorkItemBase).UICommandDefinitionContainer.Add(New Deklarit.Practices.CompositeUI.UICommandDefinition() { _
+                New Deklarit.Practices.CompositeUI.UICommandDefinition("Tasks", Resources.Tasks, DirectCast(Me, MdiWorkItemBase).Site, True), _
+                New Deklarit.Practices.CompositeUI.UICommandDefinition("View", Resources.toolDisplay, DirectCast(Me, MdiWorkItemBase).Site & ".Tasks", 15, Nothing, "aQuoteSummary.Select;!aQuoteSummary.Update"), _
+                New Deklarit.Practices.CompositeUI.UICommandDefinition("Insert", Resources.toolInsert, DirectCast(Me, MdiWorkItemBase).Site & ".Tasks", 0, Keys.Insert, "aQuoteSummary.Insert"), _
+                New Deklarit.Practices.CompositeUI.UICommandDefinition("Update", Resources.toolUpdate, DirectCast(Me, MdiWorkItemBase).Site & ".Tasks", 1, Nothing, "aQuoteSummary.Update"), _
+                New Deklarit.Practices.CompositeUI.UICommandDefinition("Delete", Resources.toolDelete, DirectCast(Me, MdiWorkItemBase).Site & ".Tasks", 2, Keys.Delete, "aQuoteSummary.Delete"), _
+                New Deklarit.Practices.CompositeUI.UICommandDefinition("Copy", Resources.toolCopy, DirectCast(Me, MdiWorkItemBase).Site & ".Tasks", 12, Nothing, "aQuoteSummary.Insert"), _
+                New Deklarit.Practices.CompositeUI.UICommandDefinition("Refresh", Resources.toolRefresh, DirectCast(Me, MdiWorkItemBase).Site & ".Tasks", 3, Keys.F5, "aQuoteSummary.Select"), _
+                New Deklarit.Practices.CompositeUI.UICommandDefinition("FillAll", Resources.toolLoadAll, DirectCast(Me, MdiWorkItemBase).Site & ".Tasks", 9, Keys.F6, "aQuoteSummary.Select"), _
+                New Deklarit.Practices.CompositeUI.UICommandDefinition("Print", Resources.toolPrint, DirectCast(Me, MdiWorkItemBase).Site & ".Tasks", 5, Keys.P Or Keys.Control, "aQuoteSummary.Select"), _
+                New Deklarit.Practices.CompositeUI.UICommandDefinition("Export", Resources.toolExport, DirectCast(Me, MdiWorkItemBase).Site, False, True, Deklarit.Practices.CompositeUI.DeklaritMode.None), _
+                New Deklarit.Practices.CompositeUI.UICommandDefinition("ExportExcel", Resources.toolExportExcel, DirectCast(Me, MdiWorkItemBase).Site & ".Export", 8, Nothing, "aQuoteSummary.Select"), _
+                New Deklarit.Practices.CompositeUI.UICommandDefinition("Relationships", Resources.toolRelations, DirectCast(Me, MdiWorkItemBase).Site, False, True, Deklarit.Practices.CompositeUI.DeklaritMode.None)})
+
+
+        End Sub
+
+
+
+#End Region
+
+
+    End Class
+
+End Namespace

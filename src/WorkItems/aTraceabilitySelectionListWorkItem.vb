@@ -1,0 +1,56 @@
+Imports Deklarit.Practices.CompositeUI
+Imports Deklarit.Practices.CompositeUI.WorkItems
+Imports Deklarit.Practices.CompositeUI.Constants
+
+
+Namespace WorkItems
+''' <summary>
+''' Selection list for aTraceability. The command set is optional and is added only when asked for.
+''' </summary>
+Public Class aTraceabilitySelectionListWorkItem
+    Inherits SelectionListWorkItemBase
+
+    Public Sub New()
+        ' The default builds a new aTraceabilityWorkWith as the filtered view and turns the CRUD
+        ' commands on.
+        Me.New(New SmartParts.aTraceabilityWorkWith, True)
+    End Sub
+
+    Public Sub New(ByVal filteredView As Windows.Forms.Control, ByVal addCRUDCommands As Boolean)
+        ' This overload has no unfiltered view, so Nothing is passed on.
+        Me.New(filteredView, Nothing, addCRUDCommands)
+    End Sub
+
+    Public Sub New(ByVal filteredView As Windows.Forms.Control, ByVal unfilteredView As Windows.Forms.Control, ByVal addCrudCommands As Boolean)
+        ' Base construction must come first. When addCrudCommands is False, nothing is added after
+        ' it.
+        MyBase.New(filteredView, unfilteredView)
+
+        If (addCrudCommands) Then
+
+            With UICommandDefinitionContainer
+                ' Copy is gated by the Insert string, and Refresh, FillAll, Print and ExportExcel
+                ' by Select. View pairs Select with a "!"-prefixed Update. Export and
+                ' Relationships are parent entries with no shortcut position. ExportExcel hangs
+                ' under Export by path, so renaming either means changing the other.
+                Dim uic As UICommandDefinition() = _
+                 {
+                                                New UICommandDefinition("View", Deklarit.Resources.Resources.toolDisplay, Site & ".Tasks", StandardShortCutPosition.View, Nothing, "aTraceability.Select;!aTraceability.Update"),
+                                                New UICommandDefinition("Insert", Deklarit.Resources.Resources.toolInsert, Site & ".Tasks", StandardShortCutPosition.Insert, Keys.Insert, "aTraceability.Insert"),
+                                                New UICommandDefinition("Update", Deklarit.Resources.Resources.toolUpdate, Site & ".Tasks", StandardShortCutPosition.Update, Nothing, "aTraceability.Update"),
+                                                New UICommandDefinition("Delete", Deklarit.Resources.Resources.toolDelete, Site & ".Tasks", StandardShortCutPosition.Delete, Keys.Delete, "aTraceability.Delete"),
+                                                New UICommandDefinition("Copy", Deklarit.Resources.Resources.toolCopy, Site & ".Tasks", StandardShortCutPosition.Copy, Nothing, "aTraceability.Insert"),
+                                                New UICommandDefinition("Refresh", Deklarit.Resources.Resources.toolRefresh, Site & ".Tasks", StandardShortCutPosition.Refresh, Keys.F5, "aTraceability.Select"),
+                                                New UICommandDefinition("FillAll", Deklarit.Resources.Resources.toolLoadAll, Site & ".Tasks", StandardShortCutPosition.FillAll, Keys.F6, "aTraceability.Select"),
+                                                New UICommandDefinition("Print", Deklarit.Resources.Resources.toolPrint, Site & ".Tasks", StandardShortCutPosition.Print, Keys.Control Or Keys.P, "aTraceability.Select"),
+                                                New UICommandDefinition("Export", Deklarit.Resources.Resources.toolExport, Site, False, True, DeklaritMode.None),
+                                                 New UICommandDefinition("ExportExcel", Deklarit.Resources.Resources.toolExportExcel, Site & ".Export", StandardShortCutPosition.ExportExcel, Nothing, "aTraceability.Select"),
+                                                New UICommandDefinition("Relationships", Deklarit.Resources.Resources.toolRelations, Site, False, True, DeklaritMode.None)
+                                            }
+
+                .Add(uic)
+            End With
+        End If
+    End Sub
+End Class
+End Namespace 'NetAdvantage.WorkItems

@@ -1,0 +1,39 @@
+Imports ValtatiaGeneric
+Imports Deklarit.Practices.CompositeUI
+Imports Deklarit.Practices.CompositeUI.WorkItems
+Imports Deklarit.Practices.CompositeUI.Constants
+
+Namespace WorkItems
+''' <summary>
+''' Browse screen for aVariationMaterials, with task, export and relationship commands.
+''' </summary>
+Public Class aVariationMaterialsWorkWithWorkItem
+    Inherits WorkWithWorkItemBase(Of NetAdvantage.SmartParts.aVariationMaterialsWorkWith)
+    Public Sub New()
+        ' This name is the prefix of every permission string below, so rename both together.
+        MyBase.New("aVariationMaterials")
+        With UICommandDefinitionContainer()
+            ' Child entries name their parent by path, so renaming "Tasks" or "Export" means
+            ' changing the matching Site paths. Copy is gated by the Insert string, and Refresh,
+            ' FillAll, Print and ExportExcel by Select. View pairs Select with a "!"-prefixed
+            ' Update, unlike every other entry. Relationships is defined here but has no child
+            ' entries.
+            .Add(New UICommandDefinition() {
+                New UICommandDefinition("Tasks", Deklarit.Resources.Resources.Tasks, Site, True),
+                New UICommandDefinition("View", Deklarit.Resources.Resources.toolDisplay, Site & ".Tasks", StandardShortCutPosition.View, Nothing, "aVariationMaterials.Select;!aVariationMaterials.Update"),
+                New UICommandDefinition("Insert", Deklarit.Resources.Resources.toolInsert, Site & ".Tasks", StandardShortCutPosition.Insert, Keys.Insert, "aVariationMaterials.Insert"),
+                New UICommandDefinition("Update", Deklarit.Resources.Resources.toolUpdate, Site & ".Tasks", StandardShortCutPosition.Update, Nothing, "aVariationMaterials.Update"),
+                New UICommandDefinition("Delete", Deklarit.Resources.Resources.toolDelete, Site & ".Tasks", StandardShortCutPosition.Delete, Keys.Delete, "aVariationMaterials.Delete"),
+                New UICommandDefinition("Copy", Deklarit.Resources.Resources.toolCopy, Site & ".Tasks", StandardShortCutPosition.Copy, Nothing, "aVariationMaterials.Insert"),
+                New UICommandDefinition("Refresh", Deklarit.Resources.Resources.toolRefresh, Site & ".Tasks", StandardShortCutPosition.Refresh, Keys.F5, "aVariationMaterials.Select"),
+                New UICommandDefinition("FillAll", Deklarit.Resources.Resources.toolLoadAll, Site & ".Tasks", StandardShortCutPosition.FillAll, Keys.F6, "aVariationMaterials.Select"),
+                New UICommandDefinition("Print", Deklarit.Resources.Resources.toolPrint, Site & ".Tasks", StandardShortCutPosition.Print, Keys.Control Or Keys.P, "aVariationMaterials.Select"),
+                New UICommandDefinition("Export", Deklarit.Resources.Resources.toolExport, Site, False, True, DeklaritMode.None),
+                New UICommandDefinition("ExportExcel", Deklarit.Resources.Resources.toolExportExcel, Site & ".Export", StandardShortCutPosition.ExportExcel, Nothing, "aVariationMaterials.Select"),
+                New UICommandDefinition("Relationships", Deklarit.Resources.Resources.toolRelations, Site, False, True, DeklaritMode.None)
+            })
+        End With
+
+    End Sub
+End Class
+End Namespace

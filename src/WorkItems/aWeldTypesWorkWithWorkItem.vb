@@ -1,0 +1,41 @@
+Imports Deklarit.Practices.CompositeUI
+Imports Deklarit.Practices.CompositeUI.WorkItems
+Imports Deklarit.Resources
+
+Namespace WorkItems
+    ''' <summary>
+    ''' Work-with screen for aWeldTypes records. It adds an aWelds link under Relationships.
+    ''' </summary>
+    Public Class aWeldTypesWorkWithWorkItem
+        Inherits WorkWithWorkItemBase(Of SmartParts.aWeldTypesWorkWith)
+
+        ''' <summary>
+        ''' The aWelds entry is gated by aWelds.Select, not by an aWeldTypes permission, so users
+        ''' who lack rights on welds do not get it. Its caption is a literal string, not a resource.
+        ''' </summary>
+        Public Sub New()
+            ' This name must match the "aWeldTypes." prefix on the permission strings below.
+            MyBase.New("aWeldTypes")
+
+            '****************************************************************************
+            'TOP PARENT MENU ITEM "TASKS"
+            '****************************************************************************
+            UICommandDefinitionContainer.Add(New UICommandDefinition() {
+                New UICommandDefinition("Tasks", Resources.Tasks, Site, True),
+                New UICommandDefinition("View", Resources.toolDisplay, Site + ".Tasks", 15, Nothing, "aWeldTypes.Select;!aWeldTypes.Update"),
+                New UICommandDefinition("Insert", Resources.toolInsert, Site + ".Tasks", 0, Keys.Insert, "aWeldTypes.Insert"),
+                New UICommandDefinition("Update", Resources.toolUpdate, Site + ".Tasks", 1, Nothing, "aWeldTypes.Update"),
+                New UICommandDefinition("Delete", Resources.toolDelete, Site + ".Tasks", 2, Keys.Delete, "aWeldTypes.Delete"),
+                New UICommandDefinition("Copy", Resources.toolCopy, Site + ".Tasks", 12, Nothing, "aWeldTypes.Insert"),
+                New UICommandDefinition("Refresh", Resources.toolRefresh, Site + ".Tasks", 3, Keys.F5, "aWeldTypes.Select"),
+                New UICommandDefinition("FillAll", Resources.toolLoadAll, Site + ".Tasks", 9, Keys.F6, "aWeldTypes.Select"),
+                New UICommandDefinition("Print", Resources.toolPrint, Site + ".Tasks", 5, Keys.Control Or Keys.P, "aWeldTypes.Select"),
+                New UICommandDefinition("Export", Resources.toolExport, Site, False, True, DeklaritMode.All),
+                New UICommandDefinition("ExportExcel", Resources.toolExportExcel, Site + ".Export", 8, Nothing, "aWeldTypes.Select"),
+                New UICommandDefinition("aWelds", "aWelds", Site + ".Relationships", 11, Nothing, "aWelds.Select"),
+                New UICommandDefinition("Relationships", Resources.toolRelations, Site, False, True, DeklaritMode.All)
+            })
+        End Sub
+
+    End Class
+End Namespace

@@ -1,0 +1,42 @@
+Imports Deklarit.Practices.CompositeUI
+Imports Deklarit.Practices.CompositeUI.WorkItems
+Imports Deklarit.Resources
+
+Namespace WorkItems
+    ''' <summary>
+    ''' Work-with screen for aWorkHours records. Its command set matches
+    ''' aWorkSummaryWorkWithWorkItem except for the entity name.
+    ''' </summary>
+    Public Class aWorkHoursWorkWithWorkItem
+        Inherits WorkWithWorkItemBase(Of SmartParts.aWorkHoursWorkWith)
+
+        ''' <summary>
+        ''' Copy is gated by Insert because it creates a record. Only Insert, Delete, F5, F6 and
+        ''' Ctrl+P carry shortcut keys.
+        ''' </summary>
+        Public Sub New()
+            ' This name must match the "aWorkHours." prefix on every permission string below.
+            ' Rename both together.
+            MyBase.New("aWorkHours")
+
+            '****************************************************************************
+            'TOP PARENT MENU ITEM "TASKS"
+            '****************************************************************************
+            UICommandDefinitionContainer.Add(New UICommandDefinition() {
+                New UICommandDefinition("Tasks", Resources.Tasks, Site, True),
+                New UICommandDefinition("View", Resources.toolDisplay, Site + ".Tasks", 15, Nothing, "aWorkHours.Select;!aWorkHours.Update"),
+                New UICommandDefinition("Insert", Resources.toolInsert, Site + ".Tasks", 0, Keys.Insert, "aWorkHours.Insert"),
+                New UICommandDefinition("Update", Resources.toolUpdate, Site + ".Tasks", 1, Nothing, "aWorkHours.Update"),
+                New UICommandDefinition("Delete", Resources.toolDelete, Site + ".Tasks", 2, Keys.Delete, "aWorkHours.Delete"),
+                New UICommandDefinition("Copy", Resources.toolCopy, Site + ".Tasks", 12, Nothing, "aWorkHours.Insert"),
+                New UICommandDefinition("Refresh", Resources.toolRefresh, Site + ".Tasks", 3, Keys.F5, "aWorkHours.Select"),
+                New UICommandDefinition("FillAll", Resources.toolLoadAll, Site + ".Tasks", 9, Keys.F6, "aWorkHours.Select"),
+                New UICommandDefinition("Print", Resources.toolPrint, Site + ".Tasks", 5, Keys.Control Or Keys.P, "aWorkHours.Select"),
+                New UICommandDefinition("Export", Resources.toolExport, Site, False, True, DeklaritMode.All),
+                New UICommandDefinition("ExportExcel", Resources.toolExportExcel, Site + ".Export", 8, Nothing, "aWorkHours.Select"),
+                New UICommandDefinition("Relationships", Resources.toolRelations, Site, False, True, DeklaritMode.All)
+            })
+        End Sub
+
+    End Class
+End Namespace

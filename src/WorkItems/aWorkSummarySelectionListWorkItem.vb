@@ -1,0 +1,50 @@
+Imports Deklarit.Practices.CompositeUI
+Imports Deklarit.Practices.CompositeUI.WorkItems
+Imports Deklarit.Resources
+
+Namespace WorkItems
+    ''' <summary>
+    ''' Selection list over aWorkSummary records. Unlike the work-with item, it adds no "Tasks"
+    ''' parent entry of its own.
+    ''' </summary>
+    Public Class aWorkSummarySelectionListWorkItem
+        Inherits SelectionListWorkItemBase
+
+        ''' <summary>
+        ''' Builds a new work-with view as the filtered view and turns on the command entries.
+        ''' </summary>
+        Public Sub New()
+            Me.New(New SmartParts.aWorkSummaryWorkWith, True)
+        End Sub
+
+        Public Sub New(ByVal filteredView As System.Windows.Forms.Control, ByVal addCRUDCommands As Boolean)
+            ' Passes Nothing as the unfiltered view, so only the filtered view is supplied to the
+            ' base.
+            Me.New(filteredView, Nothing, addCRUDCommands)
+        End Sub
+
+        Public Sub New(ByVal filteredView As System.Windows.Forms.Control, ByVal unfilteredView As System.Windows.Forms.Control, ByVal addCrudCommands As Boolean)
+            MyBase.New(filteredView, unfilteredView)
+
+            ' When this is False, the list gets no command entries from this class, so there are
+            ' no Insert, Delete, F5 or Ctrl+P shortcuts.
+            If addCrudCommands Then
+                ' Same entries as aWorkSummaryWorkWithWorkItem minus "Tasks". Keep both lists in
+                ' step when changing permissions or keys.
+                UICommandDefinitionContainer.Add(New UICommandDefinition() {
+                    New UICommandDefinition("View", Resources.toolDisplay, Site + ".Tasks", 15, Nothing, "aWorkSummary.Select;!aWorkSummary.Update"),
+                    New UICommandDefinition("Insert", Resources.toolInsert, Site + ".Tasks", 0, Keys.Insert, "aWorkSummary.Insert"),
+                    New UICommandDefinition("Update", Resources.toolUpdate, Site + ".Tasks", 1, Nothing, "aWorkSummary.Update"),
+                    New UICommandDefinition("Delete", Resources.toolDelete, Site + ".Tasks", 2, Keys.Delete, "aWorkSummary.Delete"),
+                    New UICommandDefinition("Copy", Resources.toolCopy, Site + ".Tasks", 12, Nothing, "aWorkSummary.Insert"),
+                    New UICommandDefinition("Refresh", Resources.toolRefresh, Site + ".Tasks", 3, Keys.F5, "aWorkSummary.Select"),
+                    New UICommandDefinition("FillAll", Resources.toolLoadAll, Site + ".Tasks", 9, Keys.F6, "aWorkSummary.Select"),
+                    New UICommandDefinition("Print", Resources.toolPrint, Site + ".Tasks", 5, Keys.Control Or Keys.P, "aWorkSummary.Select"),
+                    New UICommandDefinition("Export", Resources.toolExport, Site, False, True, DeklaritMode.All),
+                    New UICommandDefinition("ExportExcel", Resources.toolExportExcel, Site + ".Export", 8, Nothing, "aWorkSummary.Select"),
+                    New UICommandDefinition("Relationships", Resources.toolRelations, Site, False, True, DeklaritMode.All)
+                })
+            End If
+        End Sub
+    End Class
+End Namespace

@@ -1,0 +1,18 @@
+Option Strict On
+Option Explicit On
+
+Imports NetAdvantage.SmartParts
+Imports Deklarit.Practices.CompositeUI.WorkItems
+
+Namespace WorkItems
+''' <summary>
+''' Adds nothing to its base; the user control type argument alone decides which screen this is.
+''' </summary>
+Public Class avwWeldIDWorkWithWorkItem
+    Inherits DataProviderWorkItemBase(Of avwWeldIDUserControl)
+
+#Region "Properties"
+#End Region
+
+End Class
+End Namespace

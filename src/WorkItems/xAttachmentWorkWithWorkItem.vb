@@ -1,0 +1,46 @@
+Imports System.Windows.Forms
+Imports Deklarit.Practices.CompositeUI
+Imports Deklarit.Practices.CompositeUI.WorkItems
+
+Namespace WorkItems
+''' <summary>
+''' List screen for xAttachment. Its shortcuts are Insert, Delete, F5 for refresh, F6 for load all
+''' and Ctrl+P for print, and they are the same as on the other list screens.
+''' </summary>
+Public Class xAttachmentWorkWithWorkItem
+    Inherits WorkWithWorkItemBase(Of SmartParts.xAttachmentWorkWith)
+
+    Public Sub New()
+        ' The name passed here is also the prefix of every permission key below, such as
+        ' "xAttachment.Select", so keep them in step.
+        MyBase.New("xAttachment")
+
+        ' Add commands here.  Make sure the permission is set for the commands
+        UICommandDefinitionContainer.Add( _
+                    New UICommandDefinition( _
+                        "Tasks", Deklarit.Resources.Resources.Tasks, Site, True), _
+                        New UICommandDefinition( _
+                            "View", Deklarit.Resources.Resources.toolDisplay, Site & ".Tasks", SystemCommands.Display, Nothing, "xAttachment.Select;!xAttachment.Update"), _
+                        New UICommandDefinition( _
+                            "Insert", Deklarit.Resources.Resources.toolInsert, Site & ".Tasks", SystemCommands.Insert, Keys.Insert, "xAttachment.Insert"), _
+                        New UICommandDefinition( _
+                            "Update", Deklarit.Resources.Resources.toolUpdate, Site & ".Tasks", SystemCommands.Update, Nothing, "xAttachment.Update"), _
+                        New UICommandDefinition( _
+                            "Delete", Deklarit.Resources.Resources.toolDelete, Site & ".Tasks", SystemCommands.Delete, Keys.Delete, "xAttachment.Delete"), _
+                        New UICommandDefinition( _
+                            "Copy", Deklarit.Resources.Resources.toolCopy, Site & ".Tasks", SystemCommands.Copy, Nothing, "xAttachment.Insert"), _
+                        New UICommandDefinition( _
+                            "Refresh", Deklarit.Resources.Resources.toolRefresh, Site & ".Tasks", SystemCommands.Refresh, Keys.F5, "xAttachment.Select"), _
+                        New UICommandDefinition( _
+                            "FillAll", Deklarit.Resources.Resources.toolLoadAll, Site & ".Tasks", SystemCommands.DataFillAll, Keys.F6, "xAttachment.Select"), _
+                        New UICommandDefinition( _
+                            "Print", Deklarit.Resources.Resources.toolPrint, Site & ".Tasks", SystemCommands.Print, Keys.P Or Keys.Control, "xAttachment.Select"), _
+                        New UICommandDefinition( _
+                            "Export", Deklarit.Resources.Resources.toolExport, Site, False, True), _
+                        New UICommandDefinition( _
+                            "ExportExcel", Deklarit.Resources.Resources.toolExportExcel, Site & ".Export", SystemCommands.ExportExcel, Nothing, "xAttachment.Select"), _
+                        New UICommandDefinition( _
+                            "Relationships", Deklarit.Resources.Resources.toolRelations, Site, False, True))
+    End Sub
+End Class
+End Namespace
