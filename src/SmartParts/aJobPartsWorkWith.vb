@@ -333,7 +333,7 @@ Namespace SmartParts
         Public Sub FillAll(ByVal sender As Object, ByVal e As System.EventArgs)
             ' Este método define la carga de todas las filas del grid.
             ' Si se ha cargado sólo parcialmente las filas del grid, mediante "Get More", pulsar el botón refresh producirá el mismo efecto que FillAll
-            If m_Controller.WorkItem.Status = WorkItemStatus.Run Then
+            If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
 
                 ' FillByPage is switched off only for this load so every row is read. The saved
                 ' state is put back afterwards, so later Refresh loads keep the paging the grid
@@ -351,8 +351,8 @@ Namespace SmartParts
         <LocalCommandHandler("Refresh")> _
         Public Sub RefreshHandler(ByVal sender As Object, ByVal e As System.EventArgs)
 
-            ' Commands are ignored unless the WorkItem is in Run status.
-            If m_Controller.WorkItem.Status = WorkItemStatus.Run Then
+            ' Commands are ignored unless the WorkItem is active.
+            If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
                 FillData()
             End If
         End Sub
@@ -360,7 +360,7 @@ Namespace SmartParts
         <LocalCommandHandler("Insert")> _
         Public Sub InsertHandler(ByVal sender As Object, ByVal e As System.EventArgs)
 
-            If m_Controller.WorkItem.Status = WorkItemStatus.Run Then
+            If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
                 ' The filter row is passed as it stands. It is Nothing when FillByRow was never
                 ' set.
                 m_Controller.Insert(Me.m_FillByRow)
@@ -392,7 +392,7 @@ Namespace SmartParts
         <LocalCommandHandler("ExportExcel")> _
         Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
 
-            If m_Controller.WorkItem.Status = WorkItemStatus.Run Then
+            If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
                 Dim strFileName As SaveFileDialog = New SaveFileDialog
                 ' The file is always written with the .xls extension and filter.
                 strFileName.DefaultExt = "xls"
@@ -428,7 +428,7 @@ Namespace SmartParts
                 ultraPrintPreviewDialog1.Text = ""
             End If
 
-            If m_Controller.WorkItem.Status = WorkItemStatus.Run Then
+            If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
                 ultraPrintPreviewDialog1.ShowDialog(CType(Me, IWin32Window))
             End If
         End Sub
@@ -436,7 +436,7 @@ Namespace SmartParts
         <LocalCommandHandler("Select")> _
         Public Sub SelectHandler(ByVal sender As Object, ByVal e As System.EventArgs)
             ' Sólo estamos permitiendo seleccionar cuando el WorkItem está en estado RUN
-            If (m_Controller.WorkItem.Status = WorkItemStatus.Run) Then
+            If (m_Controller.WorkItem.Status = WorkItemStatus.Active) Then
                 ' The row is stored before the dialog result is set, so the caller can read
                 ' SelectedRow once the dialog closes.
                 m_RowSelected = Me.CurrentDataRow
@@ -457,9 +457,9 @@ Namespace SmartParts
         ' Si hay filas en el grid y en el controller con estado válido
         Private Function InValidState() As Boolean
 
-            ' Returns True only when the WorkItem is in Run status and the grid has a current row.
+            ' Returns True only when the WorkItem is active and the grid has a current row.
             ' Every row command checks this first.
-            Return (m_Controller.WorkItem.Status = WorkItemStatus.Run AndAlso Not Me.CurrentDataRow Is Nothing)
+            Return (m_Controller.WorkItem.Status = WorkItemStatus.Active AndAlso Not Me.CurrentDataRow Is Nothing)
         End Function
 
         Private ReadOnly Property CurrentDataRow() As DataRow

@@ -227,7 +227,7 @@ Namespace SmartParts
         <LocalCommandHandler("FillAll")> _
         Public Sub FillAll(ByVal sender As Object, ByVal e As System.EventArgs)
             ' Command handlers do nothing unless the controller's WorkItem is running.
-            If m_Controller.WorkItem.Status = WorkItemStatus.Running Then
+            If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
                 ' FillAll turns paging off for one fill to load every row, then restores the
                 ' earlier paging setting for later Refresh calls.
                 Dim currentFillPageState As Boolean = userControlDataGridavwQuoteCategories.DataGrid.FillByPage
@@ -238,13 +238,13 @@ Namespace SmartParts
         End Sub
         <LocalCommandHandler("Refresh")> _
         Public Sub RefreshHandler(ByVal sender As Object, ByVal e As System.EventArgs)
-            If m_Controller.WorkItem.Status = WorkItemStatus.Running Then
+            If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
                 FillData()
             End If
         End Sub
         <LocalCommandHandler("ExportExcel")> _
         Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
-            If m_Controller.WorkItem.Status = WorkItemStatus.Running Then
+            If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
                 Dim dialogBox As SaveFileDialog = New SaveFileDialog
                 dialogBox.DefaultExt = "xls"
                 dialogBox.Filter = "Excel file (*.xls)|*.xls"
@@ -270,13 +270,13 @@ Namespace SmartParts
                 ultraPrintPreviewDialog1.Document.DocumentName = ""
                 ultraPrintPreviewDialog1.Text = ""
             End If
-            If m_Controller.WorkItem.Status = WorkItemStatus.Running Then
+            If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
                 ultraPrintPreviewDialog1.ShowDialog(Me)
             End If
         End Sub
         <LocalCommandHandler("Select")> _
         Public Sub SelectHandler(ByVal sender As Object, ByVal e As System.EventArgs)
-            If m_Controller.WorkItem.Status = WorkItemStatus.Running Then
+            If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
                 ' The row is stored before DialogResult is set, because setting it closes a modal
                 ' parent form. The caller then reads SelectedRow. It stays Nothing if no row is
                 ' current.
@@ -338,7 +338,7 @@ Namespace SmartParts
         ''' True only when the WorkItem is running and a grid row is current.
         ''' </summary>
         Private Function InValidState() As Boolean
-            Return (m_Controller.WorkItem.Status = WorkItemStatus.Running AndAlso _
+            Return (m_Controller.WorkItem.Status = WorkItemStatus.Active AndAlso _
                     Not Me.CurrentDataRow Is Nothing)
         End Function
 
