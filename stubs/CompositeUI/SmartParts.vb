@@ -56,6 +56,16 @@ Namespace Microsoft.Practices.CompositeUI.SmartParts
 
     End Class
 
+    ''' <summary>Wraps what a command target threw when a command routed to it ran.</summary>
+    Public Class LocalCommandTargetInvocationException
+        Inherits Exception
+
+        Public Sub New(ByVal message As String, ByVal innerException As Exception)
+            MyBase.New(message, innerException)
+        End Sub
+
+    End Class
+
     Public Class WorkspaceEventArgs
         Inherits EventArgs
 

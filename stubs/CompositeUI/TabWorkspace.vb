@@ -31,12 +31,12 @@ Namespace Microsoft.Practices.CompositeUI.WinForms
             End Get
         End Property
 
-        Public Sub Show(ByVal smartPart As Object) Implements IWorkspace.Show
+        Public Overloads Sub Show(ByVal smartPart As Object) Implements IWorkspace.Show
             Show(smartPart, Nothing)
         End Sub
 
         ''' <summary>Shows the control on a new page titled from the info, or activates its page.</summary>
-        Public Sub Show(ByVal smartPart As Object, ByVal smartPartInfo As ISmartPartInfo) Implements IWorkspace.Show
+        Public Overloads Sub Show(ByVal smartPart As Object, ByVal smartPartInfo As ISmartPartInfo) Implements IWorkspace.Show
             Dim control As Control = CType(smartPart, Control)
             If Not m_Pages.ContainsKey(control) Then
                 Dim page As New TabPage(TitleOf(control, smartPartInfo))
@@ -57,7 +57,7 @@ Namespace Microsoft.Practices.CompositeUI.WinForms
             RaiseEvent SmartPartActivated(Me, New WorkspaceEventArgs(smartPart))
         End Sub
 
-        Public Sub Hide(ByVal smartPart As Object) Implements IWorkspace.Hide
+        Public Overloads Sub Hide(ByVal smartPart As Object) Implements IWorkspace.Hide
             Dim page As TabPage = Nothing
             If m_Pages.TryGetValue(CType(smartPart, Control), page) Then TabPages.Remove(page)
         End Sub
