@@ -137,7 +137,6 @@ Namespace Microsoft.Practices.CompositeUI
             RaiseEvent Terminated(Me, EventArgs.Empty)
         End Sub
 
-        ''' <summary>Makes this work item a child of the given parent and initializes it once.</summary>
         Friend Sub AttachTo(ByVal parent As WorkItem)
             m_Parent = parent
         End Sub
@@ -195,8 +194,13 @@ Namespace Microsoft.Practices.CompositeUI
                 child.AttachTo(m_Owner)
                 If child.ID Is Nothing Then child.ID = id
             End If
-            m_Owner.BuildUp(item)
-            If child IsNot Nothing Then child.Initialize()
+            ' A child work item is built in itself, so what it creates and subscribes is its own.
+            If child IsNot Nothing Then
+                child.BuildUp(child)
+                child.Initialize()
+            Else
+                m_Owner.BuildUp(item)
+            End If
             Return item
         End Function
 
