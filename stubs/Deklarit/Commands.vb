@@ -258,7 +258,7 @@ Namespace Deklarit.Practices.CompositeUI
                 If String.Equals(handler.Key, commandName, StringComparison.OrdinalIgnoreCase) Then
                     found = True
                     Try
-                        handler.Value(sender, EventArgs.Empty)
+                        handler.Value.Invoke(sender, EventArgs.Empty)
                     Catch ex As TargetInvocationException
                         System.Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(ex.InnerException).Throw()
                     End Try
@@ -281,6 +281,7 @@ Namespace Deklarit.Practices.CompositeUI
         Private ReadOnly m_FormMode As Func(Of DeklaritMode)
 
         Public Sub New(ByVal workItem As WorkItem, ByVal container As UICommandDefinitionContainer, ByVal site As String, Optional ByVal formMode As Func(Of DeklaritMode) = Nothing)
+            MyBase.New(New ToolStripItem() {})
             m_WorkItem = workItem
             m_FormMode = formMode
             GripStyle = ToolStripGripStyle.Hidden

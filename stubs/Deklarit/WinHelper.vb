@@ -9,7 +9,7 @@ Imports System.Windows.Forms
 Imports Deklarit.Practices.CompositeUI
 Imports Microsoft.Practices.CompositeUI
 
-Namespace DeKlarit.Win.Helper
+Namespace Deklarit.Win.Helper
 
     ''' <summary>
     ''' The mode rules of a form user control: which editors of its record's columns are read-only,
