@@ -5,24 +5,14 @@ Imports Npgsql
 
 ''' <summary>
 ''' The SQL of the business layer, shared by every data adapter and data provider. A subclass names
-''' its data set table (the database table or view of the same name), the tables it reads columns
-''' from through joins, and its fill methods. Conditions are (column, value) pairs; every value
-''' goes to the database as a parameter. Rows come ordered by the key (or the first column).
+''' its data set table (the database table or view of the same name) and its fill methods.
+''' Conditions are (column, value) pairs; every value goes to the database as a parameter. Rows come
+''' ordered by the key (or the first column).
 ''' </summary>
 Public MustInherit Class DataAdapterBase
 
     Private ReadOnly m_TableName As String
     Private ReadOnly m_Table As DataTable
-    Private ReadOnly m_Joins As New List(Of JoinedTable)
-
-    Private Class JoinedTable
-        Public Name As String
-        Public [Alias] As String
-        Public LocalColumn As String
-        Public RemoteColumn As String
-        ' data set column name -> column name in the joined table
-        Public Columns As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
-    End Class
 
     ''' <param name="dataSet">A data set of the adapter's type: its table gives the columns.</param>
     Protected Sub New(ByVal dataSet As DataSet, ByVal tableName As String)
@@ -36,57 +26,10 @@ Public MustInherit Class DataAdapterBase
         End Get
     End Property
 
-    ''' <summary>
-    ''' Reads columns of another table: "Column" or "DataSetColumn=TableColumn" joined on
-    ''' onColumn ("Column", or "LocalColumn=RemoteColumn"). The local column may itself come from
-    ''' an earlier join. Joined columns are read only: Update never writes them.
-    ''' </summary>
-    Protected Sub Join(ByVal table As String, ByVal onColumn As String, ByVal ParamArray columns() As String)
-        Dim joined As New JoinedTable()
-        joined.Name = table
-        joined.Alias = "j" & (m_Joins.Count + 1).ToString()
-        Dim names() As String = onColumn.Split("="c)
-        joined.LocalColumn = names(0)
-        joined.RemoteColumn = names(names.Length - 1)
-        For Each column As String In columns
-            names = column.Split("="c)
-            joined.Columns(names(0)) = names(names.Length - 1)
-        Next
-        m_Joins.Add(joined)
-    End Sub
-
 #Region "SQL"
 
     Private Shared Function Quote(ByVal identifier As String) As String
         Return """" & identifier.Replace("""", """""") & """"
-    End Function
-
-    Private Function IsJoined(ByVal columnName As String) As Boolean
-        For Each joined As JoinedTable In m_Joins
-            If joined.Columns.ContainsKey(columnName) Then Return True
-        Next
-        Return False
-    End Function
-
-    ''' <summary>The column as the query reads it: from the table or from the join that supplies it.</summary>
-    Private Function ColumnExpression(ByVal columnName As String, Optional ByVal joinsBefore As Integer = -1) As String
-        If joinsBefore < 0 Then joinsBefore = m_Joins.Count
-        For i As Integer = joinsBefore - 1 To 0 Step -1
-            Dim remote As String = Nothing
-            If m_Joins(i).Columns.TryGetValue(columnName, remote) Then Return m_Joins(i).Alias & "." & Quote(remote)
-        Next
-        Return "t." & Quote(columnName)
-    End Function
-
-    Private Function FromClause() As String
-        Dim sql As New StringBuilder(" FROM " & Quote(m_TableName) & " t")
-        For i As Integer = 0 To m_Joins.Count - 1
-            Dim joined As JoinedTable = m_Joins(i)
-            sql.Append(" LEFT JOIN ").Append(Quote(joined.Name)).Append(" ").Append(joined.Alias)
-            sql.Append(" ON ").Append(joined.Alias).Append(".").Append(Quote(joined.RemoteColumn))
-            sql.Append(" = ").Append(ColumnExpression(joined.LocalColumn, i))
-        Next
-        Return sql.ToString()
     End Function
 
     ''' <summary>
@@ -100,7 +43,7 @@ Public MustInherit Class DataAdapterBase
             Dim parts() As String = CStr(conditions(i)).Split(New Char() {" "c}, 2)
             Dim op As String = If(parts.Length > 1, parts(1), "=")
             sql.Append(If(sql.Length = 0, " WHERE ", " AND "))
-            sql.Append(ColumnExpression(parts(0))).Append(" ").Append(op).Append(" ")
+            sql.Append(Quote(parts(0))).Append(" ").Append(op).Append(" ")
             sql.Append(AddParameter(command, parts(0), conditions(i + 1)))
         Next
         Return sql.ToString()
@@ -111,7 +54,7 @@ Public MustInherit Class DataAdapterBase
         If keys.Length = 0 Then keys = New DataColumn() {m_Table.Columns(0)}
         Dim names As New List(Of String)
         For Each column As DataColumn In keys
-            names.Add(ColumnExpression(column.ColumnName))
+            names.Add(Quote(column.ColumnName))
         Next
         Return " ORDER BY " & String.Join(", ", names.ToArray())
     End Function
@@ -140,10 +83,10 @@ Public MustInherit Class DataAdapterBase
     Protected Sub FillRows(ByVal dataSet As DataSet, ByVal startRow As Integer, ByVal maxRows As Integer, ByVal ParamArray conditions() As Object)
         Dim columns As New List(Of String)
         For Each column As DataColumn In m_Table.Columns
-            columns.Add(ColumnExpression(column.ColumnName) & " AS " & Quote(column.ColumnName))
+            columns.Add(Quote(column.ColumnName))
         Next
         Using connection As NpgsqlConnection = Database.OpenConnection(), command As NpgsqlCommand = connection.CreateCommand()
-            Dim sql As String = "SELECT " & String.Join(", ", columns.ToArray()) & FromClause() & WhereClause(command, conditions) & OrderClause()
+            Dim sql As String = "SELECT " & String.Join(", ", columns.ToArray()) & " FROM " & Quote(m_TableName) & WhereClause(command, conditions) & OrderClause()
             If maxRows >= 0 Then sql &= " LIMIT " & AddParameter(command, "", maxRows)
             If startRow > 0 Then sql &= " OFFSET " & AddParameter(command, "", startRow)
             command.CommandText = sql
@@ -157,7 +100,7 @@ Public MustInherit Class DataAdapterBase
     ''' <summary>The number of rows meeting the conditions.</summary>
     Protected Function CountRows(ByVal ParamArray conditions() As Object) As Integer
         Using connection As NpgsqlConnection = Database.OpenConnection(), command As NpgsqlCommand = connection.CreateCommand()
-            command.CommandText = "SELECT COUNT(*)" & FromClause() & WhereClause(command, conditions)
+            command.CommandText = "SELECT COUNT(*) FROM " & Quote(m_TableName) & WhereClause(command, conditions)
             Return Convert.ToInt32(command.ExecuteScalar())
         End Using
     End Function
@@ -213,11 +156,11 @@ Public MustInherit Class DataAdapterBase
         Return changed.Count
     End Function
 
-    ''' <summary>The table's own columns: those that Update writes.</summary>
+    ''' <summary>The columns that Update writes.</summary>
     Private Function StoredColumns(ByVal table As DataTable, ByVal withAutoNumber As Boolean) As List(Of DataColumn)
         Dim stored As New List(Of DataColumn)
         For Each column As DataColumn In table.Columns
-            If IsJoined(column.ColumnName) OrElse (column.AutoIncrement AndAlso Not withAutoNumber) Then Continue For
+            If column.AutoIncrement AndAlso Not withAutoNumber Then Continue For
             stored.Add(column)
         Next
         Return stored
