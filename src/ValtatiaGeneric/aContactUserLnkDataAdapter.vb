@@ -1,0 +1,27 @@
+Imports System.Data
+
+''' <summary>Reads and writes the aContactUserLnk records (see BusinessComponentDataAdapter).</summary>
+Public Class aContactUserLnkDataAdapter
+    Inherits BusinessComponentDataAdapter
+
+    Public Sub New()
+        MyBase.New(New aContactUserLnkDataSet(), "aContactUserLnk")
+    End Sub
+
+    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal contactUserID As Object)
+        FillRows(dataSet, 0, -1, "ContactUserID", contactUserID)
+    End Sub
+
+    Public Sub FillByContactID(ByVal dataSet As DataSet, ByVal contactID As Object)
+        FillRows(dataSet, 0, -1, "ContactID", contactID)
+    End Sub
+
+    Public Sub FillPageByContactID(ByVal dataSet As DataSet, ByVal contactID As Object, ByVal startRow As Integer, ByVal maxRows As Integer)
+        FillRows(dataSet, startRow, maxRows, "ContactID", contactID)
+    End Sub
+
+    Public Function GetRecordCountByContactID(ByVal contactID As Object) As Integer
+        Return CountRows("ContactID", contactID)
+    End Function
+
+End Class

@@ -1,0 +1,27 @@
+Imports System.Data
+
+''' <summary>Reads and writes the aOrderSuppliers records (see BusinessComponentDataAdapter).</summary>
+Public Class aOrderSuppliersDataAdapter
+    Inherits BusinessComponentDataAdapter
+
+    Public Sub New()
+        MyBase.New(New aOrderSuppliersDataSet(), "aOrderSuppliers")
+    End Sub
+
+    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal orderSuppliersID As Object)
+        FillRows(dataSet, 0, -1, "OrderSuppliersID", orderSuppliersID)
+    End Sub
+
+    Public Sub FillByOrderID(ByVal dataSet As DataSet, ByVal orderID As Object)
+        FillRows(dataSet, 0, -1, "OrderID", orderID)
+    End Sub
+
+    Public Sub FillPageByOrderID(ByVal dataSet As DataSet, ByVal orderID As Object, ByVal startRow As Integer, ByVal maxRows As Integer)
+        FillRows(dataSet, startRow, maxRows, "OrderID", orderID)
+    End Sub
+
+    Public Function GetRecordCountByOrderID(ByVal orderID As Object) As Integer
+        Return CountRows("OrderID", orderID)
+    End Function
+
+End Class

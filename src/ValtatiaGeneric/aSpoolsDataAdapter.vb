@@ -1,0 +1,27 @@
+Imports System.Data
+
+''' <summary>Reads and writes the aSpools records (see BusinessComponentDataAdapter).</summary>
+Public Class aSpoolsDataAdapter
+    Inherits BusinessComponentDataAdapter
+
+    Public Sub New()
+        MyBase.New(New aSpoolsDataSet(), "aSpools")
+    End Sub
+
+    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal spoolID As Object)
+        FillRows(dataSet, 0, -1, "SpoolID", spoolID)
+    End Sub
+
+    Public Sub FillByJobID(ByVal dataSet As DataSet, ByVal jobID As Object)
+        FillRows(dataSet, 0, -1, "JobID", jobID)
+    End Sub
+
+    Public Sub FillPageByJobID(ByVal dataSet As DataSet, ByVal jobID As Object, ByVal startRow As Integer, ByVal maxRows As Integer)
+        FillRows(dataSet, startRow, maxRows, "JobID", jobID)
+    End Sub
+
+    Public Function GetRecordCountByJobID(ByVal jobID As Object) As Integer
+        Return CountRows("JobID", jobID)
+    End Function
+
+End Class

@@ -1,0 +1,27 @@
+Imports System.Data
+
+''' <summary>Reads and writes the aVariationMaterials records (see BusinessComponentDataAdapter).</summary>
+Public Class aVariationMaterialsDataAdapter
+    Inherits BusinessComponentDataAdapter
+
+    Public Sub New()
+        MyBase.New(New aVariationMaterialsDataSet(), "aVariationMaterials")
+    End Sub
+
+    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal variationMaterialID As Object)
+        FillRows(dataSet, 0, -1, "VariationMaterialID", variationMaterialID)
+    End Sub
+
+    Public Sub FillByJobID(ByVal dataSet As DataSet, ByVal jobID As Object)
+        FillRows(dataSet, 0, -1, "JobID", jobID)
+    End Sub
+
+    Public Sub FillPageByJobID(ByVal dataSet As DataSet, ByVal jobID As Object, ByVal startRow As Integer, ByVal maxRows As Integer)
+        FillRows(dataSet, startRow, maxRows, "JobID", jobID)
+    End Sub
+
+    Public Function GetRecordCountByJobID(ByVal jobID As Object) As Integer
+        Return CountRows("JobID", jobID)
+    End Function
+
+End Class
