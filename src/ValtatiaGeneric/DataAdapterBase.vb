@@ -91,7 +91,6 @@ Public MustInherit Class DataAdapterBase
             If startRow > 0 Then sql &= " OFFSET " & AddParameter(command, "", startRow)
             command.CommandText = sql
             Using adapter As New NpgsqlDataAdapter(command)
-                adapter.MissingSchemaAction = MissingSchemaAction.Ignore
                 adapter.Fill(dataSet.Tables(m_TableName))
             End Using
         End Using
