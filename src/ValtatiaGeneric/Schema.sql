@@ -683,10 +683,9 @@ CREATE TABLE "xAttachment" (
 );
 
 CREATE TABLE "xConfigurations" (
-    "ConfigurationKey" varchar(50) NOT NULL,
+    "ConfigurationKey" varchar(50) PRIMARY KEY,
     "ConfigurationValue" varchar(250),
-    "ConfigurationPC" varchar(50) NOT NULL,
-    PRIMARY KEY ("ConfigurationKey", "ConfigurationPC")
+    "ConfigurationPC" varchar(50)
 );
 
 CREATE TABLE "xDefaults" (

@@ -23,7 +23,7 @@ Public Class xConfigurationsDataSet
             AddColumn("ConfigurationKey", GetType(String), 50)
             AddColumn("ConfigurationValue", GetType(String), 250)
             AddColumn("ConfigurationPC", GetType(String), 50)
-            Key("ConfigurationKey", "ConfigurationPC")
+            Key("ConfigurationKey")
         End Sub
     End Class
 
