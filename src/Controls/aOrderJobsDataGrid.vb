@@ -1,0 +1,28 @@
+Namespace Controls
+''' <summary>
+''' The aOrderJobs records: all of them, or for FillMethod "FillByOrderID", "FillByJobID" those with
+''' the key held in the FillBy property of that method.
+''' </summary>
+Public Class aOrderJobsDataGrid
+    Inherits Deklarit.Controls.DeklaritDataGrid
+
+    Public Property FillByOrderIDOrderID() As Long
+    Public Property FillByJobIDJobID() As Long
+
+    Protected Overrides Function CreateDataSet() As DataSet
+        Return New ValtatiaGeneric.aOrderJobsDataSet()
+    End Function
+
+    Protected Overrides Sub FillDataSet(ByVal dataSet As DataSet, ByVal startRow As Integer, ByVal maxRows As Integer)
+        Dim adapter As ValtatiaGeneric.aOrderJobsDataAdapter = ValtatiaGeneric.DataAdapterFactory.GetaOrderJobsDataAdapter()
+        Select Case FillMethod
+            Case "FillByOrderID"
+                If maxRows < 0 Then adapter.FillByOrderID(dataSet, FillByOrderIDOrderID) Else adapter.FillPageByOrderID(dataSet, FillByOrderIDOrderID, startRow, maxRows)
+            Case "FillByJobID"
+                If maxRows < 0 Then adapter.FillByJobID(dataSet, FillByJobIDJobID) Else adapter.FillPageByJobID(dataSet, FillByJobIDJobID, startRow, maxRows)
+            Case Else
+                If maxRows < 0 Then adapter.Fill(dataSet) Else adapter.FillPage(dataSet, startRow, maxRows)
+        End Select
+    End Sub
+End Class
+End Namespace

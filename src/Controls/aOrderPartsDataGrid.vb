@@ -1,0 +1,28 @@
+Namespace Controls
+''' <summary>
+''' The aOrderParts records: all of them, or for FillMethod "FillByOrderID", "FillByPartID" those
+''' with the key held in the FillBy property of that method.
+''' </summary>
+Public Class aOrderPartsDataGrid
+    Inherits Deklarit.Controls.DeklaritDataGrid
+
+    Public Property FillByOrderIDOrderID() As Long
+    Public Property FillByPartIDPartID() As Long
+
+    Protected Overrides Function CreateDataSet() As DataSet
+        Return New ValtatiaGeneric.aOrderPartsDataSet()
+    End Function
+
+    Protected Overrides Sub FillDataSet(ByVal dataSet As DataSet, ByVal startRow As Integer, ByVal maxRows As Integer)
+        Dim adapter As ValtatiaGeneric.aOrderPartsDataAdapter = ValtatiaGeneric.DataAdapterFactory.GetaOrderPartsDataAdapter()
+        Select Case FillMethod
+            Case "FillByOrderID"
+                If maxRows < 0 Then adapter.FillByOrderID(dataSet, FillByOrderIDOrderID) Else adapter.FillPageByOrderID(dataSet, FillByOrderIDOrderID, startRow, maxRows)
+            Case "FillByPartID"
+                If maxRows < 0 Then adapter.FillByPartID(dataSet, FillByPartIDPartID) Else adapter.FillPageByPartID(dataSet, FillByPartIDPartID, startRow, maxRows)
+            Case Else
+                If maxRows < 0 Then adapter.Fill(dataSet) Else adapter.FillPage(dataSet, startRow, maxRows)
+        End Select
+    End Sub
+End Class
+End Namespace

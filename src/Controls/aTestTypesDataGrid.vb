@@ -1,0 +1,17 @@
+Namespace Controls
+''' <summary>
+''' The aTestTypes records, a page at a time while FillByPage is on.
+''' </summary>
+Public Class aTestTypesDataGrid
+    Inherits Deklarit.Controls.DeklaritDataGrid
+
+    Protected Overrides Function CreateDataSet() As DataSet
+        Return New ValtatiaGeneric.aTestTypesDataSet()
+    End Function
+
+    Protected Overrides Sub FillDataSet(ByVal dataSet As DataSet, ByVal startRow As Integer, ByVal maxRows As Integer)
+        Dim adapter As ValtatiaGeneric.aTestTypesDataAdapter = ValtatiaGeneric.DataAdapterFactory.GetaTestTypesDataAdapter()
+        If maxRows < 0 Then adapter.Fill(dataSet) Else adapter.FillPage(dataSet, startRow, maxRows)
+    End Sub
+End Class
+End Namespace

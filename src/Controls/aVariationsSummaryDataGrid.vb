@@ -1,0 +1,28 @@
+Namespace Controls
+''' <summary>
+''' The aVariationsSummary records: all of them, or for FillMethod "FillByJobID",
+''' "FillByChargeTypeID" those with the key held in the FillBy property of that method.
+''' </summary>
+Public Class aVariationsSummaryDataGrid
+    Inherits Deklarit.Controls.DeklaritDataGrid
+
+    Public Property FillByJobIDJobID() As Long
+    Public Property FillByChargeTypeIDChargeTypeID() As Long
+
+    Protected Overrides Function CreateDataSet() As DataSet
+        Return New ValtatiaGeneric.aVariationsSummaryDataSet()
+    End Function
+
+    Protected Overrides Sub FillDataSet(ByVal dataSet As DataSet, ByVal startRow As Integer, ByVal maxRows As Integer)
+        Dim adapter As ValtatiaGeneric.aVariationsSummaryDataAdapter = ValtatiaGeneric.DataAdapterFactory.GetaVariationsSummaryDataAdapter()
+        Select Case FillMethod
+            Case "FillByJobID"
+                If maxRows < 0 Then adapter.FillByJobID(dataSet, FillByJobIDJobID) Else adapter.FillPageByJobID(dataSet, FillByJobIDJobID, startRow, maxRows)
+            Case "FillByChargeTypeID"
+                If maxRows < 0 Then adapter.FillByChargeTypeID(dataSet, FillByChargeTypeIDChargeTypeID) Else adapter.FillPageByChargeTypeID(dataSet, FillByChargeTypeIDChargeTypeID, startRow, maxRows)
+            Case Else
+                If maxRows < 0 Then adapter.Fill(dataSet) Else adapter.FillPage(dataSet, startRow, maxRows)
+        End Select
+    End Sub
+End Class
+End Namespace

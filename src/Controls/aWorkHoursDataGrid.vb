@@ -1,0 +1,28 @@
+Namespace Controls
+''' <summary>
+''' The aWorkHours records: all of them, or for FillMethod "FillByChargeTypeID", "FillByJobID" those
+''' with the key held in the FillBy property of that method.
+''' </summary>
+Public Class aWorkHoursDataGrid
+    Inherits Deklarit.Controls.DeklaritDataGrid
+
+    Public Property FillByChargeTypeIDChargeTypeID() As Long
+    Public Property FillByJobIDJobID() As Long
+
+    Protected Overrides Function CreateDataSet() As DataSet
+        Return New ValtatiaGeneric.aWorkHoursDataSet()
+    End Function
+
+    Protected Overrides Sub FillDataSet(ByVal dataSet As DataSet, ByVal startRow As Integer, ByVal maxRows As Integer)
+        Dim adapter As ValtatiaGeneric.aWorkHoursDataAdapter = ValtatiaGeneric.DataAdapterFactory.GetaWorkHoursDataAdapter()
+        Select Case FillMethod
+            Case "FillByChargeTypeID"
+                If maxRows < 0 Then adapter.FillByChargeTypeID(dataSet, FillByChargeTypeIDChargeTypeID) Else adapter.FillPageByChargeTypeID(dataSet, FillByChargeTypeIDChargeTypeID, startRow, maxRows)
+            Case "FillByJobID"
+                If maxRows < 0 Then adapter.FillByJobID(dataSet, FillByJobIDJobID) Else adapter.FillPageByJobID(dataSet, FillByJobIDJobID, startRow, maxRows)
+            Case Else
+                If maxRows < 0 Then adapter.Fill(dataSet) Else adapter.FillPage(dataSet, startRow, maxRows)
+        End Select
+    End Sub
+End Class
+End Namespace

@@ -1,0 +1,19 @@
+Namespace Controls
+''' <summary>
+''' The rows of the avwHydroHours data provider for the Parameter values (an empty value filters nothing).
+''' </summary>
+Public Class avwHydroHoursDataGrid
+    Inherits Deklarit.Controls.DeklaritDataGrid
+
+    Public Property ParameterintJobID() As Long
+
+    Protected Overrides Function CreateDataSet() As DataSet
+        Return New ValtatiaGeneric.avwHydroHoursDataSet()
+    End Function
+
+    Protected Overrides Sub FillDataSet(ByVal dataSet As DataSet, ByVal startRow As Integer, ByVal maxRows As Integer)
+        Dim provider As ValtatiaGeneric.avwHydroHoursDataProvider = ValtatiaGeneric.DataAdapterFactory.GetavwHydroHoursDataProvider()
+        If maxRows < 0 Then provider.Fill(dataSet, ParameterintJobID) Else provider.FillPage(dataSet, ParameterintJobID, startRow, maxRows)
+    End Sub
+End Class
+End Namespace

@@ -1,0 +1,19 @@
+Namespace Controls
+''' <summary>
+''' The rows of the avwHydroSummary data provider for the Parameter values (an empty value filters nothing).
+''' </summary>
+Public Class avwHydroSummaryDataGrid
+    Inherits Deklarit.Controls.DeklaritDataGrid
+
+    Public Property ParameterlngJobID() As Long
+
+    Protected Overrides Function CreateDataSet() As DataSet
+        Return New ValtatiaGeneric.avwHydroSummaryDataSet()
+    End Function
+
+    Protected Overrides Sub FillDataSet(ByVal dataSet As DataSet, ByVal startRow As Integer, ByVal maxRows As Integer)
+        Dim provider As ValtatiaGeneric.avwHydroSummaryDataProvider = ValtatiaGeneric.DataAdapterFactory.GetavwHydroSummaryDataProvider()
+        If maxRows < 0 Then provider.Fill(dataSet, ParameterlngJobID) Else provider.FillPage(dataSet, ParameterlngJobID, startRow, maxRows)
+    End Sub
+End Class
+End Namespace

@@ -1,0 +1,20 @@
+Namespace Controls
+''' <summary>
+''' The rows of the avwHydroSummaryGetID data provider for the Parameter values (an empty value filters nothing).
+''' </summary>
+Public Class avwHydroSummaryGetIDDataGrid
+    Inherits Deklarit.Controls.DeklaritDataGrid
+
+    Public Property ParameterlngJobID() As Long
+    Public Property ParameterlngTypeID() As Long
+
+    Protected Overrides Function CreateDataSet() As DataSet
+        Return New ValtatiaGeneric.avwHydroSummaryGetIDDataSet()
+    End Function
+
+    Protected Overrides Sub FillDataSet(ByVal dataSet As DataSet, ByVal startRow As Integer, ByVal maxRows As Integer)
+        Dim provider As ValtatiaGeneric.avwHydroSummaryGetIDDataProvider = ValtatiaGeneric.DataAdapterFactory.GetavwHydroSummaryGetIDDataProvider()
+        If maxRows < 0 Then provider.Fill(dataSet, ParameterlngJobID, ParameterlngTypeID) Else provider.FillPage(dataSet, ParameterlngJobID, ParameterlngTypeID, startRow, maxRows)
+    End Sub
+End Class
+End Namespace

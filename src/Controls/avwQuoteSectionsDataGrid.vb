@@ -1,0 +1,19 @@
+Namespace Controls
+''' <summary>
+''' The rows of the avwQuoteSections data provider for the Parameter values (an empty value filters nothing).
+''' </summary>
+Public Class avwQuoteSectionsDataGrid
+    Inherits Deklarit.Controls.DeklaritDataGrid
+
+    Public Property ParameterstrDescription() As String = ""
+
+    Protected Overrides Function CreateDataSet() As DataSet
+        Return New ValtatiaGeneric.avwQuoteSectionsDataSet()
+    End Function
+
+    Protected Overrides Sub FillDataSet(ByVal dataSet As DataSet, ByVal startRow As Integer, ByVal maxRows As Integer)
+        Dim provider As ValtatiaGeneric.avwQuoteSectionsDataProvider = ValtatiaGeneric.DataAdapterFactory.GetavwQuoteSectionsDataProvider()
+        If maxRows < 0 Then provider.Fill(dataSet, ParameterstrDescription) Else provider.FillPage(dataSet, ParameterstrDescription, startRow, maxRows)
+    End Sub
+End Class
+End Namespace

@@ -1,0 +1,19 @@
+Namespace Controls
+''' <summary>
+''' The rows of the avwVariation data provider for the Parameter values (an empty value filters nothing).
+''' </summary>
+Public Class avwVariationDataGrid
+    Inherits Deklarit.Controls.DeklaritDataGrid
+
+    Public Property ParameterlngJobID() As Long
+
+    Protected Overrides Function CreateDataSet() As DataSet
+        Return New ValtatiaGeneric.avwVariationDataSet()
+    End Function
+
+    Protected Overrides Sub FillDataSet(ByVal dataSet As DataSet, ByVal startRow As Integer, ByVal maxRows As Integer)
+        Dim provider As ValtatiaGeneric.avwVariationDataProvider = ValtatiaGeneric.DataAdapterFactory.GetavwVariationDataProvider()
+        If maxRows < 0 Then provider.Fill(dataSet, ParameterlngJobID) Else provider.FillPage(dataSet, ParameterlngJobID, startRow, maxRows)
+    End Sub
+End Class
+End Namespace

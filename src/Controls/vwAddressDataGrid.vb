@@ -1,0 +1,19 @@
+Namespace Controls
+''' <summary>
+''' The rows of the vwAddress data provider for the Parameter values (an empty value filters nothing).
+''' </summary>
+Public Class vwAddressDataGrid
+    Inherits Deklarit.Controls.DeklaritDataGrid
+
+    Public Property ParameterintCompanyID() As Integer
+
+    Protected Overrides Function CreateDataSet() As DataSet
+        Return New ValtatiaGeneric.vwAddressDataSet()
+    End Function
+
+    Protected Overrides Sub FillDataSet(ByVal dataSet As DataSet, ByVal startRow As Integer, ByVal maxRows As Integer)
+        Dim provider As ValtatiaGeneric.vwAddressDataProvider = ValtatiaGeneric.DataAdapterFactory.GetvwAddressDataProvider()
+        If maxRows < 0 Then provider.Fill(dataSet, ParameterintCompanyID) Else provider.FillPage(dataSet, ParameterintCompanyID, startRow, maxRows)
+    End Sub
+End Class
+End Namespace
