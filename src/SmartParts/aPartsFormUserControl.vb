@@ -373,7 +373,7 @@ Public Class aPartsFormUserControl
 
         'You can enter here your filters 22
 
-        Dim result As DataRow = NetAdvantage.Controllers.aPartsController.SelectaPartCategoriesPartCategoryID(filter, row)
+        Dim result As DataRow = aPartsController.SelectaPartCategoriesPartCategoryID(filter, row)
         UpdateValuesaPartCategoriesPartCategoryID(result)
     End Sub
 
@@ -419,7 +419,7 @@ Public Class aPartsFormUserControl
 
         'You can enter here your filters 22
 
-        Dim result As DataRow = NetAdvantage.Controllers.aPartsController.SelectaMeasureUnitsMeasureUnitID(filter, row)
+        Dim result As DataRow = aPartsController.SelectaMeasureUnitsMeasureUnitID(filter, row)
         UpdateValuesaMeasureUnitsMeasureUnitID(result)
     End Sub
 

@@ -209,7 +209,7 @@ Partial Public Class aVariationsFormUserControl
             Dim keys As DataRow = Nothing
             filter = ""
             ' An empty filter and no key row mean the lookup is not narrowed.
-            Dim result As DataRow = NetAdvantage.Controllers.aVariationsController.SelectaChargeTypeChargeTypeID(filter, keys)
+            Dim result As DataRow = aVariationsController.SelectaChargeTypeChargeTypeID(filter, keys)
             UpdateValuesaChargeTypeChargeTypeID(result)
         End Sub
 
@@ -232,7 +232,7 @@ Partial Public Class aVariationsFormUserControl
             Dim filter As String
             Dim keys As DataRow = Nothing
             filter = ""
-            Dim result As DataRow = NetAdvantage.Controllers.aVariationsController.SelectaJobsJobID(filter, keys)
+            Dim result As DataRow = aVariationsController.SelectaJobsJobID(filter, keys)
             UpdateValuesaJobsJobID(result)
         End Sub
 

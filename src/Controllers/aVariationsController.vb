@@ -1,0 +1,84 @@
+Imports Deklarit.Practices.CompositeUI
+Imports Deklarit.Practices.CompositeUI.Controllers
+Imports Deklarit.Practices.CompositeUI.WorkItems
+Imports NetAdvantage.WorkItems
+
+Namespace Controllers
+Public Class aVariationsController
+    Inherits FormControllerBase
+
+#Region "DataSet Property"
+    Public Property DataSet() As ValtatiaGeneric.aVariationsDataSet
+        Get
+            Return State("InstanceDataSet")
+        End Get
+        Set(ByVal Value As ValtatiaGeneric.aVariationsDataSet)
+            State("InstanceDataSet") = Value
+        End Set
+    End Property
+#End Region
+#Region "WorkItem Property"
+    Public ReadOnly Property aVariationsWorkItem() As aVariationsWorkItem
+        Get
+            Return WorkItem
+        End Get
+    End Property
+#End Region
+    Public Overrides Sub DoUpdate()
+        ValtatiaGeneric.DataAdapterFactory.GetaVariationsDataAdapter().Update(DataSet)
+    End Sub
+#Region "FormDefinition Property"
+    Public ReadOnly Property aVariationsFormDefinition() As FormDefinition
+        Get
+            Return aVariationsWorkItem.aVariations
+        End Get
+    End Property
+#End Region
+#Region "ForeignKey Functions"
+    ' The selection list is modal; the row chosen in it is kept before Terminate and given back
+    ' (Nothing when the list is closed without a choice).
+    Public Function SelectaChargeTypeChargeTypeID(ByVal fillMethod As String, ByVal fillByRow As DataRow) As DataRow
+        Dim wit As aChargeTypeSelectionListWorkItem = WorkItem.Items.AddNew(Of aChargeTypeSelectionListWorkItem)()
+        Dim row As DataRow = wit.ShowModal(True, fillMethod, fillByRow)
+        wit.Terminate()
+        WorkItem.Activate()
+        Return row
+    End Function
+
+    ' Shows the referenced record, read by the key the current row holds, and gives it back when
+    ' the dialog closes with OK.
+    Public Function ShowaChargeTypeChargeTypeID(ByVal fillByRow As DataRow) As DataRow
+        Dim wit As aChargeTypeWorkItem = WorkItem.Items.AddNew(Of aChargeTypeWorkItem)()
+        ValtatiaGeneric.DataAdapterFactory.GetaChargeTypeDataAdapter().Fill(wit.DataSet, fillByRow("ChargeTypeID"))
+        Dim row As DataRow = Nothing
+        If wit.RootForm.Show(DeklaritMode.ViewDialog, fillByRow, False) = DialogResult.OK Then
+            row = DataSetUtil.GetRootTable(wit.DataSet).Rows(0)
+        End If
+        wit.Terminate()
+        WorkItem.Activate()
+        Return row
+    End Function
+
+    Public Function SelectaJobsJobID(ByVal fillMethod As String, ByVal fillByRow As DataRow) As DataRow
+        Dim wit As aJobsSelectionListWorkItem = WorkItem.Items.AddNew(Of aJobsSelectionListWorkItem)()
+        Dim row As DataRow = wit.ShowModal(True, fillMethod, fillByRow)
+        wit.Terminate()
+        WorkItem.Activate()
+        Return row
+    End Function
+
+    Public Function ShowaJobsJobID(ByVal fillByRow As DataRow) As DataRow
+        Dim wit As aJobsWorkItem = WorkItem.Items.AddNew(Of aJobsWorkItem)()
+        ValtatiaGeneric.DataAdapterFactory.GetaJobsDataAdapter().Fill(wit.DataSet, fillByRow("JobID"))
+        Dim row As DataRow = Nothing
+        If wit.RootForm.Show(DeklaritMode.ViewDialog, fillByRow, False) = DialogResult.OK Then
+            row = DataSetUtil.GetRootTable(wit.DataSet).Rows(0)
+        End If
+        wit.Terminate()
+        WorkItem.Activate()
+        Return row
+    End Function
+#End Region
+
+End Class
+End Namespace

@@ -1,0 +1,55 @@
+Imports Deklarit.Practices.CompositeUI
+Imports Deklarit.Practices.CompositeUI.Controllers
+Imports Deklarit.Practices.CompositeUI.WorkItems
+Imports NetAdvantage.WorkItems
+
+Namespace Controllers
+Public Class xStatesController
+    Inherits FormControllerBase
+
+#Region "DataSet Property"
+    Public Property DataSet() As ValtatiaGeneric.xStatesDataSet
+        Get
+            Return State("InstanceDataSet")
+        End Get
+        Set(ByVal Value As ValtatiaGeneric.xStatesDataSet)
+            State("InstanceDataSet") = Value
+        End Set
+    End Property
+#End Region
+#Region "WorkItem Property"
+    Public ReadOnly Property xStatesWorkItem() As xStatesWorkItem
+        Get
+            Return WorkItem
+        End Get
+    End Property
+#End Region
+    Public Overrides Sub DoUpdate()
+        ValtatiaGeneric.DataAdapterFactory.GetxStatesDataAdapter().Update(DataSet)
+    End Sub
+#Region "FormDefinition Property"
+    Public ReadOnly Property xStatesFormDefinition() As FormDefinition
+        Get
+            Return xStatesWorkItem.xStates
+        End Get
+    End Property
+#End Region
+#Region "ChildForm Functions"
+    ' New opens the child form linked to row; View lists the children of row.
+    Public Sub NewxAddresses(ByVal row As DataRow)
+        Dim wit As xAddressesWorkItem = WorkItem.Items.AddNew(Of xAddressesWorkItem)()
+        wit.RootForm.Show(DeklaritMode.AddNewLink, row)
+        wit.Terminate()
+        WorkItem.Activate()
+    End Sub
+
+    Public Sub ViewxAddresses(ByVal row As DataRow)
+        Dim wit As xAddressesSelectionListWorkItem = WorkItem.Items.AddNew(Of xAddressesSelectionListWorkItem)()
+        wit.ShowModal(False, "FillByStateID", row)
+        wit.Terminate()
+        WorkItem.Activate()
+    End Sub
+#End Region
+
+End Class
+End Namespace
