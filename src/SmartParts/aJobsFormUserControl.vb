@@ -87,6 +87,10 @@ Partial Public Class aJobsFormUserControl
 
 #End Region
 
+    <OnBuiltUp()> _
+    Public Sub RegisterUserControls() Implements IBusinessComponentUserControl.RegisterUserControls
+    End Sub
+
 #Region "Control Events"
 
     Private Sub aJobsFormUserControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)

@@ -168,7 +168,7 @@ Partial Public Class avwJobTestsUserControl
         SelectHandler(sender, e)
     End Sub
 
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements IFilteredView.FillData
         Try
             ' The filters always come from the editors, including hidden ones that LoadDefault
             ' filled from FillByRow.

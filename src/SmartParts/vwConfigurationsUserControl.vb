@@ -177,7 +177,7 @@ Partial Public Class vwConfigurationsUserControl
         SelectHandler(sender, e)
     End Sub
 
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements IFilteredView.FillData
         Try
             ' The filters always come from the editors, including hidden ones that LoadDefault
             ' filled from FillByRow.

@@ -78,6 +78,10 @@ Partial Public Class xCompaniesFormUserControl
 
 #End Region
 
+    <OnBuiltUp()> _
+    Public Sub RegisterUserControls() Implements IBusinessComponentUserControl.RegisterUserControls
+    End Sub
+
 #Region "Control Events"
 
     Private Sub xCompaniesFormUserControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)

@@ -125,7 +125,7 @@ Partial Public Class xConfigurationsWorkWith
     ''' <summary>
     ''' xConfigurations has no parent, so every list is the unfiltered "Fill".
     ''' </summary>
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements IFilteredView.FillData
         Try
             userControlDataGridxConfigurations.FillMethod = "Fill"
             userControlDataGridxConfigurations.Fill()

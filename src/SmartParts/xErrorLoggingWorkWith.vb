@@ -123,7 +123,7 @@ Partial Public Class xErrorLoggingWorkWith
         SelectHandler(sender, e)
     End Sub
 
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements IFilteredView.FillData
         Try
             ' FillByUserID needs FillByRow set first. Any other method name, including the empty
             ' default, loads every row with "Fill".
