@@ -141,7 +141,7 @@ Namespace SmartParts
         ''' </summary>
         Private Sub SetSmartPartInfoInformation()
             'If in select mode, change the title
-            If m_WorkWithMode = WorkWithMode.Select Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 smartPartInfo1.Title = String.Format("{0} aQuoteSections ", Deklarit.Resources.Resources.Select)
             Else
                 smartPartInfo1.Title = String.Format("{0} aQuoteSections ", Deklarit.Resources.Resources.Workwith)
@@ -157,7 +157,7 @@ Namespace SmartParts
         ''' </summary>
         Private Sub aQuoteSectionsWorkWith_Load(ByVal sender As Object, ByVal e As EventArgs)
 
-            If m_WorkWithMode = WorkWithMode.Select Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 AddHandler userControlDataGridaQuoteSections.DataGrid.DoubleClick, AddressOf Me.Select_Click
             Else
                 AddHandler userControlDataGridaQuoteSections.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow
@@ -194,7 +194,7 @@ Namespace SmartParts
                 ' The concrete work item type depends on the mode, and DirectCast throws
                 ' InvalidCastException if the controller's work item does not match it. Only
                 ' Deklarit.Exception is caught and shown to the user; other exceptions propagate.
-                If m_WorkWithMode = WorkWithMode.Select Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     DirectCast(m_Controller.WorkItem, NetAdvantage.WorkItems.aQuoteSectionsSelectionListWorkItem).DataSet = userControlDataGridaQuoteSections.DataView.Table.DataSet
                 Else
                     DirectCast(m_Controller.WorkItem, NetAdvantage.WorkItems.aQuoteSectionsWorkWithWorkItem).DataSet = userControlDataGridaQuoteSections.DataView.Table.DataSet

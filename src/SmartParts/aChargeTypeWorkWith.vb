@@ -154,7 +154,7 @@ Namespace SmartParts
                 Dim TempFillMethod As String = m_FillByMethod
                 Me.userControlDataGridaChargeType.FillMethod = "Fill"
                 Me.userControlDataGridaChargeType.Fill()
-                If m_WorkWithMode = WorkWithMode.Select Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     CType(Me.m_Controller.WorkItem, WorkItems.aChargeTypeSelectionListWorkItem).DataSet = userControlDataGridaChargeType.DataView.Table.DataSet
                 Else
                     CType(Me.m_Controller.WorkItem, WorkItems.aChargeTypeWorkWithWorkItem).DataSet = userControlDataGridaChargeType.DataView.Table.DataSet

@@ -117,7 +117,7 @@ Global.System.Diagnostics.CodeAnalysis.SuppressMessageAttribute("Microsoft.Globa
     ''' Description copies Title, so message boxes from ShowMessage carry the same caption.
     ''' </summary>
     Private Sub SetSmartPartInfoInformation()
-        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectMode Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             m_SmartPartInfo.Title = _
                 String.Format("{0} aEquipment ", Deklarit.Resources.Resources.Select)
         Else
@@ -132,7 +132,7 @@ Global.System.Diagnostics.CodeAnalysis.SuppressMessageAttribute("Microsoft.Globa
 
 
     Private Sub aEquipmentWorkWith_Load(ByVal sender As Object, ByVal e As System.EventArgs)
-        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectMode Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             ' Control.DoubleClick fires for any double-click on the grid, so SelectHandler may
             ' store Nothing as the selected row while still returning OK.
             AddHandler CType(userControlDataGridaEquipment.DataGrid, Control).DoubleClick, AddressOf Me.Select_Click
@@ -167,7 +167,7 @@ Global.System.Diagnostics.CodeAnalysis.SuppressMessageAttribute("Microsoft.Globa
 
             userControlDataGridaEquipment.FillMethod = "Fill"
             userControlDataGridaEquipment.Fill()
-            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectMode Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 CType(m_Controller.WorkItem, aEquipmentSelectionListWorkItem).DataSet = userControlDataGridaEquipment.DataView.Table.DataSet
             Else
                 CType(m_Controller.WorkItem, aEquipmentWorkWithWorkItem).DataSet = userControlDataGridaEquipment.DataView.Table.DataSet

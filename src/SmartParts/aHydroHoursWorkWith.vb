@@ -137,7 +137,7 @@ Partial Public Class aHydroHoursWorkWith
 #End Region
 
     Private Sub SetSmartPartInfoInformation()
-        If m_WorkWithMode = WorkWithMode.SelectionList Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             smartPartInfo1.Title = String.Format("{0} aHydroHours ", DeKlarit.Resources.Resources.Select)
         Else
             smartPartInfo1.Title = String.Format("{0} aHydroHours ", DeKlarit.Resources.Resources.Workwith)
@@ -147,7 +147,7 @@ Partial Public Class aHydroHoursWorkWith
 
     Private Sub aHydroHoursWorkWith_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
         'Set Double click In the UserControlDataGrid1
-        If m_WorkWithMode = WorkWithMode.SelectionList Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             ' Handlers are wired once, on Load, from the mode set at that time. WorkWithMode must
             ' therefore be assigned before the control loads. In picker mode a double-click
             ' selects the row; otherwise it opens the row for update.
@@ -192,7 +192,7 @@ Partial Public Class aHydroHoursWorkWith
                     userControlDataGridaHydroHours.FillMethod = "Fill"
             End Select
             userControlDataGridaHydroHours.Fill()
-            If m_WorkWithMode = WorkWithMode.SelectionList Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 ' The cast must match the mode. A selection list expects an
                 ' aHydroHoursSelectionListWorkItem, and any other mode expects an
                 ' aHydroHoursWorkWithWorkItem. A mismatched work item throws InvalidCastException
@@ -218,7 +218,7 @@ Partial Public Class aHydroHoursWorkWith
         filterString &= "," + Me.userControlDataGridaHydroHours.FillByJobIDJobID.ToString & " "
         ' The caption is rebuilt from the key only when the filter row has no description.
         If FormHelperClass.GetDescription(m_FillByRow).Length = 0 Then
-            If m_WorkWithMode = WorkWithMode.SelectionList Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 Me.Text = Deklarit.Resources.Resources.Select & "aHydroHours " & Deklarit.Resources.Resources.For & " " + filterString.Substring(1)
             Else
                 Me.Text = Deklarit.Resources.Resources.Workwith & "aHydroHours " & Deklarit.Resources.Resources.For & " " + filterString.Substring(1)
@@ -234,7 +234,7 @@ Partial Public Class aHydroHoursWorkWith
         Me.userControlDataGridaHydroHours.FillByChargeTypeIDChargeTypeID = CLng(GetValueFromRow("ChargeTypeID", "ChargeTypeID"))
         filterString &= "," + Me.userControlDataGridaHydroHours.FillByChargeTypeIDChargeTypeID.ToString & " "
         If FormHelperClass.GetDescription(m_FillByRow).Length = 0 Then
-            If m_WorkWithMode = WorkWithMode.SelectionList Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 Me.Text = Deklarit.Resources.Resources.Select & "aHydroHours " & Deklarit.Resources.Resources.For & " " + filterString.Substring(1)
             Else
                 Me.Text = Deklarit.Resources.Resources.Workwith & "aHydroHours " & Deklarit.Resources.Resources.For & " " + filterString.Substring(1)

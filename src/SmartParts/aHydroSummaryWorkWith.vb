@@ -122,7 +122,7 @@ Partial Public Class aHydroSummaryWorkWith
     End Property
 
     Private Sub SetSmartPartInfoInformation()
-        If m_WorkWithMode = WorkWithMode.Select Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             smartPartInfo1.Title = String.Format("{0} aHydroSummary ", Resources.Select)
         Else
             smartPartInfo1.Title = String.Format("{0} aHydroSummary ", Resources.Workwith)
@@ -137,7 +137,7 @@ Partial Public Class aHydroSummaryWorkWith
     ''' </summary>
     Private Sub aHydroSummaryWorkWith_Load(ByVal sender As Object, ByVal e As System.EventArgs)
         'load fills the grid and sets the constrains for the grid
-        If m_WorkWithMode = WorkWithMode.Select Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             AddHandler userControlDataGridaHydroSummary.DataGrid.DoubleClick, AddressOf Me.Select_Click
         Else
             AddHandler Me.userControlDataGridaHydroSummary.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow
@@ -175,7 +175,7 @@ Partial Public Class aHydroSummaryWorkWith
             End Select
             ' FillMethod and its parameter must be set before this call, because Fill uses them.
             Me.userControlDataGridaHydroSummary.Fill()
-            If Me.m_WorkWithMode = WorkWithMode.Select Then
+            If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 ' The WorkItem must be of the type that matches the mode, or this cast throws.
                 CType(Me.m_Controller.WorkItem, aHydroSummarySelectionListWorkItem).DataSet = Me.userControlDataGridaHydroSummary.DataView.Table.DataSet
             Else
@@ -200,7 +200,7 @@ Partial Public Class aHydroSummaryWorkWith
         myWorkWithTitle += "," + userControlDataGridaHydroSummary.FillByJobIDJobID.ToString + " "
         ' The caption is replaced only when the filter row gives no description of its own.
         If FormHelperClass.GetDescription(m_FillByRow).Length = 0 Then
-            If Me.m_WorkWithMode = WorkWithMode.Select Then
+            If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 Me.Text = Resources.Select + "aHydroSummary " + Resources.For & " " + myWorkWithTitle.Substring(1)
             Else
                 Me.Text = Resources.Workwith + "aHydroSummary " + Resources.For & " " + myWorkWithTitle.Substring(1)
@@ -217,7 +217,7 @@ Partial Public Class aHydroSummaryWorkWith
         ' Same pattern as the job filter: ChargeTypeID 7 gives ",7 ", shown as "7 ".
         myWorkWithTitle += "," + userControlDataGridaHydroSummary.FillByChargeTypeIDChargeTypeID.ToString + " "
         If FormHelperClass.GetDescription(m_FillByRow).Length = 0 Then
-            If Me.m_WorkWithMode = WorkWithMode.Select Then
+            If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 Me.Text = Resources.Select + "aHydroSummary " + Resources.For & " " + myWorkWithTitle.Substring(1)
             Else
                 Me.Text = Resources.Workwith + "aHydroSummary " + Resources.For & " " + myWorkWithTitle.Substring(1)

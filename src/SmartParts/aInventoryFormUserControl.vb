@@ -209,7 +209,7 @@ Namespace SmartParts
                 ' After the first successful save of a new record, the mode becomes Edit and the
                 ' base class restyles the form for editing.
                 If Me.m_BaseMethods.IsInsert Then
-                    Me.m_Mode = DeklaritMode.Edit
+                    Me.m_Mode = DeklaritMode.Update
                     Me.m_BaseMethods.Mode = Me.m_Mode
                     Me.m_BaseMethods.FormLoadStyle()
                 End If

@@ -106,7 +106,7 @@ Partial Public Class aInventoryWorkWith : Inherits System.Windows.Forms.UserCont
     ''' The same text is used as the dialog caption in ShowMessage.
     ''' </summary>
     Private Sub SetSmartPartInfoInformation()
-        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectFrom Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             smartPartInfo1.Title = String.Format("{0} aInventory ", Deklarit.Resources.Resources.Select)
         Else
             smartPartInfo1.Title = String.Format("{0} aInventory ", Deklarit.Resources.Resources.Workwith)
@@ -118,7 +118,7 @@ Partial Public Class aInventoryWorkWith : Inherits System.Windows.Forms.UserCont
         ' WorkWithMode must be set before Load, since the double-click handler is chosen once
         ' here. In SelectFrom mode a double-click anywhere on the grid selects. Otherwise a row
         ' double-click opens the record for update.
-        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectFrom Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             AddHandler userControlDataGridaInventory.DataGrid.DoubleClick, New EventHandler(AddressOf Select_Click)
         Else
             AddHandler userControlDataGridaInventory.DataGrid.DoubleClickRow, New DoubleClickRowEventHandler(AddressOf DataGrid_DoubleClickRow)
@@ -151,7 +151,7 @@ Partial Public Class aInventoryWorkWith : Inherits System.Windows.Forms.UserCont
             ' CType throws InvalidCastException unless the WorkItem matches the mode:
             ' aInventorySelectionListWorkItem for SelectFrom, aInventoryWorkWithWorkItem
             ' otherwise. The comparison reads as (mode = SelectFrom) = True.
-            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectFrom = True Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select = True Then
                 CType(m_Controller.WorkItem, aInventorySelectionListWorkItem).DataSet = userControlDataGridaInventory.DataView.Table.DataSet
             Else
                 CType(m_Controller.WorkItem, aInventoryWorkWithWorkItem).DataSet = userControlDataGridaInventory.DataView.Table.DataSet
@@ -173,7 +173,7 @@ Partial Public Class aInventoryWorkWith : Inherits System.Windows.Forms.UserCont
         ' The title is only rebuilt from the ID when the filter row yields no description of its
         ' own.
         If FormHelperClass.GetDescription(Me.m_FillByRow).Length = 0 Then
-            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectFrom = True Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select = True Then
                 Me.Text = Deklarit.Resources.Resources.Select + "aInventory " + Deklarit.Resources.Resources.For + " " + filterDescription.Substring(1)
             Else
                 Me.Text = Deklarit.Resources.Resources.Workwith + "aInventory " + Deklarit.Resources.Resources.For + " " + filterDescription.Substring(1)
@@ -187,7 +187,7 @@ Partial Public Class aInventoryWorkWith : Inherits System.Windows.Forms.UserCont
         userControlDataGridaInventory.FillByPartIDPartID = CLng(GetValueFromRow("PartID", "PartID"))
         filterDescription += "," + userControlDataGridaInventory.FillByPartIDPartID.ToString() + " "
         If FormHelperClass.GetDescription(Me.m_FillByRow).Length = 0 Then
-            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectFrom = True Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select = True Then
                 Me.Text = Deklarit.Resources.Resources.Select + "aInventory " + Deklarit.Resources.Resources.For + " " + filterDescription.Substring(1)
             Else
                 Me.Text = Deklarit.Resources.Resources.Workwith + "aInventory " + Deklarit.Resources.Resources.For + " " + filterDescription.Substring(1)

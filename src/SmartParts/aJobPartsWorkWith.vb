@@ -86,7 +86,7 @@ Namespace SmartParts
         ''' The mode must be set before Load, because the double-click handler is chosen there only
         ''' once.
         ''' </summary>
-        WriteOnly Property WorkWithMode() As WorkWithMode Implements IWorkWith.WorkWithMode
+        WriteOnly Property WorkWithMode() As WorkWithMode Implements IFilteredView.WorkWithMode
             Set(ByVal Value As WorkWithMode)
                 Me.m_WorkWithMode = Value
                 ' The title and description depend on the mode, so they are rebuilt whenever it
@@ -104,7 +104,7 @@ Namespace SmartParts
         End Property
 
         ' Propiedad que contiene la Row que será utilizada como filtro que se ha definido en el FillMethod
-        WriteOnly Property FillByRow() As DataRow Implements IWorkWith.FillByRow
+        WriteOnly Property FillByRow() As DataRow Implements IFilteredView.FillByRow
             Set(ByVal Value As DataRow)
                 Me.m_FillByRow = Value
                 SetSmartPartInfoInformation()
@@ -113,7 +113,7 @@ Namespace SmartParts
 
         ' Definición de Métodos
         ' Devuelve la row que ha sido seleccionada en modo Select
-        ReadOnly Property SelectedRow() As DataRow Implements ISelectData.SelectedRow
+        ReadOnly Property SelectedRow() As DataRow Implements IFilteredView.SelectedRow
             Get
                 Return Me.m_RowSelected
             End Get
@@ -123,7 +123,7 @@ Namespace SmartParts
         ' Entre ellos título y descripción.
 
         Private Sub SetSmartPartInfoInformation()
-            If m_WorkWithMode = WorkWithMode.Select Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 Me.smartPartInfo1.Title = String.Format("{0} aJobParts ", Deklarit.Resources.Resources.Select)
             Else
                 Me.smartPartInfo1.Title = String.Format("{0} aJobParts ", Deklarit.Resources.Resources.Workwith)
@@ -138,7 +138,7 @@ Namespace SmartParts
 
         Private Sub aJobPartsWorkWith_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
             ' Tratamiento de eventos del grid
-            If (m_WorkWithMode = WorkWithMode.Select) Then
+            If (m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select) Then
                 ' Si es en modo select
                 AddHandler Me.userControlDataGridaJobParts.DataGrid.DoubleClick, AddressOf Me.Select_Click
             Else
@@ -190,7 +190,7 @@ Namespace SmartParts
                 Me.userControlDataGridaJobParts.Fill()
 
                 ' El dataset de la Lista de Selección se define en la WorkItem 
-                If m_WorkWithMode = WorkWithMode.Select Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     ' In Select mode the controller's WorkItem must be an
                     ' aJobPartsSelectionListWorkItem, otherwise this cast throws. In WorkWith mode
                     ' it must be an aJobPartsWorkWithWorkItem.
@@ -228,7 +228,7 @@ Namespace SmartParts
             ' The window text is replaced only when the filter row has no description.
             If (FormHelperClass.GetDescription(m_FillByRow).Length = 0) Then
                 ' Define el título de la pantalla
-                If (m_WorkWithMode = WorkWithMode.Select) Then
+                If (m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select) Then
                     ' En modo SELECT
                     Me.Text = String.Concat(Deklarit.Resources.Resources.Select, "aJobParts ", Deklarit.Resources.Resources.For, " ", strTitle.Substring(1))
 
@@ -258,7 +258,7 @@ Namespace SmartParts
 
             If (FormHelperClass.GetDescription(m_FillByRow).Length = 0) Then
                 ' Define el título de la pantalla
-                If (m_WorkWithMode = WorkWithMode.Select) Then
+                If (m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select) Then
                     ' En modo SELECT
                     Me.Text = String.Concat(Deklarit.Resources.Resources.Select, "aJobParts ", Deklarit.Resources.Resources.For, " ", strTitle.Substring(1))
 

@@ -130,7 +130,7 @@ Public Class aJobSectionsWorkWith
     Private Sub SetSmartPartInfoInformation()
         ' Description is copied from Title, and ShowMessage also uses it as the message box
         ' caption.
-        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectMode Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             smartPartInfo1.Title = String.Format("{0} aJobSections ", Deklarit.Resources.Resources.Select)
         Else
             smartPartInfo1.Title = String.Format("{0} aJobSections ", Deklarit.Resources.Resources.Workwith)
@@ -143,7 +143,7 @@ Public Class aJobSectionsWorkWith
         ' In select mode a double-click anywhere on the grid picks the current row. Otherwise a
         ' row double-click runs the update action. Changing the mode after Load does not swap
         ' these handlers.
-        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectMode Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             AddHandler userControlDataGridaJobSections.DataGrid.DoubleClick, AddressOf Me.Select_Click
         Else
             ' Handle the double click in row mode to exec the default action
@@ -189,7 +189,7 @@ Public Class aJobSectionsWorkWith
             ' In select mode the controller's WorkItem must be an
             ' aJobSectionsSelectionListWorkItem, otherwise an aJobSectionsWorkWithWorkItem. Any
             ' other type makes CType throw InvalidCastException.
-            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectMode Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 CType(m_Controller.WorkItem, aJobSectionsSelectionListWorkItem).DataSet = userControlDataGridaJobSections.DataView.Table.DataSet
             Else
                 CType(m_Controller.WorkItem, aJobSectionsWorkWithWorkItem).DataSet = userControlDataGridaJobSections.DataView.Table.DataSet
@@ -215,7 +215,7 @@ Public Class aJobSectionsWorkWith
 
         ' The caption is replaced only when the filter row yields an empty description.
         If FormHelperClass.GetDescription(m_FillByRow).Length = 0 Then
-            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectMode Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 Text = Deklarit.Resources.Resources.Select & "aJobSections " & Deklarit.Resources.Resources.For & " " & where.Substring(1)
             Else
                 Text = Deklarit.Resources.Resources.Workwith & "aJobSections " & Deklarit.Resources.Resources.For & " " & where.Substring(1)

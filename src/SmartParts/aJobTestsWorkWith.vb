@@ -68,7 +68,7 @@ Partial Public Class aJobTestsWorkWith
 
     End Sub
 
-    Public WriteOnly Property WorkWithMode() As Deklarit.Practices.CompositeUI.WorkWithMode Implements Deklarit.Practices.CompositeUI.IWorkWithObject.WorkWithMode
+    Public WriteOnly Property WorkWithMode() As Deklarit.Practices.CompositeUI.WorkWithMode Implements Deklarit.Practices.CompositeUI.IFilteredView.WorkWithMode
         Set(ByVal Value As Deklarit.Practices.CompositeUI.WorkWithMode)
             m_WorkWithMode = Value
             SetSmartPartInfoInformation()
@@ -76,7 +76,7 @@ Partial Public Class aJobTestsWorkWith
         End Set
     End Property
 
-    Public WriteOnly Property FillMethod() As String Implements Deklarit.Practices.CompositeUI.IWorkWithObject.FillMethod
+    Public WriteOnly Property FillMethod() As String Implements Deklarit.Practices.CompositeUI.IFilteredView.FillMethod
         Set(ByVal Value As String)
             m_FillByMethod = Value
         End Set
@@ -85,7 +85,7 @@ Partial Public Class aJobTestsWorkWith
     ''' <summary>
     ''' Setting the filter row also refreshes the title.
     ''' </summary>
-    Public WriteOnly Property FillByRow() As System.Data.DataRow Implements Deklarit.Practices.CompositeUI.IWorkWithObject.FillByRow
+    Public WriteOnly Property FillByRow() As System.Data.DataRow Implements Deklarit.Practices.CompositeUI.IFilteredView.FillByRow
         Set(ByVal Value As DataRow)
             m_FillByRow = Value
             SetSmartPartInfoInformation()
@@ -93,7 +93,7 @@ Partial Public Class aJobTestsWorkWith
         End Set
     End Property
 
-    Public ReadOnly Property SelectedRow() As System.Data.DataRow Implements Deklarit.Practices.CompositeUI.IWorkWithObject.SelectedRow
+    Public ReadOnly Property SelectedRow() As System.Data.DataRow Implements Deklarit.Practices.CompositeUI.IFilteredView.SelectedRow
         Get
             Return m_RowSelected
         End Get
@@ -104,7 +104,7 @@ Partial Public Class aJobTestsWorkWith
     ''' </summary>
     Private Sub SetSmartPartInfoInformation()
 
-        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectMode Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
 
             smartPartInfo1.Title = String.Format("{0} aJobTests ", Deklarit.Resources.Resources.Select)
         Else
@@ -126,7 +126,7 @@ Partial Public Class aJobTestsWorkWith
     Private Sub aJobTestsWorkWith_Load(ByVal sender As Object, ByVal e As System.EventArgs)
 
 
-        If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectMode Then
+        If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
 
             AddHandler Me.userControlDataGridaJobTests.DataGrid.DoubleClick, AddressOf [Select_Click]
         Else
@@ -180,7 +180,7 @@ Partial Public Class aJobTestsWorkWith
             ' The cast must match the mode. SelectMode needs aJobTestsSelectionListWorkItem and
             ' any other mode needs aJobTestsWorkWithWorkItem, otherwise InvalidCastException is
             ' thrown.
-            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectMode Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 CType(m_Controller.WorkItem, WorkItems.aJobTestsSelectionListWorkItem).DataSet = Me.userControlDataGridaJobTests.DataView.Table.DataSet
             Else
                 CType(m_Controller.WorkItem, WorkItems.aJobTestsWorkWithWorkItem).DataSet = Me.userControlDataGridaJobTests.DataView.Table.DataSet
@@ -207,7 +207,7 @@ Partial Public Class aJobTestsWorkWith
         text = text & "," & Me.userControlDataGridaJobTests.FillByJobIDJobID.ToString & " "
 
         If (FormHelperClass.GetDescription(Me.m_FillByRow).Length = 0) Then
-            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectMode Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
 
                 Me.Text = String.Concat(New String() {Deklarit.Resources.Resources.Select, "aJobTests ", Deklarit.Resources.Resources.For, " ", text.Substring(1)})
 
@@ -233,7 +233,7 @@ Partial Public Class aJobTestsWorkWith
         text = text & "," & Me.userControlDataGridaJobTests.FillByTestIDTestID.ToString & " "
 
         If (FormHelperClass.GetDescription(Me.m_FillByRow).Length = 0) Then
-            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectMode Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
 
                 Me.Text = String.Concat(New String() {Deklarit.Resources.Resources.Select, "aJobTests ", Deklarit.Resources.Resources.For, " ", text.Substring(1)})
 

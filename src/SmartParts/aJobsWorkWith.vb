@@ -145,7 +145,7 @@ Namespace SmartParts
         Private Sub SetSmartPartInfoInformation()
             ' Called from both the WorkWithMode and FillByRow setters, so the title stays right
             ' whichever is set last. The description always mirrors the title.
-            If m_WorkWithMode = WorkWithMode.DropDown Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 smartPartInfo1.Title = String.Format("{0} aJobs ", Deklarit.Resources.Resources.Select)
             Else
                 smartPartInfo1.Title = String.Format("{0} aJobs ", Deklarit.Resources.Resources.Workwith)
@@ -162,7 +162,7 @@ Namespace SmartParts
             ' The double-click handler is chosen once, at load, from the current mode. Setting
             ' WorkWithMode after the control has loaded changes the title but not what a
             ' double-click does.
-            If m_WorkWithMode = WorkWithMode.DropDown Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 ' In DropDown mode the control-wide DoubleClick event is used rather than
                 ' DoubleClickRow. Selection takes whatever row is current, not necessarily the row
                 ' that was clicked.
@@ -216,7 +216,7 @@ Namespace SmartParts
                 ' aJobsSelectionListWorkItem, any other mode an aJobsWorkWithWorkItem. A mismatch
                 ' throws InvalidCastException, which the Catch below does not handle because it
                 ' only catches Deklarit.Exception.
-                If m_WorkWithMode = WorkWithMode.DropDown Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     CType(Me.m_Controller.WorkItem, aJobsSelectionListWorkItem).DataSet = Me.userControlDataGridaJobs.DataView.Table.DataSet
                 Else
                     CType(Me.m_Controller.WorkItem, aJobsWorkWithWorkItem).DataSet = Me.userControlDataGridaJobs.DataView.Table.DataSet
@@ -242,7 +242,7 @@ Namespace SmartParts
             ' The title is replaced with the raw key only when GetDescription returns an empty
             ' string for the filter row.
             If FormHelperClass.GetDescription(Me.m_FillByRow).Length = 0 Then
-                If Me.m_WorkWithMode = WorkWithMode.DropDown Then
+                If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     Me.Text = Deklarit.Resources.Resources.Select + "aJobs " + Deklarit.Resources.Resources.For + " " + description.Substring(1)
                 Else
                     Me.Text = Deklarit.Resources.Resources.Workwith + "aJobs " + Deklarit.Resources.Resources.For + " " + description.Substring(1)
@@ -258,7 +258,7 @@ Namespace SmartParts
             Me.userControlDataGridaJobs.FillByMaterialIDMaterialID = CType(Me.GetValueFromRow("MaterialID", "MaterialID"), Long)
             description = description & "," & Me.userControlDataGridaJobs.FillByMaterialIDMaterialID.ToString & " "
             If FormHelperClass.GetDescription(Me.m_FillByRow).Length = 0 Then
-                If Me.m_WorkWithMode = WorkWithMode.DropDown Then
+                If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     Me.Text = Deklarit.Resources.Resources.Select + "aJobs " + Deklarit.Resources.Resources.For + " " + description.Substring(1)
                 Else
                     Me.Text = Deklarit.Resources.Resources.Workwith + "aJobs " + Deklarit.Resources.Resources.For + " " + description.Substring(1)
@@ -274,7 +274,7 @@ Namespace SmartParts
             Me.userControlDataGridaJobs.FillByConstructionCodeIDConstructionCodeID = CType(Me.GetValueFromRow("ConstructionCodeID", "ConstructionCodeID"), Long)
             description = description & "," & Me.userControlDataGridaJobs.FillByConstructionCodeIDConstructionCodeID.ToString & " "
             If FormHelperClass.GetDescription(Me.m_FillByRow).Length = 0 Then
-                If Me.m_WorkWithMode = WorkWithMode.DropDown Then
+                If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     Me.Text = Deklarit.Resources.Resources.Select + "aJobs " + Deklarit.Resources.Resources.For + " " + description.Substring(1)
                 Else
                     Me.Text = Deklarit.Resources.Resources.Workwith + "aJobs " + Deklarit.Resources.Resources.For + " " + description.Substring(1)
@@ -290,7 +290,7 @@ Namespace SmartParts
             Me.userControlDataGridaJobs.FillByStatusIDStatusID = CType(Me.GetValueFromRow("StatusID", "StatusID"), Long)
             description = description & "," & Me.userControlDataGridaJobs.FillByStatusIDStatusID.ToString & " "
             If FormHelperClass.GetDescription(Me.m_FillByRow).Length = 0 Then
-                If Me.m_WorkWithMode = WorkWithMode.DropDown Then
+                If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     Me.Text = Deklarit.Resources.Resources.Select + "aJobs " + Deklarit.Resources.Resources.For + " " + description.Substring(1)
                 Else
                     Me.Text = Deklarit.Resources.Resources.Workwith + "aJobs " + Deklarit.Resources.Resources.For + " " + description.Substring(1)

@@ -117,7 +117,7 @@ Namespace SmartParts
         ''' </summary>
         Private Sub SetSmartPartInfoInformation()
 
-            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Selection Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 Me.smartPartInfo1.Title = String.Format("{0} aLocations ", Deklarit.Resources.Resources.Select)
 
             Else
@@ -134,7 +134,7 @@ Namespace SmartParts
 
             ' In Selection mode a double-click anywhere on the grid picks the current row.
             ' Otherwise only a row double-click opens it for update.
-            If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Selection Then
+            If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 AddHandler Me.userControlDataGridaLocations.DataGrid.DoubleClick, AddressOf Me.Select_Click
             Else
                 AddHandler Me.userControlDataGridaLocations.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow
@@ -172,7 +172,7 @@ Namespace SmartParts
                 Me.userControlDataGridaLocations.Fill()
 
 
-                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Selection Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
 
                     DirectCast(Controller.WorkItem, aLocationsSelectionListWorkItem).DataSet = userControlDataGridaLocations.DataView.Table.DataSet
 

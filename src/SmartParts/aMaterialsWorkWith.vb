@@ -120,7 +120,7 @@ Partial Public Class aMaterialsWorkWith
     ''' becomes the message box caption.
     ''' </summary>
     Private Sub SetSmartPartInfoInformation()
-        If (m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectFromList) Then
+        If (m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select) Then
             Me.smartPartInfo1.Title = String.Format("{0} aMaterials ", Deklarit.Resources.Resources.Select)
         Else
             Me.smartPartInfo1.Title = String.Format("{0} aMaterials ", Deklarit.Resources.Resources.Workwith)
@@ -139,7 +139,7 @@ Partial Public Class aMaterialsWorkWith
     Private Sub aMaterialsWorkWith_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         'Handles the different type of Commands according to the WorkWithMode (WorkWith or SelectFromList )
-        If (m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectFromList) Then
+        If (m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select) Then
             ' In SelectFromList a double-click anywhere on the grid selects the current row and
             ' closes the dialog.
             AddHandler Me.userControlDataGridaMaterials.DataGrid.DoubleClick, AddressOf Select_Click
@@ -177,7 +177,7 @@ Partial Public Class aMaterialsWorkWith
 
             'This control is used when we work directly with a DataGrid
             'Selected rows are exposed as a service through the Controller. 
-            If (m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectFromList) Then
+            If (m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select) Then
                 ' The DataSet is handed over again after every fill, so the work item always holds
                 ' the rows shown in the grid.
                 CType(Me.m_Controller.WorkItem, NetAdvantage.WorkItems.aMaterialsSelectionListWorkItem).DataSet = Me.userControlDataGridaMaterials.DataView.Table.DataSet

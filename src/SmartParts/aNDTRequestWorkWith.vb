@@ -105,7 +105,7 @@ Public Class aNDTRequestWorkWith
 
     Private Sub SetSmartPartInfoInformation()
 
-        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Selection Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             SmartPartInfo1.Title = String.Format("{0} aNDTRequest ", Deklarit.Resources.Resources.Select)
         Else
             SmartPartInfo1.Title = String.Format("{0} aNDTRequest ", Deklarit.Resources.Resources.Workwith)
@@ -120,7 +120,7 @@ Public Class aNDTRequestWorkWith
         ' These handlers are attached only once, on Load. WorkWithMode must therefore be set
         ' before the control loads. In selection mode, a double-click anywhere on the grid
         ' selects. Otherwise, a double-click on a row opens it for update.
-        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Selection Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             AddHandler CType(userControlDataGridaNDTRequest.DataGrid, System.Windows.Forms.Control).DoubleClick, AddressOf Select_Click
         Else
             AddHandler userControlDataGridaNDTRequest.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow
@@ -166,7 +166,7 @@ Public Class aNDTRequestWorkWith
 
             ' The work item is cast to the type that matches the mode. A work item of the other
             ' type makes CType throw.
-            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Selection Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 CType(m_Controller.WorkItem, NetAdvantage.WorkItems.aNDTRequestSelectionListWorkItem).DataSet = userControlDataGridaNDTRequest.DataView.Table.DataSet
             Else
                 CType(m_Controller.WorkItem, NetAdvantage.WorkItems.aNDTRequestWorkWithWorkItem).DataSet = userControlDataGridaNDTRequest.DataView.Table.DataSet
@@ -194,7 +194,7 @@ Public Class aNDTRequestWorkWith
 
         ' The title is only rebuilt from the key when the fill row has no description of its own.
         If FormHelperClass.GetDescription(m_FillByRow).Length = 0 Then
-            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Selection Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 Me.Text = Deklarit.Resources.Resources.Select & "aNDTRequest " & Deklarit.Resources.Resources.For & " " & Suffix.Substring(1)
             Else
                 Me.Text = Deklarit.Resources.Resources.Workwith & "aNDTRequest " & Deklarit.Resources.Resources.For & " " & Suffix.Substring(1)

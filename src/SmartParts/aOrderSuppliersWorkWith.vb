@@ -191,7 +191,7 @@ Public Class aOrderSuppliersWorkWith
         ' Each key is appended with a leading comma, and Substring(1) drops the first one. For
         ' OrderID 42 this builds ",42 ", which becomes "42 ".
         FillByDescription = FillByDescription + "," + Me.userControlDataGridaOrderSuppliers.FillByOrderIDOrderID.ToString + " "
-        If GetDescription(m_FillByRow).Length = 0 Then
+        If FormHelperClass.GetDescription(m_FillByRow).Length = 0 Then
             If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 Me.Text = Resources.Select + "aOrderSuppliers " + Resources.For + " " + FillByDescription.Substring(1)
             Else

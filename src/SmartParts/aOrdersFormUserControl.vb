@@ -198,7 +198,7 @@ End Sub
         ' their behaviour matches the form's.
         If Me.dsaOrdersDataSet1.aOrders.Rows(0) IsNot Nothing Then
             If Me.m_BaseMethods.IsInsert Then
-                Me.m_Mode = DeklaritMode.EditMode
+                Me.m_Mode = DeklaritMode.Update
                 Me.m_BaseMethods.Mode = Me.m_Mode
                 Me.m_BaseMethods.FormLoadStyle()
             End If

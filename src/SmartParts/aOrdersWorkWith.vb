@@ -78,7 +78,7 @@ Namespace SmartParts
         End Property
 
         Private Sub SetSmartPartInfoInformation()
-            If m_WorkWithMode = WorkWithMode.Select Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 smartPartInfo1.Title = String.Format("{0} aOrders ", Deklarit.Resources.Resources.Select)
             Else
                 smartPartInfo1.Title = String.Format("{0} aOrders ", Deklarit.Resources.Resources.Workwith)
@@ -92,7 +92,7 @@ Namespace SmartParts
 
             ' Handlers are wired once at Load, so WorkWithMode must be set before the control
             ' loads; changing it afterwards does not rewire the double click.
-            If m_WorkWithMode = WorkWithMode.Select Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 AddHandler userControlDataGridaOrders.DataGrid.DoubleClick, AddressOf Select_Click
             Else
                 AddHandler userControlDataGridaOrders.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
@@ -116,7 +116,7 @@ Namespace SmartParts
                 userControlDataGridaOrders.FillMethod = "Fill"
                 userControlDataGridaOrders.Fill()
 
-                If m_WorkWithMode = WorkWithMode.Select Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     ' In Select mode the controller's work item must be an
                     ' aOrdersSelectionListWorkItem, otherwise an aOrdersWorkWithWorkItem; a
                     ' mismatch throws InvalidCastException, which the catch below does not handle.

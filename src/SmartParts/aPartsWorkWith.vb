@@ -126,7 +126,7 @@ Public Class aPartsWorkWith
     ''' </summary>
     Private Sub aPartsWorkWith_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
         'We associate depending on the workwithmode the doubleclick, with the default actio of the form
-        If m_WorkWithMode = WorkWithMode.Select Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             AddHandler userControlDataGridaParts.DataGrid.DoubleClick, AddressOf Select_Click
         Else
             AddHandler userControlDataGridaParts.Datagrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
@@ -171,7 +171,7 @@ Public Class aPartsWorkWith
             'We load the user datagrid
             userControlDataGridaParts.Fill()
             'Then we update the dataset on the workitem
-            If m_WorkWithMode = WorkWithMode.Select Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 ' The work item type must match the mode: Select expects
                 ' aPartsSelectionListWorkItem, any other mode expects aPartsWorkWithWorkItem. A
                 ' mismatch throws InvalidCastException.
@@ -196,7 +196,7 @@ Public Class aPartsWorkWith
         strTitle += "," & userControlDataGridaParts.FillByMeasureUnitIDMeasureUnitID.ToString() & " "
         ' The window text is only rewritten when the filter row has an empty description.
         If FormHelperClass.GetDescription(m_FillByRow).Length = 0 Then
-            If m_WorkWithMode = WorkWithMode.Select Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 Me.Text = Deklarit.Resources.Resources.Select & "aParts " & Deklarit.Resources.Resources.For & " " & strTitle.Substring(1)
             Else
                 Me.Text = Deklarit.Resources.Resources.Workwith & "aParts " & Deklarit.Resources.Resources.For & " " & strTitle.Substring(1)
@@ -211,7 +211,7 @@ Public Class aPartsWorkWith
         userControlDataGridaParts.FillByPartCategoryIDPartCategoryID = CLng(GetValueFromRow("PartCategoryID", "PartCategoryID"))
         strTitle += "," & userControlDataGridaParts.FillByPartCategoryIDPartCategoryID.ToString() & " "
         If FormHelperClass.GetDescription(m_FillByRow).Length = 0 Then
-            If m_WorkWithMode = WorkWithMode.Select Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 Me.Text = Deklarit.Resources.Resources.Select & "aParts " & Deklarit.Resources.Resources.For & " " & strTitle.Substring(1)
             Else
                 Me.Text = Deklarit.Resources.Resources.Workwith & "aParts " & Deklarit.Resources.Resources.For & " " & strTitle.Substring(1)

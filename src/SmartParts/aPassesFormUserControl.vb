@@ -249,7 +249,7 @@ Namespace SmartParts
             'Hacer bind de nuevo del DS con los datos que acaban de ser borrados
             If dsaPassesDataSet1.aPasses.Rows(0) IsNot Nothing Then
                 If m_BaseMethods.IsInsert Then
-                    m_Mode = DeklaritMode.modeEdit
+                    m_Mode = DeklaritMode.Update
                     m_BaseMethods.Mode = m_Mode
                     m_BaseMethods.FormLoadStyle()
                 End If

@@ -54,7 +54,7 @@ Partial Public Class aPassesWorkWith
 #Region " IFilteredView Members "
 
     <DeKlarit.Practices.CompositeUI.BuilderStrategies.OnBuiltUpAttribute()> _
-    Public Sub AddSelectedRowProviderService() Implements Deklarit.Practices.CompositeUI.IFilteredView.AddSelectedRowProviderService
+    Public Sub AddSelectedRowProviderService()
         ' Runs after build-up, when the injected controller is set. It registers the grid in the
         ' work item so other parts can read the selected rows.
         Dim service As ISelectedRowsProviderService = New UltraGridSelectedRowsProviderService(Of ValtatiaGeneric.aPassesDataSet)(CType(userControlDataGridaPasses.DataGrid, Infragistics.Win.UltraWinGrid.UltraGrid))

@@ -167,7 +167,7 @@ Partial Public Class aProceduresFormUserControl
             ' After a successful insert the form switches to modify mode and reapplies the style
             ' for that mode.
             If Me.m_BaseMethods.IsInsert Then
-                Me.m_Mode = DeklaritMode.Modify
+                Me.m_Mode = DeklaritMode.Update
                 Me.m_BaseMethods.Mode = Me.m_Mode
                 Me.m_BaseMethods.FormLoadStyle()
             End If

@@ -99,7 +99,7 @@ Namespace SmartParts
     ''' </summary>
     Private Sub SetSmartPartInfoInformation()
 
-        If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectionList Then
+        If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             smartPartInfo1.Title = String.Format("{0} aProcedures ", Deklarit.Resources.Resources.Select)
 
         Else
@@ -115,7 +115,7 @@ Namespace SmartParts
 
         ' In selection-list mode a double-click anywhere on the grid confirms the choice.
         ' Otherwise only a row double-click opens the row for update.
-        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectionList Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             AddHandler userControlDataGridaProcedures.DataGrid.DoubleClick, AddressOf Select_Click
         Else
             AddHandler userControlDataGridaProcedures.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
@@ -149,7 +149,7 @@ Namespace SmartParts
             ' The cast must match the mode: aProceduresSelectionListWorkItem for selection lists,
             ' aProceduresWorkWithWorkItem otherwise. A mismatch throws InvalidCastException. The
             ' work item receives the freshly filled DataSet after every fill.
-            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectionList Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 CType(m_Controller.WorkItem, NetAdvantage.WorkItems.aProceduresSelectionListWorkItem).DataSet = userControlDataGridaProcedures.DataView.Table.DataSet
             Else
                 CType(m_Controller.WorkItem, NetAdvantage.WorkItems.aProceduresWorkWithWorkItem).DataSet = userControlDataGridaProcedures.DataView.Table.DataSet

@@ -147,7 +147,7 @@ Partial Public Class aProcessesWorkWith
     End Property
 
     Private Sub SetSmartPartInfoInformation()
-        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectionList Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             smartPartInfo1.Title = String.Format("{0} aProcesses ", Deklarit.Resources.Resources.Select)
         Else
             smartPartInfo1.Title = String.Format("{0} aProcesses ", Deklarit.Resources.Resources.Workwith)
@@ -161,7 +161,7 @@ Partial Public Class aProcessesWorkWith
 
         ' In a selection list, a double-click anywhere on the grid selects. Otherwise only a
         ' double-click on a row opens it for update.
-        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectionList Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             'If the grid is being used as a selection grid
             'Doubleclick the grid makes the select method
             AddHandler Me.userControlDataGridaProcesses.DataGrid.DoubleClick, AddressOf Select_Click
@@ -207,7 +207,7 @@ Partial Public Class aProcessesWorkWith
             Me.userControlDataGridaProcesses.Fill()
 
             'Especifico el dataset
-            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectionList Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 ' The WorkItem type must match the mode. Any other type fails the cast with an
                 ' InvalidCastException, which the Catch below does not handle.
                 CType(m_Controller.WorkItem, WorkItems.aProcessesSelectionListWorkItem). _

@@ -116,7 +116,7 @@ Namespace SmartParts
 
 #Region "Form Event Handlers"
     Private Sub SetSmartPartInfoInformation()
-      If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectMode Then
+      If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
         smartPartInfo1.Title = String.Format("{0} aQuoteMaterials ", Resources.Select)
       Else
         smartPartInfo1.Title = String.Format("{0} aQuoteMaterials ", Resources.Workwith)
@@ -130,7 +130,7 @@ Namespace SmartParts
       ' The handler is chosen once, at Load, so WorkWithMode must be set before the control loads.
       ' In select mode a double-click picks the row and closes the dialog; otherwise it opens the
       ' row for update.
-      If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectMode Then
+      If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
         AddHandler userControlDataGridaQuoteMaterials.DataGrid.DoubleClick, AddressOf Me.Select_Click
       Else
         AddHandler userControlDataGridaQuoteMaterials.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
@@ -169,7 +169,7 @@ Namespace SmartParts
 
         userControlDataGridaQuoteMaterials.Fill()
 
-        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectMode Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
           CType(m_Controller.WorkItem, WorkItems.aQuoteMaterialsSelectionListWorkItem).DataSet = userControlDataGridaQuoteMaterials.DataView.Table.DataSet
         Else
           ' The cast follows the mode: select mode needs an aQuoteMaterialsSelectionListWorkItem
@@ -197,7 +197,7 @@ Namespace SmartParts
 
       ' The title is only replaced when the filter row has no description of its own.
       If FormHelperClass.GetDescription(m_FillByRow).Length = 0 Then
-        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectMode Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
           Me.Text = String.Concat(Resources.Select, "aQuoteMaterials ", Resources.For, " ", key.Substring(1))
         Else
           Me.Text = String.Concat(Resources.Workwith, "aQuoteMaterials ", Resources.For, " ", key.Substring(1))
@@ -215,7 +215,7 @@ Namespace SmartParts
       key += "," & Me.userControlDataGridaQuoteMaterials.FillByPartIDPartID.ToString & " "
 
       If FormHelperClass.GetDescription(m_FillByRow).Length = 0 Then
-        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectMode Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
           Me.Text = String.Concat(Resources.Select, "aQuoteMaterials ", Resources.For, " ", key.Substring(1))
         Else
           Me.Text = String.Concat(Resources.Workwith, "aQuoteMaterials ", Resources.For, " ", key.Substring(1))

@@ -92,7 +92,7 @@ Public Class aQuoteSummaryWorkWith
     End Property
 
     Private Sub SetSmartPartInfoInformation()
-        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Selection Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             smartPartInfo1.Title = String.Format("{0} aQuoteSummary ", Deklarit.Resources.Resources.Select)
         Else
             smartPartInfo1.Title = String.Format("{0} aQuoteSummary ", Deklarit.Resources.Resources.Workwith)
@@ -104,7 +104,7 @@ Public Class aQuoteSummaryWorkWith
         ' The double-click handler is attached in Load, so WorkWithMode must be set before the
         ' control loads. In Selection mode a double-click anywhere on the grid selects; in other
         ' modes it opens the current row for update.
-        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Selection Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             AddHandler CType(userControlDataGridaQuoteSummary.DataGrid, Control).DoubleClick, AddressOf Select_Click
         Else
             AddHandler userControlDataGridaQuoteSummary.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
@@ -134,7 +134,7 @@ Public Class aQuoteSummaryWorkWith
                     userControlDataGridaQuoteSummary.FillMethod = "Fill"
             End Select
             userControlDataGridaQuoteSummary.Fill()
-            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Selection Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 ' The work item type must match the mode. A mismatch throws InvalidCastException,
                 ' which the Catch below does not handle.
                 CType(CType(m_Controller.WorkItem, WorkItems.aQuoteSummarySelectionListWorkItem), WorkItems.aQuoteSummarySelectionListWorkItem).DataSet = userControlDataGridaQuoteSummary.DataView.Table.DataSet
@@ -157,7 +157,7 @@ Public Class aQuoteSummaryWorkWith
 
         ' The caption is replaced only when the filter row has no description of its own.
         If FormHelperClass.GetDescription(m_FillByRow).Length = 0 Then
-            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Selection Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 Me.Text = Deklarit.Resources.Resources.Select & "aQuoteSummary " & Deklarit.Resources.Resources.For & " " & strFilterCriteria.Substring(1)
             Else
                 Me.Text = Deklarit.Resources.Resources.Workwith & "aQuoteSummary " & Deklarit.Resources.Resources.For & " " & strFilterCriteria.Substring(1)

@@ -130,7 +130,7 @@ Namespace SmartParts
 
             ' The title depends only on the mode, so setting FillByRow recomputes it without using
             ' the row.
-            If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select_ Then
+            If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 Me.smartPartInfo1.Title = String.Format("{0} aQuoteTemplates ", Deklarit.Resources.Resources.Select)
             Else
                 Me.smartPartInfo1.Title = String.Format("{0} aQuoteTemplates ", Deklarit.Resources.Resources.Workwith)
@@ -145,7 +145,7 @@ Namespace SmartParts
         Private Sub aQuoteTemplatesWorkWith_Load(ByVal sender As Object, ByVal e As System.EventArgs)
 
             ' Set the event "DoubleClicking a row"
-            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select_ Then 'Select
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then 'Select
                 ' In Select mode any double-click on the grid control selects, not only a
                 ' double-click on a row, so the mode must be set before Load runs because the
                 ' choice of handler is made only here.
@@ -185,7 +185,7 @@ Namespace SmartParts
                 userControlDataGridaQuoteTemplates.FillMethod = "Fill"
                 userControlDataGridaQuoteTemplates.Fill()
 
-                If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select_ Then
+                If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     ' The WorkItem cast must match the mode: Select needs
                     ' aQuoteTemplatesSelectionListWorkItem and anything else needs
                     ' aQuoteTemplatesWorkWithWorkItem. A mismatch throws InvalidCastException,

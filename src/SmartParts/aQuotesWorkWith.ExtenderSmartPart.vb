@@ -135,7 +135,7 @@ Namespace SmartParts
             'Accesing to SmartPartInformation hardcoding entity object instance
             'Neccesary to be compatible with .NET Framework 1.1
             'Do not use hard codding with NEW .NETFramework 2.0 SmartParts class from CompositeUI, using metadata instead
-            If Me.m_WorkWithMode = WorkWithMode.Select Then
+            If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 Me.smartPartInfo1.Title = String.Format("{0} aQuotes ", Deklarit.Resources.Resources.Select)
             Else
                 Me.smartPartInfo1.Title = String.Format("{0} aQuotes ", Deklarit.Resources.Resources.Workwith)

@@ -123,7 +123,7 @@ Public Partial Class aReceivedOrderWorkWith
     End Property
 
     Private Sub SetSmartPartInfoInformation()
-      If m_WorkWithMode = WorkWithMode.Select Then
+      If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
         smartPartInfo1.Title = String.Format("{0} aReceivedOrder ", Deklarit.Resources.Resources.Select)
       Else
         smartPartInfo1.Title = String.Format("{0} aReceivedOrder ", Deklarit.Resources.Resources.Workwith)
@@ -137,7 +137,7 @@ Public Partial Class aReceivedOrderWorkWith
       ' Handlers are attached once at Load, so WorkWithMode must be set before the control loads.
       ' In Select mode any double-click on the grid selects; otherwise only a row double-click
       ' opens it.
-      If m_WorkWithMode = WorkWithMode.Select Then
+      If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
         AddHandler DirectCast(Me.userControlDataGridaReceivedOrder.DataGrid, Control).DoubleClick, AddressOf Select_Click
       Else
         AddHandler Me.userControlDataGridaReceivedOrder.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
@@ -173,7 +173,7 @@ Public Partial Class aReceivedOrderWorkWith
       ' The work item's type follows the mode: Select expects aReceivedOrderSelectionListWorkItem,
       ' others aReceivedOrderWorkWithWorkItem. The cast throws if they do not match. The DataSet
       ' is handed over after Fill so the work item sees the loaded rows.
-      If m_WorkWithMode = WorkWithMode.Select Then
+      If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
         CType(m_Controller.WorkItem, NetAdvantage.WorkItems.aReceivedOrderSelectionListWorkItem).DataSet = Me.userControlDataGridaReceivedOrder.DataView.Table.DataSet
       Else
         CType(m_Controller.WorkItem, NetAdvantage.WorkItems.aReceivedOrderWorkWithWorkItem).DataSet = Me.userControlDataGridaReceivedOrder.DataView.Table.DataSet
@@ -197,7 +197,7 @@ Public Partial Class aReceivedOrderWorkWith
 
     ' The window text is replaced only when the filter row has no description.
     If FormHelperClass.GetDescription(m_FillByRow).Length = 0 Then
-      If m_WorkWithMode = WorkWithMode.Select Then
+      If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
         Me.Text = Deklarit.Resources.Resources.Select & "aReceivedOrder " & Deklarit.Resources.Resources.For & " " & MsgTitle.Substring(1)
       Else
         Me.Text = Deklarit.Resources.Resources.Workwith & "aReceivedOrder " & Deklarit.Resources.Resources.For & " " & MsgTitle.Substring(1)

@@ -129,7 +129,7 @@ Namespace SmartParts
 
             ' The title is recomputed each time the mode or the filter row is set. The description
             ' always mirrors it.
-            If m_WorkWithMode = WorkWithMode.Selection Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 smartPartInfo1.Title = String.Format("{0} aSpools ", Deklarit.Resources.Resources.Select)
             Else
                 smartPartInfo1.Title = String.Format("{0} aSpools ", Deklarit.Resources.Resources.Workwith)
@@ -145,7 +145,7 @@ Namespace SmartParts
             ' Double-click handlers are attached once, at load, so WorkWithMode must be set before
             ' the control loads. Changing it later does not swap the handler, although the title
             ' is recomputed.
-            If m_WorkWithMode = WorkWithMode.Selection Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 'Asigna el doble click como selección
                 AddHandler userControlDataGridaSpools.DataGrid.DoubleClick, AddressOf Select_Click
             Else
@@ -188,7 +188,7 @@ Namespace SmartParts
 
                 userControlDataGridaSpools.Fill()
 
-                If m_WorkWithMode = WorkWithMode.Selection Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     ' The work item cast follows the mode. In Selection mode the controller's work
                     ' item must be an aSpoolsSelectionListWorkItem, otherwise an
                     ' aSpoolsWorkWithWorkItem, or an InvalidCastException is raised.
@@ -220,7 +220,7 @@ Namespace SmartParts
             cadenaDescription = cadenaDescription + "," + userControlDataGridaSpools.FillByJobIDJobID.ToString + " "
             ' The form text is replaced only when the filter row yields an empty description.
             If FormHelperClass.GetDescription(m_FillByRow).Length = 0 Then
-                If m_WorkWithMode = WorkWithMode.Selection Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     Me.Text = Deklarit.Resources.Resources.Select() + "aSpools " + Deklarit.Resources.Resources.For() + " " + cadenaDescription.Substring(1)
                 Else
                     Me.Text = Deklarit.Resources.Resources.Workwith() + "aSpools " + Deklarit.Resources.Resources.For() + " " + cadenaDescription.Substring(1)

@@ -121,7 +121,7 @@ Public Class aTestsWorkWith
     Private infoProvider As Microsoft.Practices.CompositeUI.SmartParts.SmartPartInfoProvider
 
     Private Sub SetSmartPartInfoInformation()
-        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectionList Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             smartPartInfo1.Title = String.Format("{0} aTests ", Deklarit.Resources.Resources.Select)
         Else
             smartPartInfo1.Title = String.Format("{0} aTests ", Deklarit.Resources.Resources.Workwith)
@@ -134,7 +134,7 @@ Public Class aTestsWorkWith
     ''' controller commands.
     ''' </summary>
     Private Sub aTestsWorkWith_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectionList Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             AddHandler Me.userControlDataGridaTests.DataGrid.DoubleClick, AddressOf Select_Click
         Else
             AddHandler Me.userControlDataGridaTests.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
@@ -171,7 +171,7 @@ Public Class aTestsWorkWith
                     userControlDataGridaTests.FillMethod = "Fill"
             End Select
             userControlDataGridaTests.Fill()
-            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectionList Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
 
                 CType(Me.m_Controller.WorkItem, WorkItems.aTestsSelectionListWorkItem).DataSet = _
                     userControlDataGridaTests.DataView.Table.DataSet
@@ -195,7 +195,7 @@ Public Class aTestsWorkWith
         userControlDataGridaTests.FillByTestTypeIDTestTypeID = CType(GetValueFromRow("TestTypeID", "TestTypeID"), Long)
         strText = strText + "," + Me.userControlDataGridaTests.FillByTestTypeIDTestTypeID.ToString + " "
         If FormHelperClass.GetDescription(Me.m_FillByRow).Length = 0 Then
-            If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectionList Then
+            If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 Me.Text = String.Concat(Deklarit.Resources.Resources.Select, "aTests ", Deklarit.Resources.Resources.For, " ", strText.Substring(1))
             Else
                 Me.Text = String.Concat(Deklarit.Resources.Resources.Workwith, "aTests ", Deklarit.Resources.Resources.For, " ", _

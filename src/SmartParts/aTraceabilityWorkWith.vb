@@ -106,7 +106,7 @@ Namespace SmartParts
 
     Private Sub SetSmartPartInfoInformation()
 
-        If m_WorkWithMode = WorkWithMode.Select Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             smartPartInfo1.Title = String.Format("{0} aTraceability ", Deklarit.Resources.Resources.Select)
         Else
             smartPartInfo1.Title = String.Format("{0} aTraceability ", Deklarit.Resources.Resources.Workwith)
@@ -130,7 +130,7 @@ Namespace SmartParts
         ' The double-click action is chosen once, at load time. Changing WorkWithMode afterwards
         ' does not rewire it. In Select mode any double-click on the grid selects; otherwise only
         ' a row double-click opens it for update.
-        If m_WorkWithMode = WorkWithMode.Select Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             AddHandler Me.userControlDataGridaTraceability.DataGrid.DoubleClick, AddressOf Select_Click
         Else
             AddHandler Me.userControlDataGridaTraceability.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
@@ -170,7 +170,7 @@ Namespace SmartParts
 
             Me.userControlDataGridaTraceability.Fill()
 
-            If m_WorkWithMode = WorkWithMode.Select Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 ' The work item type depends on the mode, so this cast only succeeds when the
                 ' Select view runs under the selection-list work item and the other modes run
                 ' under the work-with work item.
@@ -200,7 +200,7 @@ Namespace SmartParts
 
         ' The caption is only rebuilt when the filtering row has no description of its own.
         If (FormHelperClass.GetDescription(m_FillByRow).Length = 0) Then
-            If m_WorkWithMode = WorkWithMode.Select Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 Me.Text = Deklarit.Resources.Resources.Select + "aTraceability " + Deklarit.Resources.Resources.For + " " + _
                     title.Substring(1)
             Else

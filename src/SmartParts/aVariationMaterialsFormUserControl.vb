@@ -140,7 +140,7 @@ Namespace SmartParts
 
         End Sub
         <LocalCommandHandler("Close")> _
-        Public Sub Close(ByVal sender As Object, ByVal e As System.EventArgs) Implements IBusinessComponentUserControl.Close
+        Public Sub Close(ByVal sender As Object, ByVal e As System.EventArgs)
             ' Close does not save. It only needs the pending edits to be committed and valid.
             If (Me.InValidState()) Then
 
@@ -151,7 +151,7 @@ Namespace SmartParts
         End Sub
 
         <LocalCommandHandler("Save")> _
-        Public Sub Save(ByVal sender As Object, ByVal e As System.EventArgs) Implements IBusinessComponentUserControl.Save
+        Public Sub Save(ByVal sender As Object, ByVal e As System.EventArgs)
             If (Me.InValidState()) Then
 
                 Me.m_Controller.Update(Me)
@@ -161,7 +161,7 @@ Namespace SmartParts
         End Sub
 
         <LocalCommandHandler("SaveAndClose")> _
-        Public Sub SaveAndClose(ByVal sender As Object, ByVal e As System.EventArgs) Implements IBusinessComponentUserControl.SaveAndClose
+        Public Sub SaveAndClose(ByVal sender As Object, ByVal e As System.EventArgs)
             If (Me.InValidState()) Then
 
                 ' The dialog closes only when Update reports success; on failure the form stays
@@ -174,7 +174,7 @@ Namespace SmartParts
         End Sub
 
         <LocalCommandHandler("SaveAndNew")> _
-        Public Sub SaveAndNew(ByVal sender As Object, ByVal e As System.EventArgs) Implements IBusinessComponentUserControl.SaveAndNew
+        Public Sub SaveAndNew(ByVal sender As Object, ByVal e As System.EventArgs)
             If (Me.InValidState()) Then
 
                 If Me.m_Controller.Update(Me) Then

@@ -116,7 +116,7 @@ Namespace SmartParts
 		End Property
 
 		Private Sub SetSmartPartInfoInformation()			
-			If m_WorkWithMode = WorkWithMode.Select Then
+			If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
 				smartPartInfo1.Title = String.Format("{0} aVariationMaterials ", Resources.Select)
 			Else
 				smartPartInfo1.Title = String.Format("{0} aVariationMaterials ", Resources.Workwith)
@@ -128,7 +128,7 @@ Namespace SmartParts
 			' Handlers are attached once at Load, so WorkWithMode must be set before the control
 			' loads. In Select mode a double-click anywhere on the grid picks the row; otherwise a
 			' row double-click opens it for update.
-			If m_WorkWithMode = WorkWithMode.Select Then
+			If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
 				AddHandler CType(userControlDataGridaVariationMaterials.DataGrid, Control).DoubleClick, AddressOf Select_Click
 			Else
 				AddHandler userControlDataGridaVariationMaterials.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
@@ -166,7 +166,7 @@ Namespace SmartParts
 				' The work item cast depends on the mode, so a Select view must be built under
 				' aVariationMaterialsSelectionListWorkItem and any other mode under
 				' aVariationMaterialsWorkWithWorkItem.
-				If m_WorkWithMode = WorkWithMode.Select Then
+				If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
 					CType(m_Controller.WorkItem, WorkItems.aVariationMaterialsSelectionListWorkItem).DataSet = userControlDataGridaVariationMaterials.DataView.Table.DataSet
 					Else
 					CType(m_Controller.WorkItem, WorkItems.aVariationMaterialsWorkWithWorkItem).DataSet = userControlDataGridaVariationMaterials.DataView.Table.DataSet
@@ -190,7 +190,7 @@ Namespace SmartParts
 
 		' The title names the raw key only when the filter row has no description of its own.
 		If FormHelperClass.GetDescription(m_FillByRow).Length = 0 Then
-			If m_WorkWithMode = WorkWithMode.Select Then
+			If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 Me.Text = String.Concat(Resources.Select, "aVariationMaterials ", Resources.For, " ", msgError.Substring(1))
 				Else
                 Me.Text = String.Concat(Resources.Workwith, "aVariationMaterials ", Resources.For, " ", msgError.Substring(1))

@@ -219,7 +219,7 @@ Public Class aVariationsSummaryFormUserControl
     End Sub
 
     <LocalCommandHandler("Close")> _
-    Public Sub Close(ByVal sender As Object, ByVal e As System.EventArgs) Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.Close
+    Public Sub Close(ByVal sender As Object, ByVal e As System.EventArgs)
         If Me.InValidState Then
             ' This closes without saving; the values are only checked, and the dialog stays open
             ' if they are not valid.
@@ -228,14 +228,14 @@ Public Class aVariationsSummaryFormUserControl
     End Sub
 
     <LocalCommandHandler("Save")> _
-    Public Sub Save(ByVal sender As Object, ByVal e As System.EventArgs) Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.Save
+    Public Sub Save(ByVal sender As Object, ByVal e As System.EventArgs)
         If Me.InValidState Then
             Me.m_Controller.Update(Me)
         End If
     End Sub
 
     <LocalCommandHandler("SaveAndClose")> _
-   Public Sub SaveAndClose(ByVal sender As Object, ByVal e As System.EventArgs) Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.SaveAndClose
+   Public Sub SaveAndClose(ByVal sender As Object, ByVal e As System.EventArgs)
         If Me.InValidState Then
             ' The dialog closes only when Update reports success, so a failed save leaves the
             ' entered values on screen.
@@ -246,7 +246,7 @@ Public Class aVariationsSummaryFormUserControl
     End Sub
 
     <LocalCommandHandler("SaveAndNew")> _
-    Public Sub SaveAndNew(ByVal sender As Object, ByVal e As System.EventArgs) Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.SaveAndNew
+    Public Sub SaveAndNew(ByVal sender As Object, ByVal e As System.EventArgs)
         If Me.InValidState Then
             If m_Controller.Update(Me) Then
                 ' After a successful save, a new dataset with one empty row replaces the old one.
@@ -263,7 +263,7 @@ Public Class aVariationsSummaryFormUserControl
     End Sub
 
     <LocalCommandHandler("DeleteInstance")> _
-    Public Sub Delete(ByVal sender As Object, ByVal e As System.EventArgs) Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.DeleteInstance
+    Public Sub Delete(ByVal sender As Object, ByVal e As System.EventArgs)
         If Me.InValidState Then
             Dim row As DataRow
 

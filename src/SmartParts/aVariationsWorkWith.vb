@@ -128,7 +128,7 @@ Namespace SmartParts
         End Get
     End Property
     Private Sub SetSmartPartInfoInformation()
-        If m_WorkWithMode = WorkWithMode.Selection Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             smartPartInfo1.Title = String.Format("{0} aVariations ", Deklarit.Resources.Resources.Select)
         Else
             smartPartInfo1.Title = String.Format("{0} aVariations ", Deklarit.Resources.Resources.Workwith)
@@ -141,7 +141,7 @@ Namespace SmartParts
         ' In Selection mode a double-click anywhere on the grid selects the row. Otherwise a
         ' double-click on a row opens it for update. The handler is chosen once at Load, so
         ' WorkWithMode must be set before the control loads.
-        If m_WorkWithMode = WorkWithMode.Selection Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             AddHandler userControlDataGridaVariations.DataGrid.DoubleClick, AddressOf Select_Click
         Else
             AddHandler userControlDataGridaVariations.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow
@@ -187,7 +187,7 @@ Namespace SmartParts
 
             ' Each branch above sets FillMethod and its parameter first, because Fill reads them.
             userControlDataGridaVariations.Fill()
-            If m_WorkWithMode = WorkWithMode.Selection Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 ' The WorkItem type must match the mode: Selection expects
                 ' aVariationsSelectionListWorkItem, any other mode expects
                 ' aVariationsWorkWithWorkItem. Only Deklarit.Exception is caught below, so a cast
@@ -215,7 +215,7 @@ Namespace SmartParts
         ' The title is rebuilt from the key value only when the filter row gives no description of
         ' its own.
         If FormHelperClass.GetDescription(m_FillByRow).Length = 0 Then
-            If m_WorkWithMode = WorkWithMode.Selection Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 Me.Text = Deklarit.Resources.Resources.Select & "aVariations " & Deklarit.Resources.Resources.For & " " & descriptionText.Substring(1)
             Else
                 Me.Text = Deklarit.Resources.Resources.Workwith & "aVariations " & Deklarit.Resources.Resources.For & " " & descriptionText.Substring(1)
@@ -232,7 +232,7 @@ Namespace SmartParts
         descriptionText &= "," & userControlDataGridaVariations.FillByChargeTypeIDChargeTypeID.ToString() & " "
 
         If FormHelperClass.GetDescription(m_FillByRow).Length = 0 Then
-            If m_WorkWithMode = WorkWithMode.Selection Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 Me.Text = Deklarit.Resources.Resources.Select & "aVariations " & Deklarit.Resources.Resources.For & " " & descriptionText.Substring(1)
             Else
                 Me.Text = Deklarit.Resources.Resources.Workwith & "aVariations " & Deklarit.Resources.Resources.For & " " & descriptionText.Substring(1)
@@ -249,7 +249,7 @@ Namespace SmartParts
         descriptionText &= "," & userControlDataGridaVariations.FillByJobIDJobID.ToString() & " "
 
         If FormHelperClass.GetDescription(m_FillByRow).Length = 0 Then
-            If m_WorkWithMode = WorkWithMode.Selection Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 Me.Text = Deklarit.Resources.Resources.Select & "aVariations " & Deklarit.Resources.Resources.For & " " & descriptionText.Substring(1)
             Else
                 Me.Text = Deklarit.Resources.Resources.Workwith & "aVariations " & Deklarit.Resources.Resources.For & " " & descriptionText.Substring(1)

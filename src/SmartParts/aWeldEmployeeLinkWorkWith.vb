@@ -121,7 +121,7 @@ Namespace SmartParts
         End Property
 
         Private Sub SetSmartPartInfoInformation()
-            If m_WorkWithMode = WorkWithMode.Select Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 smartPartInfo1.Title = String.Format("{0} aWeldEmployeeLink ", Resources.Select)
             Else
                 smartPartInfo1.Title = String.Format("{0} aWeldEmployeeLink ", Resources.Workwith)
@@ -139,7 +139,7 @@ Namespace SmartParts
         Private Sub aWeldEmployeeLinkWorkWith_Load(ByVal sender As Object, ByVal e As EventArgs)
             ' Handlers are wired here on Load, so WorkWithMode must be set before the control
             ' loads. Setting it later changes the title but not the double-click behaviour.
-            If m_WorkWithMode = WorkWithMode.Select Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 AddHandler Me.userControlDataGridaWeldEmployeeLink.DataGrid.DoubleClick, AddressOf Me.Select_Click
             Else
                 AddHandler Me.userControlDataGridaWeldEmployeeLink.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
@@ -182,7 +182,7 @@ Namespace SmartParts
 
                 ' The work item type must match the mode. A work item of the other type makes
                 ' CType throw InvalidCastException, which the Catch below does not handle.
-                If (m_WorkWithMode = WorkWithMode.Select) Then
+                If (m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select) Then
                     CType(m_Controller.WorkItem, aWeldEmployeeLinkSelectionListWorkItem).DataSet = userControlDataGridaWeldEmployeeLink.DataView.Table.DataSet
                 Else
                     CType(m_Controller.WorkItem, aWeldEmployeeLinkWorkWithWorkItem).DataSet = userControlDataGridaWeldEmployeeLink.DataView.Table.DataSet
@@ -204,7 +204,7 @@ Namespace SmartParts
 
             ' The caption is replaced only when the filter row has no description of its own.
             If (FormHelperClass.GetDescription(m_FillByRow).Length = 0) Then
-                If (m_WorkWithMode = WorkWithMode.Select) Then
+                If (m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select) Then
                     Me.Text = Resources.Select & "aWeldEmployeeLink " & Resources.For & " " & strFillByDescription.Substring(1)
                 Else
                     Me.Text = Resources.Workwith & "aWeldEmployeeLink " & Resources.For & " " & strFillByDescription.Substring(1)
@@ -345,8 +345,8 @@ Namespace SmartParts
             If IsNothing(ultraPrintPreviewDialog1.Document) Then
                 ultraPrintPreviewDialog1.Document = ultraGridPrintDocument1
                 ultraPrintPreviewDialog1.Name = "ultraPrintPreviewDialog1"
-                ultraPrintPreviewDialog1.Document.DocumentName = Resources.aWeldEmployeeLinkDescription
-                ultraPrintPreviewDialog1.Text = Resources.aWeldEmployeeLinkDescription
+                ultraPrintPreviewDialog1.Document.DocumentName = StringResources.aWeldEmployeeLinkDescription
+                ultraPrintPreviewDialog1.Text = StringResources.aWeldEmployeeLinkDescription
             End If
 
             If m_Controller.WorkItem.Status = WorkItemStatus.Active Then

@@ -126,7 +126,7 @@ Public Class aWeldTestsFormUserControl
     ''' binding source and GenericFormClass then use that DataSet. The controller must already be
     ''' set, or this throws.
     ''' </summary>
-    Public Sub Initialize(ByVal mode As DeklaritMode, ByVal foreignKeys As System.Data.DataRow, Optional ByVal isCopy As Boolean = False) Implements IBusinessComponentUserControl.Initialize
+    Public Sub Initialize(ByVal mode As DeklaritMode, ByVal foreignKeys As System.Data.DataRow, ByVal isCopy As Boolean) Implements IBusinessComponentUserControl.Initialize
         ChangeBinding()
         Me.m_ForeignKeys = foreignKeys
         Me.RegisterBindingSources()

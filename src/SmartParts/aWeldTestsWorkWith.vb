@@ -147,7 +147,7 @@ Public Class aWeldTestsWorkWith
   Private Sub SetSmartPartInfoInformation()
     ' Called from both mode and row setters, so the title always reflects the latest mode. The
     ' description mirrors the title.
-    If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Selection Then
+    If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
       smartPartInfo1.Title = String.Format("{0} aWeldTests ", Deklarit.Resources.Resources.Select)
     Else
       smartPartInfo1.Title = String.Format("{0} aWeldTests ", Deklarit.Resources.Resources.Workwith)
@@ -162,7 +162,7 @@ Public Class aWeldTestsWorkWith
   ''' for update. The grid is made read-only because changes go through the controller's commands.
   ''' </summary>
   Private Sub aWeldTestsWorkWith_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
-    If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Selection Then
+    If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
       AddHandler userControlDataGridaWeldTests.DataGrid.DoubleClick, AddressOf Select_Click
     Else
       AddHandler userControlDataGridaWeldTests.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
@@ -197,7 +197,7 @@ Public Class aWeldTestsWorkWith
           userControlDataGridaWeldTests.FillMethod = "Fill"
       End Select
       userControlDataGridaWeldTests.Fill()
-      If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Selection Then
+      If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
         CType(m_Controller.WorkItem, aWeldTestsSelectionListWorkItem).DataSet = userControlDataGridaWeldTests.DataView.Table.DataSet
       Else
         CType(m_Controller.WorkItem, aWeldTestsWorkWithWorkItem).DataSet = userControlDataGridaWeldTests.DataView.Table.DataSet
@@ -222,7 +222,7 @@ Public Class aWeldTestsWorkWith
     userControlDataGridaWeldTests.FillByWeldIDWeldID = CType(GetValueFromRow("WeldID", "WeldID"), Long)
     theCaption = theCaption & "," & userControlDataGridaWeldTests.FillByWeldIDWeldID.ToString & " "
     If FormHelperClass.GetDescription(m_FillByRow).Length = 0 Then
-      If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Selection Then
+      If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
         Me.Text = Deklarit.Resources.Resources.Select & "aWeldTests " & Deklarit.Resources.Resources.For & " " & theCaption.Substring(1)
       Else
         Me.Text = Deklarit.Resources.Resources.Workwith & "aWeldTests " & Deklarit.Resources.Resources.For & " " & theCaption.Substring(1)

@@ -85,7 +85,7 @@ Public Class aWeldTypesWorkWith
   ''' <summary>
   ''' Also passed unchanged to the controller's Insert, where it is Nothing if it was never set.
   ''' </summary>
-  Public WriteOnly Property FillByRow() As System.Data.DataRow Implements CompositeUIAttributes.IFilteredView.FillByDataRow
+  Public WriteOnly Property FillByRow() As System.Data.DataRow Implements CompositeUIAttributes.IFilteredView.FillByRow
     Set(ByVal Value As System.Data.DataRow)
       Me.m_FillByRow = Value
       SetSmartPartInfoInformation()

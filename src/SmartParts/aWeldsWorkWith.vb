@@ -128,7 +128,7 @@ Namespace SmartParts
 
 #Region "Methods"
         Private Sub SetSmartPartInfoInformation()
-            If m_WorkWithMode = WorkWithMode.Select Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 smartPartInfo1.Title = String.Format("{0} aWelds ", Deklarit.Resources.Resources.Select)
             Else
                 smartPartInfo1.Title = String.Format("{0} aWelds ", Deklarit.Resources.Resources.Workwith)
@@ -143,7 +143,7 @@ Namespace SmartParts
             ' These handlers are attached once at Load, so WorkWithMode must be set before the
             ' control loads. In Select mode a double-click anywhere on the grid picks the current
             ' row; otherwise a double-click on a row opens it for update.
-            If m_WorkWithMode = WorkWithMode.Select Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 AddHandler userControlDataGridaWelds.DataGrid.DoubleClick, AddressOf Select_Click
             Else
                 AddHandler userControlDataGridaWelds.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
@@ -186,7 +186,7 @@ Namespace SmartParts
                 ' The cast must match the mode. Select mode expects an aWeldsSelectionListWorkItem
                 ' and any other mode expects an aWeldsWorkWithWorkItem; a mismatch throws
                 ' InvalidCastException. The work item then shares the grid's DataSet.
-                If m_WorkWithMode = WorkWithMode.Select Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     CType(m_Controller.WorkItem, aWeldsSelectionListWorkItem).DataSet = userControlDataGridaWelds.DataView.Table.DataSet
                 Else
                     CType(m_Controller.WorkItem, aWeldsWorkWithWorkItem).DataSet = userControlDataGridaWelds.DataView.Table.DataSet
@@ -208,7 +208,7 @@ Namespace SmartParts
 
             ' The window text is replaced only when the filter row has no description.
             If FormHelperClass.GetDescription(m_FillByRow).Length = 0 Then
-                If m_WorkWithMode = WorkWithMode.Select Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     Me.Text = Deklarit.Resources.Resources.Select + "aWelds " + Deklarit.Resources.Resources.For + " " + label.Substring(1)
                 Else
                     Me.Text = Deklarit.Resources.Resources.Workwith + "aWelds " + Deklarit.Resources.Resources.For + " " + label.Substring(1)
@@ -226,7 +226,7 @@ Namespace SmartParts
             label += "," + userControlDataGridaWelds.FillBySpoolIDSpoolID.ToString() + " "
 
             If FormHelperClass.GetDescription(m_FillByRow).Length = 0 Then
-                If m_WorkWithMode = WorkWithMode.Select Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     Me.Text = Deklarit.Resources.Resources.Select + "aWelds " + Deklarit.Resources.Resources.For + " " + label.Substring(1)
                 Else
                     Me.Text = Deklarit.Resources.Resources.Workwith + "aWelds " + Deklarit.Resources.Resources.For + " " + label.Substring(1)

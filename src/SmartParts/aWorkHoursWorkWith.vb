@@ -116,7 +116,7 @@ Namespace SmartParts
 
 
         Private Sub SetSmartPartInfoInformation()
-            If m_WorkWithMode = WorkWithMode.Select Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 smartPartInfo1.Title = String.Format("{0} aWorkHours ", Deklarit.Resources.Resources.Select)
             Else
                 smartPartInfo1.Title = String.Format("{0} aWorkHours ", Deklarit.Resources.Resources.Workwith)
@@ -134,7 +134,7 @@ Namespace SmartParts
             ' The double-click wiring is chosen once, on Load, so WorkWithMode must be set before
             ' the control loads. In Select mode any double-click on the grid selects the current
             ' row. Otherwise only a row double-click opens it for update.
-            If m_WorkWithMode = WorkWithMode.Select Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 AddHandler userControlDataGridaWorkHours.DataGrid.DoubleClick, New EventHandler(AddressOf Me.Select_Click)
             Else
                 AddHandler userControlDataGridaWorkHours.DataGrid.DoubleClickRow, New Infragistics.Win.UltraWinGrid.DoubleClickRowEventHandler(AddressOf Me.DataGrid_DoubleClickRow)
@@ -179,7 +179,7 @@ Namespace SmartParts
 
                 userControlDataGridaWorkHours.Fill()
 
-                If m_WorkWithMode = WorkWithMode.Select Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     ' The work item is cast to a different type in each mode, so the mode must
                     ' match the work item that hosts this view. A mismatch throws
                     ' InvalidCastException, and only DeKlarit.Exception is caught here.
@@ -205,7 +205,7 @@ Namespace SmartParts
             ' The key-based title is used only when the filter row has no description. Otherwise
             ' Me.Text is left as it was.
             If (FormHelperClass.GetDescription(m_FillByRow).Length = 0) Then
-                If m_WorkWithMode = WorkWithMode.Select Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     Me.Text = Deklarit.Resources.Resources.Select & _
                         "aWorkHours " & Deklarit.Resources.Resources.For & _
                         " " & pk.Substring(1)
@@ -225,7 +225,7 @@ Namespace SmartParts
             pk += "," & userControlDataGridaWorkHours.FillByJobIDJobID.ToString() & " "
 
             If (FormHelperClass.GetDescription(m_FillByRow).Length = 0) Then
-                If m_WorkWithMode = WorkWithMode.Select Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     Me.Text = Deklarit.Resources.Resources.Select & _
                            "aWorkHours " & Deklarit.Resources.Resources.For & _
                            " " & pk.Substring(1)

@@ -83,7 +83,7 @@ Partial Public Class aWorkSummaryFormUserControl
         End Set
     End Property
 
-    Property Mode() As DeklaritMode Implements IUserControl.Mode
+    Property Mode() As DeklaritMode Implements IBusinessComponentUserControl.Mode
         Get
             Return m_Mode
         End Get
@@ -107,7 +107,7 @@ Partial Public Class aWorkSummaryFormUserControl
     ''' and handed to GenericFormClass. Reordering would leave the helper and the bindings working
     ''' on the designer's empty data set.
     ''' </summary>
-    Public Sub Initialize(ByVal mode As DeklaritMode, ByVal foreignKeys As DataRow, ByVal isCopy As Boolean) Implements IUserControl.Initialize
+    Public Sub Initialize(ByVal mode As DeklaritMode, ByVal foreignKeys As DataRow, ByVal isCopy As Boolean) Implements IBusinessComponentUserControl.Initialize
         ChangeBinding()
         m_ForeignKeys = foreignKeys
         RegisterBindingSources()
@@ -208,7 +208,7 @@ Partial Public Class aWorkSummaryFormUserControl
         End If
     End Sub
 
-    Public Sub ResumeBindingPostUpdate() Implements Deklarit.Practices.CompositeUI.IUserControl.ResumeBindingPostUpdate
+    Public Sub ResumeBindingPostUpdate() Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.ResumeBindingPostUpdate
         If Me.dsaWorkSummaryDataSet1.aWorkSummary.Rows.Item(0) Is Nothing = False Then
             'This code is to implement the behaviour detailed in FORM LOAD STYLE: second bullet when mode is insert
             If m_BaseMethods.IsInsert Then

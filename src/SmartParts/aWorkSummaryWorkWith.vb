@@ -98,7 +98,7 @@ Public Class aWorkSummaryWorkWith
     End Property
 
     Private Sub SetSmartPartInfoInformation()
-        If m_WorkWithMode = WorkWithMode.SelectionList Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             smartPartInfo1.Title = String.Format("{0} aWorkSummary ", Resources.Select)
         Else
             smartPartInfo1.Title = String.Format("{0} aWorkSummary ", Resources.Workwith)
@@ -116,7 +116,7 @@ Public Class aWorkSummaryWorkWith
         ' Double-click behaviour is chosen once at Load. WorkWithMode must therefore be set before
         ' the control loads. In a selection list a double-click selects the row; otherwise it
         ' opens the row for update.
-        If m_WorkWithMode = WorkWithMode.SelectionList Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             AddHandler Me.userControlDataGridaWorkSummary.DataGrid.DoubleClick, AddressOf Me.Select_Click
         Else
             AddHandler userControlDataGridaWorkSummary.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
@@ -153,7 +153,7 @@ Public Class aWorkSummaryWorkWith
             userControlDataGridaWorkSummary.Fill()
             'end parameters
             ' bind the Dataview inside the CustomGrid to the Grid
-            If m_WorkWithMode = WorkWithMode.SelectionList Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 ' The WorkItem must be the type that matches the mode. Otherwise the cast throws
                 ' InvalidCastException, which the Deklarit.Exception handler does not catch.
                 CType(Me.m_Controller.WorkItem, aWorkSummarySelectionListWorkItem).DataSet = userControlDataGridaWorkSummary.DataView.Table.DataSet
@@ -177,7 +177,7 @@ Public Class aWorkSummaryWorkWith
         'end parameters
 
         If FormHelperClass.GetDescription(m_FillByRow).Length = 0 Then
-            If m_WorkWithMode = WorkWithMode.SelectionList Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 Me.Text = String.Concat(Resources.Select, "aWorkSummary ", Resources.For, " ", strFill.Substring(1))
             Else
                 Me.Text = String.Concat(Resources.Workwith, "aWorkSummary ", Resources.For, " ", strFill.Substring(1))
@@ -195,7 +195,7 @@ Public Class aWorkSummaryWorkWith
         'end parameters
 
         If FormHelperClass.GetDescription(m_FillByRow).Length = 0 Then
-            If m_WorkWithMode = WorkWithMode.SelectionList Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 Me.Text = String.Concat(Resources.Select, "aWorkSummary ", Resources.For, " ", strFill.Substring(1))
             Else
                 Me.Text = String.Concat(Resources.Workwith, "aWorkSummary ", Resources.For, " ", strFill.Substring(1))

@@ -145,7 +145,7 @@ Partial Class avwChargeTypeUserControl
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.DockPadding.All = 5
         Me.Name = "aChargeTypeWorkWith"
-        Me.Text = Deklarit.Resources.Resources.WorkWithaChargeTypeUserControlTitle
+        Me.Text = String.Format(Deklarit.Resources.Resources.WorkWithTitle, StringResources.avwChargeTypeDescription)
         AddHandler Me.Load, AddressOf avwChargeTypeUserControl_Load
         Me.layoutManagerformaChargeType.ResumeLayout(False)
         Me.layoutManagerformaChargeType.PerformLayout()

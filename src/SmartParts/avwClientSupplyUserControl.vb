@@ -98,7 +98,7 @@ Partial Public Class avwClientSupplyUserControl
     End Property
 
     Private Sub SetSmartPartInfoInformation()
-        If m_WorkWithMode = WorkWithMode.Select Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             smartPartInfo1.Title = String.Format("{0} aClientSupply ", Deklarit.Resources.Resources.Select)
         Else
             smartPartInfo1.Title = String.Format("{0} aClientSupply ", Deklarit.Resources.Resources.Workwith)
@@ -110,7 +110,7 @@ Partial Public Class avwClientSupplyUserControl
     Private Sub avwClientSupplyUserControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' In Select mode a double-click picks the current row. The handler is attached once, when
         ' the control loads, so WorkWithMode must be set before Load.
-        If m_WorkWithMode = WorkWithMode.Select Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             AddHandler userControlDataGridavwClientSupply.DataGrid.DoubleClick, AddressOf Select_Click
         End If
 
@@ -164,7 +164,7 @@ Partial Public Class avwClientSupplyUserControl
 
             ' Substring(1) drops the leading comma of the first value.
             If parameterSeted Then
-                If m_WorkWithMode = WorkWithMode.Select Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     Text = Deklarit.Resources.Resources.Select & "avwClientSupply " & Deklarit.Resources.Resources.For & " " & s.Substring(1)
                 Else
                     Text = Deklarit.Resources.Resources.Workwith & "avwClientSupply " & Deklarit.Resources.Resources.For & " " & s.Substring(1)
@@ -187,7 +187,7 @@ Partial Public Class avwClientSupplyUserControl
             userControlDataGridavwClientSupply.Fill()
 
             ' The WorkItem is cast to a different type for each mode, so it must match WorkWithMode.
-            If m_WorkWithMode = WorkWithMode.Select Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 CType(m_Controller.WorkItem, aClientSupplySelectionListWorkItem).DataSet = userControlDataGridavwClientSupply.DataView.Table.DataSet
             Else
                 CType(m_Controller.WorkItem, avwClientSupplyWorkWithWorkItem).DataSet = userControlDataGridavwClientSupply.DataView.Table.DataSet

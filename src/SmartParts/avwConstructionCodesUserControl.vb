@@ -117,7 +117,7 @@ Public Class avwConstructionCodesUserControl
     End Property
     Private Sub SetSmartPartInfoInformation()
 
-        If m_WorkWithMode = WorkWithMode.Select Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             Me.smartPartInfo1.Title = String.Format("{0} aConstructionCodes ", Deklarit.Resources.Resources.Select)
         Else
             Me.smartPartInfo1.Title = String.Format("{0} aConstructionCodes ", Deklarit.Resources.Resources.Workwith)
@@ -129,7 +129,7 @@ Public Class avwConstructionCodesUserControl
     Private Sub avwConstructionCodesUserControl_Load(ByVal sender As Object, ByVal e As System.EventArgs)
         ' Grid handlers are chosen once, at load. Changing WorkWithMode afterwards does not switch
         ' them. In Select mode a double-click anywhere on the grid picks the current row.
-        If m_WorkWithMode = WorkWithMode.Select Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             AddHandler userControlDataGridavwConstructionCodes.DataGrid.DoubleClick, AddressOf Select_Click
            
         Else
@@ -177,7 +177,7 @@ Public Class avwConstructionCodesUserControl
             ' Substring(1) has a character to skip.
             If Me.parameterSeted Then
 
-                If m_WorkWithMode = WorkWithMode.Select Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     Me.Text = Deklarit.Resources.Resources.Select + " avwConstructionCodes " + Deklarit.Resources.Resources.For + " " + strFillBy.Substring(1)
 
                 Else
@@ -201,7 +201,7 @@ Public Class avwConstructionCodesUserControl
 
             ' The controller's WorkItem must be the type that matches the mode, or this assignment
             ' fails at run time.
-            If m_WorkWithMode = WorkWithMode.Select Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 Dim workItem As aConstructionCodesSelectionListWorkItem = Me.m_Controller.WorkItem
                 workItem.DataSet = Me.userControlDataGridavwConstructionCodes.DataView.Table.DataSet
             Else

@@ -109,7 +109,7 @@ Namespace SmartParts
             End Set
         End Property
 
-        Public WriteOnly Property FillByRow() As DataRow Implements IFilteredView.FilterByRow
+        Public WriteOnly Property FillByRow() As DataRow Implements IFilteredView.FillByRow
             Set(ByVal Value As DataRow)
                 Me.m_FillByRow = Value
                 SetSmartPartInfoInformation()
@@ -137,7 +137,7 @@ Namespace SmartParts
 
         Private Sub SetSmartPartInfoInformation()
 
-            If m_WorkWithMode = WorkWithMode.Select Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 smartPartInfo1.Title = String.Format("{0} avwContactUser ", Deklarit.Resources.Resources.Select)
             Else
                 smartPartInfo1.Title = String.Format("{0} avwContactUser ", Deklarit.Resources.Resources.Workwith)
@@ -152,7 +152,7 @@ Namespace SmartParts
 
             ' The double-click handler is picked once, at Load, so WorkWithMode has to be set
             ' before the control loads. Changing it later does not rewire the grid.
-            If Me.m_WorkWithMode = WorkWithMode.Select Then            'Add Events
+            If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then            'Add Events
                 AddHandler userControlDataGridavwContactUser.DataGrid.DoubleClick, AddressOf Select_Click
             Else
                 AddHandler userControlDataGridavwContactUser.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow
@@ -205,7 +205,7 @@ Namespace SmartParts
 
 
                 If parameterSeted Then
-                    If m_WorkWithMode = WorkWithMode.Select Then
+                    If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                         Me.Text = Deklarit.Resources.Resources.Select + "avwContactUser " + Deklarit.Resources.Resources.For + " " + parameterString.Substring(1)
                     Else
                         Me.Text = Deklarit.Resources.Resources.Workwith + "avwContactUser " + Deklarit.Resources.Resources.For + " " + parameterString.Substring(1)

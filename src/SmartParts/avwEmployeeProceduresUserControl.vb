@@ -103,7 +103,7 @@ Partial Public Class avwEmployeeProceduresUserControl
     End Property
 
     Private Sub SetSmartPartInfoInformation()
-        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectionList Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             smartPartInfo1.Title = String.Format("{0} aEmployeeProcedures ", Deklarit.Resources.Resources.Select)
         Else
             smartPartInfo1.Title = String.Format("{0} aEmployeeProcedures ", Deklarit.Resources.Resources.Workwith)
@@ -114,7 +114,7 @@ Partial Public Class avwEmployeeProceduresUserControl
     Private Sub avwEmployeeProceduresUserControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' In a selection list a double-click anywhere in the grid selects the current row; in
         ' other modes it goes to the row handler.
-        If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectionList Then
+        If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             AddHandler Me.userControlDataGridavwEmployeeProcedures.DataGrid.DoubleClick, AddressOf Me.Select_Click
         Else
             AddHandler Me.userControlDataGridavwEmployeeProcedures.DataGrid.DoubleClickRow, New DoubleClickRowEventHandler(AddressOf Me.DataGrid_DoubleClickRow)
@@ -156,7 +156,7 @@ Partial Public Class avwEmployeeProceduresUserControl
                 y &= "," & Me.m_FillByRow("intContactID").ToString() & " "
             End If
             If parameterSeted Then
-                If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectionList Then
+                If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     Me.Text = Deklarit.Resources.Resources.Select & "avwEmployeeProcedures " & Deklarit.Resources.Resources.For & " " & y.Substring(1)
                 Else
                     Me.Text = Deklarit.Resources.Resources.Workwith & "avwEmployeeProcedures " & Deklarit.Resources.Resources.For & " " & y.Substring(1)
@@ -176,7 +176,7 @@ Partial Public Class avwEmployeeProceduresUserControl
             ' any other exception, including a parse failure, leaves this method.
             Me.userControlDataGridavwEmployeeProcedures.ParameterintContactID = Int32.Parse(Me.textintContactID.Value.ToString(), System.Globalization.CultureInfo.CurrentCulture)
             Me.userControlDataGridavwEmployeeProcedures.Fill()
-            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectionList Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 ' The cast must match the mode. A selection list needs
                 ' aEmployeeProceduresSelectionListWorkItem, and any other mode needs
                 ' avwEmployeeProceduresWorkWithWorkItem; otherwise an InvalidCastException is

@@ -130,7 +130,7 @@ Namespace SmartParts
         End Property
 
         Private Sub SetSmartPartInfoInformation()
-            If m_WorkWithMode = WorkWithMode.Select Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 smartPartInfo1.Title = String.Format("{0} aEquipment ", Deklarit.Resources.Resources.Select)
             Else
                 smartPartInfo1.Title = String.Format("{0} aEquipment ", Deklarit.Resources.Resources.Workwith)
@@ -143,7 +143,7 @@ Namespace SmartParts
 
             ' The double-click handler is picked once, on Load. WorkWithMode must be set before
             ' the control loads, or the wrong handler stays attached.
-            If m_WorkWithMode = WorkWithMode.Select Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 AddHandler userControlDataGridavwEquipment.DataGrid.DoubleClick, AddressOf Select_Click
             Else
                 AddHandler userControlDataGridavwEquipment.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow
@@ -209,7 +209,7 @@ Namespace SmartParts
 
                 If parameterSeted Then
 
-                    If m_WorkWithMode = WorkWithMode.Select Then
+                    If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                         ' strTitlePart always begins with a comma, and Substring(1) drops it.
                         ' Example: code "A1" and active True build ",A1 ,True ", which becomes "A1
                         ' ,True ". This branch only runs when at least one value was added, so the

@@ -162,7 +162,7 @@ Namespace SmartParts
 #Region "General Form_Events"
 
         Private Sub SetSmartPartInfoInformation()
-            If m_WorkWithMode = WorkWithMode.Selection Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
 
                 smartPartInfo1.Title = String.Format("{0} aHydroHours ", Deklarit.Resources.Resources.Select)
             Else
@@ -180,7 +180,7 @@ Namespace SmartParts
 
             ' The handler is chosen once at load, so WorkWithMode must be set before the control
             ' loads. Setting it later changes only the title, not the double-click behaviour.
-            If m_WorkWithMode = WorkWithMode.Selection Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 ' In selection mode a double-click anywhere on the grid confirms the current row.
                 AddHandler userControlDataGridavwHydroHours.DataGrid.DoubleClick, AddressOf Me.Select_Click
             Else
@@ -239,7 +239,7 @@ Namespace SmartParts
                 End If
 
                 If parameterSeted Then
-                    If Me.m_WorkWithMode = WorkWithMode.Selection Then
+                    If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                         ' txtParameter always starts with a comma, and Substring(1) drops it. For
                         ' example, job 42 gives ",42 ", which becomes "42 " in the title.
                         Me.Text = Deklarit.Resources.Resources.Select + "avwHydroHours " + Deklarit.Resources.Resources.For + " " + txtParameter.Substring(1)
@@ -265,7 +265,7 @@ Namespace SmartParts
                 'Fill the grid
                 userControlDataGridavwHydroHours.Fill()
 
-                If m_WorkWithMode = WorkWithMode.Selection Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     ' The WorkItem type depends on the mode. A WorkItem of the other type makes
                     ' this cast throw.
                     CType(m_Controller.WorkItem, NetAdvantage.WorkItems.aHydroHoursSelectionListWorkItem).DataSet = userControlDataGridavwHydroHours.DataView.Table.DataSet

@@ -104,7 +104,7 @@ Public Class avwHydroSummaryGetIDUserControl
     End Property
 
     Private Sub SetSmartPartInfoInformation()
-        If m_WorkWithMode = WorkWithMode.Select Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             smartPartInfo1.Title = String.Format("{0} aHydroSummary ", Deklarit.Resources.Resources.Select)
         Else
             smartPartInfo1.Title = String.Format("{0} aHydroSummary ", Deklarit.Resources.Resources.Workwith)
@@ -115,7 +115,7 @@ Public Class avwHydroSummaryGetIDUserControl
     Private Sub avwHydroSummaryGetIDUserControl_Load(ByVal sender As Object, ByVal e As System.EventArgs)
         ' In Select mode a double-click on the grid picks the current row; otherwise the row
         ' double-click handler does nothing.
-        If m_WorkWithMode = WorkWithMode.Select Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             AddHandler Me.userControlDataGridavwHydroSummaryGetID.DataGrid.DoubleClick, AddressOf Me.Select_Click
         Else
             AddHandler Me.userControlDataGridavwHydroSummaryGetID.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
@@ -170,7 +170,7 @@ Public Class avwHydroSummaryGetIDUserControl
             ' Substring(1) leaves "12 ,3 ". This only runs when at least one value was appended,
             ' so the string is never empty here.
             If (parameterSeted) Then
-                If m_WorkWithMode = WorkWithMode.Select Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     Text = Deklarit.Resources.Resources.Select & "avwHydroSummaryGetID " & Deklarit.Resources.Resources.For & " " & strFilterValues.Substring(1)
                 Else
                     Text = Deklarit.Resources.Resources.Workwith & "avwHydroSummaryGetID " & Deklarit.Resources.Resources.For & " " & strFilterValues.Substring(1)
@@ -196,7 +196,7 @@ Public Class avwHydroSummaryGetIDUserControl
             Me.userControlDataGridavwHydroSummaryGetID.Fill()
             ' The WorkItem must be of the type matching the mode, or the cast throws; it receives
             ' the filled DataSet for the rest of the work item.
-            If m_WorkWithMode = WorkWithMode.Select Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 CType(Me.m_Controller.WorkItem, WorkItems.aHydroSummarySelectionListWorkItem).DataSet = Me.userControlDataGridavwHydroSummaryGetID.DataView.Table.DataSet
             Else
                 CType(Me.m_Controller.WorkItem, WorkItems.avwHydroSummaryGetIDWorkWithWorkItem).DataSet = Me.userControlDataGridavwHydroSummaryGetID.DataView.Table.DataSet

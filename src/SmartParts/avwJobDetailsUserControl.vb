@@ -117,7 +117,7 @@ Partial Public Class avwJobDetailsUserControl
 
     Private Sub SetSmartPartInfoInformation()
 
-        If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Selection Then
+        If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             ' The description is copied from the title, so message boxes shown by ShowMessage
             ' carry the same caption.
             Me.smartPartInfo1.Title = String.Format("{0} aJobs ", Deklarit.Resources.Resources.Select)
@@ -133,7 +133,7 @@ Partial Public Class avwJobDetailsUserControl
 
         ' The double-click handler is chosen once, at Load, so WorkWithMode must be set before the
         ' control loads. Changing the mode later does not rewire the grid.
-        If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Selection Then
+        If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             AddHandler Me.userControlDataGridavwJobDetails.DataGrid.DoubleClick, AddressOf Me.Select_Click
         Else
             AddHandler Me.userControlDataGridavwJobDetails.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow
@@ -177,7 +177,7 @@ Partial Public Class avwJobDetailsUserControl
             ' str is non-empty only when parameterSeted is true, so Substring(1) is safe inside
             ' this branch.
             If Me.parameterSeted Then
-                If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Selection Then
+                If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     Me.Text = Deklarit.Resources.Resources.Select & "avwJobDetails " & Deklarit.Resources.Resources.For & " " & str.Substring(1)
                 Else
                     Me.Text = Deklarit.Resources.Resources.Workwith & "avwJobDetails " & Deklarit.Resources.Resources.For & " " & str.Substring(1)
@@ -200,7 +200,7 @@ Partial Public Class avwJobDetailsUserControl
             Me.userControlDataGridavwJobDetails.ParameterlngJobID = Long.Parse(Me.textlngJobID.Value.ToString, System.Globalization.CultureInfo.CurrentCulture)
 
             Me.userControlDataGridavwJobDetails.Fill()
-            If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Selection Then
+            If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 ' The WorkItem must be an aJobsSelectionListWorkItem in Selection mode or an
                 ' avwJobDetailsWorkWithWorkItem otherwise. Any other type makes the cast throw.
                 CType(Me.m_Controller.WorkItem, aJobsSelectionListWorkItem).DataSet = userControlDataGridavwJobDetails.DataView.Table.DataSet

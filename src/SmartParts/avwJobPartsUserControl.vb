@@ -155,7 +155,7 @@ Partial Public Class avwJobPartsUserControl
         'Title Se utiliza para mostrar en el tree view de navegacion
         'Description es en un futuro utilizado para proveer una ayuda util
         'para el usuario conocer el significado del smart part
-        If m_WorkWithMode = WorkWithMode.Selection Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             smartPartInfo1.Title = String.Format("{0} aJobParts ", Deklarit.Resources.Resources.Select)
         Else
             smartPartInfo1.Title = String.Format("{0} aJobParts ", Deklarit.Resources.Resources.Workwith)
@@ -178,7 +178,7 @@ Partial Public Class avwJobPartsUserControl
     Private Sub avwJobPartsUserControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         'Agrega un manejador de doble click en caso de que esten en seleccion
-        If m_WorkWithMode = WorkWithMode.Selection Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             ' DoubleClick fires anywhere on the grid, not only on a row. SelectHandler then takes
             ' whichever row is current. WorkWithMode must be set before Load, or the browse
             ' handler is attached instead.
@@ -243,7 +243,7 @@ Partial Public Class avwJobPartsUserControl
                 mensajeDefault += "," & m_FillByRow.Item("lngPartID").ToString & " "
             End If
             If parameterSeted Then
-                If m_WorkWithMode = WorkWithMode.Selection Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     Me.Text = Deklarit.Resources.Resources.Select & "avwJobParts " & Deklarit.Resources.Resources.For & " " & mensajeDefault.Substring(1)
                 Else
                     Me.Text = Deklarit.Resources.Resources.Workwith & "avwJobParts " & Deklarit.Resources.Resources.For & " " & mensajeDefault.Substring(1)
@@ -262,7 +262,7 @@ Partial Public Class avwJobPartsUserControl
             userControlDataGridavwJobParts.ParameterlngJobID = Long.Parse(textlngJobID.Value.ToString, CultureInfo.CurrentCulture)
             userControlDataGridavwJobParts.ParameterlngPartID = Long.Parse(textlngPartID.Value.ToString, CultureInfo.CurrentCulture)
             userControlDataGridavwJobParts.Fill()
-            If m_WorkWithMode = WorkWithMode.Selection Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 ' The work item type must match the mode: aJobPartsSelectionListWorkItem for
                 ' Selection, avwJobPartsWorkWithWorkItem otherwise. A mismatch throws
                 ' InvalidCastException after the grid has already been filled.

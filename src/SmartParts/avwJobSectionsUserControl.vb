@@ -20,7 +20,7 @@ Namespace SmartParts
             '
             ' smartPartInfo1
             '
-            smartPartInfo1 = New Global.Microsoft.Practices.CompositeUI.SmartParts.SmartPartInfo(Deklarit.Resources.Resources.Providerfor + " " + Deklarit.Resources.StringResources.avwJobSectionsDescription, Deklarit.Resources.Resources.WorkWithTitle + " " + Deklarit.Resources.StringResources.avwJobSectionsDescription)
+            smartPartInfo1 = New Global.Microsoft.Practices.CompositeUI.SmartParts.SmartPartInfo(Deklarit.Resources.Resources.Providerfor + " " + StringResources.avwJobSectionsDescription, Deklarit.Resources.Resources.WorkWithTitle + " " + StringResources.avwJobSectionsDescription)
             '
             ' infoProvider
             '
@@ -34,7 +34,7 @@ Namespace SmartParts
         End Sub
 
         Private Sub Localize()
-            label1lngJobID.Text = Deklarit.Resources.StringResources.avwJobSectionslngJobIDParameter
+            label1lngJobID.Text = StringResources.avwJobSectionslngJobIDParameter
         End Sub
 
         Public Function GetSmartPartInfo(ByVal smartPartInfoType As System.Type) As Microsoft.Practices.CompositeUI.SmartParts.ISmartPartInfo Implements Microsoft.Practices.CompositeUI.SmartParts.ISmartPartInfoProvider.GetSmartPartInfo
@@ -272,7 +272,7 @@ Namespace SmartParts
 #Region "FilteredView commands"
 
         <Deklarit.Practices.CompositeUI.LocalCommandHandler("FillAll")> _
-        Public Sub FillAll(sender As Object, e As System.EventArgs) Implements Deklarit.Practices.CompositeUI.IFilteredView.FillAll
+        Public Sub FillAll(sender As Object, e As System.EventArgs)
             If Me.m_Controller.WorkItem.Status = WorkItemStatus.Active Then
                 ' Paging is switched off only for this one fill and then put back, so later
                 ' Refresh calls page again if they did before.
@@ -284,14 +284,14 @@ Namespace SmartParts
         End Sub
 
         <Deklarit.Practices.CompositeUI.LocalCommandHandler("Refresh")> _
-        Public Sub RefreshHandler(sender As Object, e As System.EventArgs) Implements Deklarit.Practices.CompositeUI.IFilteredView.Refresh
+        Public Sub RefreshHandler(sender As Object, e As System.EventArgs)
             If Me.m_Controller.WorkItem.Status = WorkItemStatus.Active Then
                 Me.FillData()
             End If
         End Sub
 
         <Deklarit.Practices.CompositeUI.LocalCommandHandler("ExportExcel")> _
-        Public Sub ExportExcelHandler(sender As Object, e As EventArgs) Implements Deklarit.Practices.CompositeUI.IFilteredView.ExportExcel
+        Public Sub ExportExcelHandler(sender As Object, e As EventArgs)
             If Me.m_Controller.WorkItem.Status = WorkItemStatus.Active Then
                 Dim saveFileDialog As New System.Windows.Forms.SaveFileDialog
                 saveFileDialog.DefaultExt = "xls"
@@ -307,7 +307,7 @@ Namespace SmartParts
         End Sub
 
         <Deklarit.Practices.CompositeUI.LocalCommandHandler("Print")> _
-        Public Sub PrintHandler(sender As Object, e As System.EventArgs) Implements Deklarit.Practices.CompositeUI.IFilteredView.Print
+        Public Sub PrintHandler(sender As Object, e As System.EventArgs)
             ' The preview dialog is bound to the grid print document once, on the first Print
             ' call, whatever the WorkItem status.
             If IsNothing(ultraPrintPreviewDialog1.Document) Then
@@ -322,7 +322,7 @@ Namespace SmartParts
         End Sub
 
         <Deklarit.Practices.CompositeUI.LocalCommandHandler("Select")> _
-        Public Sub SelectHandler(sender As Object, e As System.EventArgs) Implements Deklarit.Practices.CompositeUI.IFilteredView.Select
+        Public Sub SelectHandler(sender As Object, e As System.EventArgs)
             If Me.m_Controller.WorkItem.Status = WorkItemStatus.Active Then
                 ' The caller reads the chosen row through SelectedRow. Setting DialogResult on a
                 ' modal parent form closes it, and this needs the control to sit on a form.

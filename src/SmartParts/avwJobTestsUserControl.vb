@@ -97,7 +97,7 @@ Partial Public Class avwJobTestsUserControl
     End Property
 
     Private Sub SetSmartPartInfoInformation()
-        If m_WorkWithMode = WorkWithMode.Select Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             smartPartInfo1.Title = String.Format("{0} aJobTests ", Deklarit.Resources.Resources.Select)
         Else
             smartPartInfo1.Title = String.Format("{0} aJobTests ", Deklarit.Resources.Resources.Workwith)
@@ -109,7 +109,7 @@ Partial Public Class avwJobTestsUserControl
     Private Sub avwJobTestsUserControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' In Select mode a double-click picks the current row. The handler is attached once, when
         ' the control loads, so WorkWithMode must be set before Load.
-        If m_WorkWithMode = WorkWithMode.Select Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             AddHandler userControlDataGridavwJobTests.DataGrid.DoubleClick, AddressOf Select_Click
         End If
 
@@ -155,7 +155,7 @@ Partial Public Class avwJobTestsUserControl
 
             ' Substring(1) drops the leading comma of the first value.
             If parameterSeted Then
-                If m_WorkWithMode = WorkWithMode.Select Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     Text = Deklarit.Resources.Resources.Select & "avwJobTests " & Deklarit.Resources.Resources.For & " " & s.Substring(1)
                 Else
                     Text = Deklarit.Resources.Resources.Workwith & "avwJobTests " & Deklarit.Resources.Resources.For & " " & s.Substring(1)
@@ -177,7 +177,7 @@ Partial Public Class avwJobTestsUserControl
             userControlDataGridavwJobTests.Fill()
 
             ' The WorkItem is cast to a different type for each mode, so it must match WorkWithMode.
-            If m_WorkWithMode = WorkWithMode.Select Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 CType(m_Controller.WorkItem, aJobTestsSelectionListWorkItem).DataSet = userControlDataGridavwJobTests.DataView.Table.DataSet
             Else
                 CType(m_Controller.WorkItem, avwJobTestsWorkWithWorkItem).DataSet = userControlDataGridavwJobTests.DataView.Table.DataSet

@@ -108,7 +108,7 @@ Namespace SmartParts
         End Property
 
         Private Sub SetSmartPartInfoInformation()
-            If m_WorkWithMode = WorkWithMode.Select Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 smartPartInfo1.Title = String.Format("{0} aJobs ", Resources.Select)
             Else
                 smartPartInfo1.Title = String.Format("{0} aJobs ", Resources.Workwith)
@@ -121,7 +121,7 @@ Namespace SmartParts
         Private Sub avwJobsUserControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
             ' The double-click handler is chosen once, at Load. WorkWithMode must be set before
             ' the control loads, and later changes do not rewire it.
-            If m_WorkWithMode = WorkWithMode.Select Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 AddHandler userControlDataGridavwJobs.DataGrid.DoubleClick, AddressOf Me.Select_Click
             Else
                 AddHandler userControlDataGridavwJobs.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow
@@ -179,7 +179,7 @@ Namespace SmartParts
                     strParameters = strParameters + "," + m_FillByRow("lngStatusID").ToString + " "
                 End If
                 If parameterSeted = True Then
-                    If m_WorkWithMode = WorkWithMode.Select Then
+                    If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                         ' Substring(1) drops the leading comma of the first value. For example,
                         ' job number "J100" and status 3 build ",J100 ,3 ", and the title gets
                         ' "J100 ,3 ". This line is only reached when at least one value was
@@ -206,7 +206,7 @@ Namespace SmartParts
                 userControlDataGridavwJobs.ParameterlngStatusID = Long.Parse(textlngStatusID.Value.ToString, CultureInfo.CurrentCulture)   
                 userControlDataGridavwJobs.Fill()
 
-                If m_WorkWithMode = WorkWithMode.Select Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     ' The WorkItem must be an aJobsSelectionListWorkItem in Select mode and an
                     ' avwJobsWorkWithWorkItem otherwise, or the cast throws. Only
                     ' Deklarit.Exception is caught and shown below.

@@ -106,7 +106,7 @@ Namespace SmartParts
 		End Property
 
 		Private Sub SetSmartPartInfoInformation()
-			If m_WorkWithMode = WorkWithMode.Select Then
+			If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
 				smartPartInfo1.Title = String.Format("{0} aLocations ", Deklarit.Resources.Resources.Select)
 			Else
 				smartPartInfo1.Title = String.Format("{0} aLocations ", Deklarit.Resources.Resources.Workwith)
@@ -118,7 +118,7 @@ Namespace SmartParts
 		Private Sub avwLocationsUserControl_Load(ByVal sender As Object, ByVal e As EventArgs)
 			' In Select mode a double-click anywhere on the grid selects the current row, not only
 			' a double-click on a row.
-			If m_WorkWithMode = WorkWithMode.Select Then
+			If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 AddHandler userControlDataGridavwLocations.DataGrid.DoubleClick, New EventHandler(AddressOf Me.Select_Click)
 			Else
                 AddHandler userControlDataGridavwLocations.DataGrid.DoubleClickRow, New DoubleClickRowEventHandler(AddressOf Me.DataGrid_DoubleClickRow)
@@ -165,7 +165,7 @@ Namespace SmartParts
                     param = param + "," + CStr(m_FillByRow("strDescription").ToString()) + " "
                 End If
                 If parameterSeted Then
-                    If m_WorkWithMode = WorkWithMode.SELECT Then
+                    If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                         ' param starts with a comma, which Substring(1) drops. For example, "Yard
                         ' A" gives ",Yard A " and then "Yard A ".
                         Me.Text = Deklarit.Resources.Resources.Select + "avwLocations " + Deklarit.Resources.Resources.For + " " + param.Substring(1)
@@ -192,7 +192,7 @@ Namespace SmartParts
 
 
                 Me.userControlDataGridavwLocations.Fill()
-                If Me.m_WorkWithMode = WorkWithMode.SELECT Then
+                If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     ' The work item type depends on the mode. A mismatch makes CType throw
                     ' InvalidCastException, which the Deklarit.Exception handler does not catch.
                     CType(Me.Controller.WorkItem, WorkItems.aLocationsSelectionListWorkItem).DataSet = Me.userControlDataGridavwLocations.DataView.Table.DataSet

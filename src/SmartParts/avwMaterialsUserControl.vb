@@ -133,7 +133,7 @@ Partial Public Class avwMaterialsUserControl
 #Region "Private Methods"
     
     Private Sub SetSmartPartInfoInformation()
-        If m_WorkWithMode = WorkWithMode.Selection Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             smartPartInfo1.Title = String.Format("{0} aMaterials ", Resources.Select)
         Else
             smartPartInfo1.Title = String.Format("{0} aMaterials ", Resources.Workwith)
@@ -150,7 +150,7 @@ Partial Public Class avwMaterialsUserControl
     Private Sub avwMaterialsUserControl_Load(ByVal sender As Object, ByVal e As System.EventArgs)
         ' Handlers are attached once, at Load, from the mode at that moment. WorkWithMode must be
         ' set before the control loads, and changing it later does not swap them.
-        If m_WorkWithMode = WorkWithMode.Selection Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
 
             'Add Handler for Double Click Event
 
@@ -199,7 +199,7 @@ Partial Public Class avwMaterialsUserControl
                 title &= ("," & m_FillByRow.Item("strMaterial").ToString() & " ")
             End If
             If parameterSeted Then
-                If m_WorkWithMode = WorkWithMode.Selection Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     ' The title was built as "," & value & " ", so Substring(1) drops the leading
                     ' comma. For example, "A1" gives ",A1 " and then "A1 ". parameterSeted is only
                     ' set in the branch that appends to title, so the comma is there.
@@ -233,7 +233,7 @@ Partial Public Class avwMaterialsUserControl
 
             'COPY THE DATA SET OF DataView TO THE WorkItem
 
-            If m_WorkWithMode = WorkWithMode.Selection Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
 
                 ' The WorkItem must be an aMaterialsSelectionListWorkItem in Selection mode and an
                 ' avwMaterialsWorkWithWorkItem otherwise. A wrong type throws

@@ -103,7 +103,7 @@ Public Class avwMeasureUnitsUserControl
     Private smartPartInfo1 As Microsoft.Practices.CompositeUI.SmartParts.SmartPartInfo
 
     Private Sub SetSmartPartInfoInformation()
-        If m_WorkWithMode = WorkWithMode.Select Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             smartPartInfo1.Title = String.Format("{0} aMeasureUnits ", Deklarit.Resources.Resources.Select)
         Else
             smartPartInfo1.Title = String.Format("{0} aMeasureUnits ", Deklarit.Resources.Resources.Workwith)
@@ -117,7 +117,7 @@ Public Class avwMeasureUnitsUserControl
 
         ' Double-click handlers are chosen once, at Load. WorkWithMode must be set before the
         ' control loads, because changing it later does not swap the handler.
-        If m_WorkWithMode = WorkWithMode.Select Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             AddHandler Me.userControlDataGridavwMeasureUnits.DataGrid.DoubleClick, AddressOf Me.Select_Click
         Else
             AddHandler userControlDataGridavwMeasureUnits.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
@@ -164,7 +164,7 @@ Public Class avwMeasureUnitsUserControl
             ' parameterSeted is set only together with a title append, so title is non-empty here
             ' and Substring(1) cannot fail.
             If (parameterSeted) Then
-                If m_WorkWithMode = WorkWithMode.Select Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     Me.Text = Deklarit.Resources.Resources.Select & "avwMeasureUnits " & Deklarit.Resources.Resources.For & " " & title.Substring(1)
                 Else
                     Me.Text = Deklarit.Resources.Resources.Workwith & "avwMeasureUnits " & Deklarit.Resources.Resources.For & " " & title.Substring(1)
@@ -183,7 +183,7 @@ Public Class avwMeasureUnitsUserControl
         Try
             Me.userControlDataGridavwMeasureUnits.ParameterstrDescription = Me.textstrDescription.Text
             Me.userControlDataGridavwMeasureUnits.Fill()
-            If m_WorkWithMode = WorkWithMode.Select Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 ' The WorkItem cast depends on the mode. WorkWithMode must match the WorkItem type
                 ' actually created, or CType throws InvalidCastException.
                 CType(m_Controller.WorkItem, aMeasureUnitsSelectionListWorkItem).DataSet = Me.userControlDataGridavwMeasureUnits.DataView.Table.DataSet

@@ -138,7 +138,7 @@ Namespace SmartParts
 
         Private Sub SetSmartPartInfoInformation()
             ' The title, and the description copied from it, follow the current mode.
-            If m_WorkWithMode = WorkWithMode.Select Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 smartPartInfo1.Title = String.Format("{0} {1} ", Deklarit.Resources.Resources.Select, "aNDTRequest")
             Else
                 smartPartInfo1.Title = String.Format("{0} {1} ", Deklarit.Resources.Resources.Workwith, "aNDTRequest")
@@ -149,7 +149,7 @@ Namespace SmartParts
         Private Sub avwNDTRequestUserControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
             ' In Select mode a double-click anywhere on the grid selects the current row and
             ' closes the dialog.
-            If m_WorkWithMode = WorkWithMode.Select Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 AddHandler userControlDataGridavwNDTRequest.DataGrid.DoubleClick, AddressOf Select_Click
             Else
                 AddHandler userControlDataGridavwNDTRequest.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
@@ -226,7 +226,7 @@ Namespace SmartParts
                 End If
 
                 If parameterSeted Then
-                    If m_WorkWithMode = WorkWithMode.Select Then
+                    If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                         ' Each value was appended as "," & value & " ", so Substring(1) drops the
                         ' leading comma. For weld 12 and job 7, msg is ",12 ,7 " and the title
                         ' ends in "12 ,7 ". When parameterSeted is true, at least one value was
@@ -255,7 +255,7 @@ Namespace SmartParts
                 userControlDataGridavwNDTRequest.Fill()
 
                 ' The WorkItem must be the type that matches WorkWithMode, or the cast throws.
-                If m_WorkWithMode = WorkWithMode.Select Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     CType(m_Controller.WorkItem, WorkItems.aNDTRequestSelectionListWorkItem).DataSet = userControlDataGridavwNDTRequest.DataView.Table.DataSet
                 Else
                     CType(m_Controller.WorkItem, WorkItems.avwNDTRequestWorkWithWorkItem).DataSet = userControlDataGridavwNDTRequest.DataView.Table.DataSet

@@ -94,7 +94,7 @@ Namespace SmartParts
             Appearance1.TextHAlign = Infragistics.Win.HAlign.Right
             NDTRequestID_Column.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
             NDTRequestID_Column.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnRowActivate
-            NDTRequestID_Column.Header.Caption = DeklaritResources.StringResources.avwNDTRequestNDTRequestIDDescription
+            NDTRequestID_Column.Header.Caption = StringResources.avwNDTRequestNDTRequestIDDescription
             NDTRequestID_Column.Width = 112
             NDTRequestID_Column.MaskInput = "{LOC}-nnnnnnnnnnnn"
             NDTRequestID_Column.PromptChar = Global.Microsoft.VisualBasic.ChrW(32)
@@ -106,7 +106,7 @@ Namespace SmartParts
             Appearance2.TextHAlign = Infragistics.Win.HAlign.Left
             NDTRequestWeldNo_Column.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
             NDTRequestWeldNo_Column.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnRowActivate
-            NDTRequestWeldNo_Column.Header.Caption = DeklaritResources.StringResources.avwNDTRequestNDTRequestWeldNoDescription
+            NDTRequestWeldNo_Column.Header.Caption = StringResources.avwNDTRequestNDTRequestWeldNoDescription
             NDTRequestWeldNo_Column.Width = 296
             NDTRequestWeldNo_Column.Format = ""
             NDTRequestWeldNo_Column.CellAppearance = Appearance2
@@ -116,7 +116,7 @@ Namespace SmartParts
             Appearance3.TextHAlign = Infragistics.Win.HAlign.Left
             NDTRequestSpoolNo_Column.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
             NDTRequestSpoolNo_Column.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnRowActivate
-            NDTRequestSpoolNo_Column.Header.Caption = DeklaritResources.StringResources.avwNDTRequestNDTRequestSpoolNoDescription
+            NDTRequestSpoolNo_Column.Header.Caption = StringResources.avwNDTRequestNDTRequestSpoolNoDescription
             NDTRequestSpoolNo_Column.Width = 296
             NDTRequestSpoolNo_Column.Format = ""
             NDTRequestSpoolNo_Column.CellAppearance = Appearance3
@@ -126,7 +126,7 @@ Namespace SmartParts
             Appearance4.TextHAlign = Infragistics.Win.HAlign.Left
             NDTRequestDrawing_Column.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
             NDTRequestDrawing_Column.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnRowActivate
-            NDTRequestDrawing_Column.Header.Caption = DeklaritResources.StringResources.avwNDTRequestNDTRequestDrawingDescription
+            NDTRequestDrawing_Column.Header.Caption = StringResources.avwNDTRequestNDTRequestDrawingDescription
             NDTRequestDrawing_Column.Width = 296
             NDTRequestDrawing_Column.Format = ""
             NDTRequestDrawing_Column.CellAppearance = Appearance4
@@ -136,7 +136,7 @@ Namespace SmartParts
             Appearance5.TextHAlign = Infragistics.Win.HAlign.Right
             NDTRequestOD_Column.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
             NDTRequestOD_Column.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnRowActivate
-            NDTRequestOD_Column.Header.Caption = DeklaritResources.StringResources.avwNDTRequestNDTRequestODDescription
+            NDTRequestOD_Column.Header.Caption = StringResources.avwNDTRequestNDTRequestODDescription
             NDTRequestOD_Column.Width = 116
             NDTRequestOD_Column.MaskInput = "{LOC}-nnnnnnnn.nn"
             NDTRequestOD_Column.PromptChar = Global.Microsoft.VisualBasic.ChrW(32)
@@ -148,7 +148,7 @@ Namespace SmartParts
             Appearance6.TextHAlign = Infragistics.Win.HAlign.Right
             NDTRequestWT_Column.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
             NDTRequestWT_Column.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnRowActivate
-            NDTRequestWT_Column.Header.Caption = DeklaritResources.StringResources.avwNDTRequestNDTRequestWTDescription
+            NDTRequestWT_Column.Header.Caption = StringResources.avwNDTRequestNDTRequestWTDescription
             NDTRequestWT_Column.Width = 116
             NDTRequestWT_Column.MaskInput = "{LOC}-nnnnnnnn.nn"
             NDTRequestWT_Column.PromptChar = Global.Microsoft.VisualBasic.ChrW(32)
@@ -160,7 +160,7 @@ Namespace SmartParts
             Appearance7.TextHAlign = Infragistics.Win.HAlign.Left
             NDTRequestMaterial_Column.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
             NDTRequestMaterial_Column.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnRowActivate
-            NDTRequestMaterial_Column.Header.Caption = DeklaritResources.StringResources.avwNDTRequestNDTRequestMaterialDescription
+            NDTRequestMaterial_Column.Header.Caption = StringResources.avwNDTRequestNDTRequestMaterialDescription
             NDTRequestMaterial_Column.Width = 296
             NDTRequestMaterial_Column.Format = ""
             NDTRequestMaterial_Column.CellAppearance = Appearance7
@@ -170,7 +170,7 @@ Namespace SmartParts
             Appearance8.TextHAlign = Infragistics.Win.HAlign.Left
             NDTRequestWPS_Column.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
             NDTRequestWPS_Column.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnRowActivate
-            NDTRequestWPS_Column.Header.Caption = DeklaritResources.StringResources.avwNDTRequestNDTRequestWPSDescription
+            NDTRequestWPS_Column.Header.Caption = StringResources.avwNDTRequestNDTRequestWPSDescription
             NDTRequestWPS_Column.Width = 296
             NDTRequestWPS_Column.Format = ""
             NDTRequestWPS_Column.CellAppearance = Appearance8
@@ -180,7 +180,7 @@ Namespace SmartParts
             Appearance9.TextHAlign = Infragistics.Win.HAlign.Left
             NDTRequestWelderCode_Column.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
             NDTRequestWelderCode_Column.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnRowActivate
-            NDTRequestWelderCode_Column.Header.Caption = DeklaritResources.StringResources.avwNDTRequestNDTRequestWelderCodeDescription
+            NDTRequestWelderCode_Column.Header.Caption = StringResources.avwNDTRequestNDTRequestWelderCodeDescription
             NDTRequestWelderCode_Column.Width = 296
             NDTRequestWelderCode_Column.Format = ""
             NDTRequestWelderCode_Column.CellAppearance = Appearance9
@@ -190,7 +190,7 @@ Namespace SmartParts
             Appearance10.TextHAlign = Infragistics.Win.HAlign.Left
             NDTRequestWeldPass_Column.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
             NDTRequestWeldPass_Column.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnRowActivate
-            NDTRequestWeldPass_Column.Header.Caption = DeklaritResources.StringResources.avwNDTRequestNDTRequestWeldPassDescription
+            NDTRequestWeldPass_Column.Header.Caption = StringResources.avwNDTRequestNDTRequestWeldPassDescription
             NDTRequestWeldPass_Column.Width = 296
             NDTRequestWeldPass_Column.Format = ""
             NDTRequestWeldPass_Column.CellAppearance = Appearance10
@@ -200,7 +200,7 @@ Namespace SmartParts
             Appearance14.TextHAlign = Infragistics.Win.HAlign.Left
             NDTRequestNDTType_Column.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
             NDTRequestNDTType_Column.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnRowActivate
-            NDTRequestNDTType_Column.Header.Caption = DeklaritResources.StringResources.avwNDTRequestNDTRequestNDTTypeDescription
+            NDTRequestNDTType_Column.Header.Caption = StringResources.avwNDTRequestNDTRequestNDTTypeDescription
             NDTRequestNDTType_Column.Width = 296
             NDTRequestNDTType_Column.Format = ""
             NDTRequestNDTType_Column.CellAppearance = Appearance14
@@ -210,7 +210,7 @@ Namespace SmartParts
             Appearance16.TextHAlign = Infragistics.Win.HAlign.Left
             NDTRequestComment_Column.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
             NDTRequestComment_Column.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnRowActivate
-            NDTRequestComment_Column.Header.Caption = DeklaritResources.StringResources.avwNDTRequestNDTRequestCommentDescription
+            NDTRequestComment_Column.Header.Caption = StringResources.avwNDTRequestNDTRequestCommentDescription
             NDTRequestComment_Column.Width = 296
             NDTRequestComment_Column.Format = ""
             NDTRequestComment_Column.CellAppearance = Appearance16
@@ -220,7 +220,7 @@ Namespace SmartParts
             Appearance11.TextHAlign = Infragistics.Win.HAlign.Left
             NDTRequestIsComplete_Column.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
             NDTRequestIsComplete_Column.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnRowActivate
-            NDTRequestIsComplete_Column.Header.Caption = DeklaritResources.StringResources.avwNDTRequestNDTRequestIsCompleteDescription
+            NDTRequestIsComplete_Column.Header.Caption = StringResources.avwNDTRequestNDTRequestIsCompleteDescription
             NDTRequestIsComplete_Column.Width = 177
             NDTRequestIsComplete_Column.Format = ""
             NDTRequestIsComplete_Column.CellAppearance = Appearance11
@@ -230,7 +230,7 @@ Namespace SmartParts
             Appearance12.TextHAlign = Infragistics.Win.HAlign.Left
             NDTRequestIsCancelled_Column.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
             NDTRequestIsCancelled_Column.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnRowActivate
-            NDTRequestIsCancelled_Column.Header.Caption = DeklaritResources.StringResources.avwNDTRequestNDTRequestIsCancelledDescription
+            NDTRequestIsCancelled_Column.Header.Caption = StringResources.avwNDTRequestNDTRequestIsCancelledDescription
             NDTRequestIsCancelled_Column.Width = 184
             NDTRequestIsCancelled_Column.Format = ""
             NDTRequestIsCancelled_Column.CellAppearance = Appearance12
@@ -240,7 +240,7 @@ Namespace SmartParts
             Appearance30.TextHAlign = Infragistics.Win.HAlign.Right
             NDTRequestJobID_Column.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
             NDTRequestJobID_Column.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnRowActivate
-            NDTRequestJobID_Column.Header.Caption = DeklaritResources.StringResources.avwNDTRequestNDTRequestJobIDDescription
+            NDTRequestJobID_Column.Header.Caption = StringResources.avwNDTRequestNDTRequestJobIDDescription
             NDTRequestJobID_Column.Width = 139
             NDTRequestJobID_Column.MaskInput = "{LOC}-nnnnnnnnnnnn"
             NDTRequestJobID_Column.PromptChar = Global.Microsoft.VisualBasic.ChrW(32)
@@ -252,7 +252,7 @@ Namespace SmartParts
             Appearance31.TextHAlign = Infragistics.Win.HAlign.Right
             WeldID_Column.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
             WeldID_Column.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnRowActivate
-            WeldID_Column.Header.Caption = DeklaritResources.StringResources.avwNDTRequestWeldIDDescription
+            WeldID_Column.Header.Caption = StringResources.avwNDTRequestWeldIDDescription
             WeldID_Column.Width = 99
             WeldID_Column.MaskInput = "{LOC}-nnnnnnnnnnnn"
             WeldID_Column.PromptChar = Global.Microsoft.VisualBasic.ChrW(32)
@@ -264,7 +264,7 @@ Namespace SmartParts
             Appearance32.TextHAlign = Infragistics.Win.HAlign.Right
             NDTRequestVisual_Column.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
             NDTRequestVisual_Column.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnRowActivate
-            NDTRequestVisual_Column.Header.Caption = DeklaritResources.StringResources.avwNDTRequestNDTRequestVisualDescription
+            NDTRequestVisual_Column.Header.Caption = StringResources.avwNDTRequestNDTRequestVisualDescription
             NDTRequestVisual_Column.Width = 143
             NDTRequestVisual_Column.MaskInput = "{LOC}-nnnnnnnn.nn"
             NDTRequestVisual_Column.PromptChar = Global.Microsoft.VisualBasic.ChrW(32)
@@ -276,7 +276,7 @@ Namespace SmartParts
             Appearance27.TextHAlign = Infragistics.Win.HAlign.Left
             NDTRequestLocation_Column.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
             NDTRequestLocation_Column.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnRowActivate
-            NDTRequestLocation_Column.Header.Caption = DeklaritResources.StringResources.avwNDTRequestNDTRequestLocationDescription
+            NDTRequestLocation_Column.Header.Caption = StringResources.avwNDTRequestNDTRequestLocationDescription
             NDTRequestLocation_Column.Width = 296
             NDTRequestLocation_Column.Format = ""
             NDTRequestLocation_Column.CellAppearance = Appearance27
@@ -286,7 +286,7 @@ Namespace SmartParts
             Appearance28.TextHAlign = Infragistics.Win.HAlign.Left
             NDTRequestProductionTest_Column.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
             NDTRequestProductionTest_Column.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnRowActivate
-            NDTRequestProductionTest_Column.Header.Caption = DeklaritResources.StringResources.avwNDTRequestNDTRequestProductionTestDescription
+            NDTRequestProductionTest_Column.Header.Caption = StringResources.avwNDTRequestNDTRequestProductionTestDescription
             NDTRequestProductionTest_Column.Width = 296
             NDTRequestProductionTest_Column.Format = ""
             NDTRequestProductionTest_Column.CellAppearance = Appearance28
@@ -296,7 +296,7 @@ Namespace SmartParts
             Appearance26.TextHAlign = Infragistics.Win.HAlign.Left
             NDTRequestCode_Column.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
             NDTRequestCode_Column.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnRowActivate
-            NDTRequestCode_Column.Header.Caption = DeklaritResources.StringResources.avwNDTRequestNDTRequestCodeDescription
+            NDTRequestCode_Column.Header.Caption = StringResources.avwNDTRequestNDTRequestCodeDescription
             NDTRequestCode_Column.Width = 296
             NDTRequestCode_Column.Format = ""
             NDTRequestCode_Column.CellAppearance = Appearance26
@@ -306,7 +306,7 @@ Namespace SmartParts
             Appearance13.TextHAlign = Infragistics.Win.HAlign.Left
             NDTRequestType_Column.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
             NDTRequestType_Column.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnRowActivate
-            NDTRequestType_Column.Header.Caption = DeklaritResources.StringResources.avwNDTRequestNDTRequestTypeDescription
+            NDTRequestType_Column.Header.Caption = StringResources.avwNDTRequestNDTRequestTypeDescription
             NDTRequestType_Column.Width = 296
             NDTRequestType_Column.Format = ""
             NDTRequestType_Column.CellAppearance = Appearance13

@@ -114,7 +114,7 @@ Namespace SmartParts
                 ' The cast depends on the mode. Select needs an aOrderPartsSelectionListWorkItem,
                 ' any other mode needs an avwOrderPartsWorkWithWorkItem, and a mismatch throws
                 ' InvalidCastException.
-                If Me.m_WorkWithMode = WorkWithMode.Select Then
+                If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     CType(m_Controller.WorkItem, aOrderPartsSelectionListWorkItem).DataSet = Me.userControlDataGridavwOrderParts.DataView.Table.DataSet
                 Else
                     CType(m_Controller.WorkItem, avwOrderPartsWorkWithWorkItem).DataSet = Me.userControlDataGridavwOrderParts.DataView.Table.DataSet
@@ -164,7 +164,7 @@ Namespace SmartParts
         End Function
 
         Private Sub SetSmartPartInfoInformation()
-            If Me.m_WorkWithMode = WorkWithMode.Select Then
+            If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 smartPartInfo1.Title = String.Format("{0} aOrderParts ", Resources.Select)
             Else
                 smartPartInfo1.Title = String.Format("{0} aOrderParts ", Resources.Workwith)
@@ -179,7 +179,7 @@ Namespace SmartParts
 
 			' The double-click handler is wired once, at Load, so WorkWithMode must be set before
 			' the control loads. Changing it later does not swap the handler.
-			If Me.m_WorkWithMode = WorkWithMode.Select Then
+			If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
 				' In Select mode, a double-click anywhere on the grid selects the current row, not
 				' only a double-click on a row.
 				AddHandler Me.userControlDataGridavwOrderParts.DataGrid.DoubleClick, AddressOf Select_Click
@@ -234,7 +234,7 @@ Namespace SmartParts
                 ' parameterSeted is set only together with an append to titleAdd, so Substring(1)
                 ' below never runs on an empty string.
                 If parameterSeted Then 'ENTER IF SEVERAL PARAMETER ARE SETTED
-                    If Me.m_WorkWithMode = WorkWithMode.Select Then
+                    If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                         Me.Text = Resources.Select + "avwOrderParts " + Resources.For & " " & titleAdd.Substring(1)
                     Else
                         Me.Text = Resources.Workwith + "avwOrderParts " + Resources.For & " " & titleAdd.Substring(1)

@@ -134,7 +134,7 @@ Public Class avwOrderSuppliersUserControl
 
     Private Sub SetSmartPartInfoInformation()
         ' The title depends on the mode. It is recomputed whenever WorkWithMode is set.
-        If (m_WorkWithMode = WorkWithMode.Selection) Then
+        If (m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select) Then
             smartPartInfo1.Title = String.Format("{0} aOrderSuppliers ", Deklarit.Resources.Resources.Select)
         Else
             smartPartInfo1.Title = String.Format("{0} aOrderSuppliers ", Deklarit.Resources.Resources.Workwith)
@@ -148,7 +148,7 @@ Public Class avwOrderSuppliersUserControl
 
         ' The double-click handlers are attached once, at Load. WorkWithMode must be set before
         ' the control loads, and a later change does not swap them.
-        If (m_WorkWithMode = WorkWithMode.Selection) Then
+        If (m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select) Then
             ' In Selection mode a double-click anywhere on the grid selects the current row and
             ' closes the dialog.
             AddHandler userControlDataGridavwOrderSuppliers.DataGrid.DoubleClick, AddressOf Select_Click
@@ -207,7 +207,7 @@ Public Class avwOrderSuppliersUserControl
             End If
 
             If parameterSeted Then
-                If m_WorkWithMode = WorkWithMode.Selection Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     ' filterValues collects each fixed value as "," & value & " ", and
                     ' Substring(1) drops the leading comma. For order 12 and supplier 7 it holds
                     ' ",12 ,7 ", so the title ends in "12 ,7 ". filterValues is not empty here
@@ -233,7 +233,7 @@ Public Class avwOrderSuppliersUserControl
             userControlDataGridavwOrderSuppliers.ParameterlngOrderID = Long.Parse(Me.textlngOrderID.Value.ToString(), CultureInfo.CurrentCulture)
             userControlDataGridavwOrderSuppliers.ParameterlngSupplierID = Long.Parse(Me.textlngSupplierID.Value.ToString(), CultureInfo.CurrentCulture)
             userControlDataGridavwOrderSuppliers.Fill()
-            If (m_WorkWithMode = WorkWithMode.Selection) Then
+            If (m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select) Then
                 ' The WorkItem must be of the type that matches the current mode, or this cast
                 ' throws.
                 CType(Me.m_Controller.WorkItem, WorkItems.aOrderSuppliersSelectionListWorkItem).DataSet = userControlDataGridavwOrderSuppliers.DataView.Table.DataSet

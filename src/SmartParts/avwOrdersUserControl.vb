@@ -137,7 +137,7 @@ Partial Public Class avwOrdersUserControl
 
 
   Private Sub SetSmartPartInfoInformation()
-    If m_WorkWithMode = WorkWithMode.Selection Then
+    If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
       smartPartInfo1.Title = String.Format("{0} aOrders ", Deklarit.Resources.Resources.Select)
     Else
       smartPartInfo1.Title = String.Format("{0} aOrders ", Deklarit.Resources.Resources.Workwith)
@@ -152,7 +152,7 @@ Partial Public Class avwOrdersUserControl
   Private Sub avwOrdersUserControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
     ' In Selection mode, a double-click anywhere on the grid selects the current row and closes
     ' the parent form. Otherwise the row double-click handler does nothing.
-    If m_WorkWithMode = WorkWithMode.Selection Then
+    If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
       AddHandler userControlDataGridavwOrders.DataGrid.DoubleClick, AddressOf Select_Click
     Else
       AddHandler userControlDataGridavwOrders.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
@@ -211,7 +211,7 @@ Partial Public Class avwOrdersUserControl
         criteriaValue += "," & m_FillByRow("blnComplete").ToString() & " "
       End If
       If parameterSeted Then
-        If m_WorkWithMode = WorkWithMode.Selection Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
           ' This sets the control's Text, not the smart part title.
           Me.Text = Deklarit.Resources.Resources.Select & "avwOrders " & Deklarit.Resources.Resources.For & " " & criteriaValue.Substring(1)
         Else
@@ -241,7 +241,7 @@ Partial Public Class avwOrdersUserControl
 
 
       userControlDataGridavwOrders.Fill()
-      If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Selection Then
+      If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
         ' The cast needs a WorkItem whose type matches the mode: aOrdersSelectionListWorkItem in
         ' Selection mode, avwOrdersWorkWithWorkItem otherwise. A mismatch throws
         ' InvalidCastException.

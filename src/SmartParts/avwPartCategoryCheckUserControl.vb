@@ -110,7 +110,7 @@ Namespace SmartParts
             End Get
         End Property
         Private Sub SetSmartPartInfoInformation()
-            If m_WorkWithMode = WorkWithMode.Select Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 smartPartInfo1.Title = String.Format("{0} aPartCategories ", Deklarit.Resources.Resources.Select)
             Else
                 smartPartInfo1.Title = String.Format("{0} aPartCategories ", Deklarit.Resources.Resources.Workwith)
@@ -122,7 +122,7 @@ Namespace SmartParts
         Private Sub avwPartCategoryCheckUserControl_Load(ByVal sender As Object, ByVal e As System.EventArgs)
             ' In Select mode, a double-click anywhere on the grid selects the current row and
             ' closes the dialog.
-            If m_WorkWithMode = WorkWithMode.Select Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 AddHandler userControlDataGridavwPartCategoryCheck.DataGrid.DoubleClick, AddressOf Select_Click
             Else
                 AddHandler userControlDataGridavwPartCategoryCheck.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
@@ -172,7 +172,7 @@ Namespace SmartParts
 
                 End If
                 If Me.parameterSeted Then
-                    If m_WorkWithMode = WorkWithMode.Select Then
+                    If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                         ' completeDescription always starts with ",", so Substring(1) drops it.
                         ' For example, a strDescription of "Bars" gives ",Bars " and a title
                         ' ending in "Bars ".
@@ -193,7 +193,7 @@ Namespace SmartParts
                 Me.userControlDataGridavwPartCategoryCheck.ParameterstrDescription = Me.textstrDescription.Text
 
                 Me.userControlDataGridavwPartCategoryCheck.Fill()
-                If m_WorkWithMode = WorkWithMode.Select Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     ' The cast needs a work item that matches the mode:
                     ' aPartCategoriesSelectionListWorkItem in Select mode, otherwise
                     ' avwPartCategoryCheckWorkWithWorkItem. An InvalidCastException is not caught

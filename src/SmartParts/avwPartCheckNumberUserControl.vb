@@ -113,7 +113,7 @@ Partial Public Class avwPartCheckNumberUserControl
 
 
     Private Sub SetSmartPartInfoInformation()
-        If m_WorkWithMode = WorkWithMode.Select Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             smartPartInfo1.Title = String.Format("{0} aParts ", Deklarit.Resources.Resources.Select)
         Else
             smartPartInfo1.Title = String.Format("{0} aParts ", Deklarit.Resources.Resources.Workwith)
@@ -125,7 +125,7 @@ Partial Public Class avwPartCheckNumberUserControl
 
         ' In Select mode a double click picks the current row. In work-with mode the row
         ' double-click handler does nothing.
-        If m_WorkWithMode = WorkWithMode.Select Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             AddHandler userControlDataGridavwPartCheckNumber.DataGrid.DoubleClick, AddressOf Select_Click
         Else
             AddHandler userControlDataGridavwPartCheckNumber.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
@@ -165,7 +165,7 @@ Partial Public Class avwPartCheckNumberUserControl
                 parameterDescriptions += "," + m_FillByRow("strNumber").ToString + " "
             End If
             If parameterSeted Then
-                If m_WorkWithMode = WorkWithMode.Select Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     ' The leading comma is always present here, because parameterSeted is only set
                     ' in the branch that appends to parameterDescriptions. Substring(1) strips it,
                     ' so ",A12 " becomes "A12 ".
@@ -185,7 +185,7 @@ Partial Public Class avwPartCheckNumberUserControl
         Try
             Me.userControlDataGridavwPartCheckNumber.ParameterstrNumber = Me.textstrNumber.Text
             Me.userControlDataGridavwPartCheckNumber.Fill()
-            If m_WorkWithMode = WorkWithMode.Select Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 ' The cast requires the work item to be aPartsSelectionListWorkItem in Select
                 ' mode. Any other type raises InvalidCastException, which the catch below does not
                 ' handle.

@@ -90,7 +90,7 @@ Namespace SmartParts
         Private Sub SetSmartPartInfoInformation()
             ' Recomputed whenever the mode or the fill row is set, so the title always follows the
             ' current mode.
-            If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectMode Then
+            If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 Me.smartPartInfo1.Title = String.Format("{0} aParts ", Deklarit.Resources.Resources.Select)
 
             Else
@@ -108,7 +108,7 @@ Namespace SmartParts
             ' These handlers are attached once, on Load, so WorkWithMode must be set before the
             ' control loads. In select mode, a double-click anywhere on the grid picks the current
             ' row.
-            If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectMode Then
+            If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 AddHandler Me.userControlDataGridavwParts.DataGrid.DoubleClick, AddressOf Me.Select_Click
             Else
                 AddHandler Me.userControlDataGridavwParts.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow
@@ -159,7 +159,7 @@ Namespace SmartParts
                     CaptionText = CaptionText & "," & Me.m_FillByRow.Item("lngCategoryID").ToString & " "
                 End If
                 If Me.parameterSeted Then
-                    If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectMode Then
+                    If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                         ' CaptionText always starts with a comma here, because this branch runs
                         ' only after at least one value was appended. Substring(1) drops that
                         ' comma: part "A1" and category 7 give ",A1 ,7 ", which becomes "A1 ,7 ".
@@ -192,7 +192,7 @@ Namespace SmartParts
                 ' The WorkItem's type depends on the mode. In select mode it must be an
                 ' aPartsSelectionListWorkItem, otherwise an avwPartsWorkWithWorkItem, or the cast
                 ' throws.
-                If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectMode Then
+                If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     CType(Me.m_Controller.WorkItem, WorkItems.aPartsSelectionListWorkItem).DataSet = Me.userControlDataGridavwParts.DataView.Table.DataSet
                 Else
                     CType(Me.m_Controller.WorkItem, WorkItems.avwPartsWorkWithWorkItem).DataSet = Me.userControlDataGridavwParts.DataView.Table.DataSet

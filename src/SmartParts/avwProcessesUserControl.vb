@@ -85,7 +85,7 @@ Public Class avwProcessesUserControl
     ''' as the row provider in the controller's WorkItem.
     ''' </summary>
     <OnBuiltUp()> _
-      Public Sub AddSelectedRowProviderService() Implements IFilteredView.AddSelectedRowProviderService
+      Public Sub AddSelectedRowProviderService()
         Dim selectedRowsProvider As New UltraGridSelectedRowsProviderService(Of avwProcessesDataSet)(userControlDataGridavwProcesses.DataGrid)
         m_Controller.WorkItem.Services.Add(GetType(ISelectedRowsProviderService), selectedRowsProvider)
     End Sub
@@ -124,7 +124,7 @@ Public Class avwProcessesUserControl
 
 #Region "Initialization And Load"
     Private Sub SetSmartPartInfoInformation()
-        If m_WorkWithMode = WorkWithMode.Select Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             smartPartInfo1.Title = String.Format("{0} aProcesses ", Resources.Select)
         Else
             smartPartInfo1.Title = String.Format("{0} aProcesses ", Resources.Workwith)
@@ -135,7 +135,7 @@ Public Class avwProcessesUserControl
     Private Sub avwProcessesUserControl_Load(ByVal sender As Object, ByVal e As System.EventArgs)
         ' In Select mode, a double-click anywhere on the grid selects the current row. Other modes
         ' hook DoubleClickRow instead.
-        If m_WorkWithMode = WorkWithMode.Select Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             'Evento agregado a la Grilla
             AddHandler userControlDataGridavwProcesses.DataGrid.DoubleClick, AddressOf Me.Select_Click
         Else
@@ -180,7 +180,7 @@ Public Class avwProcessesUserControl
             End If
 
             If parameterSeted Then
-                If m_WorkWithMode = WorkWithMode.Select Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     ' Drops the leading comma added to title above. For example, a description of
                     ' "Mix" gives ",Mix " and then "Mix ".
                     Me.Text = Resources.Select + "avwProcesses " + Resources.For + " " + title.Substring(1)
@@ -207,7 +207,7 @@ Public Class avwProcessesUserControl
             userControlDataGridavwProcesses.ParameterstrDescription = textstrDescription.Text
 
             userControlDataGridavwProcesses.Fill()
-            If m_WorkWithMode = WorkWithMode.Select Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 ' The cast depends on the mode. The WorkItem must be an
                 ' aProcessesSelectionListWorkItem in Select mode, and an
                 ' avwProcessesWorkWithWorkItem otherwise.

@@ -62,7 +62,7 @@ Namespace SmartParts
             ' mode a double click anywhere on the grid selects the current row. Other modes use
             ' the row double click handler.
             Select Case m_WorkWithMode
-                Case Deklarit.Practices.CompositeUI.WorkWithMode.Selector
+                Case Deklarit.Practices.CompositeUI.WorkWithMode.Select
                     AddHandler userControlDataGridavwQuoteCategories.DataGrid.DoubleClick, AddressOf Select_Click
                 Case Else
                     AddHandler userControlDataGridavwQuoteCategories.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow
@@ -121,7 +121,7 @@ Namespace SmartParts
                     defaultText = defaultText & "," & m_FillByRow("lngSectionID").ToString & " "
                 End If
                 If parameterSeted Then
-                    If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Selector Then
+                    If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                         ' defaultText holds one ",value " piece per fixed filter, so Substring(1)
                         ' drops only the leading comma. With lngJobSectionID 12 and lngSectionID 7
                         ' it is ",12 ,7 ", giving "12 ,7 ". It is never empty here because
@@ -152,7 +152,7 @@ Namespace SmartParts
 
 
                 userControlDataGridavwQuoteCategories.Fill()
-                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Selector Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     ' The WorkItem cast depends on the mode. Selector mode needs an
                     ' aQuotesSelectionListWorkItem, any other mode an
                     ' avwQuoteCategoriesWorkWithWorkItem. A different type throws
@@ -293,7 +293,7 @@ Namespace SmartParts
         Private m_WorkWithMode As Deklarit.Practices.CompositeUI.WorkWithMode
         Private Sub SetSmartPartInfoInformation()
 
-            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Selector Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 smartPartInfo1.Title = String.Format("{0} aQuotes ", Deklarit.Resources.Resources.Select)
             Else
                 smartPartInfo1.Title = String.Format("{0} aQuotes ", Deklarit.Resources.Resources.Workwith)

@@ -113,7 +113,7 @@ Partial Public Class avwQuoteMaterialCheckUserControl
     End Property
 
     Private Sub SetSmartPartInfoInformation()
-        If Me.m_WorkWithMode = WorkWithMode.Select Then
+        If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
 
             smartPartInfo1.Title = String.Format("{0} aQuoteMaterials ", Resources.Select)
 
@@ -128,7 +128,7 @@ Partial Public Class avwQuoteMaterialCheckUserControl
 
     Private Sub avwQuoteMaterialCheckUserControl_Load(ByVal sender As Object, ByVal e As System.EventArgs)
 
-        If Me.m_WorkWithMode = WorkWithMode.Select Then
+        If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             AddHandler userControlDataGridavwQuoteMaterialCheck.DataGrid.DoubleClick, AddressOf Me.Select_Click
         Else
 

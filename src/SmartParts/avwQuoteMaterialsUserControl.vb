@@ -99,7 +99,7 @@ Public Class avwQuoteMaterialsUserControl
         End Get
     End Property
     Private Sub SetSmartPartInfoInformation()
-        If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Selection Then
+        If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             Me.smartPartInfo1.Title = String.Format("{0} aQuoteMaterials ", Resources.Select)
         Else
             Me.smartPartInfo1.Title = String.Format("{0} aQuoteMaterials ", Resources.Workwith)
@@ -110,7 +110,7 @@ Public Class avwQuoteMaterialsUserControl
     Private Sub avwQuoteMaterialsUserControl_Load(ByVal sender As Object, ByVal e As System.EventArgs)
         ' WorkWithMode is read only here, so it must be assigned before the control loads. In
         ' Selection mode a double-click anywhere on the grid selects the current row.
-        If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Selection Then
+        If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             AddHandler CType(userControlDataGridavwQuoteMaterials.DataGrid, Infragistics.Win.UltraWinGrid.UltraGrid).DoubleClick, AddressOf Me.Select_Click
         Else
             AddHandler Me.userControlDataGridavwQuoteMaterials.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow
@@ -156,7 +156,7 @@ Public Class avwQuoteMaterialsUserControl
                 filterParameter += "," + Me.m_FillByRow("lngJobSectionID").ToString + " "
             End If
             If Me.parameterSeted Then
-                If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Selection Then
+                If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     Me.Text = Resources.Select + "avwQuoteMaterials " + Resources.For + " " + filterParameter.Substring(1)
                 Else
                     Me.Text = Resources.Workwith + "avwQuoteMaterials " + Resources.For + " " + filterParameter.Substring(1)
@@ -175,7 +175,7 @@ Public Class avwQuoteMaterialsUserControl
             ' goes up to the caller.
             Me.userControlDataGridavwQuoteMaterials.ParameterlngJobSectionID = Long.Parse(Me.textlngJobSectionID.Value.ToString, System.Globalization.CultureInfo.CurrentCulture)
             Me.userControlDataGridavwQuoteMaterials.Fill()
-            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Selection Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 ' The work item's type must match the mode: aQuoteMaterialsSelectionListWorkItem
                 ' for Selection, avwQuoteMaterialsWorkWithWorkItem otherwise. A mismatch throws
                 ' InvalidCastException.

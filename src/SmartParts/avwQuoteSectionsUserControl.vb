@@ -121,7 +121,7 @@ Partial Public Class avwQuoteSectionsUserControl
 
 #Region " Form Level Event Handling "
     Private Sub SetSmartPartInfoInformation()
-        If (m_WorkWithMode = WorkWithMode.SelectMode) Then
+        If (m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select) Then
             smartPartInfo1.Title = String.Format("{0} aQuoteSections ", Deklarit.Resources.Resources.Select)
         Else
             smartPartInfo1.Title = String.Format("{0} aQuoteSections ", Deklarit.Resources.Resources.Workwith)
@@ -136,7 +136,7 @@ Partial Public Class avwQuoteSectionsUserControl
         ' The double-click behaviour is attached once, on Load, so WorkWithMode must be set before
         ' the control loads. In select mode a double-click anywhere on the grid selects the
         ' current row.
-        If m_WorkWithMode = WorkWithMode.SelectMode Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             AddHandler userControlDataGridavwQuoteSections.DataGrid.DoubleClick, New System.EventHandler(AddressOf Select_Click)
         Else
             AddHandler userControlDataGridavwQuoteSections.DataGrid.DoubleClickRow, New DoubleClickRowEventHandler(AddressOf Me.DataGrid_DoubleClickRow)
@@ -187,7 +187,7 @@ Partial Public Class avwQuoteSectionsUserControl
 
             If parameterSeted Then
 
-                If m_WorkWithMode = WorkWithMode.SelectMode Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     Me.Text = Deklarit.Resources.Resources.Select + "avwQuoteSections " + Deklarit.Resources.Resources.For + " " + titleString.Substring(1)
                 Else
                     Me.Text = Deklarit.Resources.Resources.Workwith + "avwQuoteSections " + Deklarit.Resources.Resources.For + " " + titleString.Substring(1)
@@ -212,7 +212,7 @@ Partial Public Class avwQuoteSectionsUserControl
             userControlDataGridavwQuoteSections.ParameterstrDescription = textstrDescription.Text
             userControlDataGridavwQuoteSections.Fill()
 
-            If m_WorkWithMode = WorkWithMode.SelectMode Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 ' The WorkItem must be the selection-list type in select mode and the work-with
                 ' type otherwise, or the cast fails. Only Deklarit.Exception is caught and shown;
                 ' any other exception propagates.

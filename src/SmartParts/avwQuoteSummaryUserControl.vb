@@ -126,7 +126,7 @@ Partial Public Class avwQuoteSummaryUserControl
   End Property
 
   Private Sub SetSmartPartInfoInformation()
-    If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Selection Then
+    If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
       Me.smartPartInfo1.Title = "" & Deklarit.Resources.Resources.Select & " " & "aQuoteSummary "
     Else
       Me.smartPartInfo1.Title = "" & Deklarit.Resources.Resources.Workwith & " " & "aQuoteSummary "
@@ -141,7 +141,7 @@ Partial Public Class avwQuoteSummaryUserControl
 
     ' WorkWithMode must be set before Load, because the double-click wiring is chosen only here.
     ' In Selection mode, a double-click anywhere on the grid selects the current row.
-    If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Selection Then
+    If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
       AddHandler Me.userControlDataGridavwQuoteSummary.DataGrid.DoubleClick, AddressOf Select_Click
     Else
       AddHandler Me.userControlDataGridavwQuoteSummary.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
@@ -186,7 +186,7 @@ Partial Public Class avwQuoteSummaryUserControl
         parameterText = parameterText + "," + m_FillByRow("lngJobID").ToString + " "
       End If
       If Me.parameterSeted Then
-        If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Selection Then
+        If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
           ' parameterText starts with a comma, which Substring(1) drops. For lngJobID 42 it goes
           ' from ",42 " to "42 ".
           Me.Text = Deklarit.Resources.Resources.Select + "avwQuoteSummary " + Deklarit.Resources.Resources.For + " " + parameterText.Substring(1)
@@ -215,7 +215,7 @@ Partial Public Class avwQuoteSummaryUserControl
 
       Me.userControlDataGridavwQuoteSummary.Fill()
 
-      If (Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Selection) Then
+      If (Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select) Then
         ' The cast has to match the mode. A work item of the other type throws
         ' InvalidCastException, which the Catch below does not handle because it takes only
         ' Deklarit.Exception.

@@ -104,7 +104,7 @@ Partial Public Class avwSpoolTestsUserControl
     End Property
 
     Private Sub SetSmartPartInfoInformation()
-        If (m_WorkWithMode = WorkWithMode.Select) Then
+        If (m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select) Then
             smartPartInfo1.Title = String.Format("{0} aSpoolTests ", Deklarit.Resources.Resources.Select)
         Else
             smartPartInfo1.Title = String.Format("{0} aSpoolTests ", Deklarit.Resources.Resources.Workwith)
@@ -115,7 +115,7 @@ Partial Public Class avwSpoolTestsUserControl
     Private Sub avwSpoolTestsUserControl_Load(ByVal sender As Object, ByVal e As System.EventArgs)
         ' Handlers are attached at Load, so WorkWithMode must be set before the control loads. In
         ' Select mode a double-click selects the current row.
-        If m_WorkWithMode = WorkWithMode.Select Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             AddHandler userControlDataGridavwSpoolTests.DataGrid.DoubleClick, AddressOf Select_Click
         Else
             AddHandler userControlDataGridavwSpoolTests.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
@@ -161,7 +161,7 @@ Partial Public Class avwSpoolTestsUserControl
                 parameterDetails &= ("," & m_FillByRow("lngTestID").ToString & " ")
             End If
             If parameterSeted Then
-                If m_WorkWithMode = WorkWithMode.Select Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     ' Each value was appended with a leading comma, and Substring(1) drops the
                     ' first one. For example, spool 12 and test 7 build ",12 ,7 ", which becomes
                     ' "12 ,7 ".
@@ -186,7 +186,7 @@ Partial Public Class avwSpoolTestsUserControl
             userControlDataGridavwSpoolTests.ParameterlngTestID = Long.Parse(textlngTestID.Value.ToString, Globalization.CultureInfo.CurrentCulture)
 
             userControlDataGridavwSpoolTests.Fill()
-            If m_WorkWithMode = WorkWithMode.Select Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 ' The concrete work item type depends on the mode. The controller's WorkItem must
                 ' be the selection-list item in Select mode and the work-with item otherwise, or
                 ' this cast throws.

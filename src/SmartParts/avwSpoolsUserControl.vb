@@ -133,7 +133,7 @@ Namespace SmartParts
         ''' <summary>
         ''' The title depends on the mode, so it is rebuilt whenever the mode is set.
         ''' </summary>
-        Public WriteOnly Property WorkWithMode() As WorkWithMode Implements IWorkWith.WorkWithMode
+        Public WriteOnly Property WorkWithMode() As WorkWithMode Implements IFilteredView.WorkWithMode
             Set(ByVal Value As WorkWithMode)
                 ' update information
                 Me.m_WorkWithMode = Value
@@ -143,14 +143,14 @@ Namespace SmartParts
 
 
         ' The Controller sets the FillMethod
-        Public WriteOnly Property FillMethod() As String Implements IWorkWith.FillMethod
+        Public WriteOnly Property FillMethod() As String Implements IFilteredView.FillMethod
             Set(ByVal Value As String)
                 m_FillByMethod = Value
             End Set
         End Property
 
         '   Maybe a Row to search, UserControl shows record within this row
-        Public WriteOnly Property FillByRow() As DataRow Implements IWorkWith.FillByRow
+        Public WriteOnly Property FillByRow() As DataRow Implements IFilteredView.FillByRow
             Set(ByVal Value As DataRow)
                 m_FillByRow = Value
                 SetSmartPartInfoInformation()
@@ -162,7 +162,7 @@ Namespace SmartParts
         '   However, in order to allow SelectHandler getting the row, we declare
         '   In this implementation model, they shares the same RowSelected Object
         Private m_RowSelected As DataRow
-        Public ReadOnly Property SelectedRow() As DataRow Implements IWorkWith.SelectedRow
+        Public ReadOnly Property SelectedRow() As DataRow Implements IFilteredView.SelectedRow
             Get
                 Return m_RowSelected
             End Get
@@ -177,7 +177,7 @@ Namespace SmartParts
         Private Sub SetSmartPartInfoInformation()
 
             ' This class does NOT provide a default localized based behavior based on the LocalizedMethod
-            If m_WorkWithMode = WorkWithMode.Select Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 smartPartInfo1.Title = _
                               String.Format("{0} aSpools ", Deklarit.Resources.Resources.Select)
             Else
@@ -200,7 +200,7 @@ Namespace SmartParts
         Private Sub avwSpoolsUserControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
             ' ''  Add CommandHandlerMethod  while we are loading (Designer Mode Not Supported)
 
-            If m_WorkWithMode = WorkWithMode.Select Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 AddHandler Me.userControlDataGridavwSpools.DataGrid.DoubleClick, AddressOf Select_Click
             Else
                 AddHandler Me.userControlDataGridavwSpools.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow
@@ -271,7 +271,7 @@ Namespace SmartParts
                 ' Substring(1) drops the leading comma of the first appended criterion. Example:
                 ' lngJobID 42 and strDrawing "D1" build ",42 ,D1 ", which becomes "42 ,D1 ".
                 If parameterSeted Then
-                    If m_WorkWithMode = WorkWithMode.Select Then
+                    If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                         Me.Text = String.Concat(Deklarit.Resources.Resources.Select, "avwSpools ", Deklarit.Resources.Resources.For, " ", fillBycriteria.Substring(1))
                     Else
                         Me.Text = String.Concat(Deklarit.Resources.Resources.Workwith, "avwSpools ", Deklarit.Resources.Resources.For, " ", fillBycriteria.Substring(1))
@@ -304,7 +304,7 @@ Namespace SmartParts
 
                 ' The WorkItem type must match the mode: aSpoolsSelectionListWorkItem for Select,
                 ' avwSpoolsWorkWithWorkItem otherwise. A mismatch throws InvalidCastException.
-                If m_WorkWithMode = WorkWithMode.Select Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     CType(m_Controller.WorkItem, aSpoolsSelectionListWorkItem).DataSet = Me.userControlDataGridavwSpools.DataView.Table.DataSet
                 Else
                     CType(m_Controller.WorkItem, avwSpoolsWorkWithWorkItem).DataSet = Me.userControlDataGridavwSpools.DataView.Table.DataSet

@@ -103,7 +103,7 @@ Partial Public Class avwTestTypesUserControl
     End Property
 
     Private Sub SetSmartPartInfoInformation()
-        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectFromList Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             smartPartInfo1.Title = String.Format("{0} aTestTypes ", Deklarit.Resources.Resources.Select)
         Else
             smartPartInfo1.Title = String.Format("{0} aTestTypes ", Deklarit.Resources.Resources.Workwith)
@@ -114,7 +114,7 @@ Partial Public Class avwTestTypesUserControl
     Private Sub avwTestTypesUserControl_Load(ByVal sender As Object, ByVal e As System.EventArgs)
         ' Double-click is wired in Load because the mode is set after construction. In
         ' SelectFromList a double-click anywhere on the grid selects the current row.
-        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectFromList Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             AddHandler Me.userControlDataGridavwTestTypes.DataGrid.DoubleClick, AddressOf Select_Click
         Else
             AddHandler Me.userControlDataGridavwTestTypes.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
@@ -161,7 +161,7 @@ Partial Public Class avwTestTypesUserControl
                 criteriaAsString = criteriaAsString & "," & m_FillByRow("strType").ToString & " "
             End If
             If parameterSeted Then
-                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectFromList Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     Me.Text = Deklarit.Resources.Resources.Select & "avwTestTypes " & Deklarit.Resources.Resources.For & " " & criteriaAsString.Substring(1)
                 Else
                     Me.Text = Deklarit.Resources.Resources.Workwith & "avwTestTypes " & Deklarit.Resources.Resources.For & " " & criteriaAsString.Substring(1)
@@ -181,7 +181,7 @@ Partial Public Class avwTestTypesUserControl
             userControlDataGridavwTestTypes.Fill()
             ' The work item is cast to a different type depending on the mode. A work item of the
             ' other type throws InvalidCastException, and that is not caught here.
-            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectFromList Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 CType(m_Controller.WorkItem, WorkItems.aTestTypesSelectionListWorkItem).DataSet = userControlDataGridavwTestTypes.DataView.Table.DataSet
             Else
                 CType(m_Controller.WorkItem, WorkItems.avwTestTypesWorkWithWorkItem).DataSet = userControlDataGridavwTestTypes.DataView.Table.DataSet

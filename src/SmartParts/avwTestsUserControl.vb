@@ -110,7 +110,7 @@ Public Class avwTestsUserControl
 #Region " Methods "
 
     Private Sub SetSmartPartInfoInformation()
-        If Me.m_WorkWithMode = WorkWithMode.Select Then
+        If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             Me.smartPartInfo1.Title = String.Format("{0} aTests ", Deklarit.Resources.Resources.Select)
         Else
             Me.smartPartInfo1.Title = String.Format("{0} aTests ", Deklarit.Resources.Resources.Workwith)
@@ -121,7 +121,7 @@ Public Class avwTestsUserControl
     Private Sub avwTestsUserControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' The mode must be set before Load runs. Select mode returns a row on double click, and
         ' the other modes attach the row double click handler instead.
-        If m_WorkWithMode = WorkWithMode.Select Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             AddHandler Me.userControlDataGridavwTests.DataGrid.DoubleClick, AddressOf Select_Click
         Else
             AddHandler Me.userControlDataGridavwTests.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
@@ -168,7 +168,7 @@ Public Class avwTestsUserControl
             End If
 
             If Me.parameterSeted Then
-                If Me.m_WorkWithMode = WorkWithMode.Select Then
+                If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     ' Substring(1) drops the leading comma. For example, description "A" and type
                     ' "B" give s = ",A ,B ", which shows as "A ,B ".
                     Me.Text = Deklarit.Resources.Resources.Select & "vwaTests " & Deklarit.Resources.Resources.For & " " & s.Substring(1)

@@ -99,7 +99,7 @@ Public Class avwTraceabilityUserControl
     End Property
 
     Private Sub SetSmartPartInfoInformation()
-        If m_WorkWithMode = WorkWithMode.Select Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             Me.smartPartInfo1.Title = String.Format("{0} aTraceability ", DeKlarit.Resources.Resources.Select)
         Else
             Me.smartPartInfo1.Title = String.Format("{0} aTraceability ", DeKlarit.Resources.Resources.Workwith)
@@ -110,7 +110,7 @@ Public Class avwTraceabilityUserControl
     Private Sub avwTraceabilityUserControl_Load(ByVal sender As Object, ByVal e As System.EventArgs)
         ' The mode must be set before Load. Only one double-click handler is attached, and
         ' changing WorkWithMode afterwards does not swap it.
-        If Me.m_WorkWithMode = WorkWithMode.Select Then
+        If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             AddHandler Me.userControlDataGridavwTraceability.DataGrid.DoubleClick, AddressOf Me.Select_Click
         Else
             AddHandler Me.userControlDataGridavwTraceability.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow
@@ -150,7 +150,7 @@ Public Class avwTraceabilityUserControl
             ' sParameter is non-empty here, because parameterSeted is only set in the branch that
             ' appends to it, so Substring(1) cannot fail.
             If parameterSeted Then
-                If m_WorkWithMode = WorkWithMode.Select Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     Me.Text = DeKlarit.Resources.Resources.Select & "avwTraceability " & DeKlarit.Resources.Resources.For & " " & sParameter.Substring(1)
                 Else
                     Me.Text = DeKlarit.Resources.Resources.Workwith & "avwTraceability " & DeKlarit.Resources.Resources.For & " " & sParameter.Substring(1)
@@ -172,7 +172,7 @@ Public Class avwTraceabilityUserControl
             Me.userControlDataGridavwTraceability.Fill()
             ' The controller's WorkItem must be the type matching the mode. DirectCast throws
             ' InvalidCastException if it is not.
-            If m_WorkWithMode = WorkWithMode.Select Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 DirectCast(m_Controller.WorkItem, aTraceabilitySelectionListWorkItem).DataSet = Me.userControlDataGridavwTraceability.DataView.Table.DataSet
             Else
                 DirectCast(m_Controller.WorkItem, avwTraceabilityWorkWithWorkItem).DataSet = Me.userControlDataGridavwTraceability.DataView.Table.DataSet

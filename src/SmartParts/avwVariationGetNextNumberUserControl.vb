@@ -106,7 +106,7 @@ Namespace SmartParts
         ''' part.
         ''' </summary>
         Private Sub SetSmartPartInfoInformation()
-            If m_WorkWithMode = WorkWithMode.Select Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 Me.smartPartInfo1.Title = String.Format("{0} avwVariationGetNextNumber ", Deklarit.Resources.Resources.Select)
             Else
                 Me.smartPartInfo1.Title = String.Format("{0} avwVariationGetNextNumber ", Deklarit.Resources.Resources.Workwith)
@@ -124,7 +124,7 @@ Namespace SmartParts
         ''' Refresh or FillAll.
         ''' </summary>
         Private Sub avwVariationGetNextNumberUserControl_Load(ByVal sender As Object, ByVal e As EventArgs)
-            If m_WorkWithMode = WorkWithMode.Select Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 ' In Select mode a double click anywhere on the grid selects the current row and
                 ' closes the dialog.
                 AddHandler Me.userControlDataGridavwVariationGetNextNumber.DataGrid.DoubleClick, AddressOf Select_Click
@@ -173,7 +173,7 @@ Namespace SmartParts
                 End If
 
                 If parameterSeted Then
-                    If m_WorkWithMode = WorkWithMode.Select Then
+                    If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                         Me.Text = Deklarit.Resources.Resources.Select & "avwVariationGetNextNumber " & Deklarit.Resources.Resources.For & " " & strRestriccionesFiltro.Substring(1)
                     Else
                         Me.Text = Deklarit.Resources.Resources.Workwith & "avwVariationGetNextNumber " & Deklarit.Resources.Resources.For & " " & strRestriccionesFiltro.Substring(1)

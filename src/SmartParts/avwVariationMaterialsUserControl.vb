@@ -123,7 +123,7 @@ Namespace SmartParts
         Private Sub SetSmartPartInfoInformation()
             ' The title depends on the mode, and the description copies it. ShowMessage uses that
             ' description as its message box caption.
-            If m_WorkWithMode = WorkWithMode.Selection Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 smartPartInfo1.Title = String.Format("{0} aVariationMaterials ", Resources.Select)
             Else
                 smartPartInfo1.Title = String.Format("{0} aVariationMaterials ", Resources.Workwith)
@@ -136,7 +136,7 @@ Namespace SmartParts
             ' The double-click handlers are chosen when the control loads, so WorkWithMode must be
             ' set before Load. In Selection mode a double-click anywhere on the grid selects the
             ' current row.
-            If m_WorkWithMode = WorkWithMode.Selection Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 AddHandler userControlDataGridavwVariationMaterials.DataGrid.DoubleClick, AddressOf Select_Click
             Else
                 AddHandler userControlDataGridavwVariationMaterials.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
@@ -185,7 +185,7 @@ Namespace SmartParts
                 End If
 
                 If parameterSeted Then
-                    If m_WorkWithMode = WorkWithMode.Selection Then
+                    If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                         Me.Text = Deklarit.Resources.Resources.Select & "avwVariationMaterials " & Deklarit.Resources.Resources.For & " " & parameterValues.Substring(1)
                     Else
                         Me.Text = Deklarit.Resources.Resources.Workwith & "avwVariationMaterials " & Deklarit.Resources.Resources.For & " " & parameterValues.Substring(1)
@@ -207,7 +207,7 @@ Namespace SmartParts
                 userControlDataGridavwVariationMaterials.Fill()
 
                 'Actulizo el DataSet de la WorkItem con los datos devueltos
-                If m_WorkWithMode = WorkWithMode.Selection Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     DirectCast(m_Controller.WorkItem, WorkItems.aVariationMaterialsSelectionListWorkItem).DataSet = userControlDataGridavwVariationMaterials.DataView.Table.DataSet
                 Else
                     DirectCast(m_Controller.WorkItem, WorkItems.avwVariationMaterialsWorkWithWorkItem).DataSet = userControlDataGridavwVariationMaterials.DataView.Table.DataSet

@@ -49,7 +49,7 @@ Public Partial Class avwVariationSummaryGetIDUserControl
   Dim m_FillByMethod As String = ""
   Dim m_FillByRow As System.Data.DataRow
 
-  Public WriteOnly Property WorkWithMode() As Deklarit.Practices.CompositeUI.WorkWithMode Implements Deklarit.Practices.CompositeUI.IView.WorkWithMode
+  Public WriteOnly Property WorkWithMode() As Deklarit.Practices.CompositeUI.WorkWithMode Implements Deklarit.Practices.CompositeUI.IFilteredView.WorkWithMode
     Set(ByVal Value As Deklarit.Practices.CompositeUI.WorkWithMode)
       m_WorkWithMode = Value
       SetSmartPartInfoInformation()

@@ -119,7 +119,7 @@ Namespace SmartParts
         Private Sub SetSmartPartInfoInformation()
             ' SelectSinglePerson is the picker mode; every other mode is treated as the normal
             ' list.
-            If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectSinglePerson Then
+            If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 Me.smartPartInfo1.Title = String.Format("{0} aVariationsSummary ", Deklarit.Resources.Resources.Select)
             Else ' Read method
                 Me.smartPartInfo1.Title = String.Format("{0} aVariationsSummary ", Deklarit.Resources.Resources.Workwith)
@@ -133,7 +133,7 @@ Namespace SmartParts
             'Configuramos los atributos de los controles que 
             'WorkWith
             '
-            If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectSinglePerson Then
+            If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 AddHandler Me.userControlDataGridavwVariationSummary.DataGrid.DoubleClick, AddressOf Select_Click
             Else
                 AddHandler Me.userControlDataGridavwVariationSummary.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
@@ -201,7 +201,7 @@ Namespace SmartParts
 
                 'Load the View if all the parameters were setted
                 If Me.parameterSeted Then
-                    If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectSinglePerson Then
+                    If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                         ' textFill is not empty here because parameterSeted is only set together
                         ' with an append.
                         Me.Text = Deklarit.Resources.Resources.Select & _
@@ -226,7 +226,7 @@ Namespace SmartParts
                 userControlDataGridavwVariationSummary.Fill()
 
                 'Set the Dataset on Workitem State in order the controller can read it
-                If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectSinglePerson Then
+                If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     CType(Me.m_Controller.WorkItem, aVariationsSummarySelectionListWorkItem).DataSet = userControlDataGridavwVariationSummary.DataView.Table.DataSet
                 Else
                     CType(Me.m_Controller.WorkItem, avwVariationSummaryWorkWithWorkItem).DataSet = userControlDataGridavwVariationSummary.DataView.Table.DataSet

@@ -105,7 +105,7 @@ Public Class avwVariationUserControl
     End Property
 
     Private Sub SetSmartPartInfoInformation()
-        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectMode Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             smartPartInfo1.Title = String.Format("{0} aVariations ", Resources.Select)
         Else
             smartPartInfo1.Title = String.Format("{0} aVariations ", Resources.Workwith)
@@ -117,7 +117,7 @@ Public Class avwVariationUserControl
         Dim condition As Boolean
         ' In select mode a double-click anywhere on the grid selects the current row. Other modes
         ' get the row handler instead.
-        condition = m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectMode
+        condition = m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select
         If condition Then
             AddHandler userControlDataGridavwVariation.DataGrid.DoubleClick, AddressOf Select_Click
         Else
@@ -170,7 +170,7 @@ Public Class avwVariationUserControl
             ' when Substring(1) runs.
             condition = parameterSeted
             If condition Then
-                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectMode Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     Me.Text = Resources.Select & "avwVariation " & Resources.For & " " & s.Substring(1)
                 Else
                     Me.Text = Resources.Workwith & "avwVariation " & Resources.For & " " & s.Substring(1)
@@ -192,7 +192,7 @@ Public Class avwVariationUserControl
             userControlDataGridavwVariation.ParameterlngJobID = Long.Parse(textlngJobID.Value.ToString(), CultureInfo.CurrentCulture)
             userControlDataGridavwVariation.Fill()
 
-            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectMode Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 ' The cast must match the mode: select mode expects an
                 ' aVariationsSelectionListWorkItem and any other mode an
                 ' avwVariationWorkWithWorkItem, or an InvalidCastException is thrown.

@@ -125,7 +125,7 @@ Public Class avwWeldEmployeeLinkUserControl
 
 #Region "Form Handlers"
     Private Sub SetSmartPartInfoInformation()
-        If m_WorkWithMode = WorkWithMode.Select Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             smartPartInfo1.Title = String.Format("{0} aWeldEmployeeLink ", Resources.Select)
         Else
             smartPartInfo1.Title = String.Format("{0} aWeldEmployeeLink ", Resources.Workwith)
@@ -138,7 +138,7 @@ Public Class avwWeldEmployeeLinkUserControl
         ' The double-click handler is picked once, at Load, so WorkWithMode must be set before the
         ' control loads. In Select mode any double-click on the grid selects, not only a
         ' double-click on a row.
-        If m_WorkWithMode = WorkWithMode.Select Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             AddHandler userControlDataGridavwWeldEmployeeLink.DataGrid.DoubleClick, AddressOf Select_Click
         Else
             AddHandler userControlDataGridavwWeldEmployeeLink.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow
@@ -190,7 +190,7 @@ Public Class avwWeldEmployeeLinkUserControl
 
 
             If parameterSeted Then
-                If m_WorkWithMode = WorkWithMode.Select Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     ' stitles is built as "," & id & " ", so Substring(1) drops the leading comma.
                     ' For example, ",42 " becomes "42 ".
                     Me.Text = Resources.Select & "avwWeldEmployeeLink " & Resources.For & " " & stitles.Substring(1)
@@ -219,7 +219,7 @@ Public Class avwWeldEmployeeLinkUserControl
 
             userControlDataGridavwWeldEmployeeLink.Fill()
 
-            If m_WorkWithMode = WorkWithMode.Select Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 ' The WorkItem's type must match the current mode. The cast throws if the
                 ' controller's WorkItem is of the other kind.
                 CType(Me.m_Controller.WorkItem, WorkItems.aWeldEmployeeLinkSelectionListWorkItem).DataSet = userControlDataGridavwWeldEmployeeLink.DataView.Table.DataSet

@@ -186,7 +186,7 @@ Namespace SmartParts
         Private Sub SetSmartPartInfoInformation()
             ' The title depends only on the mode. FillByRow calls this too, but the parent row's
             ' values go into Me.Text in LoadDefault, not into the smart part info.
-            If Me.m_WorkWithMode = WorkWithMode.Selection Then
+            If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 smartPartInfo1.Title = String.Format("{0} aWelds ", _
                                                       Resources.Select)
             Else
@@ -209,7 +209,7 @@ Namespace SmartParts
 
             ' In selection mode a double-click anywhere on the grid selects the current row and
             ' closes the parent dialog with OK.
-            If Me.m_WorkWithMode = WorkWithMode.Selection Then
+            If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 AddHandler userControlDataGridavwWeldID.DataGrid.DoubleClick, _
                                     AddressOf Select_Click
             Else
@@ -278,7 +278,7 @@ Namespace SmartParts
                 ' parameterSeted is never cleared, so once a parent value has been applied, later
                 ' loads also fill automatically.
                 If parameterSeted = True Then
-                    If m_WorkWithMode = WorkWithMode.Selection Then
+                    If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                         Me.Text = Resources.Select + "avwWeldID " + Resources.For + " " + criteriaText.Substring(1)
                     Else
                         Me.Text = Resources.Workwith + "avwWeldID " + Resources.For + " " + criteriaText.Substring(1)
@@ -313,7 +313,7 @@ Namespace SmartParts
                 ' The cast must match the mode. A selection-mode view must run under
                 ' aWeldsSelectionListWorkItem and a work-with view under
                 ' avwWeldIDWorkWithWorkItem, otherwise the cast throws InvalidCastException.
-                If m_WorkWithMode = WorkWithMode.Selection Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     CType(Me.m_Controller.WorkItem, aWeldsSelectionListWorkItem).DataSet = userControlDataGridavwWeldID.DataView.Table.DataSet
                 Else
                     CType(Me.m_Controller.WorkItem, avwWeldIDWorkWithWorkItem).DataSet = userControlDataGridavwWeldID.DataView.Table.DataSet

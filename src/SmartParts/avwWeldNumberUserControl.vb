@@ -139,7 +139,7 @@ Partial Public Class avwWeldNumberUserControl
     ''' </summary>
     Private Sub SetSmartPartInfoInformation()
         ' Label management
-        If m_WorkWithMode = WorkWithMode.Select Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             smartPartInfo1.Title = String.Format("{0} aWelds ", Deklarit.Resources.Resources.Select)
         Else
 			smartPartInfo1.Title = String.Format("{0} aWelds ", Deklarit.Resources.Resources.Workwith)
@@ -155,7 +155,7 @@ Partial Public Class avwWeldNumberUserControl
 
         ' Select mode turns a grid double click into a selection. Other modes use DoubleClickRow,
         ' whose handler does nothing.
-        If m_WorkWithMode = WorkWithMode.Select Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             ' Gestione dell'evento Double click su riga della griglia
             AddHandler userControlDataGridavwWeldNumber.DataGrid.DoubleClick, AddressOf Select_Click
         Else
@@ -222,7 +222,7 @@ Partial Public Class avwWeldNumberUserControl
             ' Substring(1) is safe here because parameterSeted is only set after at least one
             ' value has been appended.
             If parameterSeted Then
-                If (m_WorkWithMode = WorkWithMode.Select) Then
+                If (m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select) Then
                     ' Replace the default title with the search row information
                     Me.Text = Deklarit.Resources.Resources.Select & "avwWeldNumber " & Deklarit.Resources.Resources.For & " " & initialValues.Substring(1)
                 Else
@@ -254,7 +254,7 @@ Partial Public Class avwWeldNumberUserControl
             userControlDataGridavwWeldNumber.Fill()
 
             ' update data in the fill working item
-            If (m_WorkWithMode = WorkWithMode.Select) Then
+            If (m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select) Then
                 ' The selection worki item manage one datasset
                 CType(m_Controller.WorkItem, aWeldsSelectionListWorkItem).DataSet = userControlDataGridavwWeldNumber.DataView.Table.DataSet
             Else
@@ -338,7 +338,7 @@ Partial Public Class avwWeldNumberUserControl
 #Region " Form Action "
     ' reservate to local commands
     ' Gestione del comando con il fill dei dati
-    Public Sub RefreshGrid(ByVal sender As Object, ByVal args As Deklarit.Practices.CompositeUI.ComponentEventArgs) Implements IFilteredView.RefreshGrid
+    Public Sub RefreshGrid(ByVal sender As Object, ByVal args As Deklarit.Practices.CompositeUI.ComponentEventArgs)
         FillData()
     End Sub
 

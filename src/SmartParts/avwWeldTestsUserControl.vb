@@ -125,7 +125,7 @@ Partial Public Class avwWeldTestsUserControl
     End Property
 
     Private Sub SetSmartPartInfoInformation()
-        If m_WorkWithMode = WorkWithMode.Select Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             Me.smartPartInfo1.Title = String.Format("{0} aWeldTests ", Deklarit.Resources.Resources.Select)
         Else
             Me.smartPartInfo1.Title = String.Format("{0} aWeldTests ", Deklarit.Resources.Resources.Workwith)
@@ -141,7 +141,7 @@ Partial Public Class avwWeldTestsUserControl
 
     Private Sub avwWeldTestsUserControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
         'gestione delle proprietà della griglia
-        If m_WorkWithMode = WorkWithMode.Select Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             AddHandler Me.userControlDataGridavwWeldTests.DataGrid.DoubleClick, AddressOf Select_Click
         Else
             AddHandler Me.userControlDataGridavwWeldTests.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow

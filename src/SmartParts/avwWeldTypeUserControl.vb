@@ -89,7 +89,7 @@ Public Class avwWeldTypeUserControl
 
 #Region " Methods to implement the IWorkWithAView"
 
-    Public WriteOnly Property WorkWithMode() As Deklarit.Practices.CompositeUI.WorkWithMode Implements Deklarit.Practices.CompositeUI.IWorkWithAView.WorkWithMode
+    Public WriteOnly Property WorkWithMode() As Deklarit.Practices.CompositeUI.WorkWithMode Implements Deklarit.Practices.CompositeUI.IFilteredView.WorkWithMode
         Set(ByVal Value As Deklarit.Practices.CompositeUI.WorkWithMode)
             m_WorkWithMode = Value
 
@@ -99,20 +99,20 @@ Public Class avwWeldTypeUserControl
         End Set
     End Property
 
-    Public WriteOnly Property FillMethod() As String Implements Deklarit.Practices.CompositeUI.IWorkWithAView.FillMethod
+    Public WriteOnly Property FillMethod() As String Implements Deklarit.Practices.CompositeUI.IFilteredView.FillMethod
         Set(ByVal Value As String)
             m_FillByMethod = Value
         End Set
     End Property
 
-    Public WriteOnly Property FillByRow() As DataRow Implements Deklarit.Practices.CompositeUI.IWorkWithAView.FillByRow
+    Public WriteOnly Property FillByRow() As DataRow Implements Deklarit.Practices.CompositeUI.IFilteredView.FillByRow
         Set(ByVal Value As DataRow)
             m_FillByRow = Value
             SetSmartPartInfoInformation()
         End Set
     End Property
 
-    Public ReadOnly Property SelectedRow() As DataRow Implements Deklarit.Practices.CompositeUI.IWorkWithAView.SelectedRow
+    Public ReadOnly Property SelectedRow() As DataRow Implements Deklarit.Practices.CompositeUI.IFilteredView.SelectedRow
         Get
             Return m_RowSelected
         End Get
@@ -175,7 +175,7 @@ Public Class avwWeldTypeUserControl
             ' DBNull. The editor and label are then hidden so the caller's filter cannot be
             ' changed.
             If Me.m_FillByRow.Table.Columns.Contains("strType") AndAlso Not Me.m_FillByRow("strType") Is System.DBNull.Value Then
-                Deklarit.Windows.Helper.FormHelperClass.SetValue(Me.textstrType, Me.m_FillByRow("strType").ToString, Me.m_FillByRow.Table.Columns("strType").DataType)
+                Deklarit.Win.Helper.FormHelperClass.SetValue(Me.textstrType, Me.m_FillByRow("strType").ToString, Me.m_FillByRow.Table.Columns("strType").DataType)
                 parameterSeted = True
                 Me.textstrType.Visible = False
                 Me.label1strType.Visible = False

@@ -134,7 +134,7 @@ Namespace SmartParts
     End Property
 
     Private Sub SetSmartPartInfoInformation()
-        If m_WorkWithMode = WorkWithMode.Select Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             smartPartInfo1.Title = String.Format("{0} aWelds ", Deklarit.Resources.Resources.Select)
         Else
             smartPartInfo1.Title = String.Format("{0} aWelds ", Deklarit.Resources.Resources.Workwith)
@@ -145,7 +145,7 @@ Namespace SmartParts
     Private Sub avwWeldsAllUserControl_Load(ByVal sender As Object, ByVal e As System.EventArgs)
         ' In Select mode a double click anywhere on the grid selects the current row and closes
         ' the dialog.
-        If (m_WorkWithMode = WorkWithMode.Select) Then
+        If (m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select) Then
             AddHandler CType(userControlDataGridavwWeldsAll.DataGrid, System.Windows.Forms.Control).DoubleClick, AddressOf Select_Click
         Else
             AddHandler userControlDataGridavwWeldsAll.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
@@ -190,7 +190,7 @@ Namespace SmartParts
 
             'Metto il titolo alla Form
             If parameterSeted Then
-                If m_WorkWithMode = WorkWithMode.Select Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     Me.Text = Deklarit.Resources.Resources.Select & "avwWeldsAll " & Deklarit.Resources.Resources.For & " " & strPutHeader.Substring(1)
                 Else
                     Me.Text = Deklarit.Resources.Resources.Workwith & "avwWeldsAll " & Deklarit.Resources.Resources.For & " " & strPutHeader.Substring(1)
@@ -212,7 +212,7 @@ Namespace SmartParts
             userControlDataGridavwWeldsAll.Fill()
             ' The WorkItem must match the mode, aWeldsSelectionListWorkItem for Select and
             ' avwWeldsAllWorkWithWorkItem otherwise. Any other type makes the cast throw.
-            If m_WorkWithMode = WorkWithMode.Select Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 CType(m_Controller.WorkItem, NetAdvantage.WorkItems.aWeldsSelectionListWorkItem).DataSet = userControlDataGridavwWeldsAll.DataView.Table.DataSet
             Else
                 CType(m_Controller.WorkItem, NetAdvantage.WorkItems.avwWeldsAllWorkWithWorkItem).DataSet = userControlDataGridavwWeldsAll.DataView.Table.DataSet

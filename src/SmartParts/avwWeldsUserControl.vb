@@ -111,7 +111,7 @@ Public Property Controller() As Controllers.aWeldsController
     ''' Description always mirrors Title.
     ''' </summary>
     Private Sub SetSmartPartInfoInformation()
-        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectForOpen Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             Me.smartPartInfo1.Title = String.Format("{0} aWelds ", Deklarit.Resources.Resources.Select)
         Else
             Me.smartPartInfo1.Title = String.Format("{0} aWelds ", Deklarit.Resources.Resources.Workwith)
@@ -127,7 +127,7 @@ Public Property Controller() As Controllers.aWeldsController
     Private Sub avwWeldsUserControl_Load(ByVal sender As Object, ByVal e As System.EventArgs)
         ' In SelectForOpen mode a double click anywhere on the grid selects the current row.
         ' Otherwise only DoubleClickRow is handled.
-        If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectForOpen Then
+        If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             AddHandler Me.userControlDataGridavwWelds.DataGrid.DoubleClick, AddressOf Me.Select_Click
         Else
             AddHandler Me.userControlDataGridavwWelds.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
@@ -174,7 +174,7 @@ Public Property Controller() As Controllers.aWeldsController
                 msgTitle = msgTitle & "," & m_FillByRow("blnIsActive").ToString & " "
             End If
             If parameterSeted Then
-                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectForOpen Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     ' msgTitle starts with a comma, so Substring(1) drops it. With spool 12 and
                     ' active True, msgTitle is ",12 ,True " and the title ends in "12 ,True ".
                     ' This is only reached when a FillByRow column supplied a value, so msgTitle
@@ -200,7 +200,7 @@ Public Property Controller() As Controllers.aWeldsController
             Me.userControlDataGridavwWelds.Fill()
             ' The work item's type must match the mode: the selection list work item in
             ' SelectForOpen, the work-with work item otherwise. A mismatch makes the CType fail.
-            If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectForOpen Then
+            If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 CType(Me.m_Controller.WorkItem, WorkItems.aWeldsSelectionListWorkItem).DataSet = Me.userControlDataGridavwWelds.DataView.Table.DataSet
             Else
                 CType(Me.m_Controller.WorkItem, WorkItems.avwWeldsWorkWithWorkItem).DataSet = Me.userControlDataGridavwWelds.DataView.Table.DataSet

@@ -97,7 +97,7 @@ Partial Public Class avwWorkHoursUserControl
     ''' Title and Description are kept equal, and ShowMessage uses Description as its caption.
     ''' </summary>
     Private Sub SetSmartPartInfoInformation()
-        If m_WorkWithMode = WorkWithMode.Select Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             smartPartInfo1.Title = _
                     String.Format("{0} aWorkHours ", Deklarit.Resources.Resources.Select)
         Else
@@ -111,7 +111,7 @@ Partial Public Class avwWorkHoursUserControl
 
         ' The double-click handler is chosen once, at Load. WorkWithMode must be set before the
         ' control loads, and changing it later does not swap handlers.
-        If Me.m_WorkWithMode = WorkWithMode.Select Then
+        If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             AddHandler Me.userControlDataGridavwWorkHours.DataGrid.DoubleClick, AddressOf Select_Click
         Else
             AddHandler Me.userControlDataGridavwWorkHours.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
@@ -157,7 +157,7 @@ Partial Public Class avwWorkHoursUserControl
             ' parameterSeted is only set after a "," has been added, so FilterText.Substring(1)
             ' always has a leading comma to drop; ",42 " becomes "42 ".
             If parameterSeted Then
-                If m_WorkWithMode = WorkWithMode.Select Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     Me.Text = Deklarit.Resources.Resources.Select & "avwWorkHours " & _
                                Deklarit.Resources.Resources.For & " " & FilterText.Substring(1)
                 Else
@@ -176,7 +176,7 @@ Partial Public Class avwWorkHoursUserControl
             ' The editor is integer-typed, so its value text parses as a Long job ID.
             userControlDataGridavwWorkHours.ParameterlngJobID = Long.Parse(Me.textlngJobID.Value.ToString, CultureInfo.CurrentCulture)
             userControlDataGridavwWorkHours.Fill()
-            If m_WorkWithMode = WorkWithMode.Select Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 ' The work item must be the type that matches the mode, or CType throws
                 ' InvalidCastException.
                 CType(m_Controller.WorkItem, NetAdvantage.WorkItems.aWorkHoursSelectionListWorkItem).DataSet = userControlDataGridavwWorkHours.DataView.Table.DataSet

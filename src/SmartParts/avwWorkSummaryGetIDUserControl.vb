@@ -102,7 +102,7 @@ Public Sub AddSelectedRowProviderService()
       End Property
 
       Private Sub SetSmartPartInfoInformation()
-         If m_WorkWithMode = WorkWithMode.Select Then
+         If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             smartPartInfo1.Title = String.Format("{0} aWorkSummary ", Deklarit.Resources.Resources.Select)
          Else
             smartPartInfo1.Title = String.Format("{0} aWorkSummary ", Deklarit.Resources.Resources.Workwith)
@@ -112,7 +112,7 @@ Public Sub AddSelectedRowProviderService()
       End Sub
 
     Private Sub avwWorkSummaryGetIDUserControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
-      If m_WorkWithMode = WorkWithMode.Select Then
+      If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
         ' In Select mode a double-click selects the current row and closes the form.
         AddHandler userControlDataGridavwWorkSummaryGetID.DataGrid.DoubleClick, AddressOf Me.Select_Click
       Else
@@ -174,7 +174,7 @@ Public Sub AddSelectedRowProviderService()
           parameters = parameters + "," + m_FillByRow("lngTypeID").ToString + " "
         End If
         If parameterSeted Then
-          If m_WorkWithMode = WorkWithMode.Select Then
+          If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             Me.Text = Deklarit.Resources.Resources.Select + _
                       "avwWorkSummaryGetID " + Deklarit.Resources.Resources.For + " " + parameters.Substring(1)
           Else
@@ -198,7 +198,7 @@ Public Sub AddSelectedRowProviderService()
         userControlDataGridavwWorkSummaryGetID.ParameterlngTypeID = Long.Parse(textlngTypeID.Value.ToString(), System.Globalization.CultureInfo.CurrentCulture)
 
         userControlDataGridavwWorkSummaryGetID.Fill()
-        If m_WorkWithMode = WorkWithMode.Select Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
           ' In Select mode the controller's WorkItem must be an aWorkSummarySelectionListWorkItem,
           ' and in other modes an avwWorkSummaryGetIDWorkWithWorkItem. Otherwise the cast throws.
           CType(m_Controller.WorkItem, NetAdvantage.WorkItems.aWorkSummarySelectionListWorkItem).DataSet = Me.userControlDataGridavwWorkSummaryGetID.DataView.Table.DataSet

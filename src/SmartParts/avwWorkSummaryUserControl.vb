@@ -146,7 +146,7 @@ Namespace SmartParts
         ''' Sets the SmartPartInfo title
         ''' </summary>
         Private Sub SetSmartPartInfoInformation()
-            If Me.m_WorkWithMode = WorkWithMode.SelectionList Then
+            If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 smartPartInfo1.Title = String.Format("{0} aWorkSummary ", Deklarit.Resources.Resources.Select)
             Else
                 smartPartInfo1.Title = String.Format("{0} aWorkSummary ", Deklarit.Resources.Resources.Workwith)
@@ -159,7 +159,7 @@ Namespace SmartParts
         ''' Sets the Forms parameters
         ''' </summary>
         Private Sub avwWorkSummaryUserControl_Load(ByVal sender As Object, ByVal e As System.EventArgs)
-            If Me.m_WorkWithMode = WorkWithMode.SelectionList Then
+            If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 ' In selection-list mode, a double-click anywhere on the grid selects the current
                 ' row and closes the dialog.
                 AddHandler Me.userControlDataGridavwWorkSummary.DataGrid.DoubleClick, AddressOf Me.Select_Click
@@ -209,7 +209,7 @@ Namespace SmartParts
                 End If
 
                 If parameterSeted = True Then
-                    If Me.m_WorkWithMode = WorkWithMode.SelectionList Then
+                    If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                         ' Substring(1) drops the leading comma. For job 42, fillbyText is ",42 "
                         ' and the title ends in "42 ". The text is not empty here, because
                         ' parameterSeted is set only in the block that appends to it.
@@ -238,7 +238,7 @@ Namespace SmartParts
                 ' caught below; any other exception goes on to the caller.
                 Me.userControlDataGridavwWorkSummary.ParameterlngJobID = Long.Parse(Me.textlngJobID.Value.ToString, CultureInfo.CurrentCulture)
                 Me.userControlDataGridavwWorkSummary.Fill()
-                If Me.m_WorkWithMode = WorkWithMode.SelectionList Then
+                If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     ' The WorkItem must be the selection-list type in this mode and the work-with
                     ' type otherwise, or the cast throws InvalidCastException. Either way it
                     ' receives the DataSet behind the grid's view.

@@ -80,14 +80,14 @@ Namespace SmartParts
 
         End Sub
 
-        Public WriteOnly Property WorkWithMode() As Deklarit.Practices.CompositeUI.WorkWithMode Implements Deklarit.Practices.CompositeUI.IWorkWith.WorkWithMode
+        Public WriteOnly Property WorkWithMode() As Deklarit.Practices.CompositeUI.WorkWithMode Implements Deklarit.Practices.CompositeUI.IFilteredView.WorkWithMode
             Set(ByVal Value As Deklarit.Practices.CompositeUI.WorkWithMode)
                 m_WorkWithMode = Value
                 Me.SetSmartPartInfoInformation()
             End Set
         End Property
 
-        Public WriteOnly Property FillMethod() As String Implements Deklarit.Practices.CompositeUI.IWorkWith.FillMethod
+        Public WriteOnly Property FillMethod() As String Implements Deklarit.Practices.CompositeUI.IFilteredView.FillMethod
             Set(ByVal Value As String)
                 m_FillByMethod = Value
             End Set
@@ -96,14 +96,14 @@ Namespace SmartParts
         ''' <summary>
         ''' Setting the row also refreshes the title, just as setting WorkWithMode does.
         ''' </summary>
-        Public WriteOnly Property FillByRow() As DataRow Implements Deklarit.Practices.CompositeUI.IWorkWith.FillByRow
+        Public WriteOnly Property FillByRow() As DataRow Implements Deklarit.Practices.CompositeUI.IFilteredView.FillByRow
             Set(ByVal Value As DataRow)
                 m_FillByRow = Value
                 SetSmartPartInfoInformation()
             End Set
         End Property
 
-        Public ReadOnly Property SelectedRow() As DataRow Implements Deklarit.Practices.CompositeUI.ISelectedRowProvider.SelectedRow
+        Public ReadOnly Property SelectedRow() As DataRow Implements Deklarit.Practices.CompositeUI.IFilteredView.SelectedRow
             Get
                 Return Me.m_RowSelected
             End Get
@@ -111,7 +111,7 @@ Namespace SmartParts
 
         Private Sub SetSmartPartInfoInformation()
             ' Any mode other than Selection is titled as work-with.
-            If (m_WorkWithMode = WorkWithMode.Selection) Then ' selection
+            If (m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select) Then ' selection
                 smartPartInfo1.Title = String.Format("{0} aEmployeeProcedures ", Deklarit.Resources.Resources.Select)
 
             Else 'WorkWith
@@ -122,7 +122,7 @@ Namespace SmartParts
         End Sub
 
         Private Sub avwc1EmployeeProceduresUserControl_Load(ByVal sender As Object, ByVal e As System.EventArgs)
-            Dim selectionMode As Boolean = (m_WorkWithMode = WorkWithMode.Selection)
+            Dim selectionMode As Boolean = (m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select)
 
             If (selectionMode) Then
                 ' Selection mode hooks DoubleClick on the whole grid rather than DoubleClickRow,
@@ -169,7 +169,7 @@ Namespace SmartParts
                 End If
 
                 If (Me.parameterSeted) Then
-                    If (m_WorkWithMode = WorkWithMode.Selection) Then ' selection
+                    If (m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select) Then ' selection
                         ' parameters holds ",value ", so Substring(1) drops the leading comma. For
                         ' example, lngID 42 gives ",42 " and then "42 ". This branch is only
                         ' reached when parameterSeted is True, so parameters is never empty here.
@@ -194,7 +194,7 @@ Namespace SmartParts
                 userControlDataGridavwc1EmployeeProcedures.ParameterlngID = System.Int64.Parse(textlngID.Value.ToString, System.Globalization.CultureInfo.CurrentCulture)
 
                 userControlDataGridavwc1EmployeeProcedures.Fill()
-                If (m_WorkWithMode = WorkWithMode.Selection) Then ' selection
+                If (m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select) Then ' selection
                     ' The cast depends on the mode. In selection mode the controller's WorkItem
                     ' must be an aEmployeeProceduresSelectionListWorkItem, otherwise an
                     ' avwc1EmployeeProceduresWorkWithWorkItem; any other type throws

@@ -117,7 +117,7 @@ Public Class avwcEmployeeProceduresUserControl
     End Property
 
     Private Sub SetSmartPartInfoInformation()
-        If (m_WorkWithMode = WorkWithMode.Selection) Then
+        If (m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select) Then
             smartPartInfo1.Title = String.Format("{0} aEmployeeProcedures ", Deklarit.Resources.Resources.[Select])
         Else
             smartPartInfo1.Title = String.Format("{0} aEmployeeProcedures ", Deklarit.Resources.Resources.Workwith)
@@ -128,7 +128,7 @@ Public Class avwcEmployeeProceduresUserControl
 	Private Sub avwcEmployeeProceduresUserControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
 		' The mode must be set before Load, because the double-click handler is chosen once here
 		' and not rewired.
-		If m_WorkWithMode = WorkWithMode.Selection Then
+		If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
 
 			AddHandler userControlDataGridavwcEmployeeProcedures.DataGrid.DoubleClick, AddressOf Select_Click
 		Else
@@ -179,7 +179,7 @@ Public Class avwcEmployeeProceduresUserControl
         ' parameterSeted is only set in this method, and always together with a legend entry, so
         ' strLegend is not empty here and Substring(1) has a character to drop.
         If parameterSeted Then
-            If m_WorkWithMode = WorkWithMode.Selection Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 Text = Deklarit.Resources.Resources.[Select] + "avwcEmployeeProcedures " + Deklarit.Resources.Resources.[For] + " " + strLegend.Substring(1)
             Else
                 Text = Deklarit.Resources.Resources.Workwith + "avwcEmployeeProcedures " + Deklarit.Resources.Resources.[For] + " " + strLegend.Substring(1)
@@ -197,7 +197,7 @@ Public Class avwcEmployeeProceduresUserControl
             userControlDataGridavwcEmployeeProcedures.ParameterintContactID = Int32.Parse(textintContactID.Value.ToString(), Globalization.CultureInfo.CurrentCulture)
             userControlDataGridavwcEmployeeProcedures.ParameterintProcedureID = Int32.Parse(textintProcedureID.Value.ToString(), Globalization.CultureInfo.CurrentCulture)
             userControlDataGridavwcEmployeeProcedures.Fill()
-			If m_WorkWithMode = WorkWithMode.Selection Then
+			If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 ' The work item's type must match the mode: a selection list work item in
                 ' Selection mode and a work-with work item otherwise, or this cast throws.
                 CType(Controller.WorkItem, NetAdvantage.WorkItems.aEmployeeProceduresSelectionListWorkItem).DataSet = userControlDataGridavwcEmployeeProcedures.DataView.Table.DataSet

@@ -79,7 +79,7 @@ Namespace SmartParts
         End Property
 
         Private Sub SetSmartPartInfoInformation()
-            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectList Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 smartPartInfo1.Title = String.Format("{0} xAttachment ", Deklarit.Resources.Resources.Select)
             Else
                 smartPartInfo1.Title = String.Format("{0} xAttachment ", Deklarit.Resources.Resources.Workwith)
@@ -91,7 +91,7 @@ Namespace SmartParts
         Private Sub sAttachmentUserControl_Load(ByVal sender As Object, ByVal e As EventArgs)
             ' WorkWithMode must be set before Load, because the double-click handler is picked
             ' here once and never swapped.
-            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectList Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 AddHandler userControlDataGridsAttachment.DataGrid.DoubleClick, AddressOf Select_Click
             Else
                 AddHandler userControlDataGridsAttachment.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
@@ -131,7 +131,7 @@ Namespace SmartParts
                     strParameters &= "," & m_FillByRow("intForeignID").ToString() & " "
                 End If
                 If parameterSeted Then
-                    If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectList Then
+                    If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                         Me.Text = Deklarit.Resources.Resources.Select & "sAttachment " & Deklarit.Resources.Resources.For & " " & strParameters.Substring(1)
                     Else
                         Me.Text = Deklarit.Resources.Resources.Workwith & "sAttachment " & Deklarit.Resources.Resources.For & " " & strParameters.Substring(1)
@@ -151,7 +151,7 @@ Namespace SmartParts
                 ' so a first fill always has a number to parse.
                 Me.userControlDataGridsAttachment.ParameterintForeignID = Integer.Parse((Me.textintForeignID.Value).ToString, CultureInfo.CurrentCulture)
                 userControlDataGridsAttachment.Fill()
-                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectList Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     ' The cast depends on the mode. In SelectList mode the work item must be an
                     ' xAttachmentSelectionListWorkItem, and otherwise an
                     ' sAttachmentWorkWithWorkItem, or this throws InvalidCastException.

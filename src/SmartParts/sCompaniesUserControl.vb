@@ -129,7 +129,7 @@ Public Property Controller() As Controllers.xCompaniesController
 #Region "Private properties"
 
     Private Sub SetSmartPartInfoInformation()
-        If m_WorkWithMode = WorkWithMode.Select Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             smartPartInfo1.Title = String.Format("{0} xCompanies ", Deklarit.Resources.Resources.Select)
         Else
             smartPartInfo1.Title = String.Format("{0} xCompanies ", Deklarit.Resources.Resources.Workwith)
@@ -146,7 +146,7 @@ Public Property Controller() As Controllers.xCompaniesController
     ''' handler does nothing.
     ''' </summary>
     Private Sub sCompaniesUserControl_Load(ByVal sender As Object, ByVal e As System.EventArgs)
-        If m_WorkWithMode = WorkWithMode.Select Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             AddHandler userControlDataGridsCompanies.DataGrid.DoubleClick, AddressOf Select_Click
         Else
             AddHandler userControlDataGridsCompanies.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
@@ -202,7 +202,7 @@ Public Property Controller() As Controllers.xCompaniesController
             ' parameterSeted is set only together with an append above, so the string is never
             ' empty at Substring(1).
             If Me.parameterSeted Then
-                If Me.m_WorkWithMode = WorkWithMode.Select Then
+                If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     Me.Text = Deklarit.Resources.Resources.Select + "sCompanies " + Deklarit.Resources.Resources.For + " " + oFillBydescription.Substring(1)
                 Else
                     Me.Text = Deklarit.Resources.Resources.Workwith + "sCompanies " + Deklarit.Resources.Resources.For + " " + oFillBydescription.Substring(1)
@@ -228,7 +228,7 @@ Public Property Controller() As Controllers.xCompaniesController
             Me.userControlDataGridsCompanies.ParameterstrCode = Me.textstrCode.Text
             Me.userControlDataGridsCompanies.ParameterstrName = Me.textstrName.Text
             Me.userControlDataGridsCompanies.Fill()
-            If Me.m_WorkWithMode = WorkWithMode.Select Then
+            If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 CType(Me.m_Controller.WorkItem, NetAdvantage.WorkItems.xCompaniesSelectionListWorkItem).DataSet = Me.userControlDataGridsCompanies.DataView.Table.DataSet
             Else
                 CType(Me.m_Controller.WorkItem, NetAdvantage.WorkItems.sCompaniesWorkWithWorkItem).DataSet = Me.userControlDataGridsCompanies.DataView.Table.DataSet

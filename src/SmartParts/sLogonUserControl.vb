@@ -105,7 +105,7 @@ Namespace SmartParts
 
         Private Sub SetSmartPartInfoInformation()
 
-            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Selection Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 smartPartInfo1.Title = String.Format("{0} xUsers ", Deklarit.Resources.Resources.Select)
             Else
                 smartPartInfo1.Title = String.Format("{0} xUsers ", Deklarit.Resources.Resources.Workwith)
@@ -116,7 +116,7 @@ Namespace SmartParts
         Private Sub sLogonUserControl_Load(ByVal sender As Object, ByVal e As EventArgs)
             ' In selection mode a double-click selects the row and closes the dialog. Otherwise
             ' the DoubleClickRow handler does nothing.
-            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Selection Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 AddHandler userControlDataGridsLogon.DataGrid.DoubleClick, AddressOf Select_Click
             Else
                 AddHandler userControlDataGridsLogon.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
@@ -178,7 +178,7 @@ Namespace SmartParts
                 End If
 
                 If parameterSeted Then
-                    If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Selection Then
+                    If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                         ' Substring(1) drops the leading comma that each appended value starts
                         ' with. For example, strName "ann" and blnIsActive True build ",ann ,True
                         ' ", which becomes "ann ,True ". parameterSeted guarantees at least one
@@ -207,7 +207,7 @@ Namespace SmartParts
 
                 ' The WorkItem must be the type that matches the mode. A mismatch raises
                 ' InvalidCastException, which the Catch below does not handle.
-                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Selection Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     CType(m_Controller.WorkItem, NetAdvantage.WorkItems.xUsersSelectionListWorkItem).DataSet = userControlDataGridsLogon.DataView.Table.DataSet
                 Else
                     CType(m_Controller.WorkItem, NetAdvantage.WorkItems.sLogonWorkWithWorkItem).DataSet = userControlDataGridsLogon.DataView.Table.DataSet

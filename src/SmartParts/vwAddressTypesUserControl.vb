@@ -130,7 +130,7 @@ Public Class vwAddressTypesUserControl
     End Property
 
     Private Sub SetSmartPartInfoInformation()
-        If m_WorkWithMode = WorkWithMode.Select Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             smartPartInfo1.Title = String.Format("{0} xAddressTypes ", Resources.Select)
         Else
             smartPartInfo1.Title = String.Format("{0} xAddressTypes ", Resources.Workwith)
@@ -143,7 +143,7 @@ Public Class vwAddressTypesUserControl
 
         ' Handlers are attached at Load, so WorkWithMode must be set before the control loads. In
         ' select mode a double-click on the grid selects the current row.
-        Dim TheModeIsSelect As Boolean = m_WorkWithMode = WorkWithMode.Select
+        Dim TheModeIsSelect As Boolean = m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select
         If TheModeIsSelect Then
             AddHandler userControlDataGridvwAddressTypes.DataGrid.DoubleClick, AddressOf Select_Click
 
@@ -201,7 +201,7 @@ Public Class vwAddressTypesUserControl
             ' parameterSeted is set only in the same branches that append to parameters, so
             ' Substring(1) always has a leading comma to drop.
             If parameterSeted Then
-                If Me.m_WorkWithMode = WorkWithMode.Select Then
+                If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     Me.Text = Resources.Select & "vwAddressTypes " & Resources.For & " " & parameters.Substring(1)
                 Else
                     Me.Text = Resources.Workwith & "vwAddressTypes " & Resources.For & " " & parameters.Substring(1)
@@ -226,7 +226,7 @@ Public Class vwAddressTypesUserControl
             userControlDataGridvwAddressTypes.ParameterstrAddressType = Me.textstrAddressType.Text
             userControlDataGridvwAddressTypes.ParameterblnIsActive = Me.checkblnIsActive.Checked
             userControlDataGridvwAddressTypes.Fill()
-            If m_WorkWithMode = WorkWithMode.Select Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 CType(m_Controller.WorkItem, xAddressTypesSelectionListWorkItem).DataSet = userControlDataGridvwAddressTypes.DataView.Table.DataSet
             Else
                 CType(m_Controller.WorkItem, vwAddressTypesWorkWithWorkItem).DataSet = userControlDataGridvwAddressTypes.DataView.Table.DataSet

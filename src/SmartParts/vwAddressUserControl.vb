@@ -109,7 +109,7 @@ Namespace SmartParts
 
         Private Sub SetSmartPartInfoInformation()
             'Actualiza la barra de titulo y la descripcion del Smartpart
-            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectFromUserControl Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 smartPartInfo1.Title = String.Format("{0} xAddresses ", Resources.Select)
             Else
                 smartPartInfo1.Title = String.Format("{0} xAddresses ", Resources.Workwith)
@@ -124,7 +124,7 @@ Namespace SmartParts
         ''' </summary>
         Private Sub vwAddressUserControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
             'Register Events
-            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectFromUserControl Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 AddHandler userControlDataGridvwAddress.DataGrid.DoubleClick, AddressOf Me.Select_Click
             Else
                 AddHandler userControlDataGridvwAddress.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow
@@ -168,7 +168,7 @@ Namespace SmartParts
                     strFilterChaining += "," + m_FillByRow("intCompanyID").ToString() + " "
                 End If
                 If parameterSeted Then
-                    If (m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectFromUserControl) Then
+                    If (m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select) Then
                         Me.Text = Resources.Select + "vwAddress " + Resources.For + " " + strFilterChaining.Substring(1)
                     Else
                         Me.Text = Resources.Workwith + "vwAddress " + Resources.For + " " + strFilterChaining.Substring(1)
@@ -185,7 +185,7 @@ Namespace SmartParts
             Try
                 userControlDataGridvwAddress.ParameterintCompanyID = Int32.Parse(textintCompanyID.Value.ToString(), System.Globalization.CultureInfo.CurrentCulture)
                 userControlDataGridvwAddress.Fill()
-                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectFromUserControl Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     ' The controller's WorkItem must be the work item type that matches the mode.
                     ' A mismatch throws InvalidCastException, which this Catch does not handle.
                     CType(m_Controller.WorkItem, WorkItems.xAddressesSelectionListWorkItem).DataSet = userControlDataGridvwAddress.DataView.Table.DataSet

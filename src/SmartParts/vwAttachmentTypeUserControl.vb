@@ -154,7 +154,7 @@ Partial Public Class vwAttachmentTypeUserControl
   End Property
 
   Private Sub SetSmartPartInfoInformation()
-    If m_WorkWithMode = WorkWithMode.Select Then
+    If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
       Me.smartPartInfo1.Title = String.Format("{0} xAttachmentType ", Deklarit.Resources.Resources.Select)
     Else
       Me.smartPartInfo1.Title = String.Format("{0} xAttachmentType ", Deklarit.Resources.Resources.Workwith)
@@ -169,7 +169,7 @@ Partial Public Class vwAttachmentTypeUserControl
     ' The double-click handler is chosen once, at Load, so WorkWithMode must be set before the
     ' control loads. In Select mode, a double-click anywhere on the grid selects the current row
     ' and closes the parent form.
-    If m_WorkWithMode = WorkWithMode.Select Then
+    If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
       AddHandler Me.userControlDataGridvwAttachmentType.DataGrid.DoubleClick, AddressOf Select_Click
     Else
       AddHandler Me.userControlDataGridvwAttachmentType.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
@@ -216,7 +216,7 @@ Partial Public Class vwAttachmentTypeUserControl
                 strParameter &= "," & Me.m_FillByRow("blnIsActive").ToString & " "
             End If
             If Me.parameterSeted Then
-                If m_WorkWithMode = WorkWithMode.Select Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     Me.Text = Resources.Select & "vwAttachmentType " & Resources.For & " " & strParameter.Substring(1)
                 Else
                     Me.Text = Resources.Workwith & "vwAttachmentType " & Resources.For & " " & strParameter.Substring(1)
@@ -244,7 +244,7 @@ Partial Public Class vwAttachmentTypeUserControl
             ' The WorkItem's type must match the mode: xAttachmentTypeSelectionListWorkItem for
             ' Select and vwAttachmentTypeWorkWithWorkItem otherwise. A mismatch fails the cast
             ' with an InvalidCastException, and the Catch below does not handle it.
-            If m_WorkWithMode = WorkWithMode.Select Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 CType(Me.m_Controller.WorkItem, xAttachmentTypeSelectionListWorkItem).DataSet = Me.userControlDataGridvwAttachmentType.DataView.Table.DataSet
 
             Else

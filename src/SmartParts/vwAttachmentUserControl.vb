@@ -98,7 +98,7 @@ Partial Public Class vwAttachmentUserControl
     End Property
     Private Sub SetSmartPartInfoInformation()
         ' Every mode other than Select gets the Work With title.
-        If m_WorkWithMode = WorkWithMode.Select Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             smartPartInfo1.Title = String.Format("{0} xAttachment ", Deklarit.Resources.Resources.Select)
         Else
             smartPartInfo1.Title = String.Format("{0} xAttachment ", Deklarit.Resources.Resources.Workwith)
@@ -108,7 +108,7 @@ Partial Public Class vwAttachmentUserControl
 
     Private Sub vwAttachmentUserControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' If Launch case is Select than Add DoubleClick Event in order to select current row
-        If m_WorkWithMode = WorkWithMode.Select Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             AddHandler userControlDataGridvwAttachment.DataGrid.DoubleClick, AddressOf Me.Select_Click
         Else
             AddHandler userControlDataGridvwAttachment.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow
@@ -149,7 +149,7 @@ Partial Public Class vwAttachmentUserControl
                 params += "," & m_FillByRow("intAttachmentID").ToString & " "
             End If
             If parameterSeted Then
-                If m_WorkWithMode = WorkWithMode.Select Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     Me.Text = Deklarit.Resources.Resources.Select & "vwAttachment " & Deklarit.Resources.Resources.For & " " & params.Substring(1)
                 Else
                     Me.Text = Deklarit.Resources.Resources.Workwith & "vwAttachment " & Deklarit.Resources.Resources.For & " " & params.Substring(1)
@@ -168,7 +168,7 @@ Partial Public Class vwAttachmentUserControl
             ' any other exceptions propagate to the caller.
             userControlDataGridvwAttachment.ParameterintAttachmentID = Int32.Parse(textintAttachmentID.Value.ToString, Globalization.CultureInfo.CurrentCulture)
             userControlDataGridvwAttachment.Fill()
-            If m_WorkWithMode = WorkWithMode.Select Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 ' The WorkItem cast depends on the mode. Select mode expects an
                 ' xAttachmentSelectionListWorkItem and every other mode a
                 ' vwAttachmentWorkWithWorkItem. A mismatch raises an InvalidCastException, which
@@ -228,7 +228,7 @@ Partial Public Class vwAttachmentUserControl
     Public Sub RefreshGrid(ByVal sender As Object, ByVal args As Deklarit.Practices.CompositeUI.ComponentEventArgs)
         FillData()
     End Sub
-    <LocalCommandHandler(DeKlarit.Win.Helper.CommandNames.FillAll)> _
+    <LocalCommandHandler("FillAll")> _
     Public Sub FillAll(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' Commands are ignored unless this work item is the active one.
         If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
@@ -240,13 +240,13 @@ Partial Public Class vwAttachmentUserControl
             userControlDataGridvwAttachment.DataGrid.FillByPage = saveFillByPage
         End If
     End Sub
-    <LocalCommandHandler(DeKlarit.Win.Helper.CommandNames.Refresh)> _
+    <LocalCommandHandler("Refresh")> _
     Public Sub RefreshHandler(ByVal sender As Object, ByVal e As System.EventArgs)
         If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
             FillData()
         End If
     End Sub
-    <LocalCommandHandlerAttribute(DeKlarit.Win.Helper.CommandNames.ExportExcel)> _
+    <LocalCommandHandlerAttribute("ExportExcel")> _
     Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
         If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
             Dim fd As New SaveFileDialog
@@ -261,7 +261,7 @@ Partial Public Class vwAttachmentUserControl
         End If
     End Sub
 
-    <LocalCommandHandler(DeKlarit.Win.Helper.CommandNames.Print)> _
+    <LocalCommandHandler("Print")> _
     Public Sub PrintHandler(ByVal sender As Object, ByVal e As System.EventArgs)
         ' The preview is wired to the grid print document only on the first print, and later calls
         ' reuse it. This setup runs even when the work item is inactive; only showing the dialog
@@ -279,7 +279,7 @@ Partial Public Class vwAttachmentUserControl
         End If
     End Sub
 
-    <LocalCommandHandlerAttribute(DeKlarit.Win.Helper.CommandNames.Select)> _
+    <LocalCommandHandlerAttribute("Select")> _
     Public Sub SelectHandler(ByVal sender As Object, ByVal e As System.EventArgs)
         If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
             ' SelectedRow is captured before the dialog result is set, so the caller can read it

@@ -98,7 +98,7 @@ Partial Public Class vwConfigurationsUserControl
     End Property
 
     Private Sub SetSmartPartInfoInformation()
-        If m_WorkWithMode = WorkWithMode.Select Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             smartPartInfo1.Title = String.Format("{0} xConfigurations ", Deklarit.Resources.Resources.Select)
         Else
             smartPartInfo1.Title = String.Format("{0} xConfigurations ", Deklarit.Resources.Resources.Workwith)
@@ -110,7 +110,7 @@ Partial Public Class vwConfigurationsUserControl
     Private Sub vwConfigurationsUserControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' In Select mode a double-click picks the current row. The handler is attached once, when
         ' the control loads, so WorkWithMode must be set before Load.
-        If m_WorkWithMode = WorkWithMode.Select Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             AddHandler userControlDataGridvwConfigurations.DataGrid.DoubleClick, AddressOf Select_Click
         End If
 
@@ -164,7 +164,7 @@ Partial Public Class vwConfigurationsUserControl
 
             ' Substring(1) drops the leading comma of the first value.
             If parameterSeted Then
-                If m_WorkWithMode = WorkWithMode.Select Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     Text = Deklarit.Resources.Resources.Select & "vwConfigurations " & Deklarit.Resources.Resources.For & " " & s.Substring(1)
                 Else
                     Text = Deklarit.Resources.Resources.Workwith & "vwConfigurations " & Deklarit.Resources.Resources.For & " " & s.Substring(1)
@@ -187,7 +187,7 @@ Partial Public Class vwConfigurationsUserControl
             userControlDataGridvwConfigurations.Fill()
 
             ' The WorkItem is cast to a different type for each mode, so it must match WorkWithMode.
-            If m_WorkWithMode = WorkWithMode.Select Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 CType(m_Controller.WorkItem, xConfigurationsSelectionListWorkItem).DataSet = userControlDataGridvwConfigurations.DataView.Table.DataSet
             Else
                 CType(m_Controller.WorkItem, vwConfigurationsWorkWithWorkItem).DataSet = userControlDataGridvwConfigurations.DataView.Table.DataSet

@@ -134,7 +134,7 @@ Namespace SmartParts
     Private Sub SetSmartPartInfoInformation()
         ' Set information about this SmartPart
 
-        If m_WorkWithMode = WorkWithMode.Select Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             smartPartInfo1.Title = String.Format("{0} xDefaults ", Deklarit.Resources.Resources.Select)
         Else
             smartPartInfo1.Title = String.Format("{0} xDefaults ", Deklarit.Resources.Resources.Workwith)
@@ -152,7 +152,7 @@ Namespace SmartParts
     ''' when FillByRow supplied a key; otherwise it stays empty until Refresh or FillAll.
     ''' </summary>
     Private Sub vwDefaultsUserControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If m_WorkWithMode = WorkWithMode.Select Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             AddHandler Me.userControlDataGridvwDefaults.DataGrid.DoubleClick, AddressOf Select_Click
         Else
             AddHandler Me.userControlDataGridvwDefaults.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
@@ -195,7 +195,7 @@ Namespace SmartParts
             ' parameterSeted is set only in the block above, so filter is non-empty here and
             ' Substring(1) is in range.
             If parameterSeted Then
-                If m_WorkWithMode = WorkWithMode.Select Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     Text = Deklarit.Resources.Resources.Select & "vwDefaults " & Deklarit.Resources.Resources.For & " " & filter.Substring(1)
                 Else
                     Text = Deklarit.Resources.Resources.Workwith & "vwDefaults " & Deklarit.Resources.Resources.For & " " & filter.Substring(1)
@@ -222,7 +222,7 @@ Namespace SmartParts
             userControlDataGridvwDefaults.ParameterstrKey = Me.textstrKey.Text
             Me.userControlDataGridvwDefaults.Fill()
             ''If the component is inside a WorkItem that registers  ValtatiaGeneric.vwDefaultsDataSet in its services collection then set it in case another component request it (Loose Coupling)
-            If m_WorkWithMode = WorkWithMode.Select Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 DirectCast(m_Controller.WorkItem, xDefaultsSelectionListWorkItem).DataSet = Me.userControlDataGridvwDefaults.DataView.Table.DataSet
             Else
                 DirectCast(m_Controller.WorkItem, vwDefaultsWorkWithWorkItem).DataSet = Me.userControlDataGridvwDefaults.DataView.Table.DataSet

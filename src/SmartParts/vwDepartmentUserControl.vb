@@ -134,7 +134,7 @@ Namespace SmartParts
         End Property
 
         Private Sub SetSmartPartInfoInformation()
-            If m_WorkWithMode = WorkWithMode.Select Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 smartPartInfo1.Title = String.Format("{0} xDepartment ", Resources.Select)
             Else
                 smartPartInfo1.Title = String.Format("{0} xDepartment ", Resources.Workwith)
@@ -147,7 +147,7 @@ Namespace SmartParts
         ''' be set before Load; changing it afterwards does not rewire the grid.
         ''' </summary>
         Private Sub vwDepartmentUserControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
-            If m_WorkWithMode = WorkWithMode.Select Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 AddHandler userControlDataGridvwDepartment.DataGrid.DoubleClick, AddressOf Select_Click
             Else
                 AddHandler Me.userControlDataGridvwDepartment.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow
@@ -214,7 +214,7 @@ Namespace SmartParts
                 ' parameterSeted is set only next to an append above, so when it is True the
                 ' string starts with a comma for Substring(1) to drop.
                 If parameterSeted Then
-                    If m_WorkWithMode = WorkWithMode.Select Then
+                    If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                         Me.Text = Resources.Select & "vwDepartment " & Resources.For & " " & GeneratedControlData.Substring(1)
                     Else
                         Me.Text = Resources.Workwith & "vwDepartment " & Resources.For & " " & GeneratedControlData.Substring(1)
@@ -242,7 +242,7 @@ Namespace SmartParts
                 userControlDataGridvwDepartment.Fill()
                 ' The WorkItem must be the type that matches the mode, or DirectCast throws
                 ' InvalidCastException, which the Catch below does not handle.
-                If m_WorkWithMode = WorkWithMode.Select Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     DirectCast(m_Controller.WorkItem, xDepartmentSelectionListWorkItem).DataSet = userControlDataGridvwDepartment.DataView.Table.DataSet
                 Else
                     DirectCast(m_Controller.WorkItem, vwDepartmentWorkWithWorkItem).DataSet = userControlDataGridvwDepartment.DataView.Table.DataSet

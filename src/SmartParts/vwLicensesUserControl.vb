@@ -106,7 +106,7 @@ Partial Public Class vwLicensesUserControl
 
     Private Sub SetSmartPartInfoInformation()
 
-        If m_WorkWithMode = WorkWithMode.SelectMode Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             smartPartInfo1.Title = String.Format("{0} xLicenses ", Deklarit.Resources.Resources.Select)
         Else
             smartPartInfo1.Title = String.Format("{0} xLicenses ", Deklarit.Resources.Resources.Workwith)
@@ -124,7 +124,7 @@ Partial Public Class vwLicensesUserControl
         ' The mode is read here, once, to choose the double-click wiring. WorkWithMode and
         ' FillByRow must therefore be set before Load, because setting them later does not rewire
         ' handlers or re-run LoadDefault.
-        If m_WorkWithMode = WorkWithMode.SelectMode Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             AddHandler CType(userControlDataGridvwLicenses.DataGrid, System.Windows.Forms.Control).DoubleClick, AddressOf Me.Select_Click
         Else
             'in work mode when you do double click in a row it goes to edit mode.
@@ -195,7 +195,7 @@ Partial Public Class vwLicensesUserControl
             End If
 
             If parameterSeted Then
-                If m_WorkWithMode = WorkWithMode.SelectMode Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     ' Substring(1) drops the leading comma that each preset adds. For example, key
                     ' "A" and value "B" build ",A ,B ", which becomes "A ,B ". The title is only
                     ' built when parameterSeted is true, so at least one segment exists.
@@ -231,7 +231,7 @@ Partial Public Class vwLicensesUserControl
             userControlDataGridvwLicenses.ParameterstrValue = Me.textstrValue.Text
             userControlDataGridvwLicenses.Fill()
 
-            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.SelectMode Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 ' The cast depends on the mode. In select mode the controller's work item must be
                 ' an xLicensesSelectionListWorkItem, otherwise an InvalidCastException is thrown,
                 ' and it is not caught below.

@@ -85,7 +85,7 @@ Namespace SmartParts
 
         Private Sub SetSmartPartInfoInformation()
 
-            If (m_WorkWithMode = WorkWithMode.Select) Then
+            If (m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select) Then
                 smartPartInfo1.Title = String.Format("{0} xPostcodes ", Resources.Select)
             Else
                 smartPartInfo1.Title = String.Format("{0} xPostcodes ", Resources.Workwith)
@@ -100,7 +100,7 @@ Namespace SmartParts
 
             ' Handlers are chosen once, at Load, so WorkWithMode must be set before the control
             ' loads. In Select mode a double click anywhere on the grid picks the current row.
-            If (m_WorkWithMode = WorkWithMode.Select) Then
+            If (m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select) Then
                 AddHandler userControlDataGridvwPostcodes.DataGrid.DoubleClick, AddressOf Select_Click
             Else
                 AddHandler userControlDataGridvwPostcodes.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
@@ -145,7 +145,7 @@ Namespace SmartParts
 
                 End If
                 If (parameterSeted) Then
-                    If (m_WorkWithMode = WorkWithMode.Select) Then
+                    If (m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select) Then
                         Me.Text = Resources.Select + "vwPostcodes " + Resources.For + " " + selectText.Substring(1)
                     Else
                         Me.Text = Resources.Workwith + "vwPostcodes " + Resources.For + " " + selectText.Substring(1)
@@ -166,7 +166,7 @@ Namespace SmartParts
                 ' empty string when no FillByRow was given.
                 Me.userControlDataGridvwPostcodes.ParameterstrPostcodeNumber = Me.textstrPostcodeNumber.Text
                 Me.userControlDataGridvwPostcodes.Fill()
-                If (m_WorkWithMode = WorkWithMode.Select) Then
+                If (m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select) Then
                     ' The WorkItem is cast according to the mode. Select mode needs an
                     ' xPostcodesSelectionListWorkItem and any other mode needs a
                     ' vwPostcodesWorkWithWorkItem, or the cast throws.
@@ -226,7 +226,7 @@ Namespace SmartParts
         ''' <summary>
         ''' Reloads with the current filter whenever the host asks this view to refresh.
         ''' </summary>
-        Public Sub RefreshGrid(ByVal sender As Object, ByVal args As ComponentEventArgs) Implements Deklarit.Practices.CompositeUI.IFilteredView.RefreshGrid
+        Public Sub RefreshGrid(ByVal sender As Object, ByVal args As ComponentEventArgs)
             Me.FillData()
         End Sub
 #End Region

@@ -129,7 +129,7 @@ Namespace SmartParts
         Private Sub SetSmartPartInfoInformation()
             ' Find mode is titled as a selection, every other mode as a work-with screen.
             ' Description copies the title and is also used as the message box caption.
-            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Find Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 sSPInfo1.Title = String.Format("{0} xPrivileges ", Deklarit.Resources.Resources.Select)
             Else
                 sSPInfo1.Title = String.Format("{0} xPrivileges ", Deklarit.Resources.Resources.Workwith)
@@ -143,7 +143,7 @@ Namespace SmartParts
         Private Sub vwPrivilegesUserControl_Load(ByVal sender As Object, ByVal e As EventArgs)
             ' In Find mode any double click on the grid control, not just on a row, selects the
             ' current row and closes the dialog.
-            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Find Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 AddHandler CType(userControlDataGridvwPrivileges.DataGrid, Control).DoubleClick, AddressOf Select_Click
             Else
                 AddHandler userControlDataGridvwPrivileges.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
@@ -192,7 +192,7 @@ Namespace SmartParts
                     nameAndcode += "," & m_FillByRow("strDescription").ToString & " "
                 End If
                 If parameterSeted Then
-                    If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Find Then
+                    If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                         Me.Text = Deklarit.Resources.Resources.Select & "vwPrivileges " & Deklarit.Resources.Resources.For & " " & nameAndcode.Substring(1)
                     Else
                         Me.Text = Deklarit.Resources.Resources.Workwith & "vwPrivileges " & Deklarit.Resources.Resources.For & " " & nameAndcode.Substring(1)
@@ -218,7 +218,7 @@ Namespace SmartParts
                 ' what the user typed, and is empty by default.
                 Me.userControlDataGridvwPrivileges.ParameterstrDescription = Me.textstrDescription.Text
                 userControlDataGridvwPrivileges.Fill()
-                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Find Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     ' The work item type depends on the mode: Find needs
                     ' xPrivilegesSelectionListWorkItem, any other mode needs
                     ' vwPrivilegesWorkWithWorkItem, or the cast throws.

@@ -101,7 +101,7 @@ Namespace SmartParts
 
 #Region "Form Event Handlers"
         Private Sub SetSmartPartInfoInformation()
-            If m_WorkWithMode = WorkWithMode.Select Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 Me.smartPartInfo1.Title = String.Format("{0} xSalutation ", Deklarit.Resources.Resources.Select)
             Else
                 Me.smartPartInfo1.Title = String.Format("{0} xSalutation ", Deklarit.Resources.Resources.Workwith)
@@ -112,7 +112,7 @@ Namespace SmartParts
         Private Sub vwSaluteUserControl_Load(ByVal sender As Object, ByVal e As System.EventArgs)
             ' In Select mode a double-click anywhere on the grid selects the current row. The
             ' handler is chosen once, at load, from the mode set at that time.
-            If m_WorkWithMode = WorkWithMode.Select Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 AddHandler Me.userControlDataGridvwSalute.DataGrid.DoubleClick, AddressOf Me.Select_Click
             Else
                 AddHandler Me.userControlDataGridvwSalute.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow
@@ -158,7 +158,7 @@ Namespace SmartParts
                 End If
 
                 If parameterSeted Then
-                    If m_WorkWithMode = WorkWithMode.Select Then
+                    If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                         ' FillByFields starts with a comma, which Substring(1) drops: a passed
                         ' value of "Mr" builds ",Mr " and the title ends in "Mr ". It is only
                         ' non-empty here because parameterSeted is set in the same branch that
@@ -181,7 +181,7 @@ Namespace SmartParts
                 ' to it narrows the next Refresh or FillAll.
                 Me.userControlDataGridvwSalute.ParameterstrSalute = Me.textstrSalute.Text
                 Me.userControlDataGridvwSalute.Fill()
-                If m_WorkWithMode = WorkWithMode.Select Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     ' The WorkItem cast must match the mode. In Select mode the controller's
                     ' WorkItem has to be an xSalutationSelectionListWorkItem, otherwise the cast
                     ' throws InvalidCastException.

@@ -113,7 +113,7 @@ Public Class vwStatesUserControl
     End Property
 
     Private Sub SetSmartPartInfoInformation()
-        If m_WorkWithMode = WorkWithMode.Selection Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             ' For example, this produces "<Select> xStates ", with a trailing space.
             smartPartInfo1.Title = String.Format( _
             "{0} xStates ", _
@@ -136,7 +136,7 @@ Public Class vwStatesUserControl
 
         ' In Selection mode, any double-click on the grid selects the current row and closes the
         ' dialog.
-        If m_WorkWithMode = WorkWithMode.Selection Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             AddHandler CType(userControlDataGridvwStates.DataGrid, Control).DoubleClick, AddressOf Me.Select_Click
         Else
             AddHandler userControlDataGridvwStates.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
@@ -187,7 +187,7 @@ Public Class vwStatesUserControl
             End If
 
             If parameterSeted Then
-                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Selection Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     Text = Deklarit.Resources.Resources.Select + "vwStates " + _
                     Deklarit.Resources.Resources.For + " " + textToShow.Substring(1)
                 Else
@@ -212,7 +212,7 @@ Public Class vwStatesUserControl
 
             ' The work item's concrete type must match the mode. A mismatch throws
             ' InvalidCastException, which the Catch below does not handle.
-            If m_WorkWithMode = WorkWithMode.Selection Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 CType(m_Controller.WorkItem, WorkItems.xStatesSelectionListWorkItem).DataSet = _
                 userControlDataGridvwStates.DataView.Table.DataSet
             Else

@@ -115,7 +115,7 @@ Namespace SmartParts
         ''' caption.
         ''' </summary>
         Private Sub SetSmartPartInfoInformation()
-            If (m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Selection) Then
+            If (m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select) Then
                 Me.smartPartInfo1.Title = String.Format("{0} xStatus ", Deklarit.Resources.Resources.Select)
             Else
                 Me.smartPartInfo1.Title = String.Format("{0} xStatus ", Deklarit.Resources.Resources.Workwith)
@@ -132,7 +132,7 @@ Namespace SmartParts
         ''' </summary>
         Private Sub vwStatusUserControl_Load(ByVal sender As Object, ByVal e As System.EventArgs)
 
-            If (m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Selection) Then
+            If (m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select) Then
                 ' This fires for any double-click on the grid, not only on a row, and selects the
                 ' current row.
                 AddHandler Me.userControlDataGridvwStatus.DataGrid.DoubleClick, AddressOf Select_Click
@@ -181,7 +181,7 @@ Namespace SmartParts
                 End If
 
                 If (parameterSeted = True) Then
-                    If (m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Selection) Then
+                    If (m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select) Then
                         Me.Text = Deklarit.Resources.Resources.Select & "vwStatus " & Deklarit.Resources.Resources.For & " " & (Sb.ToString.Substring(1))
                     Else
                         Me.Text = Deklarit.Resources.Resources.Workwith & "vwStatus " & Deklarit.Resources.Resources.For & " " & (Sb.ToString.Substring(1))
@@ -207,7 +207,7 @@ Namespace SmartParts
                 ' The WorkItem cast must match the mode. Selection expects
                 ' xStatusSelectionListWorkItem, and any other mode expects
                 ' vwStatusWorkWithWorkItem; a mismatch throws InvalidCastException.
-                If (m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Selection) Then
+                If (m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select) Then
                     DirectCast(Me.m_Controller.WorkItem, WorkItems.xStatusSelectionListWorkItem).DataSet = Me.userControlDataGridvwStatus.DataView.Table.DataSet
                 Else
                     DirectCast(Me.m_Controller.WorkItem, WorkItems.vwStatusWorkWithWorkItem).DataSet = Me.userControlDataGridvwStatus.DataView.Table.DataSet

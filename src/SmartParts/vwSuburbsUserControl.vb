@@ -138,7 +138,7 @@ Namespace SmartParts
         Private Sub SetSmartPartInfoInformation()
 
             'Set Title
-            If (m_WorkWithMode = WorkWithMode.SelectDialog) Then
+            If (m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select) Then
                 smartPartInfo1.Title = String.Format("{0} xSuburbs ", Deklarit.Resources.Resources.Select)
             Else
                 smartPartInfo1.Title = String.Format("{0} xSuburbs ", Deklarit.Resources.Resources.Workwith)
@@ -155,7 +155,7 @@ Namespace SmartParts
         Private Sub vwSuburbsUserControl_Load(ByVal sender As Object, ByVal e As System.EventArgs)
 
             'Attach default command
-            If (m_WorkWithMode = WorkWithMode.SelectDialog) Then
+            If (m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select) Then
                 ' In select mode, double-clicking the grid returns whatever row is current.
                 AddHandler Me.userControlDataGridvwSuburbs.DataGrid.DoubleClick, AddressOf Select_Click
             Else
@@ -207,7 +207,7 @@ Namespace SmartParts
 
 
                 If (parameterSeted) Then
-                    If (m_WorkWithMode = WorkWithMode.SelectDialog) Then
+                    If (m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select) Then
                         ' strParameter starts with the comma added below, so Substring(1) drops
                         ' it. For example, a strSuburb of "Bondi" builds ",Bondi " and the title
                         ' ends in "Bondi ".
@@ -234,7 +234,7 @@ Namespace SmartParts
 
                 Me.userControlDataGridvwSuburbs.Fill()
 
-                If (m_WorkWithMode = WorkWithMode.SelectDialog) Then
+                If (m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select) Then
                     ' The work item type must match the mode: xSuburbsSelectionListWorkItem in
                     ' SelectDialog mode, vwSuburbsWorkWithWorkItem otherwise. Any other pairing
                     ' makes this cast throw.

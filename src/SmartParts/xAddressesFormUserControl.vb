@@ -279,7 +279,7 @@ Namespace SmartParts
                 ' After the first successful insert, the form switches to Edit. Later saves then
                 ' update this record instead of inserting it again.
                 If m_BaseMethods.IsInsert() Then
-                    m_Mode = DeklaritMode.Edit
+                    m_Mode = DeklaritMode.Update
                     m_BaseMethods.Mode = m_Mode
                     m_BaseMethods.FormLoadStyle()
                 End If

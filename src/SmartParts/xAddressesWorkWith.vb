@@ -107,7 +107,7 @@ Partial Public Class xAddressesWorkWith
     ''' Overwrites the title set in the constructor; the description always mirrors the title.
     ''' </summary>
     Private Sub SetSmartPartInfoInformation()
-        If m_WorkWithMode = WorkWithMode.Select Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             smartPartInfo1.Title = String.Format("{0} xAddresses ", Resources.Select)
         Else
             smartPartInfo1.Title = String.Format("{0} xAddresses ", Resources.Workwith)
@@ -122,7 +122,7 @@ Partial Public Class xAddressesWorkWith
             ' Handlers are attached here, not in the constructor, because WorkWithMode is only set
             ' after construction. Select mode reacts to a double-click anywhere on the grid; other
             ' modes react only to a row double-click.
-            If m_WorkWithMode = WorkWithMode.Select Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 AddHandler .DoubleClick, AddressOf Select_Click
             Else
                 AddHandler .DoubleClickRow, AddressOf DataGrid_DoubleClickRow
@@ -170,7 +170,7 @@ Partial Public Class xAddressesWorkWith
                 .Fill()
 
                 ' Set working dataset for current WorkItem
-                If m_WorkWithMode = WorkWithMode.Select Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     ' The cast assumes the WorkItem type matches the mode. If a selection list is
                     ' hosted in a work-with WorkItem, or the reverse, this throws
                     ' InvalidCastException, which is not caught below.
@@ -197,7 +197,7 @@ Partial Public Class xAddressesWorkWith
             ' The title is only rebuilt when the filter row has no description. Otherwise the
             ' title set by SetSmartPartInfoInformation stands.
             If FormHelperClass.GetDescription(m_FillByRow).Length = 0 Then
-                If m_WorkWithMode = WorkWithMode.Select Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     Me.Text = Resources.Select & "xAddresses " & Resources.For & " " & actionText.Substring(1)
                 Else
                     Me.Text = Resources.Workwith & "xAddresses " & Resources.For & " " & actionText.Substring(1)
@@ -214,7 +214,7 @@ Partial Public Class xAddressesWorkWith
             actionText += "," & .FillByCountryIDCountryID.ToString & " "
 
             If FormHelperClass.GetDescription(m_FillByRow).Length = 0 Then
-                If m_WorkWithMode = WorkWithMode.Select Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     Me.Text = Resources.Select & "xAddresses " & Resources.For & " " & actionText.Substring(1)
                 Else
                     Me.Text = Resources.Workwith & "xAddresses " & Resources.For & " " & actionText.Substring(1)
@@ -231,7 +231,7 @@ Partial Public Class xAddressesWorkWith
             actionText += "," & .FillBySuburbIDSuburbID.ToString & " "
 
             If FormHelperClass.GetDescription(m_FillByRow).Length = 0 Then
-                If m_WorkWithMode = WorkWithMode.Select Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     Me.Text = Resources.Select & "xAddresses " & Resources.For & " " & actionText.Substring(1)
                 Else
                     Me.Text = Resources.Workwith & "xAddresses " & Resources.For & " " & actionText.Substring(1)
@@ -248,7 +248,7 @@ Partial Public Class xAddressesWorkWith
             actionText += "," & .FillByStateIDStateID.ToString & " "
 
             If FormHelperClass.GetDescription(m_FillByRow).Length = 0 Then
-                If m_WorkWithMode = WorkWithMode.Select Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     Me.Text = Resources.Select & "xAddresses " & Resources.For & " " & actionText.Substring(1)
                 Else
                     Me.Text = Resources.Workwith & "xAddresses " & Resources.For & " " & actionText.Substring(1)
@@ -265,7 +265,7 @@ Partial Public Class xAddressesWorkWith
             actionText += "," & .FillByAddressTypeIDAddressTypeID.ToString & " "
 
             If FormHelperClass.GetDescription(m_FillByRow).Length = 0 Then
-                If m_WorkWithMode = WorkWithMode.Select Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     Me.Text = Resources.Select & "xAddresses " & Resources.For & " " & actionText.Substring(1)
                 Else
                     Me.Text = Resources.Workwith & "xAddresses " & Resources.For & " " & actionText.Substring(1)
@@ -282,7 +282,7 @@ Partial Public Class xAddressesWorkWith
             actionText += "," & .FillByPostcodeIDPostcodeID.ToString & " "
 
             If FormHelperClass.GetDescription(m_FillByRow).Length = 0 Then
-                If m_WorkWithMode = WorkWithMode.Select Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     Me.Text = Resources.Select & "xAddresses " & Resources.For & " " & actionText.Substring(1)
                 Else
                     Me.Text = Resources.Workwith & "xAddresses " & Resources.For & " " & actionText.Substring(1)

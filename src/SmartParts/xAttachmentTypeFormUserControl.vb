@@ -181,7 +181,7 @@ Namespace SmartParts
         ' insert.
         If dsxAttachmentTypeDataSet1.xAttachmentType.Rows(0) IsNot Nothing Then
             If m_BaseMethods.IsInsert Then
-                m_Mode = DeklaritMode.InsertMode
+                m_Mode = DeklaritMode.Insert
                 m_BaseMethods.Mode = m_Mode
                 m_BaseMethods.FormLoadStyle()
 

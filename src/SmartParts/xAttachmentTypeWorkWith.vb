@@ -122,7 +122,7 @@ Namespace SmartParts
 #End Region
 
         Private Sub SetSmartPartInfoInformation()
-            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Selection Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 smartPartInfo1.Title = String.Format("{0} xAttachmentType ", Deklarit.Resources.Resources.Select)
             Else
                 smartPartInfo1.Title = String.Format("{0} xAttachmentType ", Deklarit.Resources.Resources.Workwith)
@@ -132,7 +132,7 @@ Namespace SmartParts
         End Sub
 
         Private Sub xAttachmentTypeWorkWith_Load(ByVal sender As Object, ByVal e As EventArgs)
-            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Selection Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 ' In selection mode a double-click anywhere on the grid picks the current row and
                 ' closes the dialog.
                 AddHandler userControlDataGridxAttachmentType.DataGrid.DoubleClick, AddressOf Me.Select_Click
@@ -172,7 +172,7 @@ Namespace SmartParts
                 userControlDataGridxAttachmentType.Fill()
 
 
-                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Selection Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     ' The cast throws unless the controller's work item type matches the mode.
                     CType(Controller.WorkItem, NetAdvantage.WorkItems.xAttachmentTypeSelectionListWorkItem).DataSet = userControlDataGridxAttachmentType.DataView.Table.DataSet
                 Else

@@ -165,7 +165,7 @@ Public Class xCompanyTypesFormUserControl
         ' its load style. Otherwise it would stay in insert mode.
         If (Not dsxCompanyTypesDataSet1.xCompanyTypes.Rows(0) Is Nothing) AndAlso _
         m_BaseMethods.IsInsert() Then
-            m_Mode = DeklaritMode.EditMode
+            m_Mode = DeklaritMode.Update
             m_BaseMethods.Mode = m_Mode
             m_BaseMethods.FormLoadStyle()
         End If

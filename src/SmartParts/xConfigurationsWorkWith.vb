@@ -90,7 +90,7 @@ Partial Public Class xConfigurationsWorkWith
     End Property
 
     Private Sub SetSmartPartInfoInformation()
-        If m_WorkWithMode = WorkWithMode.Select Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             smartPartInfo1.Title = String.Format("{0} xConfigurations ", Deklarit.Resources.Resources.Select)
         Else
             smartPartInfo1.Title = String.Format("{0} xConfigurations ", Deklarit.Resources.Resources.Workwith)
@@ -103,7 +103,7 @@ Partial Public Class xConfigurationsWorkWith
     ''' the control loads.
     ''' </summary>
     Private Sub xConfigurationsWorkWith_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If m_WorkWithMode = WorkWithMode.Select Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             AddHandler userControlDataGridxConfigurations.DataGrid.DoubleClick, AddressOf Select_Click
         Else
             AddHandler userControlDataGridxConfigurations.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
@@ -129,7 +129,7 @@ Partial Public Class xConfigurationsWorkWith
         Try
             userControlDataGridxConfigurations.FillMethod = "Fill"
             userControlDataGridxConfigurations.Fill()
-            If m_WorkWithMode = WorkWithMode.Select Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 CType(Controller.WorkItem, xConfigurationsSelectionListWorkItem).DataSet = userControlDataGridxConfigurations.DataView.Table.DataSet
             Else
                 CType(Controller.WorkItem, xConfigurationsWorkWithWorkItem).DataSet = userControlDataGridxConfigurations.DataView.Table.DataSet

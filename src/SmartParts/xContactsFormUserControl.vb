@@ -162,7 +162,7 @@ Namespace SmartParts
         ''' DataSet.
         ''' </summary>
         <LocalCommandHandler("Close")> _
-        Public Sub Close(ByVal sender As Object, ByVal e As EventArgs) Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.Close
+        Public Sub Close(ByVal sender As Object, ByVal e As EventArgs)
             If InValidState() Then
                 Me.ParentForm.DialogResult = DialogResult.OK
             End If
@@ -170,7 +170,7 @@ Namespace SmartParts
 
 
         <LocalCommandHandler("Save")> _
-        Public Sub [Save](ByVal sender As Object, ByVal e As EventArgs) Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.Save
+        Public Sub [Save](ByVal sender As Object, ByVal e As EventArgs)
             ' The form stays open, and the result of Update is not checked here.
             If InValidState() Then
                 m_Controller.Update(Me)
@@ -178,7 +178,7 @@ Namespace SmartParts
         End Sub
 
         <LocalCommandHandler("SaveAndClose")> _
-        Public Sub SaveAndClose(ByVal sender As Object, ByVal e As EventArgs) Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.SaveAndClose
+        Public Sub SaveAndClose(ByVal sender As Object, ByVal e As EventArgs)
             If InValidState() Then
                 ' The dialog closes only if Update reports success, so a failed save leaves the
                 ' form open with its data.
@@ -194,7 +194,7 @@ Namespace SmartParts
         ''' and ResumeBindingPostUpdate work on the new DataSet.
         ''' </summary>
         <LocalCommandHandler("SaveAndNew")> _
-        Public Sub SaveAndNew(ByVal sender As Object, ByVal e As EventArgs) Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.SaveAndNew
+        Public Sub SaveAndNew(ByVal sender As Object, ByVal e As EventArgs)
             If InValidState() Then
                 If m_Controller.Update(Me) Then
                     m_Controller.DataSet = New ValtatiaGeneric.xContactsDataSet
@@ -217,7 +217,7 @@ Namespace SmartParts
         ''' The dialog closes with OK only if Update reports success.
         ''' </summary>
         <LocalCommandHandler("DeleteInstance")> _
-        Public Sub Delete(ByVal sender As Object, ByVal e As EventArgs) Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.Delete
+        Public Sub Delete(ByVal sender As Object, ByVal e As EventArgs)
             If InValidState() Then
                 ' Marks every row of the DataSet as deleted
                 For Each row As DataRow In dsxContactsDataSet1.xContacts.Rows
@@ -238,7 +238,7 @@ Namespace SmartParts
         Public Sub ResumeBindingPostUpdate() Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.ResumeBindingPostUpdate
             If Not dsxContactsDataSet1.xContacts.Rows(0) Is Nothing Then
                 If m_BaseMethods.IsInsert Then
-                    m_Mode = DeklaritMode.Modification
+                    m_Mode = DeklaritMode.Update
                     m_BaseMethods.Mode = m_Mode
                     m_BaseMethods.FormLoadStyle()
                 End If

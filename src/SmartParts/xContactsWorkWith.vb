@@ -93,7 +93,7 @@ Public Class xContactsWorkWith
         End Set
     End Property
 
-    Public ReadOnly Property SelectedRow() As DataRow Implements Deklarit.Practices.CompositeUI.ISelectRow.SelectedRow
+    Public ReadOnly Property SelectedRow() As DataRow Implements Deklarit.Practices.CompositeUI.IFilteredView.SelectedRow
         Get
             Return Me.m_RowSelected
         End Get
@@ -104,7 +104,7 @@ Public Class xContactsWorkWith
 #Region "Set Smart Part Information"
 
     Private Sub SetSmartPartInfoInformation()
-        If Me.m_WorkWithMode = WorkWithMode.Select Then
+        If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             smartPartInfo1.Title = String.Format("{0} xContacts ", Resources.Select)
         Else
             smartPartInfo1.Title = String.Format("{0} xContacts ", Resources.Workwith)
@@ -121,7 +121,7 @@ Public Class xContactsWorkWith
     Private Sub xContactsWorkWith_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' The double-click handler is chosen once, at load, so WorkWithMode must be set before the
         ' control loads. Select mode reacts to a double-click anywhere on the grid.
-        If Me.m_WorkWithMode = WorkWithMode.Select Then
+        If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             AddHandler userControlDataGridxContacts.DataGrid.DoubleClick, AddressOf Select_Click
         Else
             AddHandler userControlDataGridxContacts.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
@@ -164,7 +164,7 @@ Public Class xContactsWorkWith
             ' The work item type depends on the mode: Select mode expects
             ' xContactsSelectionListWorkItem and the other modes expect xContactsWorkWithWorkItem.
             ' A mismatch throws InvalidCastException, which this handler does not catch.
-            If Me.m_WorkWithMode = WorkWithMode.Select Then
+            If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 CType(m_Controller.WorkItem, NetAdvantage.WorkItems.xContactsSelectionListWorkItem).DataSet = userControlDataGridxContacts.DataView.Table.DataSet
             Else
                 CType(m_Controller.WorkItem, NetAdvantage.WorkItems.xContactsWorkWithWorkItem).DataSet = userControlDataGridxContacts.DataView.Table.DataSet
@@ -186,7 +186,7 @@ Public Class xContactsWorkWith
         ' The key value is used as the title only when the filter row has no description of its
         ' own.
         If FormHelperClass.GetDescription(m_FillByRow).Length = 0 Then
-            If m_WorkWithMode = WorkWithMode.Select Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 Me.Text = String.Concat(Resources.Select, "xContacts ", Resources.For, " ", keyDescription.Substring(1))
             Else
                 Me.Text = String.Concat(Resources.Workwith, "xContacts ", Resources.For, " ", keyDescription.Substring(1))
@@ -201,7 +201,7 @@ Public Class xContactsWorkWith
         userControlDataGridxContacts.FillBySalutationIDSalutationID = CType(GetValueFromRow("SalutationID", "SalutationID"), Int64)
         keyDescription &= "," & userControlDataGridxContacts.FillBySalutationIDSalutationID.ToString() & " "
         If FormHelperClass.GetDescription(m_FillByRow).Length = 0 Then
-            If m_WorkWithMode = WorkWithMode.Select Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 Me.Text = String.Concat(Resources.Select, "xContacts ", Resources.For, " ", keyDescription.Substring(1))
             Else
                 Me.Text = String.Concat(Resources.Workwith, "xContacts ", Resources.For, " ", keyDescription.Substring(1))
@@ -216,7 +216,7 @@ Public Class xContactsWorkWith
         userControlDataGridxContacts.FillByCompanyIDCompanyID = CType(GetValueFromRow("CompanyID", "CompanyID"), Int64)
         keyDescription &= "," & userControlDataGridxContacts.FillByCompanyIDCompanyID.ToString() & " "
         If FormHelperClass.GetDescription(m_FillByRow).Length = 0 Then
-            If m_WorkWithMode = WorkWithMode.Select Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 Me.Text = String.Concat(Resources.Select, "xContacts ", Resources.For, " ", keyDescription.Substring(1))
             Else
                 Me.Text = String.Concat(Resources.Workwith, "xContacts ", Resources.For, " ", keyDescription.Substring(1))

@@ -154,7 +154,7 @@ Namespace SmartParts
         ''' Description always mirrors Title, and ShowMessage uses it as the message box caption.
         ''' </summary>
         Private Sub SetSmartPartInfoInformation()
-            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Selection Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 smartPartInfo1.Title = String.Format("{0} xCountries ", Deklarit.Resources.Resources.Select)
             Else
                 smartPartInfo1.Title = String.Format("{0} xCountries ", Deklarit.Resources.Resources.Workwith)
@@ -167,7 +167,7 @@ Namespace SmartParts
         ''' double-click on a row opens it for update.
         ''' </summary>
         Private Sub xCountriesWorkWith_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
-            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Selection Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 AddHandler userControlDataGridxCountries.DataGrid.DoubleClick, AddressOf Select_Click
             Else
                 AddHandler userControlDataGridxCountries.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
@@ -205,7 +205,7 @@ Namespace SmartParts
                 ' The cast must match the mode; any other WorkItem type throws
                 ' InvalidCastException, which is not caught because only Deklarit.Exception is
                 ' handled.
-                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Selection Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     CType(Me.Controller.WorkItem, xCountriesSelectionListWorkItem).DataSet = userControlDataGridxCountries.DataView.Table.DataSet
                 Else
                     CType(Me.Controller.WorkItem, xCountriesWorkWithWorkItem).DataSet = userControlDataGridxCountries.DataView.Table.DataSet

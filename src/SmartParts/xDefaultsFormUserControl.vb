@@ -217,7 +217,7 @@ Public Sub RegisterUserControls()
 
         If Me.m_Controller.WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Active Then
 
-            Dim EndEdit = EndEditBindingSource(Me.bindingSourcexDefaults, Me.m_Controller.WorkItem, Me)
+            Dim EndEdit = GenericFormClass.EndEditBindingSource(Me.bindingSourcexDefaults, Me.m_Controller.WorkItem, Me)
 
             If EndEdit Then
 

@@ -100,7 +100,7 @@ Namespace SmartParts
         ''' View mode is the selection list, so its title uses the Select text.
         ''' </summary>
         Private Sub SetSmartPartInfoInformation()
-            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.View Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 smartPartInfo1.Title = String.Format("{0} xDefaults ", Deklarit.Resources.Resources.Select)
             Else
                 smartPartInfo1.Title = String.Format("{0} xDefaults ", Deklarit.Resources.Resources.Workwith)
@@ -109,7 +109,7 @@ Namespace SmartParts
         End Sub
         Private Sub xDefaultsWorkWith_Load(ByVal sender As Object, ByVal e As System.EventArgs)
             'find xDefaults Record.
-            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.View Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 ' In View mode a double click anywhere on the grid selects. Other modes open the
                 ' current row for update only through a row double click.
                 AddHandler userControlDataGridxDefaults.DataGrid.DoubleClick, AddressOf Select_Click
@@ -146,7 +146,7 @@ Namespace SmartParts
                 Dim currentFillMethod As String = m_FillByMethod
                 userControlDataGridxDefaults.FillMethod = "Fill"
                 userControlDataGridxDefaults.Fill()
-                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.View Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     CType(Me.Controller.WorkItem, NetAdvantage.WorkItems.xDefaultsSelectionListWorkItem).DataSet = userControlDataGridxDefaults.DataView.Table.DataSet
                 Else
                     CType(Me.Controller.WorkItem, NetAdvantage.WorkItems.xDefaultsWorkWithWorkItem).DataSet = userControlDataGridxDefaults.DataView.Table.DataSet

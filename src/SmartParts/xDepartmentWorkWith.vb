@@ -122,7 +122,7 @@ Partial Public Class xDepartmentWorkWith
 
     Private Sub SetSmartPartInfoInformation()
 
-        If m_WorkWithMode = WorkWithMode.Select Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             smartPartInfo1.Title = String.Format("{0} xDepartment ", Deklarit.Resources.Resources.Select)
         Else
             smartPartInfo1.Title = String.Format("{0} xDepartment ", Deklarit.Resources.Resources.Workwith)
@@ -136,7 +136,7 @@ Partial Public Class xDepartmentWorkWith
 
         ' In Select mode a double-click anywhere on the grid selects the current row. In other
         ' modes a double-click on a row opens it for update.
-        If m_WorkWithMode = WorkWithMode.Select Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             AddHandler Me.userControlDataGridxDepartment.DataGrid.DoubleClick, AddressOf Select_Click
         Else
             AddHandler userControlDataGridxDepartment.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
@@ -168,7 +168,7 @@ Partial Public Class xDepartmentWorkWith
 
             Me.userControlDataGridxDepartment.Fill()
 
-            If m_WorkWithMode = WorkWithMode.Select Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 CType(Controller.WorkItem, WorkItems.xDepartmentSelectionListWorkItem).DataSet = Me.userControlDataGridxDepartment.DataView.Table.DataSet
             Else
                 CType(Controller.WorkItem, WorkItems.xDepartmentWorkWithWorkItem).DataSet = Me.userControlDataGridxDepartment.DataView.Table.DataSet

@@ -91,7 +91,7 @@ Partial Public Class xErrorLoggingWorkWith
     End Property
 
     Private Sub SetSmartPartInfoInformation()
-        If m_WorkWithMode = WorkWithMode.Select Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             smartPartInfo1.Title = String.Format("{0} xErrorLogging ", Deklarit.Resources.Resources.Select)
         Else
             smartPartInfo1.Title = String.Format("{0} xErrorLogging ", Deklarit.Resources.Resources.Workwith)
@@ -104,7 +104,7 @@ Partial Public Class xErrorLoggingWorkWith
     ''' the control loads.
     ''' </summary>
     Private Sub xErrorLoggingWorkWith_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If m_WorkWithMode = WorkWithMode.Select Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             AddHandler userControlDataGridxErrorLogging.DataGrid.DoubleClick, AddressOf Select_Click
         Else
             AddHandler userControlDataGridxErrorLogging.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
@@ -134,7 +134,7 @@ Partial Public Class xErrorLoggingWorkWith
                     userControlDataGridxErrorLogging.FillMethod = "Fill"
             End Select
             userControlDataGridxErrorLogging.Fill()
-            If m_WorkWithMode = WorkWithMode.Select Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 CType(Controller.WorkItem, xErrorLoggingSelectionListWorkItem).DataSet = userControlDataGridxErrorLogging.DataView.Table.DataSet
             Else
                 CType(Controller.WorkItem, xErrorLoggingWorkWithWorkItem).DataSet = userControlDataGridxErrorLogging.DataView.Table.DataSet
@@ -154,7 +154,7 @@ Partial Public Class xErrorLoggingWorkWith
         userControlDataGridxErrorLogging.FillByUserIDUserID = CLng(GetValueFromRow("UserID", "UserID"))
         filters &= "," & userControlDataGridxErrorLogging.FillByUserIDUserID.ToString & " "
         If FormHelperClass.GetDescription(m_FillByRow).Length = 0 Then
-            If m_WorkWithMode = WorkWithMode.Select Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 Me.Text = Deklarit.Resources.Resources.Select & "xErrorLogging " & Deklarit.Resources.Resources.For & " " & filters.Substring(1)
             Else
                 Me.Text = Deklarit.Resources.Resources.Workwith & "xErrorLogging " & Deklarit.Resources.Resources.For & " " & filters.Substring(1)

@@ -301,7 +301,7 @@ Partial Public Class xLicenseServerFormUserControl
             ' After an insert the mode becomes Create. It is copied to m_BaseMethods so its form
             ' styling matches this control.
             If m_BaseMethods.IsInsert Then
-                m_Mode = DeklaritMode.Create
+                m_Mode = DeklaritMode.Insert
                 m_BaseMethods.Mode = m_Mode
                 m_BaseMethods.FormLoadStyle()
             End If

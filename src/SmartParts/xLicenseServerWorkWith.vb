@@ -95,7 +95,7 @@ Namespace SmartParts
 
         ' In a selection list any double-click selects and closes the dialog. Otherwise a
         ' double-click on a row opens the current record for update.
-        If Me.m_WorkWithMode = WorkWithMode.SelectionList Then
+        If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             AddHandler userControlDataGridxLicenseServer.DataGrid.DoubleClick, AddressOf Select_Click
         Else
             AddHandler userControlDataGridxLicenseServer.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow
@@ -134,7 +134,7 @@ Namespace SmartParts
             Me.userControlDataGridxLicenseServer.FillMethod = "Fill"
             Me.userControlDataGridxLicenseServer.Fill()
 
-            If m_WorkWithMode = WorkWithMode.SelectionList Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
 
                 CType(m_Controller.WorkItem, xLicenseServerSelectionListWorkItem).DataSet = Me.userControlDataGridxLicenseServer.DataView.Table.DataSet
 
@@ -371,7 +371,7 @@ Namespace SmartParts
     ''' <summary>
     ''' Stored before the title is rebuilt, because the title depends on the mode.
     ''' </summary>
-    Public WriteOnly Property WorkWithMode() As WorkWithMode Implements IWorkWith(Of xLicenseServerDataSet).WorkWithMode
+    Public WriteOnly Property WorkWithMode() As WorkWithMode Implements IFilteredView.WorkWithMode
         Set(ByVal Value As WorkWithMode)
             Me.m_WorkWithMode = Value
             SetSmartPartInfoInformation()
@@ -399,13 +399,13 @@ Namespace SmartParts
     Private m_FillByRow As DataRow
 
 
-    Public WriteOnly Property FillMethod() As String Implements IWork.FillMethod
+    Public WriteOnly Property FillMethod() As String Implements IFilteredView.FillMethod
         Set(ByVal Value As String)
             Me.m_FillByMethod = Value
         End Set
     End Property
 
-    Public WriteOnly Property FillByRow() As DataRow Implements IFillBy.FillByRow
+    Public WriteOnly Property FillByRow() As DataRow Implements IFilteredView.FillByRow
         Set(ByVal Value As DataRow)
             Me.m_FillByRow = Value
             SetSmartPartInfoInformation()
@@ -419,7 +419,7 @@ Namespace SmartParts
     ''' </summary>
     Private Sub SetSmartPartInfoInformation()
 
-        If Me.m_WorkWithMode = WorkWithMode.SelectionList Then
+        If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             Me.smartPartInfo1.Title = String.Format("{0} xLicenseServer ", Deklarit.Resources.Resources.Select)
         Else
             Me.smartPartInfo1.Title = String.Format("{0} xLicenseServer ", Deklarit.Resources.Resources.Workwith)
@@ -437,7 +437,7 @@ Namespace SmartParts
     ''' <summary>
     ''' Nothing until SelectHandler runs.
     ''' </summary>
-    Public ReadOnly Property SelectedRow() As DataRow Implements IWorkWith(Of xLicenseServerDataSet).SelectedRow
+    Public ReadOnly Property SelectedRow() As DataRow Implements IFilteredView.SelectedRow
         Get
             Return m_RowSelected
         End Get

@@ -118,7 +118,7 @@ Namespace SmartParts
         ''' Set SmartParInfo Title and Description property
         ''' </summary>
         Private Sub SetSmartPartInfoInformation()
-            If m_WorkWithMode = WorkWithMode.SelectionMode Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 Me.smartPartInfo1.Title = String.Format("{0} xLicenses ", Deklarit.Resources.Resources.Select)
             Else
                 Me.smartPartInfo1.Title = String.Format("{0} xLicenses ", Deklarit.Resources.Resources.Workwith)
@@ -133,7 +133,7 @@ Namespace SmartParts
             ' The double-click handler is chosen once, at Load. Changing WorkWithMode after Load
             ' does not swap it. In selection mode a double-click picks the row and closes the
             ' dialog. Otherwise it opens the row for update.
-            If Me.m_WorkWithMode = WorkWithMode.SelectionMode Then
+            If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 AddHandler Me.userControlDataGridxLicenses.DataGrid.DoubleClick, AddressOf Select_Click
             Else
                 AddHandler Me.userControlDataGridxLicenses.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
@@ -172,7 +172,7 @@ Namespace SmartParts
                 ' The fill method is set explicitly to "Fill" before every refill.
                 userControlDataGridxLicenses.FillMethod = "Fill"
                 userControlDataGridxLicenses.Fill()
-                If m_WorkWithMode = WorkWithMode.SelectionMode Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     ' The WorkItem is cast to the type that matches the mode. A WorkItem of the
                     ' other type throws InvalidCastException, which the Deklarit-only Catch does
                     ' not handle.

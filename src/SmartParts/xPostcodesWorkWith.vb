@@ -121,7 +121,7 @@ Partial Public Class xPostcodesWorkWith
 #End Region
 
     Private Sub SetSmartPartInfoInformation()
-        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Selection Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
 			smartPartInfo1.Title = String.Format("{0} xPostcodes ", Deklarit.Resources.Resources.Select)
         Else
 			smartPartInfo1.Title = String.Format("{0} xPostcodes ", Deklarit.Resources.Resources.Workwith)
@@ -136,7 +136,7 @@ Partial Public Class xPostcodesWorkWith
 
 		' In Selection mode a double-click anywhere on the grid selects and closes; otherwise a
 		' row double-click opens the row for update.
-		If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Selection Then
+		If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             AddHandler userControlDataGridxPostcodes.DataGrid.DoubleClick, AddressOf Select_Click
         Else
 			AddHandler userControlDataGridxPostcodes.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
@@ -176,7 +176,7 @@ Partial Public Class xPostcodesWorkWith
 
             ' The cast must match the mode; a work item of the other type throws
             ' InvalidCastException, which is not caught here.
-            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Selection Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 CType(m_Controller.WorkItem, xPostcodesSelectionListWorkItem).DataSet = userControlDataGridxPostcodes.DataView.Table.DataSet
             Else
                 CType(m_Controller.WorkItem, xPostcodesWorkWithWorkItem).DataSet = userControlDataGridxPostcodes.DataView.Table.DataSet

@@ -122,7 +122,7 @@ Partial Public Class xPrivilegesWorkWith
         ''' caption.
         ''' </summary>
         Private Sub SetSmartPartInfoInformation()
-            If Me.m_WorkWithMode = WorkWithMode.Select Then
+            If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 smartPartInfo1.Title = String.Format("{0} xPrivileges ", Resources.Select)
 			Else
                 smartPartInfo1.Title = String.Format("{0} xPrivileges ", Resources.Workwith)
@@ -138,7 +138,7 @@ Partial Public Class xPrivilegesWorkWith
     Private Sub xPrivilegesWorkWith_Load(ByVal sender As Object, ByVal e As System.EventArgs)
       ' In Select mode a double-click anywhere on the grid selects the current row. Otherwise a
       ' row double-click opens that row for update.
-      If Me.m_WorkWithMode = WorkWithMode.Select Then
+      If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
         AddHandler userControlDataGridxPrivileges.DataGrid.DoubleClick, AddressOf Select_Click
       Else
                 AddHandler userControlDataGridxPrivileges.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
@@ -172,7 +172,7 @@ Partial Public Class xPrivilegesWorkWith
         userControlDataGridxPrivileges.FillMethod = "Fill"
         userControlDataGridxPrivileges.Fill()
 
-        If Me.m_WorkWithMode = WorkWithMode.Select Then
+        If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
           CType(Me.Controller.WorkItem, xPrivilegesSelectionListWorkItem).DataSet = userControlDataGridxPrivileges.DataView.Table.DataSet
         Else
           CType(Me.Controller.WorkItem, xPrivilegesWorkWithWorkItem).DataSet = userControlDataGridxPrivileges.DataView.Table.DataSet

@@ -210,7 +210,7 @@ Public Sub Close(ByVal sender As Object, ByVal e As EventArgs)
         If Me.dsxSalutationDataSet1.xSalutation.Rows(0) IsNot Nothing Then
             'After insertion can't change mode to Insert
             If m_BaseMethods.IsInsert() Then
-                m_Mode = DeklaritMode.MODE_UPDATE
+                m_Mode = DeklaritMode.Update
                 m_BaseMethods.Mode = m_Mode
                 m_BaseMethods.FormLoadStyle()
             End If

@@ -111,7 +111,7 @@ Partial Public Class xSalutationWorkWith
     ''' Both Title and Description are derived from the mode. Description always repeats Title.
     ''' </summary>
     Private Sub SetSmartPartInfoInformation()
-        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Selection Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             smartPartInfo1.Title = String.Format("{0} xSalutation ", Deklarit.Resources.Resources.Select)
         Else
             smartPartInfo1.Title = String.Format("{0} xSalutation ", Deklarit.Resources.Resources.Workwith)
@@ -124,7 +124,7 @@ Partial Public Class xSalutationWorkWith
     ''' the row for update through DoubleClickRow.
     ''' </summary>
     Private Sub xSalutationWorkWith_Load(ByVal sender As Object, ByVal e As System.EventArgs)
-        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Selection Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             AddHandler Me.userControlDataGridxSalutation.DataGrid.DoubleClick, AddressOf Me.Select_Click
         Else
             AddHandler Me.userControlDataGridxSalutation.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow
@@ -156,7 +156,7 @@ Partial Public Class xSalutationWorkWith
             Me.userControlDataGridxSalutation.FillMethod = "Fill"
 
             Me.userControlDataGridxSalutation.Fill()
-            If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Selection Then
+            If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 DirectCast(m_Controller.WorkItem, NetAdvantage.WorkItems.xSalutationSelectionListWorkItem).DataSet = userControlDataGridxSalutation.DataView.Table.DataSet
             Else
                 DirectCast(m_Controller.WorkItem, NetAdvantage.WorkItems.xSalutationWorkWithWorkItem).DataSet = userControlDataGridxSalutation.DataView.Table.DataSet

@@ -227,7 +227,7 @@ Public Class xStatusFormUserControl
         ' match.
         If Not dsxStatusDataSet1.xStatus.Rows(0) Is Nothing Then
             If m_BaseMethods.IsInsert() Then
-                m_Mode = DeklaritMode.EditMode
+                m_Mode = DeklaritMode.Update
                 m_BaseMethods.Mode = m_Mode
                 m_BaseMethods.FormLoadStyle()
             End If

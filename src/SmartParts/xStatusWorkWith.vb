@@ -96,7 +96,7 @@ Namespace SmartParts
 
         Private Sub SetSmartPartInfoInformation()
 
-            If m_WorkWithMode = WorkWithMode.Select Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 smartPartInfo1.Title = String.Format("{0} xStatus ", Resources.Select)
             Else
                 smartPartInfo1.Title = String.Format("{0} xStatus ", Resources.Workwith)
@@ -109,7 +109,7 @@ Namespace SmartParts
             ' Handlers are attached here, so WorkWithMode must be set before the control loads. In
             ' Select mode a double-click anywhere on the grid selects the current row. Otherwise
             ' only a double-click on a row opens it for update.
-            If Me.m_WorkWithMode = WorkWithMode.Select Then
+            If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 AddHandler CType(userControlDataGridxStatus.DataGrid, System.Windows.Forms.Control).DoubleClick, AddressOf Select_Click
             Else
                 AddHandler userControlDataGridxStatus.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
@@ -133,7 +133,7 @@ Namespace SmartParts
                 Dim prevFillMethod As String = m_FillByMethod
                 userControlDataGridxStatus.FillMethod = "Fill"
                 userControlDataGridxStatus.Fill()
-                If m_WorkWithMode = WorkWithMode.Select Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     ' The work item type must match the mode: xStatusSelectionListWorkItem in
                     ' Select mode, xStatusWorkWithWorkItem otherwise. A mismatch throws
                     ' InvalidCastException, which this Catch does not handle.

@@ -237,7 +237,7 @@ Namespace SmartParts
         Public Sub ResumeBindingPostUpdate()
             If Me.dsxSuburbsDataSet1.xSuburbs.Rows(0) IsNot Nothing Then
                 If m_BaseMethods.IsInsert Then
-                    Me.m_Mode = DeklaritMode.InsertMode
+                    Me.m_Mode = DeklaritMode.Insert
                     m_BaseMethods.Mode = Me.m_Mode
                     m_BaseMethods.FormLoadStyle()
                 End If

@@ -141,7 +141,7 @@ Namespace SmartParts
         ''' Description always mirrors Title, so message box captions show the current mode.
         ''' </summary>
         Private Sub SetSmartPartInfoInformation()
-            If m_WorkWithMode = WorkWithMode.Selection Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 smartPartInfo1.Title = String.Format("{0} xSuburbs ", Deklarit.Resources.Resources.Select)
             Else
                 smartPartInfo1.Title = String.Format("{0} xSuburbs ", Deklarit.Resources.Resources.Workwith)
@@ -159,7 +159,7 @@ Namespace SmartParts
         Private Sub xSuburbsWorkWith_Load(ByVal sender As Object, ByVal e As System.EventArgs)
             ' Selection mode hooks the plain DoubleClick, so a double-click anywhere on the grid
             ' selects the current row. The other mode hooks only row double-clicks.
-            If m_WorkWithMode = WorkWithMode.Selection Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 AddHandler userControlDataGridxSuburbs.DataGrid.DoubleClick, AddressOf Select_Click
             Else
                 AddHandler userControlDataGridxSuburbs.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
@@ -200,7 +200,7 @@ Namespace SmartParts
                 userControlDataGridxSuburbs.FillMethod = "Fill"
                 userControlDataGridxSuburbs.Fill()
 
-                If m_WorkWithMode = WorkWithMode.Selection Then
+                If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                     DirectCast(m_Controller.WorkItem, xSuburbsSelectionListWorkItem).DataSet = userControlDataGridxSuburbs.DataView.Table.DataSet
                 Else
                     DirectCast(m_Controller.WorkItem, xSuburbsWorkWithWorkItem).DataSet = userControlDataGridxSuburbs.DataView.Table.DataSet

@@ -105,7 +105,7 @@ Partial Public Class xUsersWorkWith
     ''' Description mirrors Title.
     ''' </summary>
     Private Sub SetSmartPartInfoInformation()
-        If m_WorkWithMode = WorkWithMode.Selection Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             smartPartInfo1.Title = String.Format("{0} xUsers ", Deklarit.Resources.Resources.Select)
         Else
             smartPartInfo1.Title = String.Format("{0} xUsers ", Deklarit.Resources.Resources.Workwith)
@@ -117,7 +117,7 @@ Partial Public Class xUsersWorkWith
     ''' the control loads. Changing it afterwards does not rewire double-click.
     ''' </summary>
     Private Sub xUsersWorkWith_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If m_WorkWithMode = WorkWithMode.Selection Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             ' In Selection mode any double-click on the grid control selects the current row, not
             ' only a double-click on a row.
             AddHandler DirectCast(userControlDataGridxUsers.DataGrid, Control).DoubleClick, AddressOf Select_Click
@@ -152,7 +152,7 @@ Partial Public Class xUsersWorkWith
             ' The WorkItem is cast according to the mode. Selection mode needs a
             ' xUsersSelectionListWorkItem and other modes need a xUsersWorkWithWorkItem. Only
             ' Deklarit.Exception is caught, so a failed cast propagates.
-            If m_WorkWithMode = WorkWithMode.Selection Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 CType(Controller.WorkItem, xUsersSelectionListWorkItem).DataSet = userControlDataGridxUsers.DataView.Table.DataSet
             Else
                 CType(Controller.WorkItem, xUsersWorkWithWorkItem).DataSet = userControlDataGridxUsers.DataView.Table.DataSet
@@ -173,7 +173,7 @@ Partial Public Class xUsersWorkWith
         userControlDataGridxUsers.FillByPrivilegeIDPrivilegeID = CLng(GetValueFromRow("PrivilegeID", "PrivilegeID"))
         filters &= "," & userControlDataGridxUsers.FillByPrivilegeIDPrivilegeID.ToString & " "
         If FormHelperClass.GetDescription(m_FillByRow).Length = 0 Then
-            If m_WorkWithMode = WorkWithMode.Selection Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 Me.Text = Deklarit.Resources.Resources.Select & "xUsers " & Deklarit.Resources.Resources.For & " " & filters.Substring(1)
             Else
                 Me.Text = Deklarit.Resources.Resources.Workwith & "xUsers " & Deklarit.Resources.Resources.For & " " & filters.Substring(1)

@@ -93,11 +93,11 @@ Public Class xStatesWorkItem
 
     ' Offered only conditionally on the invocation entity key, for when this form is opened from
     ' another form. Its permission is set on the next line rather than in the constructor.
-    uic = New UICommandDefinition("NewxAddresses", "xAddresses", xStates.Site & ".New", 3, Nothing, DeklaritMode.ConditionalOnInvocationEntityKey)
+    uic = New UICommandDefinition("NewxAddresses", "xAddresses", xStates.Site & ".New", 3, Nothing, DeklaritMode.EnableInDisplay)
     uic.PermissionName = "xAddresses.Insert"
     xStates.UICommandDefinitionContainer.Add(uic)
 
-    uic = New UICommandDefinition("ViewxAddresses", "xAddresses", xStates.Site & ".View", 3, Nothing, DeklaritMode.ConditionalOnInvocationEntityKey)
+    uic = New UICommandDefinition("ViewxAddresses", "xAddresses", xStates.Site & ".View", 3, Nothing, DeklaritMode.EnableInDisplay)
     uic.PermissionName = "xAddresses.Select"
     xStates.UICommandDefinitionContainer.Add(uic)
 
@@ -228,11 +228,11 @@ Public Class xStatusWorkItem
     Dim uic As UICommandDefinition = Nothing
 
     ' The detail commands point to aJobs, each gated by the matching aJobs permission.
-    uic = New UICommandDefinition("NewaJobs", "aJobs", xStatus.Site & ".New", 3, Nothing, DeklaritMode.ConditionalOnInvocationEntityKey)
+    uic = New UICommandDefinition("NewaJobs", "aJobs", xStatus.Site & ".New", 3, Nothing, DeklaritMode.EnableInDisplay)
     uic.PermissionName = "aJobs.Insert"
     xStatus.UICommandDefinitionContainer.Add(uic)
 
-    uic = New UICommandDefinition("ViewaJobs", "aJobs", xStatus.Site & ".View", 3, Nothing, DeklaritMode.ConditionalOnInvocationEntityKey)
+    uic = New UICommandDefinition("ViewaJobs", "aJobs", xStatus.Site & ".View", 3, Nothing, DeklaritMode.EnableInDisplay)
     uic.PermissionName = "aJobs.Select"
     xStatus.UICommandDefinitionContainer.Add(uic)
 
@@ -355,11 +355,11 @@ Public Class xSuburbsWorkItem
     Dim uic As UICommandDefinition = Nothing
 
     ' Gated by xAddresses.Insert and shown only conditionally on the invocation entity key.
-    uic = New UICommandDefinition("NewxAddresses", "xAddresses", xSuburbs.Site & ".New", 3, Nothing, DeklaritMode.ConditionalOnInvocationEntityKey)
+    uic = New UICommandDefinition("NewxAddresses", "xAddresses", xSuburbs.Site & ".New", 3, Nothing, DeklaritMode.EnableInDisplay)
     uic.PermissionName = "xAddresses.Insert"
     xSuburbs.UICommandDefinitionContainer.Add(uic)
 
-    uic = New UICommandDefinition("ViewxAddresses", "xAddresses", xSuburbs.Site & ".View", 3, Nothing, DeklaritMode.ConditionalOnInvocationEntityKey)
+    uic = New UICommandDefinition("ViewxAddresses", "xAddresses", xSuburbs.Site & ".View", 3, Nothing, DeklaritMode.EnableInDisplay)
     uic.PermissionName = "xAddresses.Select"
     xSuburbs.UICommandDefinitionContainer.Add(uic)
 

@@ -53,13 +53,13 @@ Namespace WorkItems
                     Me.Site & ".Tasks", 5, Keys.P Or Keys.Control, "aInvoices.Select"), _
                 New UICommandDefinition("Export", _
                     Deklarit.Resources.Resources.toolExport, _
-                    Me.Site, False, True, DeklaritMode.All), _
+                    Me.Site, False, True, DeklaritMode.None), _
                 New UICommandDefinition("ExportExcel", _
                     Deklarit.Resources.Resources.toolExportExcel, _
                     Me.Site & ".Export", 8, Nothing, "aInvoices.Select"), _
                 New UICommandDefinition("Relationships", _
                     Deklarit.Resources.Resources.toolRelations, _
-                    Me.Site, False, True, DeklaritMode.All)})
+                    Me.Site, False, True, DeklaritMode.None)})
 
         End Sub
 
@@ -122,13 +122,13 @@ Namespace WorkItems
                         Me.Site & ".Tasks", 5, Keys.P Or Keys.Control, "aJobParts.Select"), _
                     New UICommandDefinition("Export", _
                         Deklarit.Resources.Resources.toolExport, _
-                        Me.Site, False, True, DeklaritMode.All), _
+                        Me.Site, False, True, DeklaritMode.None), _
                     New UICommandDefinition("ExportExcel", _
                         Deklarit.Resources.Resources.toolExportExcel, _
                         Me.Site & ".Export", 8, Nothing, "aJobParts.Select"), _
                     New UICommandDefinition("Relationships", _
                         Deklarit.Resources.Resources.toolRelations, _
-                        Me.Site, False, True, DeklaritMode.All)})
+                        Me.Site, False, True, DeklaritMode.None)})
             End If
 
         End Sub
@@ -234,13 +234,13 @@ Namespace WorkItems
                     Me.Site & ".Tasks", 5, Keys.P Or Keys.Control, "aJobParts.Select"), _
                 New UICommandDefinition("Export", _
                     Deklarit.Resources.Resources.toolExport, _
-                    Me.Site, False, True, DeklaritMode.All), _
+                    Me.Site, False, True, DeklaritMode.None), _
                 New UICommandDefinition("ExportExcel", _
                     Deklarit.Resources.Resources.toolExportExcel, _
                     Me.Site & ".Export", 8, Nothing, "aJobParts.Select"), _
                 New UICommandDefinition("Relationships", _
                     Deklarit.Resources.Resources.toolRelations, _
-                    Me.Site, False, True, DeklaritMode.All)})
+                    Me.Site, False, True, DeklaritMode.None)})
 
         End Sub
 
@@ -301,7 +301,7 @@ Namespace WorkItems
                         Me.Site & ".Tasks", 5, Keys.P Or Keys.Control, "aJobSections.Select"), _
                     New UICommandDefinition("Export", _
                         Deklarit.Resources.Resources.toolExport, _
-                        Me.Site, False, True, DeklaritMode.All), _
+                        Me.Site, False, True, DeklaritMode.None), _
                     New UICommandDefinition("ExportExcel", _
                         Deklarit.Resources.Resources.toolExportExcel, _
                         Me.Site & ".Export", 8, Nothing, "aJobSections.Select"), _
@@ -310,7 +310,7 @@ Namespace WorkItems
                         Me.Site & ".Relationships", 11, Nothing, "aQuotes.Select"), _
                     New UICommandDefinition("Relationships", _
                         Deklarit.Resources.Resources.toolRelations, _
-                        Me.Site, False, True, DeklaritMode.All)})
+                        Me.Site, False, True, DeklaritMode.None)})
             End If
 
         End Sub
@@ -347,16 +347,16 @@ Namespace WorkItems
             ' The variable is reused, but each assignment builds a new instance before it is
             ' added, so the container receives two distinct commands.
             Dim newCommand As UICommandDefinition = Nothing
-            ' Both quote commands are limited to DeklaritMode.FormInsertOnly and sit under the
+            ' Both quote commands are limited to DeklaritMode.EnableInDisplay and sit under the
             ' form's ".New" and ".View" groups. Their permissions are set through the property
             ' after construction, and they name aQuotes rather than aJobSections.
             newCommand = New UICommandDefinition( _
-                "NewaQuotes", "aQuotes", Me.aJobSections.Site & ".New", 3, Nothing, DeklaritMode.FormInsertOnly)
+                "NewaQuotes", "aQuotes", Me.aJobSections.Site & ".New", 3, Nothing, DeklaritMode.EnableInDisplay)
             newCommand.PermissionName = "aQuotes.Insert"
             Me.aJobSections.UICommandDefinitionContainer.Add(newCommand)
 
             newCommand = New UICommandDefinition( _
-                "ViewaQuotes", "aQuotes", Me.aJobSections.Site & ".View", 3, Nothing, DeklaritMode.FormInsertOnly)
+                "ViewaQuotes", "aQuotes", Me.aJobSections.Site & ".View", 3, Nothing, DeklaritMode.EnableInDisplay)
             newCommand.PermissionName = "aQuotes.Select"
             Me.aJobSections.UICommandDefinitionContainer.Add(newCommand)
 
@@ -423,7 +423,7 @@ Namespace WorkItems
                     Me.Site & ".Tasks", 5, Keys.P Or Keys.Control, "aJobSections.Select"), _
                 New UICommandDefinition("Export", _
                     Deklarit.Resources.Resources.toolExport, _
-                    Me.Site, False, True, DeklaritMode.All), _
+                    Me.Site, False, True, DeklaritMode.None), _
                 New UICommandDefinition("ExportExcel", _
                     Deklarit.Resources.Resources.toolExportExcel, _
                     Me.Site & ".Export", 8, Nothing, "aJobSections.Select"), _
@@ -432,7 +432,7 @@ Namespace WorkItems
                     Me.Site & ".Relationships", 11, Nothing, "aQuotes.Select"), _
                 New UICommandDefinition("Relationships", _
                     Deklarit.Resources.Resources.toolRelations, _
-                    Me.Site, False, True, DeklaritMode.All)})
+                    Me.Site, False, True, DeklaritMode.None)})
 
         End Sub
 

@@ -165,13 +165,13 @@ Namespace WorkItems
          Dim cmd As Deklarit.Practices.CompositeUI.UICommandDefinition = Nothing
          ' The same cmd variable is reused. Each definition is added to the container before the
          ' variable is reassigned, so both commands end up registered.
-         cmd = New Deklarit.Practices.CompositeUI.UICommandDefinition("NewxContacts", "xContacts", xDepartment.Site & ".New", 3, Nothing, Deklarit.Practices.CompositeUI.DeklaritMode.Relationship)
+         cmd = New Deklarit.Practices.CompositeUI.UICommandDefinition("NewxContacts", "xContacts", xDepartment.Site & ".New", 3, Nothing, Deklarit.Practices.CompositeUI.DeklaritMode.EnableInDisplay)
          ' These relationship commands get their permission through PermissionName. Creating a
          ' contact from a department requires xContacts.Insert.
          cmd.PermissionName = "xContacts.Insert"
          xDepartment.UICommandDefinitionContainer.Add(cmd)
          ' Opening a department's contacts requires xContacts.Select.
-         cmd = New Deklarit.Practices.CompositeUI.UICommandDefinition("ViewxContacts", "xContacts", xDepartment.Site & ".View", 3, Nothing, Deklarit.Practices.CompositeUI.DeklaritMode.Relationship)
+         cmd = New Deklarit.Practices.CompositeUI.UICommandDefinition("ViewxContacts", "xContacts", xDepartment.Site & ".View", 3, Nothing, Deklarit.Practices.CompositeUI.DeklaritMode.EnableInDisplay)
          cmd.PermissionName = "xContacts.Select"
          xDepartment.UICommandDefinitionContainer.Add(cmd)
          ' Base initialization runs last, once the form definition and all of its commands are

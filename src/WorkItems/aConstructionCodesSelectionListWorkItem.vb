@@ -46,7 +46,7 @@ Public Class aConstructionCodesSelectionListWorkItem
                                             New UICommandDefinition("Print", Resources.toolPrint, Me.Site & ".Tasks", Resources.toolPrint, System.Windows.Forms.Keys.P Or System.Windows.Forms.Keys.Control, "aConstructionCodes.Select"), _
                                             New UICommandDefinition("Export", Resources.toolExport, Me.Site, False, True), _
                                             New UICommandDefinition("ExportExcel", Resources.toolExportExcel, Me.Site & ".Export", Resources.toolExcel, Nothing, "aConstructionCodes.Select"), _
-                                            New UICommandDefinition("aJobs", "aJobs", Me.Site & ".Relationships", Resources.relation, Nothing, "aJobs.Select"), _
+                                            New UICommandDefinition("aJobs", "aJobs", Me.Site & ".Relationships", Resources.toolRelations, Nothing, "aJobs.Select"), _
                                             New UICommandDefinition("Relationships", Resources.toolRelations, Me.Site, False, True)
                                             })
         End If

@@ -33,7 +33,7 @@ Public Class aConstructionCodesWorkItem
         ' This has to come after the dictionary entry is added, because the property reads that
         ' entry.
         Me.aConstructionCodes.UICommandDefinitionContainer.Add( _
-            Constants.StandardCommandDefinitions.GetFormCommands(Me.aConstructionCodes.Site))
+            Deklarit.Practices.CompositeUI.Constants.StandardCommandDefinitions.GetFormCommands(Me.aConstructionCodes.Site))
         'Nested (related) Forms
 
         Dim fromCommandDefinition As UICommandDefinition = Nothing
@@ -42,7 +42,7 @@ Public Class aConstructionCodesWorkItem
         ' permission is set on the next line.
         fromCommandDefinition = New UICommandDefinition("NewaJobs", "aJobs", _
                Me.aConstructionCodes.Site & ".New", _
-               Resources.toolRefresh, Nothing, DeklaritMode.Dropdown)
+               Resources.toolRefresh, Nothing, DeklaritMode.EnableInDisplay)
 
         fromCommandDefinition.PermissionName = "aJobs.Insert"
         Me.aConstructionCodes.UICommandDefinitionContainer.Add(fromCommandDefinition)
@@ -51,7 +51,7 @@ Public Class aConstructionCodesWorkItem
         ' Viewing related jobs needs aJobs.Select, while creating one needs aJobs.Insert.
         fromCommandDefinition = New UICommandDefinition("ViewaJobs", "aJobs", _
             Me.aConstructionCodes.Site & ".View", _
-            Resources.toolRefresh, Nothing, DeklaritMode.Dropdown)
+            Resources.toolRefresh, Nothing, DeklaritMode.EnableInDisplay)
 
         fromCommandDefinition.PermissionName = "aJobs.Select"
         Me.aConstructionCodes.UICommandDefinitionContainer.Add(fromCommandDefinition)

@@ -29,7 +29,7 @@ Public Class aConstructionCodesWorkWithWorkItem
                                                 New UICommandDefinition("Print", Resources.toolPrint, Me.Site & ".Tasks", Resources.toolPrint, Keys.Control Or Keys.P, "aConstructionCodes.Select"), _
                                                 New UICommandDefinition("Export", Resources.toolExport, Me.Site, False, True), _
                                                 New UICommandDefinition("ExportExcel", Resources.toolExportExcel, Me.Site & ".Export", Resources.toolExcel, Nothing, "aConstructionCodes.Select"), _
-                                                New UICommandDefinition("aJobs", "aJobs", Me.Site & ".Relationships", Resources.relation, Nothing, "aJobs.Select"), _
+                                                New UICommandDefinition("aJobs", "aJobs", Me.Site & ".Relationships", Resources.toolRelations, Nothing, "aJobs.Select"), _
                                                 New UICommandDefinition("Relationships", Resources.toolRelations, Me.Site, False, True)
                                                 })
 

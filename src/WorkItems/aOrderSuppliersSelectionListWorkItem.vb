@@ -41,9 +41,9 @@ Namespace WorkItems
             New UICommandDefinition("Refresh", Resources.toolRefresh, Site & ".Tasks", 3, New Keys?(Keys.F5), "aOrderSuppliers.Select"), _
                                     New UICommandDefinition("FillAll", Resources.toolLoadAll, Site & ".Tasks", 9, New Keys?(Keys.F6), "aOrderSuppliers.Select"), _
                                  New UICommandDefinition("Print", Resources.toolPrint, Site & ".Tasks", 5, New Keys?(Keys.P Or Keys.Control), "aOrderSuppliers.Select"), _
-                                 New UICommandDefinition("Export", Resources.toolExport, Site, False, True, DeklaritMode.Invisible), _
+                                 New UICommandDefinition("Export", Resources.toolExport, Site, False, True, DeklaritMode.None), _
                                         New UICommandDefinition("ExportExcel", Resources.toolExportExcel, Site & ".Export", 8, Nothing, "aOrderSuppliers.Select"), _
-                                   New UICommandDefinition("Relationships", Resources.toolRelations, Site, False, True, DeklaritMode.Invisible)})
+                                   New UICommandDefinition("Relationships", Resources.toolRelations, Site, False, True, DeklaritMode.None)})
             End If
         End Sub
     End Class

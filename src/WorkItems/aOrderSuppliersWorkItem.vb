@@ -17,7 +17,7 @@ Namespace WorkItems
             ' property.
             Me.m_FormDefinitionDictionary.Add("aOrderSuppliers", New FormDefinition(Me, New SmartParts.aOrderSuppliersFormUserControl(), StringResources.aOrderSuppliersName, _
                      StringResources.aOrderSuppliersDescription, "NetAdvantage"))
-            aOrderSuppliers.UICommandDefinitionContainer.Add(Constants.StandardCommandDefinitions.GetFormCommands(aOrderSuppliers.Site))
+            aOrderSuppliers.UICommandDefinitionContainer.Add(Deklarit.Practices.CompositeUI.Constants.StandardCommandDefinitions.GetFormCommands(aOrderSuppliers.Site))
 
             ' This runs last, so the form definition and its commands are already registered.
             MyBase.OnInitialized()

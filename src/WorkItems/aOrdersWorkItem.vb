@@ -21,7 +21,7 @@ Namespace WorkItems
             ' aOrders property under this same key.
             Me.m_FormDefinitionDictionary.Add("aOrders", New FormDefinition(Me, New SmartParts.aOrdersFormUserControl(), StringResources.aOrdersName, _
                      StringResources.aOrdersDescription, "NetAdvantage"))
-            aOrders.UICommandDefinitionContainer.Add(Constants.StandardCommandDefinitions.GetFormCommands(aOrders.Site))
+            aOrders.UICommandDefinitionContainer.Add(Deklarit.Practices.CompositeUI.Constants.StandardCommandDefinitions.GetFormCommands(aOrders.Site))
             ' One variable is reused for every definition. Each one gets its PermissionName and is
             ' added before the variable moves on to the next.
             Dim o_UICommandDefinition As UICommandDefinition = Nothing

@@ -25,13 +25,13 @@ Namespace WorkItems
                New UICommandDefinition("Refresh", Resources.toolRefresh, Site & ".Tasks", 3, New Keys?(Keys.F5), "aOrders.Select"), _
                                        New UICommandDefinition("FillAll", Resources.toolLoadAll, Site & ".Tasks", 9, New Keys?(Keys.F6), "aOrders.Select"), _
                                     New UICommandDefinition("Print", Resources.toolPrint, Site & ".Tasks", 5, New Keys?(Keys.P Or Keys.Control), "aOrders.Select"), _
-                                    New UICommandDefinition("Export", Resources.toolExport, Site, False, True, DeklaritMode.Invisible), _
+                                    New UICommandDefinition("Export", Resources.toolExport, Site, False, True, DeklaritMode.None), _
                                            New UICommandDefinition("ExportExcel", Resources.toolExportExcel, Site & ".Export", 8, Nothing, "aOrders.Select"), _
                     New UICommandDefinition("aOrderJobs", "aOrderJobs", Site & ".Relationships", 11, Nothing, "aOrderJobs.Select"), _
                                                New UICommandDefinition("aOrderParts", "aOrderParts", Site & ".Relationships", 11, Nothing, "aOrderParts.Select"), _
                                                New UICommandDefinition("aOrderSuppliers", "aOrderSuppliers", Site & ".Relationships", 11, Nothing, "aOrderSuppliers.Select"), _
                                                New UICommandDefinition("aReceivedOrder", "aReceivedOrder", Site & ".Relationships", 11, Nothing, "aReceivedOrder.Select"), _
-                                      New UICommandDefinition("Relationships", Resources.toolRelations, Site, False, True, DeklaritMode.Invisible)})
+                                      New UICommandDefinition("Relationships", Resources.toolRelations, Site, False, True, DeklaritMode.None)})
         End Sub
     End Class
 End Namespace

@@ -19,7 +19,7 @@ Namespace WorkItems
             ' line, which reads the form back through it.
             Me.m_FormDefinitionDictionary.Add("aPartCategories", New FormDefinition(Me, New SmartParts.aPartCategoriesFormUserControl(), StringResources.aPartCategoriesName, _
                      StringResources.aPartCategoriesDescription, "NetAdvantage"))
-            aPartCategories.UICommandDefinitionContainer.Add(Constants.StandardCommandDefinitions.GetFormCommands(aPartCategories.Site))
+            aPartCategories.UICommandDefinitionContainer.Add(Deklarit.Practices.CompositeUI.Constants.StandardCommandDefinitions.GetFormCommands(aPartCategories.Site))
             Dim o_UICommandDefinition As UICommandDefinition = Nothing
 
             ' New goes under ".New" and is gated by aParts.Insert. View goes under ".View" and is

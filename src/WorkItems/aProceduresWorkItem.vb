@@ -22,19 +22,19 @@ Namespace WorkItems
             ' Must run before the next line, because the aProcedures property looks this form up
             ' by the same "aProcedures" key.
             Me.m_FormDefinitionDictionary.Add("aProcedures", New Deklarit.Practices.CompositeUI.WorkItems.FormDefinition(Me, New NetAdvantage.SmartParts.aProceduresFormUserControl(), StringResources.aProceduresName, StringResources.aProceduresDescription, "NetAdvantage"))
-            aProcedures.UICommandDefinitionContainer.Add(Constants.StandardCommandDefinitions.GetFormCommands(aProcedures.Site))
+            aProcedures.UICommandDefinitionContainer.Add(Deklarit.Practices.CompositeUI.Constants.StandardCommandDefinitions.GetFormCommands(aProcedures.Site))
 
             Dim tmpCommand As Deklarit.Practices.CompositeUI.UICommandDefinition = Nothing
 
             'New Relation Commands
-            tmpCommand = New UICommandDefinition("NewaEmployeeProcedures", "aEmployeeProcedures", Me.aProcedures.Site & ".New", 3, Nothing, DeklaritMode.Form)
+            tmpCommand = New UICommandDefinition("NewaEmployeeProcedures", "aEmployeeProcedures", Me.aProcedures.Site & ".New", 3, Nothing, DeklaritMode.EnableInDisplay)
             ' Relation commands are gated by the related entity's permissions: Insert for creating
             ' one here, Select for viewing below.
             tmpCommand.PermissionName = "aEmployeeProcedures.Insert"
             Me.aProcedures.UICommandDefinitionContainer.Add(tmpCommand)
 
             'View Relation Commands
-            tmpCommand = New UICommandDefinition("ViewaEmployeeProcedures", "aEmployeeProcedures", Me.aProcedures.Site & ".View", 3, Nothing, DeklaritMode.Form)
+            tmpCommand = New UICommandDefinition("ViewaEmployeeProcedures", "aEmployeeProcedures", Me.aProcedures.Site & ".View", 3, Nothing, DeklaritMode.EnableInDisplay)
             tmpCommand.PermissionName = "aEmployeeProcedures.Select"
             Me.aProcedures.UICommandDefinitionContainer.Add(tmpCommand)
             ' Runs last, after the form and all of its commands are registered.

@@ -20,7 +20,7 @@ Namespace WorkItems
             ' Must run before the next line, because the aProcesses property looks this form up by
             ' the same key.
             Me.m_FormDefinitionDictionary.Add("aProcesses", New Deklarit.Practices.CompositeUI.WorkItems.FormDefinition(Me, New NetAdvantage.SmartParts.aProcessesFormUserControl(), StringResources.aProcessesName, StringResources.aProcessesDescription, "NetAdvantage"))
-            aProcesses.UICommandDefinitionContainer.Add(Constants.StandardCommandDefinitions.GetFormCommands(aProcesses.Site))
+            aProcesses.UICommandDefinitionContainer.Add(Deklarit.Practices.CompositeUI.Constants.StandardCommandDefinitions.GetFormCommands(aProcesses.Site))
 
             ' Runs after the form and its commands are registered.
             MyBase.OnInitialized()

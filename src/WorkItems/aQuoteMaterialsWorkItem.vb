@@ -19,7 +19,7 @@ Namespace WorkItems
             ' Must run before the next line, because the aQuoteMaterials property looks this form
             ' up by the same key.
             Me.m_FormDefinitionDictionary.Add("aQuoteMaterials", New Deklarit.Practices.CompositeUI.WorkItems.FormDefinition(Me, New NetAdvantage.SmartParts.aQuoteMaterialsFormUserControl(), StringResources.aQuoteMaterialsName, StringResources.aQuoteMaterialsDescription, "NetAdvantage"))
-            aQuoteMaterials.UICommandDefinitionContainer.Add(Constants.StandardCommandDefinitions.GetFormCommands(aQuoteMaterials.Site))
+            aQuoteMaterials.UICommandDefinitionContainer.Add(Deklarit.Practices.CompositeUI.Constants.StandardCommandDefinitions.GetFormCommands(aQuoteMaterials.Site))
 
             ' Runs after the form and its commands are registered.
             MyBase.OnInitialized()

@@ -51,10 +51,10 @@ Namespace WorkItems
                         New UICommandDefinition("Refresh", Deklarit.Resources.Resources.toolRefresh, String.Concat(Site, ".Tasks"), 3, Keys.F5, "aQuoteSections.Select"), _
                         New UICommandDefinition("FillAll", Deklarit.Resources.Resources.toolLoadAll, String.Concat(Site, ".Tasks"), 9, Keys.F6, "aQuoteSections.Select"), _
                         New UICommandDefinition("Print", Deklarit.Resources.Resources.toolPrint, String.Concat(Site, ".Tasks"), 5, Keys.Control Or Keys.P, "aQuoteSections.Select"), _
-                        New UICommandDefinition("Export", Deklarit.Resources.Resources.toolExport, Site, False, True, DeklaritMode.Default), _
+                        New UICommandDefinition("Export", Deklarit.Resources.Resources.toolExport, Site, False, True, DeklaritMode.None), _
                         New UICommandDefinition("ExportExcel", Deklarit.Resources.Resources.toolExportExcel, String.Concat(Site, ".Export"), 8, Nothing, "aQuoteSections.Select"), _
                         New UICommandDefinition("aQuotes", "aQuotes", String.Concat(Site, ".Relationships"), 11, Nothing, "aQuotes.Select"), _
-                        New UICommandDefinition("Relationships", Deklarit.Resources.Resources.toolRelations, Site, False, True, DeklaritMode.Default) _
+                        New UICommandDefinition("Relationships", Deklarit.Resources.Resources.toolRelations, Site, False, True, DeklaritMode.None) _
                     })
                 End With
 

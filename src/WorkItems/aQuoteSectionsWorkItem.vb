@@ -45,7 +45,7 @@ Public Class aQuoteSectionsWorkItem
         ' the form's ".New" and ".View" sites.
         cmd = New UICommandDefinition("NewaQuotes", "aQuotes", _
         aQuoteSections.Site & ".New", 3, Nothing, _
-        DeklaritMode.DefaultFormMenu)
+        DeklaritMode.EnableInDisplay)
         cmd.PermissionName = "aQuotes.Insert"
         ' cmd is reused below, so each definition is added before the variable is reassigned.
         aQuoteSections.UICommandDefinitionContainer.Add(cmd)
@@ -53,7 +53,7 @@ Public Class aQuoteSectionsWorkItem
         ' Add child form View commands
         cmd = New UICommandDefinition("ViewaQuotes", "aQuotes", _
         aQuoteSections.Site & ".View", 3, Nothing, _
-        DeklaritMode.DefaultFormMenu)
+        DeklaritMode.EnableInDisplay)
         cmd.PermissionName = "aQuotes.Select"
         aQuoteSections.UICommandDefinitionContainer.Add(cmd)
 

@@ -33,19 +33,19 @@ Namespace WorkItems
             ' Select plus the !aQuoteSummary.Update term. Copy needs Insert because it creates a
             ' record. Apart from Tasks, this list matches aQuoteSummarySelectionListWorkItem, so
             ' change both together.
-            DirectCast(Me, MdiWorkItemBase).UICommandDefinitionContainer.Add(New Deklarit.Practices.CompositeUI.UICommandDefinition() { _
-                New Deklarit.Practices.CompositeUI.UICommandDefinition("Tasks", Resources.Tasks, DirectCast(Me, MdiWorkItemBase).Site, True), _
-                New Deklarit.Practices.CompositeUI.UICommandDefinition("View", Resources.toolDisplay, DirectCast(Me, MdiWorkItemBase).Site & ".Tasks", 15, Nothing, "aQuoteSummary.Select;!aQuoteSummary.Update"), _
-                New Deklarit.Practices.CompositeUI.UICommandDefinition("Insert", Resources.toolInsert, DirectCast(Me, MdiWorkItemBase).Site & ".Tasks", 0, Keys.Insert, "aQuoteSummary.Insert"), _
-                New Deklarit.Practices.CompositeUI.UICommandDefinition("Update", Resources.toolUpdate, DirectCast(Me, MdiWorkItemBase).Site & ".Tasks", 1, Nothing, "aQuoteSummary.Update"), _
-                New Deklarit.Practices.CompositeUI.UICommandDefinition("Delete", Resources.toolDelete, DirectCast(Me, MdiWorkItemBase).Site & ".Tasks", 2, Keys.Delete, "aQuoteSummary.Delete"), _
-                New Deklarit.Practices.CompositeUI.UICommandDefinition("Copy", Resources.toolCopy, DirectCast(Me, MdiWorkItemBase).Site & ".Tasks", 12, Nothing, "aQuoteSummary.Insert"), _
-                New Deklarit.Practices.CompositeUI.UICommandDefinition("Refresh", Resources.toolRefresh, DirectCast(Me, MdiWorkItemBase).Site & ".Tasks", 3, Keys.F5, "aQuoteSummary.Select"), _
-                New Deklarit.Practices.CompositeUI.UICommandDefinition("FillAll", Resources.toolLoadAll, DirectCast(Me, MdiWorkItemBase).Site & ".Tasks", 9, Keys.F6, "aQuoteSummary.Select"), _
-                New Deklarit.Practices.CompositeUI.UICommandDefinition("Print", Resources.toolPrint, DirectCast(Me, MdiWorkItemBase).Site & ".Tasks", 5, Keys.P Or Keys.Control, "aQuoteSummary.Select"), _
-                New Deklarit.Practices.CompositeUI.UICommandDefinition("Export", Resources.toolExport, DirectCast(Me, MdiWorkItemBase).Site, False, True, Deklarit.Practices.CompositeUI.DeklaritMode.None), _
-                New Deklarit.Practices.CompositeUI.UICommandDefinition("ExportExcel", Resources.toolExportExcel, DirectCast(Me, MdiWorkItemBase).Site & ".Export", 8, Nothing, "aQuoteSummary.Select"), _
-                New Deklarit.Practices.CompositeUI.UICommandDefinition("Relationships", Resources.toolRelations, DirectCast(Me, MdiWorkItemBase).Site, False, True, Deklarit.Practices.CompositeUI.DeklaritMode.None)})
+            Me.UICommandDefinitionContainer.Add(New Deklarit.Practices.CompositeUI.UICommandDefinition() { _
+                New Deklarit.Practices.CompositeUI.UICommandDefinition("Tasks", Resources.Tasks, Me.Site, True), _
+                New Deklarit.Practices.CompositeUI.UICommandDefinition("View", Resources.toolDisplay, Me.Site & ".Tasks", 15, Nothing, "aQuoteSummary.Select;!aQuoteSummary.Update"), _
+                New Deklarit.Practices.CompositeUI.UICommandDefinition("Insert", Resources.toolInsert, Me.Site & ".Tasks", 0, Keys.Insert, "aQuoteSummary.Insert"), _
+                New Deklarit.Practices.CompositeUI.UICommandDefinition("Update", Resources.toolUpdate, Me.Site & ".Tasks", 1, Nothing, "aQuoteSummary.Update"), _
+                New Deklarit.Practices.CompositeUI.UICommandDefinition("Delete", Resources.toolDelete, Me.Site & ".Tasks", 2, Keys.Delete, "aQuoteSummary.Delete"), _
+                New Deklarit.Practices.CompositeUI.UICommandDefinition("Copy", Resources.toolCopy, Me.Site & ".Tasks", 12, Nothing, "aQuoteSummary.Insert"), _
+                New Deklarit.Practices.CompositeUI.UICommandDefinition("Refresh", Resources.toolRefresh, Me.Site & ".Tasks", 3, Keys.F5, "aQuoteSummary.Select"), _
+                New Deklarit.Practices.CompositeUI.UICommandDefinition("FillAll", Resources.toolLoadAll, Me.Site & ".Tasks", 9, Keys.F6, "aQuoteSummary.Select"), _
+                New Deklarit.Practices.CompositeUI.UICommandDefinition("Print", Resources.toolPrint, Me.Site & ".Tasks", 5, Keys.P Or Keys.Control, "aQuoteSummary.Select"), _
+                New Deklarit.Practices.CompositeUI.UICommandDefinition("Export", Resources.toolExport, Me.Site, False, True, Deklarit.Practices.CompositeUI.DeklaritMode.None), _
+                New Deklarit.Practices.CompositeUI.UICommandDefinition("ExportExcel", Resources.toolExportExcel, Me.Site & ".Export", 8, Nothing, "aQuoteSummary.Select"), _
+                New Deklarit.Practices.CompositeUI.UICommandDefinition("Relationships", Resources.toolRelations, Me.Site, False, True, Deklarit.Practices.CompositeUI.DeklaritMode.None)})
 
 
         End Sub

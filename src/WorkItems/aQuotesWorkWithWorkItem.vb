@@ -31,19 +31,19 @@ Namespace WorkItems
             ' together with the !aQuotes.Update term. Copy requires Insert because it creates a
             ' record. Except for Tasks, this matches aQuotesSelectionListWorkItem, so edit both
             ' together.
-            DirectCast(Me, MdiWorkItemBase).UICommandDefinitionContainer.Add(New Deklarit.Practices.CompositeUI.UICommandDefinition() { _
-                New Deklarit.Practices.CompositeUI.UICommandDefinition("Tasks", Resources.Tasks, DirectCast(Me, MdiWorkItemBase).Site, True), _
-                New Deklarit.Practices.CompositeUI.UICommandDefinition("View", Resources.toolDisplay, DirectCast(Me, MdiWorkItemBase).Site & ".Tasks", 15, Nothing, "aQuotes.Select;!aQuotes.Update"), _
-                New Deklarit.Practices.CompositeUI.UICommandDefinition("Insert", Resources.toolInsert, DirectCast(Me, MdiWorkItemBase).Site & ".Tasks", 0, Keys.Insert, "aQuotes.Insert"), _
-                New Deklarit.Practices.CompositeUI.UICommandDefinition("Update", Resources.toolUpdate, DirectCast(Me, MdiWorkItemBase).Site & ".Tasks", 1, Nothing, "aQuotes.Update"), _
-                New Deklarit.Practices.CompositeUI.UICommandDefinition("Delete", Resources.toolDelete, DirectCast(Me, MdiWorkItemBase).Site & ".Tasks", 2, Keys.Delete, "aQuotes.Delete"), _
-                New Deklarit.Practices.CompositeUI.UICommandDefinition("Copy", Resources.toolCopy, DirectCast(Me, MdiWorkItemBase).Site & ".Tasks", 12, Nothing, "aQuotes.Insert"), _
-                New Deklarit.Practices.CompositeUI.UICommandDefinition("Refresh", Resources.toolRefresh, DirectCast(Me, MdiWorkItemBase).Site & ".Tasks", 3, Keys.F5, "aQuotes.Select"), _
-                New Deklarit.Practices.CompositeUI.UICommandDefinition("FillAll", Resources.toolLoadAll, DirectCast(Me, MdiWorkItemBase).Site & ".Tasks", 9, Keys.F6, "aQuotes.Select"), _
-                New Deklarit.Practices.CompositeUI.UICommandDefinition("Print", Resources.toolPrint, DirectCast(Me, MdiWorkItemBase).Site & ".Tasks", 5, Keys.P Or Keys.Control, "aQuotes.Select"), _
-                New Deklarit.Practices.CompositeUI.UICommandDefinition("Export", Resources.toolExport, DirectCast(Me, MdiWorkItemBase).Site, False, True, Deklarit.Practices.CompositeUI.DeklaritMode.None), _
-                New Deklarit.Practices.CompositeUI.UICommandDefinition("ExportExcel", Resources.toolExportExcel, DirectCast(Me, MdiWorkItemBase).Site & ".Export", 8, Nothing, "aQuotes.Select"), _
-                New Deklarit.Practices.CompositeUI.UICommandDefinition("Relationships", Resources.toolRelations, DirectCast(Me, MdiWorkItemBase).Site, False, True, Deklarit.Practices.CompositeUI.DeklaritMode.None)})
+            Me.UICommandDefinitionContainer.Add(New Deklarit.Practices.CompositeUI.UICommandDefinition() { _
+                New Deklarit.Practices.CompositeUI.UICommandDefinition("Tasks", Resources.Tasks, Me.Site, True), _
+                New Deklarit.Practices.CompositeUI.UICommandDefinition("View", Resources.toolDisplay, Me.Site & ".Tasks", 15, Nothing, "aQuotes.Select;!aQuotes.Update"), _
+                New Deklarit.Practices.CompositeUI.UICommandDefinition("Insert", Resources.toolInsert, Me.Site & ".Tasks", 0, Keys.Insert, "aQuotes.Insert"), _
+                New Deklarit.Practices.CompositeUI.UICommandDefinition("Update", Resources.toolUpdate, Me.Site & ".Tasks", 1, Nothing, "aQuotes.Update"), _
+                New Deklarit.Practices.CompositeUI.UICommandDefinition("Delete", Resources.toolDelete, Me.Site & ".Tasks", 2, Keys.Delete, "aQuotes.Delete"), _
+                New Deklarit.Practices.CompositeUI.UICommandDefinition("Copy", Resources.toolCopy, Me.Site & ".Tasks", 12, Nothing, "aQuotes.Insert"), _
+                New Deklarit.Practices.CompositeUI.UICommandDefinition("Refresh", Resources.toolRefresh, Me.Site & ".Tasks", 3, Keys.F5, "aQuotes.Select"), _
+                New Deklarit.Practices.CompositeUI.UICommandDefinition("FillAll", Resources.toolLoadAll, Me.Site & ".Tasks", 9, Keys.F6, "aQuotes.Select"), _
+                New Deklarit.Practices.CompositeUI.UICommandDefinition("Print", Resources.toolPrint, Me.Site & ".Tasks", 5, Keys.P Or Keys.Control, "aQuotes.Select"), _
+                New Deklarit.Practices.CompositeUI.UICommandDefinition("Export", Resources.toolExport, Me.Site, False, True, Deklarit.Practices.CompositeUI.DeklaritMode.None), _
+                New Deklarit.Practices.CompositeUI.UICommandDefinition("ExportExcel", Resources.toolExportExcel, Me.Site & ".Export", 8, Nothing, "aQuotes.Select"), _
+                New Deklarit.Practices.CompositeUI.UICommandDefinition("Relationships", Resources.toolRelations, Me.Site, False, True, Deklarit.Practices.CompositeUI.DeklaritMode.None)})
 
 
         End Sub

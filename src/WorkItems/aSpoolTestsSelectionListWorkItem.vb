@@ -44,16 +44,16 @@ Namespace WorkItems
                 ' Copy is gated by the Insert permission rather than one of its own. Ctrl+P is
                 ' built by OR-ing the P key with the Control modifier flag.
                 UICommandDefinitionContainer.Add(New UICommandDefinition() { _
-                  New UICommandDefinition("View", Resources.toolDisplay, Site + ".Tasks", UICommandDefinition.Groups.View, Nothing, "aSpoolTests.Select;!aSpoolTests.Update"), _
-                  New UICommandDefinition("Insert", Resources.toolInsert, Site + ".Tasks", UICommandDefinition.Groups.Insert, Keys.Insert, "aSpoolTests.Insert"), _
-                  New UICommandDefinition("Update", Resources.toolUpdate, Site + ".Tasks", UICommandDefinition.Groups.Update, Nothing, "aSpoolTests.Update"), _
-                  New UICommandDefinition("Delete", Resources.toolDelete, Site + ".Tasks", UICommandDefinition.Groups.Delete, Keys.Delete, "aSpoolTests.Delete"), _
-                  New UICommandDefinition("Copy", Resources.toolCopy, Site + ".Tasks", UICommandDefinition.Groups.Copy, Nothing, "aSpoolTests.Insert"), _
-                  New UICommandDefinition("Refresh", Resources.toolRefresh, Site + ".Tasks", UICommandDefinition.Groups.Refresh, Keys.F5, "aSpoolTests.Select"), _
-                  New UICommandDefinition("FillAll", Resources.toolLoadAll, Site + ".Tasks", UICommandDefinition.Groups.FillAll, Keys.F6, "aSpoolTests.Select"), _
-                  New UICommandDefinition("Print", Resources.toolPrint, Site + ".Tasks", UICommandDefinition.Groups.Print, Keys.P Or Keys.Control, "aSpoolTests.Select"), _
+                  New UICommandDefinition("View", Resources.toolDisplay, Site + ".Tasks", DeklaritCommands.View, Nothing, "aSpoolTests.Select;!aSpoolTests.Update"), _
+                  New UICommandDefinition("Insert", Resources.toolInsert, Site + ".Tasks", DeklaritCommands.Insert, Keys.Insert, "aSpoolTests.Insert"), _
+                  New UICommandDefinition("Update", Resources.toolUpdate, Site + ".Tasks", DeklaritCommands.Update, Nothing, "aSpoolTests.Update"), _
+                  New UICommandDefinition("Delete", Resources.toolDelete, Site + ".Tasks", DeklaritCommands.Delete, Keys.Delete, "aSpoolTests.Delete"), _
+                  New UICommandDefinition("Copy", Resources.toolCopy, Site + ".Tasks", DeklaritCommands.Copy, Nothing, "aSpoolTests.Insert"), _
+                  New UICommandDefinition("Refresh", Resources.toolRefresh, Site + ".Tasks", DeklaritCommands.ReLoad, Keys.F5, "aSpoolTests.Select"), _
+                  New UICommandDefinition("FillAll", Resources.toolLoadAll, Site + ".Tasks", DeklaritCommands.FillAll, Keys.F6, "aSpoolTests.Select"), _
+                  New UICommandDefinition("Print", Resources.toolPrint, Site + ".Tasks", DeklaritCommands.Print, Keys.P Or Keys.Control, "aSpoolTests.Select"), _
                   New UICommandDefinition("Export", Resources.toolExport, Site, False, True), _
-                  New UICommandDefinition("ExportExcel", Resources.toolExportExcel, Site + ".Export", UICommandDefinition.Groups.ExportExcel, Nothing, "aSpoolTests.Select"), _
+                  New UICommandDefinition("ExportExcel", Resources.toolExportExcel, Site + ".Export", DeklaritCommands.ExportToExcel, Nothing, "aSpoolTests.Select"), _
                   New UICommandDefinition("Relationships", Resources.toolRelations, Site, False, True) _
                 })
             End If

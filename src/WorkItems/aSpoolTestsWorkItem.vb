@@ -44,7 +44,7 @@ Namespace WorkItems
                 ))
 
             ' Add Standard Commands
-            aSpoolTests.UICommandDefinitionContainer.Add(Constants.StandardCommandDefinitions.GetFormCommands(aSpoolTests.Site))
+            aSpoolTests.UICommandDefinitionContainer.Add(Deklarit.Practices.CompositeUI.Constants.StandardCommandDefinitions.GetFormCommands(aSpoolTests.Site))
 
             MyBase.OnInitialized()
         End Sub

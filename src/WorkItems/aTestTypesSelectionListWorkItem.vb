@@ -38,17 +38,17 @@ Namespace WorkItems
                 ' is gated by aTests.Select rather than a test types permission. Copy reuses
                 ' aTestTypes.Insert. Ctrl+P combines the P key with the Control modifier flag.
                 UICommandDefinitionContainer.Add(New UICommandDefinition() { _
-                  New UICommandDefinition("View", Resources.toolDisplay, Site + ".Tasks", UICommandDefinition.Groups.View, Nothing, "aTestTypes.Select;!aTestTypes.Update"), _
-                  New UICommandDefinition("Insert", Resources.toolInsert, Site + ".Tasks", UICommandDefinition.Groups.Insert, Keys.Insert, "aTestTypes.Insert"), _
-                  New UICommandDefinition("Update", Resources.toolUpdate, Site + ".Tasks", UICommandDefinition.Groups.Update, Nothing, "aTestTypes.Update"), _
-                  New UICommandDefinition("Delete", Resources.toolDelete, Site + ".Tasks", UICommandDefinition.Groups.Delete, Keys.Delete, "aTestTypes.Delete"), _
-                  New UICommandDefinition("Copy", Resources.toolCopy, Site + ".Tasks", UICommandDefinition.Groups.Copy, Nothing, "aTestTypes.Insert"), _
-                  New UICommandDefinition("Refresh", Resources.toolRefresh, Site + ".Tasks", UICommandDefinition.Groups.Refresh, Keys.F5, "aTestTypes.Select"), _
-                  New UICommandDefinition("FillAll", Resources.toolLoadAll, Site + ".Tasks", UICommandDefinition.Groups.FillAll, Keys.F6, "aTestTypes.Select"), _
-                  New UICommandDefinition("Print", Resources.toolPrint, Site + ".Tasks", UICommandDefinition.Groups.Print, Keys.P Or Keys.Control, "aTestTypes.Select"), _
+                  New UICommandDefinition("View", Resources.toolDisplay, Site + ".Tasks", DeklaritCommands.View, Nothing, "aTestTypes.Select;!aTestTypes.Update"), _
+                  New UICommandDefinition("Insert", Resources.toolInsert, Site + ".Tasks", DeklaritCommands.Insert, Keys.Insert, "aTestTypes.Insert"), _
+                  New UICommandDefinition("Update", Resources.toolUpdate, Site + ".Tasks", DeklaritCommands.Update, Nothing, "aTestTypes.Update"), _
+                  New UICommandDefinition("Delete", Resources.toolDelete, Site + ".Tasks", DeklaritCommands.Delete, Keys.Delete, "aTestTypes.Delete"), _
+                  New UICommandDefinition("Copy", Resources.toolCopy, Site + ".Tasks", DeklaritCommands.Copy, Nothing, "aTestTypes.Insert"), _
+                  New UICommandDefinition("Refresh", Resources.toolRefresh, Site + ".Tasks", DeklaritCommands.ReLoad, Keys.F5, "aTestTypes.Select"), _
+                  New UICommandDefinition("FillAll", Resources.toolLoadAll, Site + ".Tasks", DeklaritCommands.FillAll, Keys.F6, "aTestTypes.Select"), _
+                  New UICommandDefinition("Print", Resources.toolPrint, Site + ".Tasks", DeklaritCommands.Print, Keys.P Or Keys.Control, "aTestTypes.Select"), _
                   New UICommandDefinition("Export", Resources.toolExport, Site, False, True), _
-                  New UICommandDefinition("ExportExcel", Resources.toolExportExcel, Site + ".Export", UICommandDefinition.Groups.ExportExcel, Nothing, "aTestTypes.Select"), _
-                  New UICommandDefinition("aTests", "aTests", Site + ".Relationships", UICommandDefinition.Groups.OpenPopulatedContainer, Nothing, "aTests.Select"), _
+                  New UICommandDefinition("ExportExcel", Resources.toolExportExcel, Site + ".Export", DeklaritCommands.ExportToExcel, Nothing, "aTestTypes.Select"), _
+                  New UICommandDefinition("aTests", "aTests", Site + ".Relationships", DeklaritCommands.RelatedTable, Nothing, "aTests.Select"), _
                   New UICommandDefinition("Relationships", Resources.toolRelations, Site, False, True) _
                 })
             End If

@@ -44,7 +44,7 @@ Namespace WorkItems
                 ))
 
             ' Add Standard Commands
-            aTestTypes.UICommandDefinitionContainer.Add(Constants.StandardCommandDefinitions.GetFormCommands(aTestTypes.Site))
+            aTestTypes.UICommandDefinitionContainer.Add(Deklarit.Practices.CompositeUI.Constants.StandardCommandDefinitions.GetFormCommands(aTestTypes.Site))
 
             ' Add relations commands
             Dim commandDefinition As UICommandDefinition = Nothing
@@ -54,7 +54,7 @@ Namespace WorkItems
               "NewaTests" _
               , "aTests" _
               , aTestTypes.Site & ".New" _
-              , UICommandDefinition.Groups.NewRelationship _
+              , DeklaritCommands.NewRelatedDataUserControl _
               )
             commandDefinition.PermissionName = "aTests.Insert"
 
@@ -65,7 +65,7 @@ Namespace WorkItems
               "ViewaTests" _
               , "aTests" _
               , aTestTypes.Site & ".View" _
-              , UICommandDefinition.Groups.NewRelationship _
+              , DeklaritCommands.NewRelatedDataUserControl _
               )
             commandDefinition.PermissionName = "aTests.Select"
 

@@ -45,7 +45,7 @@ Namespace WorkItems
                 ))
 
             ' Add Standard Commands
-            aTests.UICommandDefinitionContainer.Add(Constants.StandardCommandDefinitions.GetFormCommands(aTests.Site))
+            aTests.UICommandDefinitionContainer.Add(Deklarit.Practices.CompositeUI.Constants.StandardCommandDefinitions.GetFormCommands(aTests.Site))
 
             ' Add relations commands
             Dim commandDefinition As UICommandDefinition = Nothing
@@ -55,7 +55,7 @@ Namespace WorkItems
               "NewaJobTests" _
               , "aJobTests" _
               , aTests.Site & ".New" _
-              , UICommandDefinition.Groups.NewRelationship _
+              , DeklaritCommands.NewRelatedDataUserControl _
               )
             commandDefinition.PermissionName = "aJobTests.Insert"
 
@@ -69,7 +69,7 @@ Namespace WorkItems
               "ViewaJobTests" _
               , "aJobTests" _
               , aTests.Site & ".View" _
-              , UICommandDefinition.Groups.NewRelationship _
+              , DeklaritCommands.NewRelatedDataUserControl _
               )
             commandDefinition.PermissionName = "aJobTests.Select"
 
@@ -79,7 +79,7 @@ Namespace WorkItems
               "NewaSpoolTests" _
               , "aSpoolTests" _
               , aTests.Site & ".New" _
-              , UICommandDefinition.Groups.NewRelationship _
+              , DeklaritCommands.NewRelatedDataUserControl _
               )
             commandDefinition.PermissionName = "aSpoolTests.Insert"
 
@@ -91,7 +91,7 @@ Namespace WorkItems
               "ViewaSpoolTests" _
               , "aSpoolTests" _
               , aTests.Site & ".View" _
-              , UICommandDefinition.Groups.NewRelationship _
+              , DeklaritCommands.NewRelatedDataUserControl _
               )
             commandDefinition.PermissionName = "aSpoolTests.Select"
 

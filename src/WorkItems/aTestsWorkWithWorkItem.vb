@@ -22,18 +22,18 @@ Namespace WorkItems
                 ' pairs aTests.Select with a negated Update entry.
                 .Add(New UICommandDefinition() { _
                   New UICommandDefinition("Tasks", Resources.Tasks, Site, True), _
-                  New UICommandDefinition("View", Resources.toolDisplay, Site + ".Tasks", UICommandDefinition.Groups.View, Nothing, "aTests.Select;!aTests.Update"), _
-                  New UICommandDefinition("Insert", Resources.toolInsert, Site + ".Tasks", UICommandDefinition.Groups.Insert, Keys.Insert, "aTests.Insert"), _
-                  New UICommandDefinition("Update", Resources.toolUpdate, Site + ".Tasks", UICommandDefinition.Groups.Update, Nothing, "aTests.Update"), _
-                  New UICommandDefinition("Delete", Resources.toolDelete, Site + ".Tasks", UICommandDefinition.Groups.Delete, Keys.Delete, "aTests.Delete"), _
-                  New UICommandDefinition("Copy", Resources.toolCopy, Site + ".Tasks", UICommandDefinition.Groups.Copy, Nothing, "aTests.Insert"), _
-                  New UICommandDefinition("Refresh", Resources.toolRefresh, Site + ".Tasks", UICommandDefinition.Groups.Refresh, Keys.F5, "aTests.Select"), _
-                  New UICommandDefinition("FillAll", Resources.toolLoadAll, Site + ".Tasks", UICommandDefinition.Groups.FillAll, Keys.F6, "aTests.Select"), _
-                  New UICommandDefinition("Print", Resources.toolPrint, Site + ".Tasks", UICommandDefinition.Groups.Print, Keys.P Or Keys.Control, "aTests.Select"), _
+                  New UICommandDefinition("View", Resources.toolDisplay, Site + ".Tasks", DeklaritCommands.View, Nothing, "aTests.Select;!aTests.Update"), _
+                  New UICommandDefinition("Insert", Resources.toolInsert, Site + ".Tasks", DeklaritCommands.Insert, Keys.Insert, "aTests.Insert"), _
+                  New UICommandDefinition("Update", Resources.toolUpdate, Site + ".Tasks", DeklaritCommands.Update, Nothing, "aTests.Update"), _
+                  New UICommandDefinition("Delete", Resources.toolDelete, Site + ".Tasks", DeklaritCommands.Delete, Keys.Delete, "aTests.Delete"), _
+                  New UICommandDefinition("Copy", Resources.toolCopy, Site + ".Tasks", DeklaritCommands.Copy, Nothing, "aTests.Insert"), _
+                  New UICommandDefinition("Refresh", Resources.toolRefresh, Site + ".Tasks", DeklaritCommands.ReLoad, Keys.F5, "aTests.Select"), _
+                  New UICommandDefinition("FillAll", Resources.toolLoadAll, Site + ".Tasks", DeklaritCommands.FillAll, Keys.F6, "aTests.Select"), _
+                  New UICommandDefinition("Print", Resources.toolPrint, Site + ".Tasks", DeklaritCommands.Print, Keys.P Or Keys.Control, "aTests.Select"), _
                   New UICommandDefinition("Export", Resources.toolExport, Site, False, True), _
-                  New UICommandDefinition("ExportExcel", Resources.toolExportExcel, Site + ".Export", UICommandDefinition.Groups.ExportExcel, Nothing, "aTests.Select"), _
-                  New UICommandDefinition("aJobTests", "aJobTests", Site + ".Relationships", UICommandDefinition.Groups.OpenPopulatedContainer, Nothing, "aJobTests.Select"), _
-                  New UICommandDefinition("aSpoolTests", "aSpoolTests", Site + ".Relationships", UICommandDefinition.Groups.OpenPopulatedContainer, Nothing, "aSpoolTests.Select"), _
+                  New UICommandDefinition("ExportExcel", Resources.toolExportExcel, Site + ".Export", DeklaritCommands.ExportToExcel, Nothing, "aTests.Select"), _
+                  New UICommandDefinition("aJobTests", "aJobTests", Site + ".Relationships", DeklaritCommands.RelatedTable, Nothing, "aJobTests.Select"), _
+                  New UICommandDefinition("aSpoolTests", "aSpoolTests", Site + ".Relationships", DeklaritCommands.RelatedTable, Nothing, "aSpoolTests.Select"), _
                   New UICommandDefinition("Relationships", Resources.toolRelations, Site, False, True) _
                 })
             End With

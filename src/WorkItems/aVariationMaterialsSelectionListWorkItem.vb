@@ -36,16 +36,16 @@ Public Class aVariationMaterialsSelectionListWorkItem
                 ' under Export by path, so renaming either means changing the other.
                 Dim uic As UICommandDefinition() = _
                  {
-                                                New UICommandDefinition("View", Deklarit.Resources.Resources.toolDisplay, Site & ".Tasks", StandardShortCutPosition.View, Nothing, "aVariationMaterials.Select;!aVariationMaterials.Update"),
-                                                New UICommandDefinition("Insert", Deklarit.Resources.Resources.toolInsert, Site & ".Tasks", StandardShortCutPosition.Insert, Keys.Insert, "aVariationMaterials.Insert"),
-                                                New UICommandDefinition("Update", Deklarit.Resources.Resources.toolUpdate, Site & ".Tasks", StandardShortCutPosition.Update, Nothing, "aVariationMaterials.Update"),
-                                                New UICommandDefinition("Delete", Deklarit.Resources.Resources.toolDelete, Site & ".Tasks", StandardShortCutPosition.Delete, Keys.Delete, "aVariationMaterials.Delete"),
-                                                New UICommandDefinition("Copy", Deklarit.Resources.Resources.toolCopy, Site & ".Tasks", StandardShortCutPosition.Copy, Nothing, "aVariationMaterials.Insert"),
-                                                New UICommandDefinition("Refresh", Deklarit.Resources.Resources.toolRefresh, Site & ".Tasks", StandardShortCutPosition.Refresh, Keys.F5, "aVariationMaterials.Select"),
-                                                New UICommandDefinition("FillAll", Deklarit.Resources.Resources.toolLoadAll, Site & ".Tasks", StandardShortCutPosition.FillAll, Keys.F6, "aVariationMaterials.Select"),
-                                                New UICommandDefinition("Print", Deklarit.Resources.Resources.toolPrint, Site & ".Tasks", StandardShortCutPosition.Print, Keys.Control Or Keys.P, "aVariationMaterials.Select"),
+                                                New UICommandDefinition("View", Deklarit.Resources.Resources.toolDisplay, Site & ".Tasks", DeklaritCommands.View, Nothing, "aVariationMaterials.Select;!aVariationMaterials.Update"),
+                                                New UICommandDefinition("Insert", Deklarit.Resources.Resources.toolInsert, Site & ".Tasks", DeklaritCommands.Insert, Keys.Insert, "aVariationMaterials.Insert"),
+                                                New UICommandDefinition("Update", Deklarit.Resources.Resources.toolUpdate, Site & ".Tasks", DeklaritCommands.Update, Nothing, "aVariationMaterials.Update"),
+                                                New UICommandDefinition("Delete", Deklarit.Resources.Resources.toolDelete, Site & ".Tasks", DeklaritCommands.Delete, Keys.Delete, "aVariationMaterials.Delete"),
+                                                New UICommandDefinition("Copy", Deklarit.Resources.Resources.toolCopy, Site & ".Tasks", DeklaritCommands.Copy, Nothing, "aVariationMaterials.Insert"),
+                                                New UICommandDefinition("Refresh", Deklarit.Resources.Resources.toolRefresh, Site & ".Tasks", DeklaritCommands.ReLoad, Keys.F5, "aVariationMaterials.Select"),
+                                                New UICommandDefinition("FillAll", Deklarit.Resources.Resources.toolLoadAll, Site & ".Tasks", DeklaritCommands.FillAll, Keys.F6, "aVariationMaterials.Select"),
+                                                New UICommandDefinition("Print", Deklarit.Resources.Resources.toolPrint, Site & ".Tasks", DeklaritCommands.Print, Keys.Control Or Keys.P, "aVariationMaterials.Select"),
                                                 New UICommandDefinition("Export", Deklarit.Resources.Resources.toolExport, Site, False, True, DeklaritMode.None),
-                                                 New UICommandDefinition("ExportExcel", Deklarit.Resources.Resources.toolExportExcel, Site & ".Export", StandardShortCutPosition.ExportExcel, Nothing, "aVariationMaterials.Select"),
+                                                 New UICommandDefinition("ExportExcel", Deklarit.Resources.Resources.toolExportExcel, Site & ".Export", DeklaritCommands.ExportToExcel, Nothing, "aVariationMaterials.Select"),
                                                 New UICommandDefinition("Relationships", Deklarit.Resources.Resources.toolRelations, Site, False, True, DeklaritMode.None)
                                             }
 

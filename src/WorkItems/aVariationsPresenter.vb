@@ -186,7 +186,7 @@ Namespace WorkItems
             ' The key "aVariations" must match the lookup in the aVariations property. A mismatch
             ' makes every access to that property fail.
             m_FormDefinitionDictionary.Add("aVariations", New FormDefinition(Me, New SmartParts.aVariationsFormUserControl, StringResources.aVariationsName, StringResources.aVariationsDescription, "NetAdvantage"))
-            aVariations.UICommandDefinitionContainer.Add(Constants.StandardCommandDefinitions.GetFormCommands(aVariations.Site))
+            aVariations.UICommandDefinitionContainer.Add(Deklarit.Practices.CompositeUI.Constants.StandardCommandDefinitions.GetFormCommands(aVariations.Site))
             MyBase.OnInitialized()
         End Sub
 
@@ -230,7 +230,7 @@ Namespace WorkItems
         ''' </summary>
         Protected Overrides Sub OnInitialized()
             m_FormDefinitionDictionary.Add("aVariationsSummary", New FormDefinition(Me, New SmartParts.aVariationsSummaryFormUserControl, StringResources.aVariationsSummaryName, StringResources.aVariationsSummaryDescription, "NetAdvantage"))
-            aVariationsSummary.UICommandDefinitionContainer.Add(Constants.StandardCommandDefinitions.GetFormCommands(aVariationsSummary.Site))
+            aVariationsSummary.UICommandDefinitionContainer.Add(Deklarit.Practices.CompositeUI.Constants.StandardCommandDefinitions.GetFormCommands(aVariationsSummary.Site))
             MyBase.OnInitialized()
         End Sub
 

@@ -37,34 +37,34 @@ Public Class aWeldTestsSelectionListWorkItem
         If addCrudCommands Then
             UICommandDefinitionContainer.Add(New Deklarit.Practices.CompositeUI.UICommandDefinition() { _
             New Deklarit.Practices.CompositeUI.UICommandDefinition("View", Deklarit.Resources.Resources.toolDisplay, Site & ".Tasks", _
-                            Deklarit.Practices.CompositeUI.CommandPlacementSpecifier.ToolBarDeviceGroup, _
+                            Deklarit.Practices.CompositeUI.DeklaritCommands.View, _
                             Nothing, "aWeldTests.Select;!aWeldTests.Update"), _
             New Deklarit.Practices.CompositeUI.UICommandDefinition("Insert", Deklarit.Resources.Resources.toolInsert, Site & ".Tasks", _
-                            Deklarit.Practices.CompositeUI.CommandPlacementSpecifier.ToolBarNewGroup, _
+                            Deklarit.Practices.CompositeUI.DeklaritCommands.Insert, _
                             System.Windows.Forms.Keys.Insert, "aWeldTests.Insert"), _
             New Deklarit.Practices.CompositeUI.UICommandDefinition("Update", Deklarit.Resources.Resources.toolUpdate, Site & ".Tasks", _
-                            Deklarit.Practices.CompositeUI.CommandPlacementSpecifier.ToolBarEditGroup, _
+                            Deklarit.Practices.CompositeUI.DeklaritCommands.Update, _
                             Nothing, "aWeldTests.Update"), _
             New Deklarit.Practices.CompositeUI.UICommandDefinition("Delete", Deklarit.Resources.Resources.toolDelete, Site & ".Tasks", _
-                            Deklarit.Practices.CompositeUI.CommandPlacementSpecifier.DeleteCommand, _
+                            Deklarit.Practices.CompositeUI.DeklaritCommands.Delete, _
                             Keys.Delete, "aWeldTests.Delete"), _
             New Deklarit.Practices.CompositeUI.UICommandDefinition("Copy", Deklarit.Resources.Resources.toolCopy, Site & ".Tasks", _
-                            Deklarit.Practices.CompositeUI.CommandPlacementSpecifier.CopyCommand, _
+                            Deklarit.Practices.CompositeUI.DeklaritCommands.Copy, _
                             Nothing, "aWeldTests.Insert"), _
             New Deklarit.Practices.CompositeUI.UICommandDefinition("Refresh", Deklarit.Resources.Resources.toolRefresh, Site & ".Tasks", _
-                            Deklarit.Practices.CompositeUI.CommandPlacementSpecifier.ToolBarEditGroup, _
+                            Deklarit.Practices.CompositeUI.DeklaritCommands.ReLoad, _
                             System.Windows.Forms.Keys.F5, "aWeldTests.Select"), _
             New Deklarit.Practices.CompositeUI.UICommandDefinition("FillAll", Deklarit.Resources.Resources.toolLoadAll, Site & ".Tasks", _
-                            Deklarit.Practices.CompositeUI.CommandPlacementSpecifier.ToolBarEditGroup, _
+                            Deklarit.Practices.CompositeUI.DeklaritCommands.FillAll, _
                             System.Windows.Forms.Keys.F6, "aWeldTests.Select"), _
             New Deklarit.Practices.CompositeUI.UICommandDefinition("Print", Deklarit.Resources.Resources.toolPrint, Site & ".Tasks", _
-                            Deklarit.Practices.CompositeUI.CommandPlacementSpecifier.PrintCommand, _
+                            Deklarit.Practices.CompositeUI.DeklaritCommands.Print, _
                             Keys.Control Or Keys.P, "aWeldTests.Select"), _
-            New Deklarit.Practices.CompositeUI.UICommandDefinition("Export", Deklarit.Resources.Resources.toolExport, Site, False, True, Deklarit.Practices.CompositeUI.DeklaritMode.Always), _
+            New Deklarit.Practices.CompositeUI.UICommandDefinition("Export", Deklarit.Resources.Resources.toolExport, Site, False, True, Deklarit.Practices.CompositeUI.DeklaritMode.None), _
             New Deklarit.Practices.CompositeUI.UICommandDefinition("ExportExcel", Deklarit.Resources.Resources.toolExportExcel, Site & ".Export", _
-                            Deklarit.Practices.CompositeUI.CommandPlacementSpecifier.ExportExcel, _
+                            Deklarit.Practices.CompositeUI.DeklaritCommands.ExportToExcel, _
                             Nothing, "aWeldTests.Select"), _
-            New Deklarit.Practices.CompositeUI.UICommandDefinition("Relationships", Deklarit.Resources.Resources.toolRelations, Site, False, True, Deklarit.Practices.CompositeUI.DeklaritMode.Always)})
+            New Deklarit.Practices.CompositeUI.UICommandDefinition("Relationships", Deklarit.Resources.Resources.toolRelations, Site, False, True, Deklarit.Practices.CompositeUI.DeklaritMode.None)})
         End If
     End Sub
 

@@ -34,34 +34,34 @@ Namespace WorkItems
             UICommandDefinitionContainer.Add(New UICommandDefinition() { _
                 New UICommandDefinition("Tasks", Resources.Tasks, Site, True), _
                 New UICommandDefinition("View", Resources.toolDisplay, Site & ".Tasks", _
-                    CommandPlacementSpecifier.ToolBarDeviceGroup, _
+                    DeklaritCommands.View, _
                     Nothing, "aWeldTests.Select;!aWeldTests.Update"), _
                 New UICommandDefinition("Insert", Resources.toolInsert, Site & ".Tasks", _
-                    CommandPlacementSpecifier.ToolBarNewGroup, _
+                    DeklaritCommands.Insert, _
                     Keys.Insert, "aWeldTests.Insert"), _
                 New UICommandDefinition("Update", Resources.toolUpdate, Site & ".Tasks", _
-                    CommandPlacementSpecifier.ToolBarEditGroup, _
+                    DeklaritCommands.Update, _
                     Nothing, "aWeldTests.Update"), _
                 New UICommandDefinition("Delete", Resources.toolDelete, Site & ".Tasks", _
-                    CommandPlacementSpecifier.DeleteCommand, _
+                    DeklaritCommands.Delete, _
                     Keys.Delete, "aWeldTests.Delete"), _
                 New UICommandDefinition("Copy", Resources.toolCopy, Site & ".Tasks", _
-                    CommandPlacementSpecifier.CopyCommand, _
+                    DeklaritCommands.Copy, _
                     Nothing, "aWeldTests.Insert"), _
                 New UICommandDefinition("Refresh", Resources.toolRefresh, Site & ".Tasks", _
-                    CommandPlacementSpecifier.ToolBarEditGroup, _
+                    DeklaritCommands.ReLoad, _
                     Keys.F5, "aWeldTests.Select"), _
                 New UICommandDefinition("FillAll", Resources.toolLoadAll, Site & ".Tasks", _
-                    CommandPlacementSpecifier.ToolBarEditGroup, _
+                    DeklaritCommands.FillAll, _
                     Keys.F6, "aWeldTests.Select"), _
                 New UICommandDefinition("Print", Resources.toolPrint, Site & ".Tasks", _
-                    CommandPlacementSpecifier.PrintCommand, _
+                    DeklaritCommands.Print, _
                     Keys.Control Or Keys.P, "aWeldTests.Select"), _
-                New UICommandDefinition("Export", Resources.toolExport, Site, False, True, DeklaritMode.Always), _
+                New UICommandDefinition("Export", Resources.toolExport, Site, False, True, DeklaritMode.None), _
                 New UICommandDefinition("ExportExcel", Resources.toolExportExcel, Site & ".Export", _
-                    CommandPlacementSpecifier.ExportExcel, _
+                    DeklaritCommands.ExportToExcel, _
                     Nothing, "aWeldTests.Select"), _
-                New UICommandDefinition("Relationships", Resources.toolRelations, Site, False, True, DeklaritMode.Always)})
+                New UICommandDefinition("Relationships", Resources.toolRelations, Site, False, True, DeklaritMode.None)})
         End Sub
 
     End Class

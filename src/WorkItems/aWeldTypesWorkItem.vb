@@ -47,12 +47,12 @@ Namespace WorkItems
             ' NewaWelds needs aWelds.Insert and ViewaWelds needs aWelds.Select. Both sit under
             ' this form's site, in the New and View paths.
             CommandToAdd = New UICommandDefinition("NewaWelds", "aWelds", aWeldTypes.Site + ".New", _
-                          CommandPlacementSpecifier.MenuTasksGroup, Nothing, DeklaritMode.NotInRelationship)
+                          DeklaritCommands.NewRelatedDataUserControl, Nothing, DeklaritMode.EnableInDisplay)
             CommandToAdd.PermissionName = "aWelds.Insert"
             aWeldTypes.UICommandDefinitionContainer.Add(CommandToAdd)
 
             CommandToAdd = New UICommandDefinition("ViewaWelds", "aWelds", aWeldTypes.Site + ".View", _
-                          CommandPlacementSpecifier.MenuTasksGroup, Nothing, DeklaritMode.NotInRelationship)
+                          DeklaritCommands.NewRelatedDataUserControl, Nothing, DeklaritMode.EnableInDisplay)
             CommandToAdd.PermissionName = "aWelds.Select"
             aWeldTypes.UICommandDefinitionContainer.Add(CommandToAdd)
 

@@ -30,10 +30,10 @@ Namespace WorkItems
                 New UICommandDefinition("Refresh", Resources.toolRefresh, Site + ".Tasks", 3, Keys.F5, "aWeldTypes.Select"),
                 New UICommandDefinition("FillAll", Resources.toolLoadAll, Site + ".Tasks", 9, Keys.F6, "aWeldTypes.Select"),
                 New UICommandDefinition("Print", Resources.toolPrint, Site + ".Tasks", 5, Keys.Control Or Keys.P, "aWeldTypes.Select"),
-                New UICommandDefinition("Export", Resources.toolExport, Site, False, True, DeklaritMode.All),
+                New UICommandDefinition("Export", Resources.toolExport, Site, False, True, DeklaritMode.None),
                 New UICommandDefinition("ExportExcel", Resources.toolExportExcel, Site + ".Export", 8, Nothing, "aWeldTypes.Select"),
                 New UICommandDefinition("aWelds", "aWelds", Site + ".Relationships", 11, Nothing, "aWelds.Select"),
-                New UICommandDefinition("Relationships", Resources.toolRelations, Site, False, True, DeklaritMode.All)
+                New UICommandDefinition("Relationships", Resources.toolRelations, Site, False, True, DeklaritMode.None)
             })
         End Sub
 

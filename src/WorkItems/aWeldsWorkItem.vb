@@ -50,32 +50,32 @@ Namespace WorkItems
             ' Site.View. New requires that entity's Insert permission and View its Select
             ' permission.
             CommandToAdd = New UICommandDefinition("NewaNDTRequest", "aNDTRequest", aWelds.Site + ".New", _
-                          CommandPlacementSpecifier.MenuTasksGroup, Nothing, DeklaritMode.NotInRelationship)
+                          DeklaritCommands.NewRelatedDataUserControl, Nothing, DeklaritMode.EnableInDisplay)
             CommandToAdd.PermissionName = "aNDTRequest.Insert"
             aWelds.UICommandDefinitionContainer.Add(CommandToAdd)
 
             CommandToAdd = New UICommandDefinition("ViewaNDTRequest", "aNDTRequest", aWelds.Site + ".View", _
-                          CommandPlacementSpecifier.MenuTasksGroup, Nothing, DeklaritMode.NotInRelationship)
+                          DeklaritCommands.NewRelatedDataUserControl, Nothing, DeklaritMode.EnableInDisplay)
             CommandToAdd.PermissionName = "aNDTRequest.Select"
             aWelds.UICommandDefinitionContainer.Add(CommandToAdd)
 
             CommandToAdd = New UICommandDefinition("NewaWeldEmployeeLink", "aWeldEmployeeLink", aWelds.Site + ".New", _
-                          CommandPlacementSpecifier.MenuTasksGroup, Nothing, DeklaritMode.NotInRelationship)
+                          DeklaritCommands.NewRelatedDataUserControl, Nothing, DeklaritMode.EnableInDisplay)
             CommandToAdd.PermissionName = "aWeldEmployeeLink.Insert"
             aWelds.UICommandDefinitionContainer.Add(CommandToAdd)
 
             CommandToAdd = New UICommandDefinition("ViewaWeldEmployeeLink", "aWeldEmployeeLink", aWelds.Site + ".View", _
-                          CommandPlacementSpecifier.MenuTasksGroup, Nothing, DeklaritMode.NotInRelationship)
+                          DeklaritCommands.NewRelatedDataUserControl, Nothing, DeklaritMode.EnableInDisplay)
             CommandToAdd.PermissionName = "aWeldEmployeeLink.Select"
             aWelds.UICommandDefinitionContainer.Add(CommandToAdd)
 
             CommandToAdd = New UICommandDefinition("NewaWeldTests", "aWeldTests", aWelds.Site + ".New", _
-                          CommandPlacementSpecifier.MenuTasksGroup, Nothing, DeklaritMode.NotInRelationship)
+                          DeklaritCommands.NewRelatedDataUserControl, Nothing, DeklaritMode.EnableInDisplay)
             CommandToAdd.PermissionName = "aWeldTests.Insert"
             aWelds.UICommandDefinitionContainer.Add(CommandToAdd)
 
             CommandToAdd = New UICommandDefinition("ViewaWeldTests", "aWeldTests", aWelds.Site + ".View", _
-                          CommandPlacementSpecifier.MenuTasksGroup, Nothing, DeklaritMode.NotInRelationship)
+                          DeklaritCommands.NewRelatedDataUserControl, Nothing, DeklaritMode.EnableInDisplay)
             CommandToAdd.PermissionName = "aWeldTests.Select"
             aWelds.UICommandDefinitionContainer.Add(CommandToAdd)
 

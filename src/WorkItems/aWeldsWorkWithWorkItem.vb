@@ -35,43 +35,43 @@ Namespace WorkItems
             UICommandDefinitionContainer.Add(New UICommandDefinition() { _
                 New UICommandDefinition("Tasks", Resources.Tasks, Site, True), _
                 New UICommandDefinition("View", Resources.toolDisplay, Site & ".Tasks", _
-                    CommandPlacementSpecifier.ToolBarDeviceGroup, _
+                    DeklaritCommands.View, _
                     Nothing, "aWelds.Select;!aWelds.Update"), _
                 New UICommandDefinition("Insert", Resources.toolInsert, Site & ".Tasks", _
-                    CommandPlacementSpecifier.ToolBarNewGroup, _
+                    DeklaritCommands.Insert, _
                     Keys.Insert, "aWelds.Insert"), _
                 New UICommandDefinition("Update", Resources.toolUpdate, Site & ".Tasks", _
-                    CommandPlacementSpecifier.ToolBarEditGroup, _
+                    DeklaritCommands.Update, _
                     Nothing, "aWelds.Update"), _
                 New UICommandDefinition("Delete", Resources.toolDelete, Site & ".Tasks", _
-                    CommandPlacementSpecifier.DeleteCommand, _
+                    DeklaritCommands.Delete, _
                     Keys.Delete, "aWelds.Delete"), _
                 New UICommandDefinition("Copy", Resources.toolCopy, Site & ".Tasks", _
-                    CommandPlacementSpecifier.CopyCommand, _
+                    DeklaritCommands.Copy, _
                     Nothing, "aWelds.Insert"), _
                 New UICommandDefinition("Refresh", Resources.toolRefresh, Site & ".Tasks", _
-                    CommandPlacementSpecifier.ToolBarEditGroup, _
+                    DeklaritCommands.ReLoad, _
                     Keys.F5, "aWelds.Select"), _
                 New UICommandDefinition("FillAll", Resources.toolLoadAll, Site & ".Tasks", _
-                    CommandPlacementSpecifier.ToolBarEditGroup, _
+                    DeklaritCommands.FillAll, _
                     Keys.F6, "aWelds.Select"), _
                 New UICommandDefinition("Print", Resources.toolPrint, Site & ".Tasks", _
-                    CommandPlacementSpecifier.PrintCommand, _
+                    DeklaritCommands.Print, _
                     Keys.Control Or Keys.P, "aWelds.Select"), _
-                New UICommandDefinition("Export", Resources.toolExport, Site, False, True, DeklaritMode.Always), _
+                New UICommandDefinition("Export", Resources.toolExport, Site, False, True, DeklaritMode.None), _
                 New UICommandDefinition("ExportExcel", Resources.toolExportExcel, Site & ".Export", _
-                    CommandPlacementSpecifier.ExportExcel, _
+                    DeklaritCommands.ExportToExcel, _
                     Nothing, "aWelds.Select"), _
                 New UICommandDefinition("aNDTRequest", "aNDTRequest", Site & ".Relationships", _
-                    CommandPlacementSpecifier.RelationsMenuGroup, _
+                    DeklaritCommands.RelatedTable, _
                     Nothing, "aNDTRequest.Select"), _
                 New UICommandDefinition("aWeldEmployeeLink", "aWeldEmployeeLink", Site & ".Relationships", _
-                    CommandPlacementSpecifier.RelationsMenuGroup, _
+                    DeklaritCommands.RelatedTable, _
                     Nothing, "aWeldEmployeeLink.Select"), _
                 New UICommandDefinition("aWeldTests", "aWeldTests", Site & ".Relationships", _
-                    CommandPlacementSpecifier.RelationsMenuGroup, _
+                    DeklaritCommands.RelatedTable, _
                     Nothing, "aWeldTests.Select"), _
-                New UICommandDefinition("Relationships", Resources.toolRelations, Site, False, True, DeklaritMode.Always)})
+                New UICommandDefinition("Relationships", Resources.toolRelations, Site, False, True, DeklaritMode.None)})
         End Sub
 
     End Class

@@ -32,9 +32,9 @@ Namespace WorkItems
                 New UICommandDefinition("Refresh", Resources.toolRefresh, Site + ".Tasks", 3, Keys.F5, "aWorkHours.Select"),
                 New UICommandDefinition("FillAll", Resources.toolLoadAll, Site + ".Tasks", 9, Keys.F6, "aWorkHours.Select"),
                 New UICommandDefinition("Print", Resources.toolPrint, Site + ".Tasks", 5, Keys.Control Or Keys.P, "aWorkHours.Select"),
-                New UICommandDefinition("Export", Resources.toolExport, Site, False, True, DeklaritMode.All),
+                New UICommandDefinition("Export", Resources.toolExport, Site, False, True, DeklaritMode.None),
                 New UICommandDefinition("ExportExcel", Resources.toolExportExcel, Site + ".Export", 8, Nothing, "aWorkHours.Select"),
-                New UICommandDefinition("Relationships", Resources.toolRelations, Site, False, True, DeklaritMode.All)
+                New UICommandDefinition("Relationships", Resources.toolRelations, Site, False, True, DeklaritMode.None)
             })
         End Sub
 

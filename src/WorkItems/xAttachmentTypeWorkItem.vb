@@ -18,16 +18,16 @@ Public Class xAttachmentTypeWorkItem
         ' every later line here reads through.
         m_FormDefinitionDictionary.Add("xAttachmentType", _
                     New FormDefinition(Me, New SmartParts.xAttachmentTypeFormUserControl, StringResources.xAttachmentTypeName, StringResources.xAttachmentTypeDescription, "NetAdvantage"))
-        xAttachmentType.UICommandDefinitionContainer.Add(Constants.StandardCommandDefinitions.GetFormCommands(xAttachmentType.Site))
+        xAttachmentType.UICommandDefinitionContainer.Add(Deklarit.Practices.CompositeUI.Constants.StandardCommandDefinitions.GetFormCommands(xAttachmentType.Site))
         Dim commandDef As UICommandDefinition = Nothing
         ' The related xAttachment commands get their permissions from the xAttachment keys through
         ' PermissionName, not from xAttachmentType keys.
         commandDef = New UICommandDefinition( _
-                    "NewxAttachment", "xAttachment", xAttachmentType.Site & ".New", 3, Nothing, DeklaritMode.NewOrView)
+                    "NewxAttachment", "xAttachment", xAttachmentType.Site & ".New", 3, Nothing, DeklaritMode.EnableInDisplay)
         commandDef.PermissionName = "xAttachment.Insert"
         xAttachmentType.UICommandDefinitionContainer.Add(commandDef)
         commandDef = New UICommandDefinition( _
-                    "ViewxAttachment", "xAttachment", xAttachmentType.Site & ".View", 3, Nothing, DeklaritMode.NewOrView)
+                    "ViewxAttachment", "xAttachment", xAttachmentType.Site & ".View", 3, Nothing, DeklaritMode.EnableInDisplay)
         commandDef.PermissionName = "xAttachment.Select"
         xAttachmentType.UICommandDefinitionContainer.Add(commandDef)
         ' The base initialization runs last, after the form and all its commands are registered.

@@ -21,25 +21,25 @@ Public Class xAttachmentTypeWorkWithWorkItem
                     New UICommandDefinition( _
                         "Tasks", Deklarit.Resources.Resources.Tasks, Site, True), _
                         New UICommandDefinition( _
-                            "View", Deklarit.Resources.Resources.toolDisplay, Site & ".Tasks", SystemCommands.Display, Nothing, "xAttachmentType.Select;!xAttachmentType.Update"), _
+                            "View", Deklarit.Resources.Resources.toolDisplay, Site & ".Tasks", DeklaritCommands.View, Nothing, "xAttachmentType.Select;!xAttachmentType.Update"), _
                         New UICommandDefinition( _
-                            "Insert", Deklarit.Resources.Resources.toolInsert, Site & ".Tasks", SystemCommands.Insert, Keys.Insert, "xAttachmentType.Insert"), _
+                            "Insert", Deklarit.Resources.Resources.toolInsert, Site & ".Tasks", DeklaritCommands.Insert, Keys.Insert, "xAttachmentType.Insert"), _
                         New UICommandDefinition( _
-                            "Update", Deklarit.Resources.Resources.toolUpdate, Site & ".Tasks", SystemCommands.Update, Nothing, "xAttachmentType.Update"), _
+                            "Update", Deklarit.Resources.Resources.toolUpdate, Site & ".Tasks", DeklaritCommands.Update, Nothing, "xAttachmentType.Update"), _
                         New UICommandDefinition( _
-                            "Delete", Deklarit.Resources.Resources.toolDelete, Site & ".Tasks", SystemCommands.Delete, Keys.Delete, "xAttachmentType.Delete"), _
+                            "Delete", Deklarit.Resources.Resources.toolDelete, Site & ".Tasks", DeklaritCommands.Delete, Keys.Delete, "xAttachmentType.Delete"), _
                         New UICommandDefinition( _
-                            "Copy", Deklarit.Resources.Resources.toolCopy, Site & ".Tasks", SystemCommands.Copy, Nothing, "xAttachmentType.Insert"), _
+                            "Copy", Deklarit.Resources.Resources.toolCopy, Site & ".Tasks", DeklaritCommands.Copy, Nothing, "xAttachmentType.Insert"), _
                         New UICommandDefinition( _
-                            "Refresh", Deklarit.Resources.Resources.toolRefresh, Site & ".Tasks", SystemCommands.Refresh, Keys.F5, "xAttachmentType.Select"), _
+                            "Refresh", Deklarit.Resources.Resources.toolRefresh, Site & ".Tasks", DeklaritCommands.ReLoad, Keys.F5, "xAttachmentType.Select"), _
                         New UICommandDefinition( _
-                            "FillAll", Deklarit.Resources.Resources.toolLoadAll, Site & ".Tasks", SystemCommands.DataFillAll, Keys.F6, "xAttachmentType.Select"), _
+                            "FillAll", Deklarit.Resources.Resources.toolLoadAll, Site & ".Tasks", DeklaritCommands.FillAll, Keys.F6, "xAttachmentType.Select"), _
                         New UICommandDefinition( _
-                            "Print", Deklarit.Resources.Resources.toolPrint, Site & ".Tasks", SystemCommands.Print, Keys.P Or Keys.Control, "xAttachmentType.Select"), _
+                            "Print", Deklarit.Resources.Resources.toolPrint, Site & ".Tasks", DeklaritCommands.Print, Keys.P Or Keys.Control, "xAttachmentType.Select"), _
                         New UICommandDefinition( _
                             "Export", Deklarit.Resources.Resources.toolExport, Site, False, True), _
                         New UICommandDefinition( _
-                            "ExportExcel", Deklarit.Resources.Resources.toolExportExcel, Site & ".Export", SystemCommands.ExportExcel, Nothing, "xAttachmentType.Select"), _
+                            "ExportExcel", Deklarit.Resources.Resources.toolExportExcel, Site & ".Export", DeklaritCommands.ExportToExcel, Nothing, "xAttachmentType.Select"), _
                         New UICommandDefinition( _
                             "xAttachment", "xAttachment", Site & ".Relationships", 11, Nothing, "xAttachment.Select"), _
                         New UICommandDefinition( _

@@ -18,7 +18,7 @@ Public Class xAttachmentWorkItem
         ' The key "xAttachment" must match the lookup in the xAttachment property below.
         m_FormDefinitionDictionary.Add("xAttachment", _
                     New FormDefinition(Me, New SmartParts.xAttachmentFormUserControl, StringResources.xAttachmentName, StringResources.xAttachmentDescription, "NetAdvantage"))
-        xAttachment.UICommandDefinitionContainer.Add(Constants.StandardCommandDefinitions.GetFormCommands(xAttachment.Site))
+        xAttachment.UICommandDefinitionContainer.Add(Deklarit.Practices.CompositeUI.Constants.StandardCommandDefinitions.GetFormCommands(xAttachment.Site))
         MyBase.OnInitialized()
     End Sub
 

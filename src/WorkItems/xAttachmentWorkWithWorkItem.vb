@@ -20,25 +20,25 @@ Public Class xAttachmentWorkWithWorkItem
                     New UICommandDefinition( _
                         "Tasks", Deklarit.Resources.Resources.Tasks, Site, True), _
                         New UICommandDefinition( _
-                            "View", Deklarit.Resources.Resources.toolDisplay, Site & ".Tasks", SystemCommands.Display, Nothing, "xAttachment.Select;!xAttachment.Update"), _
+                            "View", Deklarit.Resources.Resources.toolDisplay, Site & ".Tasks", DeklaritCommands.View, Nothing, "xAttachment.Select;!xAttachment.Update"), _
                         New UICommandDefinition( _
-                            "Insert", Deklarit.Resources.Resources.toolInsert, Site & ".Tasks", SystemCommands.Insert, Keys.Insert, "xAttachment.Insert"), _
+                            "Insert", Deklarit.Resources.Resources.toolInsert, Site & ".Tasks", DeklaritCommands.Insert, Keys.Insert, "xAttachment.Insert"), _
                         New UICommandDefinition( _
-                            "Update", Deklarit.Resources.Resources.toolUpdate, Site & ".Tasks", SystemCommands.Update, Nothing, "xAttachment.Update"), _
+                            "Update", Deklarit.Resources.Resources.toolUpdate, Site & ".Tasks", DeklaritCommands.Update, Nothing, "xAttachment.Update"), _
                         New UICommandDefinition( _
-                            "Delete", Deklarit.Resources.Resources.toolDelete, Site & ".Tasks", SystemCommands.Delete, Keys.Delete, "xAttachment.Delete"), _
+                            "Delete", Deklarit.Resources.Resources.toolDelete, Site & ".Tasks", DeklaritCommands.Delete, Keys.Delete, "xAttachment.Delete"), _
                         New UICommandDefinition( _
-                            "Copy", Deklarit.Resources.Resources.toolCopy, Site & ".Tasks", SystemCommands.Copy, Nothing, "xAttachment.Insert"), _
+                            "Copy", Deklarit.Resources.Resources.toolCopy, Site & ".Tasks", DeklaritCommands.Copy, Nothing, "xAttachment.Insert"), _
                         New UICommandDefinition( _
-                            "Refresh", Deklarit.Resources.Resources.toolRefresh, Site & ".Tasks", SystemCommands.Refresh, Keys.F5, "xAttachment.Select"), _
+                            "Refresh", Deklarit.Resources.Resources.toolRefresh, Site & ".Tasks", DeklaritCommands.ReLoad, Keys.F5, "xAttachment.Select"), _
                         New UICommandDefinition( _
-                            "FillAll", Deklarit.Resources.Resources.toolLoadAll, Site & ".Tasks", SystemCommands.DataFillAll, Keys.F6, "xAttachment.Select"), _
+                            "FillAll", Deklarit.Resources.Resources.toolLoadAll, Site & ".Tasks", DeklaritCommands.FillAll, Keys.F6, "xAttachment.Select"), _
                         New UICommandDefinition( _
-                            "Print", Deklarit.Resources.Resources.toolPrint, Site & ".Tasks", SystemCommands.Print, Keys.P Or Keys.Control, "xAttachment.Select"), _
+                            "Print", Deklarit.Resources.Resources.toolPrint, Site & ".Tasks", DeklaritCommands.Print, Keys.P Or Keys.Control, "xAttachment.Select"), _
                         New UICommandDefinition( _
                             "Export", Deklarit.Resources.Resources.toolExport, Site, False, True), _
                         New UICommandDefinition( _
-                            "ExportExcel", Deklarit.Resources.Resources.toolExportExcel, Site & ".Export", SystemCommands.ExportExcel, Nothing, "xAttachment.Select"), _
+                            "ExportExcel", Deklarit.Resources.Resources.toolExportExcel, Site & ".Export", DeklaritCommands.ExportToExcel, Nothing, "xAttachment.Select"), _
                         New UICommandDefinition( _
                             "Relationships", Deklarit.Resources.Resources.toolRelations, Site, False, True))
     End Sub

@@ -31,25 +31,25 @@ Public Class xCompaniesSelectionListWorkItem
             ' Copy needs xCompanies.Insert, not a permission of its own. View names both Select
             ' and "!xCompanies.Update", so both keys must change together on a rename.
             UICommandDefinitionContainer.Add(New UICommandDefinition( _
-                        "View", Deklarit.Resources.Resources.toolDisplay, Site & ".Tasks", SystemCommands.Display, Nothing, "xCompanies.Select;!xCompanies.Update"), _
+                        "View", Deklarit.Resources.Resources.toolDisplay, Site & ".Tasks", DeklaritCommands.View, Nothing, "xCompanies.Select;!xCompanies.Update"), _
                     New UICommandDefinition( _
-                        "Insert", Deklarit.Resources.Resources.toolInsert, Site & ".Tasks", SystemCommands.Insert, Keys.Insert, "xCompanies.Insert"), _
+                        "Insert", Deklarit.Resources.Resources.toolInsert, Site & ".Tasks", DeklaritCommands.Insert, Keys.Insert, "xCompanies.Insert"), _
                     New UICommandDefinition( _
-                        "Update", Deklarit.Resources.Resources.toolUpdate, Site & ".Tasks", SystemCommands.Update, Nothing, "xCompanies.Update"), _
+                        "Update", Deklarit.Resources.Resources.toolUpdate, Site & ".Tasks", DeklaritCommands.Update, Nothing, "xCompanies.Update"), _
                     New UICommandDefinition( _
-                        "Delete", Deklarit.Resources.Resources.toolDelete, Site & ".Tasks", SystemCommands.Delete, Keys.Delete, "xCompanies.Delete"), _
+                        "Delete", Deklarit.Resources.Resources.toolDelete, Site & ".Tasks", DeklaritCommands.Delete, Keys.Delete, "xCompanies.Delete"), _
                     New UICommandDefinition( _
-                        "Copy", Deklarit.Resources.Resources.toolCopy, Site & ".Tasks", SystemCommands.Copy, Nothing, "xCompanies.Insert"), _
+                        "Copy", Deklarit.Resources.Resources.toolCopy, Site & ".Tasks", DeklaritCommands.Copy, Nothing, "xCompanies.Insert"), _
                     New UICommandDefinition( _
-                        "Refresh", Deklarit.Resources.Resources.toolRefresh, Site & ".Tasks", SystemCommands.Refresh, Keys.F5, "xCompanies.Select"), _
+                        "Refresh", Deklarit.Resources.Resources.toolRefresh, Site & ".Tasks", DeklaritCommands.ReLoad, Keys.F5, "xCompanies.Select"), _
                     New UICommandDefinition( _
-                        "FillAll", Deklarit.Resources.Resources.toolLoadAll, Site & ".Tasks", SystemCommands.DataFillAll, Keys.F6, "xCompanies.Select"), _
+                        "FillAll", Deklarit.Resources.Resources.toolLoadAll, Site & ".Tasks", DeklaritCommands.FillAll, Keys.F6, "xCompanies.Select"), _
                     New UICommandDefinition( _
-                        "Print", Deklarit.Resources.Resources.toolPrint, Site & ".Tasks", SystemCommands.Print, Keys.P Or Keys.Control, "xCompanies.Select"), _
+                        "Print", Deklarit.Resources.Resources.toolPrint, Site & ".Tasks", DeklaritCommands.Print, Keys.P Or Keys.Control, "xCompanies.Select"), _
                     New UICommandDefinition( _
                         "Export", Deklarit.Resources.Resources.toolExport, Site, False, True), _
                     New UICommandDefinition( _
-                        "ExportExcel", Deklarit.Resources.Resources.toolExportExcel, Site & ".Export", SystemCommands.ExportExcel, Nothing, "xCompanies.Select"), _
+                        "ExportExcel", Deklarit.Resources.Resources.toolExportExcel, Site & ".Export", DeklaritCommands.ExportToExcel, Nothing, "xCompanies.Select"), _
                     New UICommandDefinition( _
                         "aJobs", "aJobs", Site & ".Relationships", 11, Nothing, "aJobs.Select"), _
                     New UICommandDefinition( _

@@ -19,34 +19,34 @@ Public Class xCompaniesWorkItem
         ' following line uses.
         m_FormDefinitionDictionary.Add("xCompanies", _
                     New FormDefinition(Me, New SmartParts.xCompaniesFormUserControl, StringResources.xCompaniesName, StringResources.xCompaniesDescription, "NetAdvantage"))
-        xCompanies.UICommandDefinitionContainer.Add(Constants.StandardCommandDefinitions.GetFormCommands(xCompanies.Site))
+        xCompanies.UICommandDefinitionContainer.Add(Deklarit.Practices.CompositeUI.Constants.StandardCommandDefinitions.GetFormCommands(xCompanies.Site))
         ' One variable is reused for all six commands, and each one is added before the next New
         ' replaces it. If an Add is moved below the next assignment, that command is lost.
         Dim commandDef As UICommandDefinition = Nothing
         commandDef = New UICommandDefinition( _
-                    "NewaJobs", "aJobs", xCompanies.Site & ".New", 3, Nothing, DeklaritMode.NewOrView)
+                    "NewaJobs", "aJobs", xCompanies.Site & ".New", 3, Nothing, DeklaritMode.EnableInDisplay)
         ' New commands need the related entity's Insert permission and View commands need its
         ' Select permission. The xCompanies keys are not used for these.
         commandDef.PermissionName = "aJobs.Insert"
         xCompanies.UICommandDefinitionContainer.Add(commandDef)
         commandDef = New UICommandDefinition( _
-                    "ViewaJobs", "aJobs", xCompanies.Site & ".View", 3, Nothing, DeklaritMode.NewOrView)
+                    "ViewaJobs", "aJobs", xCompanies.Site & ".View", 3, Nothing, DeklaritMode.EnableInDisplay)
         commandDef.PermissionName = "aJobs.Select"
         xCompanies.UICommandDefinitionContainer.Add(commandDef)
         commandDef = New UICommandDefinition( _
-                    "NewxAddresses", "xAddresses", xCompanies.Site & ".New", 3, Nothing, DeklaritMode.NewOrView)
+                    "NewxAddresses", "xAddresses", xCompanies.Site & ".New", 3, Nothing, DeklaritMode.EnableInDisplay)
         commandDef.PermissionName = "xAddresses.Insert"
         xCompanies.UICommandDefinitionContainer.Add(commandDef)
         commandDef = New UICommandDefinition( _
-                    "ViewxAddresses", "xAddresses", xCompanies.Site & ".View", 3, Nothing, DeklaritMode.NewOrView)
+                    "ViewxAddresses", "xAddresses", xCompanies.Site & ".View", 3, Nothing, DeklaritMode.EnableInDisplay)
         commandDef.PermissionName = "xAddresses.Select"
         xCompanies.UICommandDefinitionContainer.Add(commandDef)
         commandDef = New UICommandDefinition( _
-                    "NewxContacts", "xContacts", xCompanies.Site & ".New", 3, Nothing, DeklaritMode.NewOrView)
+                    "NewxContacts", "xContacts", xCompanies.Site & ".New", 3, Nothing, DeklaritMode.EnableInDisplay)
         commandDef.PermissionName = "xContacts.Insert"
         xCompanies.UICommandDefinitionContainer.Add(commandDef)
         commandDef = New UICommandDefinition( _
-                    "ViewxContacts", "xContacts", xCompanies.Site & ".View", 3, Nothing, DeklaritMode.NewOrView)
+                    "ViewxContacts", "xContacts", xCompanies.Site & ".View", 3, Nothing, DeklaritMode.EnableInDisplay)
         commandDef.PermissionName = "xContacts.Select"
         xCompanies.UICommandDefinitionContainer.Add(commandDef)
         ' The base initialization runs only after the form and all its commands are registered.

@@ -20,7 +20,7 @@ Public Class xContactsWorkItem
         ' The key "xContacts" must match the lookup in the xContacts property. The following lines
         ' read that property, so this Add comes first.
         m_FormDefinitionDictionary.Add("xContacts", New FormDefinition(Me, New NetAdvantage.SmartParts.xContactsFormUserControl, StringResources.xContactsName, StringResources.xContactsDescription, "NetAdvantage"))
-        xContacts.UICommandDefinitionContainer.Add(Constants.StandardCommandDefinitions.GetFormCommands(xContacts.Site))
+        xContacts.UICommandDefinitionContainer.Add(Deklarit.Practices.CompositeUI.Constants.StandardCommandDefinitions.GetFormCommands(xContacts.Site))
         ' One variable serves both commands. Each definition is added before the variable is
         ' reassigned.
         Dim uicd As UICommandDefinition
@@ -31,7 +31,7 @@ Public Class xContactsWorkItem
                                 "NewaEmployeeProcedures", _
                                 "aEmployeeProcedures", _
                                 xContacts.Site & ".New", _
-                                CommandPosition.NewMRU, Nothing, Deklarit.Practices.CompositeUI.DeklaritMode.MainForm)
+                                DeklaritCommands.NewRelatedDataUserControl, Nothing, Deklarit.Practices.CompositeUI.DeklaritMode.EnableInDisplay)
         uicd.PermissionName = "aEmployeeProcedures.Insert"
         xContacts.UICommandDefinitionContainer.Add(uicd)
 
@@ -41,7 +41,7 @@ Public Class xContactsWorkItem
                                 "ViewaEmployeeProcedures", _
                                 "aEmployeeProcedures", _
                                 xContacts.Site & ".View", _
-                                CommandPosition.NewMRU, Nothing, Deklarit.Practices.CompositeUI.DeklaritMode.MainForm)
+                                DeklaritCommands.NewRelatedDataUserControl, Nothing, Deklarit.Practices.CompositeUI.DeklaritMode.EnableInDisplay)
         uicd.PermissionName = "aEmployeeProcedures.Select"
         xContacts.UICommandDefinitionContainer.Add(uicd)
 

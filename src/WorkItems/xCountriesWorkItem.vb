@@ -20,7 +20,7 @@ Public Class xCountriesWorkItem
         ' The key "xCountries" must match the lookup in the xCountries property. The following
         ' lines use that property, so this Add comes first.
         m_FormDefinitionDictionary.Add("xCountries", New FormDefinition(Me, New NetAdvantage.SmartParts.xCountriesFormUserControl, StringResources.xCountriesName, StringResources.xCountriesDescription, "NetAdvantage"))
-        xCountries.UICommandDefinitionContainer.Add(Constants.StandardCommandDefinitions.GetFormCommands(xCountries.Site))
+        xCountries.UICommandDefinitionContainer.Add(Deklarit.Practices.CompositeUI.Constants.StandardCommandDefinitions.GetFormCommands(xCountries.Site))
         ' One variable is reused for both commands. Each definition is added before the variable
         ' is reassigned.
         Dim uicd As UICommandDefinition
@@ -31,7 +31,7 @@ Public Class xCountriesWorkItem
                                 "NewxAddresses", _
                                 "xAddresses", _
                                 xCountries.Site & ".New", _
-                                CommandPosition.NewMRU, Nothing, Deklarit.Practices.CompositeUI.DeklaritMode.MainForm)
+                                DeklaritCommands.NewRelatedDataUserControl, Nothing, Deklarit.Practices.CompositeUI.DeklaritMode.EnableInDisplay)
         uicd.PermissionName = "xAddresses.Insert"
         xCountries.UICommandDefinitionContainer.Add(uicd)
 
@@ -41,7 +41,7 @@ Public Class xCountriesWorkItem
                                 "ViewxAddresses", _
                                 "xAddresses", _
                                 xCountries.Site & ".View", _
-                                CommandPosition.NewMRU, Nothing, Deklarit.Practices.CompositeUI.DeklaritMode.MainForm)
+                                DeklaritCommands.NewRelatedDataUserControl, Nothing, Deklarit.Practices.CompositeUI.DeklaritMode.EnableInDisplay)
         uicd.PermissionName = "xAddresses.Select"
         xCountries.UICommandDefinitionContainer.Add(uicd)
 

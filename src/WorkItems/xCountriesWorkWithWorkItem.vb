@@ -20,27 +20,27 @@ Public Class xCountriesWorkWithWorkItem
             ' "Site.Tasks" path.
             uicdArray(0) = New Deklarit.Practices.CompositeUI.UICommandDefinition("Tasks", Resources.Tasks, Site, True)
             ' View requires Select and lists Update with a '!' prefix. Update needs only Update.
-            uicdArray(1) = New Deklarit.Practices.CompositeUI.UICommandDefinition("View", Resources.toolDisplay, Site & ".Tasks", CommandPosition.View, Nothing, "xCountries.Select;!xCountries.Update")
-            uicdArray(2) = New Deklarit.Practices.CompositeUI.UICommandDefinition("Insert", Resources.toolInsert, Site & ".Tasks", CommandPosition.Insert, Keys.Insert, "xCountries.Insert")
-            uicdArray(3) = New Deklarit.Practices.CompositeUI.UICommandDefinition("Update", Resources.toolUpdate, Site & ".Tasks", CommandPosition.Update, Nothing, "xCountries.Update")
-            uicdArray(4) = New Deklarit.Practices.CompositeUI.UICommandDefinition("Delete", Resources.toolDelete, Site & ".Tasks", CommandPosition.Delete, Keys.Delete, "xCountries.Delete")
+            uicdArray(1) = New Deklarit.Practices.CompositeUI.UICommandDefinition("View", Resources.toolDisplay, Site & ".Tasks", DeklaritCommands.View, Nothing, "xCountries.Select;!xCountries.Update")
+            uicdArray(2) = New Deklarit.Practices.CompositeUI.UICommandDefinition("Insert", Resources.toolInsert, Site & ".Tasks", DeklaritCommands.Insert, Keys.Insert, "xCountries.Insert")
+            uicdArray(3) = New Deklarit.Practices.CompositeUI.UICommandDefinition("Update", Resources.toolUpdate, Site & ".Tasks", DeklaritCommands.Update, Nothing, "xCountries.Update")
+            uicdArray(4) = New Deklarit.Practices.CompositeUI.UICommandDefinition("Delete", Resources.toolDelete, Site & ".Tasks", DeklaritCommands.Delete, Keys.Delete, "xCountries.Delete")
             ' Copy is gated on Insert, like Insert itself.
-            uicdArray(5) = New Deklarit.Practices.CompositeUI.UICommandDefinition("Copy", Resources.toolCopy, Site & ".Tasks", CommandPosition.Copy, Nothing, "xCountries.Insert")
-            uicdArray(6) = New Deklarit.Practices.CompositeUI.UICommandDefinition("Refresh", Resources.toolRefresh, Site & ".Tasks", CommandPosition.Refresh, Nothing, "xCountries.Select")
-            uicdArray(7) = New Deklarit.Practices.CompositeUI.UICommandDefinition("FillAll", Resources.toolLoadAll, Site & ".Tasks", CommandPosition.FillAll, Keys.F6, "xCountries.Select")
+            uicdArray(5) = New Deklarit.Practices.CompositeUI.UICommandDefinition("Copy", Resources.toolCopy, Site & ".Tasks", DeklaritCommands.Copy, Nothing, "xCountries.Insert")
+            uicdArray(6) = New Deklarit.Practices.CompositeUI.UICommandDefinition("Refresh", Resources.toolRefresh, Site & ".Tasks", DeklaritCommands.ReLoad, Nothing, "xCountries.Select")
+            uicdArray(7) = New Deklarit.Practices.CompositeUI.UICommandDefinition("FillAll", Resources.toolLoadAll, Site & ".Tasks", DeklaritCommands.FillAll, Keys.F6, "xCountries.Select")
             ' Ctrl+P comes from combining Keys.P and Keys.Control with Or.
-            uicdArray(8) = New Deklarit.Practices.CompositeUI.UICommandDefinition("Print", Resources.toolPrint, Site & ".Tasks", CommandPosition.Print, Keys.P Or Keys.Control, "xCountries.Select")
+            uicdArray(8) = New Deklarit.Practices.CompositeUI.UICommandDefinition("Print", Resources.toolPrint, Site & ".Tasks", DeklaritCommands.Print, Keys.P Or Keys.Control, "xCountries.Select")
             uicdArray(9) = New Deklarit.Practices.CompositeUI.UICommandDefinition("Export", Resources.toolExport, Site, False, True)
             ' ExportExcel sits under the Export group through the "Site.Export" path and requires
             ' Select.
-            uicdArray(10) = New Deklarit.Practices.CompositeUI.UICommandDefinition("ExportExcel", Resources.toolExportExcel, Site & ".Export", CommandPosition.ExportExcel, Nothing, "xCountries.Select")
+            uicdArray(10) = New Deklarit.Practices.CompositeUI.UICommandDefinition("ExportExcel", Resources.toolExportExcel, Site & ".Export", DeklaritCommands.ExportToExcel, Nothing, "xCountries.Select")
             ' The related-address link attaches to the Relationships group by path. It is gated on
             ' xAddresses.Select, not on an xCountries permission. The group is defined in the next
             ' slot.
             uicdArray(11) = New Deklarit.Practices.CompositeUI.UICommandDefinition("xAddresses", _
                                                                 "xAddresses", _
                                                                 Site & ".Relationships", _
-                                                                Deklarit.Practices.CompositeUI.CommandPosition.ShowRelated, _
+                                                                Deklarit.Practices.CompositeUI.DeklaritCommands.RelatedTable, _
                                                                 Nothing, "xAddresses.Select")
             uicdArray(12) = New Deklarit.Practices.CompositeUI.UICommandDefinition("Relationships", Resources.toolRelations, Site, False, True)
 

@@ -35,20 +35,20 @@ Public Class xDefaultsSelectionListWorkItem
                 Dim uicdArray(10) As Deklarit.Practices.CompositeUI.UICommandDefinition
                 ' View requires Select and lists Update with a '!' prefix. Update itself requires
                 ' only Update.
-                uicdArray(0) = New Deklarit.Practices.CompositeUI.UICommandDefinition("View", Resources.toolDisplay, Site & ".Tasks", CommandPosition.View, Nothing, "xDefaults.Select;!xDefaults.Update")
-                uicdArray(1) = New Deklarit.Practices.CompositeUI.UICommandDefinition("Insert", Resources.toolInsert, Site & ".Tasks", CommandPosition.Insert, Keys.Insert, "xDefaults.Insert")
-                uicdArray(2) = New Deklarit.Practices.CompositeUI.UICommandDefinition("Update", Resources.toolUpdate, Site & ".Tasks", CommandPosition.Update, Nothing, "xDefaults.Update")
-                uicdArray(3) = New Deklarit.Practices.CompositeUI.UICommandDefinition("Delete", Resources.toolDelete, Site & ".Tasks", CommandPosition.Delete, Keys.Delete, "xDefaults.Delete")
+                uicdArray(0) = New Deklarit.Practices.CompositeUI.UICommandDefinition("View", Resources.toolDisplay, Site & ".Tasks", DeklaritCommands.View, Nothing, "xDefaults.Select;!xDefaults.Update")
+                uicdArray(1) = New Deklarit.Practices.CompositeUI.UICommandDefinition("Insert", Resources.toolInsert, Site & ".Tasks", DeklaritCommands.Insert, Keys.Insert, "xDefaults.Insert")
+                uicdArray(2) = New Deklarit.Practices.CompositeUI.UICommandDefinition("Update", Resources.toolUpdate, Site & ".Tasks", DeklaritCommands.Update, Nothing, "xDefaults.Update")
+                uicdArray(3) = New Deklarit.Practices.CompositeUI.UICommandDefinition("Delete", Resources.toolDelete, Site & ".Tasks", DeklaritCommands.Delete, Keys.Delete, "xDefaults.Delete")
                 ' Copy is gated on the Insert permission, the same as Insert.
-                uicdArray(4) = New Deklarit.Practices.CompositeUI.UICommandDefinition("Copy", Resources.toolCopy, Site & ".Tasks", CommandPosition.Copy, Nothing, "xDefaults.Insert")
-                uicdArray(5) = New Deklarit.Practices.CompositeUI.UICommandDefinition("Refresh", Resources.toolRefresh, Site & ".Tasks", CommandPosition.Refresh, Nothing, "xDefaults.Select")
-                uicdArray(6) = New Deklarit.Practices.CompositeUI.UICommandDefinition("FillAll", Resources.toolLoadAll, Site & ".Tasks", CommandPosition.FillAll, Keys.F6, "xDefaults.Select")
+                uicdArray(4) = New Deklarit.Practices.CompositeUI.UICommandDefinition("Copy", Resources.toolCopy, Site & ".Tasks", DeklaritCommands.Copy, Nothing, "xDefaults.Insert")
+                uicdArray(5) = New Deklarit.Practices.CompositeUI.UICommandDefinition("Refresh", Resources.toolRefresh, Site & ".Tasks", DeklaritCommands.ReLoad, Nothing, "xDefaults.Select")
+                uicdArray(6) = New Deklarit.Practices.CompositeUI.UICommandDefinition("FillAll", Resources.toolLoadAll, Site & ".Tasks", DeklaritCommands.FillAll, Keys.F6, "xDefaults.Select")
                 ' Keys.P Or Keys.Control combines the flags into Ctrl+P.
-                uicdArray(7) = New Deklarit.Practices.CompositeUI.UICommandDefinition("Print", Resources.toolPrint, Site & ".Tasks", CommandPosition.Print, Keys.P Or Keys.Control, "xDefaults.Select")
+                uicdArray(7) = New Deklarit.Practices.CompositeUI.UICommandDefinition("Print", Resources.toolPrint, Site & ".Tasks", DeklaritCommands.Print, Keys.P Or Keys.Control, "xDefaults.Select")
                 ' Export and Relationships are group entries directly under Site. ExportExcel
                 ' attaches beneath Export through the "Site.Export" path.
                 uicdArray(8) = New Deklarit.Practices.CompositeUI.UICommandDefinition("Export", Resources.toolExport, Site, False, True)
-                uicdArray(9) = New Deklarit.Practices.CompositeUI.UICommandDefinition("ExportExcel", Resources.toolExportExcel, Site & ".Export", CommandPosition.ExportExcel, Nothing, "xDefaults.Select")
+                uicdArray(9) = New Deklarit.Practices.CompositeUI.UICommandDefinition("ExportExcel", Resources.toolExportExcel, Site & ".Export", DeklaritCommands.ExportToExcel, Nothing, "xDefaults.Select")
                 uicdArray(10) = New Deklarit.Practices.CompositeUI.UICommandDefinition("Relationships", Resources.toolRelations, Site, False, True)
 
                 .Add(uicdArray)

@@ -20,7 +20,7 @@ Public Class xDefaultsWorkItem
         ' The key "xDefaults" must match the lookup in the xDefaults property. The next line reads
         ' that property, so this Add has to come first.
         m_FormDefinitionDictionary.Add("xDefaults", New FormDefinition(Me, New NetAdvantage.SmartParts.xDefaultsFormUserControl, StringResources.xDefaultsName, StringResources.xDefaultsDescription, "NetAdvantage"))
-        xDefaults.UICommandDefinitionContainer.Add(Constants.StandardCommandDefinitions.GetFormCommands(xDefaults.Site))
+        xDefaults.UICommandDefinitionContainer.Add(Deklarit.Practices.CompositeUI.Constants.StandardCommandDefinitions.GetFormCommands(xDefaults.Site))
 
         MyBase.OnInitialized()
     End Sub

@@ -24,16 +24,16 @@ Partial Public Class xDefaultsWorkWithWorkItem
             uicdArray(0) = New Deklarit.Practices.CompositeUI.UICommandDefinition("Tasks", Resources.Tasks, Site, True)
             ' View lists Select plus Update with a '!' prefix. The Update command needs Update
             ' alone.
-            uicdArray(1) = New Deklarit.Practices.CompositeUI.UICommandDefinition("View", Resources.toolDisplay, Site & ".Tasks", CommandPosition.View, Nothing, "xDefaults.Select;!xDefaults.Update")
-            uicdArray(2) = New Deklarit.Practices.CompositeUI.UICommandDefinition("Insert", Resources.toolInsert, Site & ".Tasks", CommandPosition.Insert, Keys.Insert, "xDefaults.Insert")
-            uicdArray(3) = New Deklarit.Practices.CompositeUI.UICommandDefinition("Update", Resources.toolUpdate, Site & ".Tasks", CommandPosition.Update, Nothing, "xDefaults.Update")
-            uicdArray(4) = New Deklarit.Practices.CompositeUI.UICommandDefinition("Delete", Resources.toolDelete, Site & ".Tasks", CommandPosition.Delete, Keys.Delete, "xDefaults.Delete")
+            uicdArray(1) = New Deklarit.Practices.CompositeUI.UICommandDefinition("View", Resources.toolDisplay, Site & ".Tasks", DeklaritCommands.View, Nothing, "xDefaults.Select;!xDefaults.Update")
+            uicdArray(2) = New Deklarit.Practices.CompositeUI.UICommandDefinition("Insert", Resources.toolInsert, Site & ".Tasks", DeklaritCommands.Insert, Keys.Insert, "xDefaults.Insert")
+            uicdArray(3) = New Deklarit.Practices.CompositeUI.UICommandDefinition("Update", Resources.toolUpdate, Site & ".Tasks", DeklaritCommands.Update, Nothing, "xDefaults.Update")
+            uicdArray(4) = New Deklarit.Practices.CompositeUI.UICommandDefinition("Delete", Resources.toolDelete, Site & ".Tasks", DeklaritCommands.Delete, Keys.Delete, "xDefaults.Delete")
             ' Copy uses the Insert permission, not Update.
-            uicdArray(5) = New Deklarit.Practices.CompositeUI.UICommandDefinition("Copy", Resources.toolCopy, Site & ".Tasks", CommandPosition.Copy, Nothing, "xDefaults.Insert")
-            uicdArray(6) = New Deklarit.Practices.CompositeUI.UICommandDefinition("Refresh", Resources.toolRefresh, Site & ".Tasks", CommandPosition.Refresh, Nothing, "xDefaults.Select")
-            uicdArray(7) = New Deklarit.Practices.CompositeUI.UICommandDefinition("FillAll", Resources.toolLoadAll, Site & ".Tasks", CommandPosition.FillAll, Keys.F6, "xDefaults.Select")
+            uicdArray(5) = New Deklarit.Practices.CompositeUI.UICommandDefinition("Copy", Resources.toolCopy, Site & ".Tasks", DeklaritCommands.Copy, Nothing, "xDefaults.Insert")
+            uicdArray(6) = New Deklarit.Practices.CompositeUI.UICommandDefinition("Refresh", Resources.toolRefresh, Site & ".Tasks", DeklaritCommands.ReLoad, Nothing, "xDefaults.Select")
+            uicdArray(7) = New Deklarit.Practices.CompositeUI.UICommandDefinition("FillAll", Resources.toolLoadAll, Site & ".Tasks", DeklaritCommands.FillAll, Keys.F6, "xDefaults.Select")
             ' Ctrl+P, with the key flags combined by Or.
-            uicdArray(8) = New Deklarit.Practices.CompositeUI.UICommandDefinition("Print", Resources.toolPrint, Site & ".Tasks", CommandPosition.Print, Keys.P Or Keys.Control, "xDefaults.Select")
+            uicdArray(8) = New Deklarit.Practices.CompositeUI.UICommandDefinition("Print", Resources.toolPrint, Site & ".Tasks", DeklaritCommands.Print, Keys.P Or Keys.Control, "xDefaults.Select")
             ' Export and Relationships are declared as groups with no child command in this list.
             uicdArray(9) = New Deklarit.Practices.CompositeUI.UICommandDefinition("Export", Resources.toolExport, Site, False, True)
             uicdArray(10) = New Deklarit.Practices.CompositeUI.UICommandDefinition("Relationships", Resources.toolRelations, Site, False, True)

@@ -36,17 +36,17 @@ Namespace WorkItems
                 ' so change those two together. Export and Relationships sit directly on Site with
                 ' no command or permission. Export to Excel sits in the Export folder below it.
                 UICommandDefinitionContainer.Add( _
-                    CType(New UICommandDefinition(FormCommandNames.View.Name, Resources.toolDisplay, Site & UIFolderNames.Tasks, FormCommandNames.View, Keys.None, "xLicenses.Select;!xLicenses.Update"), UICommandDefinition), _
-                    CType(New UICommandDefinition(FormCommandNames.Insert.Name, Resources.toolInsert, Site & UIFolderNames.Tasks, FormCommandNames.Insert, Keys.Insert, "xLicenses.Insert"), UICommandDefinition), _
-                    CType(New UICommandDefinition(FormCommandNames.Update.Name, Resources.toolUpdate, Site & UIFolderNames.Tasks, FormCommandNames.Update, Keys.None, "xLicenses.Update"), UICommandDefinition), _
-                    CType(New UICommandDefinition(FormCommandNames.Delete.Name, Resources.toolDelete, Site & UIFolderNames.Tasks, FormCommandNames.Delete, Keys.Delete, "xLicenses.Delete"), UICommandDefinition), _
-                    CType(New UICommandDefinition(FormCommandNames.Copy.Name, Resources.toolCopy, Site & UIFolderNames.Tasks, FormCommandNames.Copy, Keys.None, "xLicenses.Insert"), UICommandDefinition), _
-                    CType(New UICommandDefinition(FormCommandNames.Refresh.Name, Resources.toolRefresh, Site & UIFolderNames.Tasks, FormCommandNames.Refresh, Keys.F5, "xLicenses.Select"), UICommandDefinition), _
-                    CType(New UICommandDefinition(FormCommandNames.FillAll.Name, Resources.toolLoadAll, Site & UIFolderNames.Tasks, FormCommandNames.FillAll, Keys.F6, "xLicenses.Select"), UICommandDefinition), _
-                    CType(New UICommandDefinition(FormCommandNames.Print.Name, Resources.toolPrint, Site & UIFolderNames.Tasks, FormCommandNames.Print, Keys.Control Or Keys.P, "xLicenses.Select"), UICommandDefinition), _
-                    CType(New UICommandDefinition(FormCommandNames.Export.Name, Resources.toolExport, Site, False, True), UICommandDefinition), _
-                    CType(New UICommandDefinition(FormCommandNames.ExportExcel.Name, Resources.toolExportExcel, Site & UIFolderNames.Export, FormCommandNames.ExportExcel, Keys.None, "xLicenses.Select"), UICommandDefinition), _
-                    CType(New UICommandDefinition(FormCommandNames.Relationships.Name, Resources.toolRelations, Site, False, True), UICommandDefinition) _
+                    CType(New UICommandDefinition("View", Resources.toolDisplay, Site & ".Tasks", DeklaritCommands.View, Keys.None, "xLicenses.Select;!xLicenses.Update"), UICommandDefinition), _
+                    CType(New UICommandDefinition("Insert", Resources.toolInsert, Site & ".Tasks", DeklaritCommands.Insert, Keys.Insert, "xLicenses.Insert"), UICommandDefinition), _
+                    CType(New UICommandDefinition("Update", Resources.toolUpdate, Site & ".Tasks", DeklaritCommands.Update, Keys.None, "xLicenses.Update"), UICommandDefinition), _
+                    CType(New UICommandDefinition("Delete", Resources.toolDelete, Site & ".Tasks", DeklaritCommands.Delete, Keys.Delete, "xLicenses.Delete"), UICommandDefinition), _
+                    CType(New UICommandDefinition("Copy", Resources.toolCopy, Site & ".Tasks", DeklaritCommands.Copy, Keys.None, "xLicenses.Insert"), UICommandDefinition), _
+                    CType(New UICommandDefinition("Refresh", Resources.toolRefresh, Site & ".Tasks", DeklaritCommands.ReLoad, Keys.F5, "xLicenses.Select"), UICommandDefinition), _
+                    CType(New UICommandDefinition("FillAll", Resources.toolLoadAll, Site & ".Tasks", DeklaritCommands.FillAll, Keys.F6, "xLicenses.Select"), UICommandDefinition), _
+                    CType(New UICommandDefinition("Print", Resources.toolPrint, Site & ".Tasks", DeklaritCommands.Print, Keys.Control Or Keys.P, "xLicenses.Select"), UICommandDefinition), _
+                    CType(New UICommandDefinition("Export", Resources.toolExport, Site, False, True), UICommandDefinition), _
+                    CType(New UICommandDefinition("ExportExcel", Resources.toolExportExcel, Site & ".Export", DeklaritCommands.ExportToExcel, Keys.None, "xLicenses.Select"), UICommandDefinition), _
+                    CType(New UICommandDefinition("Relationships", Resources.toolRelations, Site, False, True), UICommandDefinition) _
                 )
             End If
         End Sub

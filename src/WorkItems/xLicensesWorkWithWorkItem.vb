@@ -22,18 +22,18 @@ Namespace WorkItems
 				' UIFolderNames.Tasks. The commands, keys and permissions match
 				' xLicensesSelectionListWorkItem, so keep the two in step. Copy needs Insert, and
 				' View adds "!xLicenses.Update" next to Select.
-				.Add(New UICommandDefinition(UICommandNames.UITasks.Name, Resources.Tasks, Site, True), _
-			            New UICommandDefinition(FormCommandNames.View.Name, Resources.toolDisplay, Site & UIFolderNames.Tasks, FormCommandNames.View, Keys.None, "xLicenses.Select;!xLicenses.Update"), _
-				        New UICommandDefinition(FormCommandNames.Insert.Name, Resources.toolInsert, Site & UIFolderNames.Tasks, FormCommandNames.Insert, Keys.Insert, "xLicenses.Insert"), _
-			            New UICommandDefinition(FormCommandNames.Update.Name, Resources.toolUpdate, Site & UIFolderNames.Tasks, FormCommandNames.Update, Keys.None, "xLicenses.Update"), _
-				        New UICommandDefinition(FormCommandNames.Delete.Name, Resources.toolDelete, Site & UIFolderNames.Tasks, FormCommandNames.Delete, Keys.Delete, "xLicenses.Delete"), _
-						New UICommandDefinition(FormCommandNames.Copy.Name, Resources.toolCopy, Site & UIFolderNames.Tasks, FormCommandNames.Copy, Keys.None, "xLicenses.Insert"), _
-				        New UICommandDefinition(FormCommandNames.Refresh.Name, Resources.toolRefresh, Site & UIFolderNames.Tasks, FormCommandNames.Refresh, Keys.F5, "xLicenses.Select"), _
-						New UICommandDefinition(FormCommandNames.FillAll.Name, Resources.toolLoadAll, Site & UIFolderNames.Tasks, FormCommandNames.FillAll, Keys.F6, "xLicenses.Select"), _
-                        New UICommandDefinition(FormCommandNames.Print.Name, Resources.toolPrint, Site & UIFolderNames.Tasks, FormCommandNames.Print, Keys.Control Or Keys.P, "xLicenses.Select"), _
-                        New UICommandDefinition(FormCommandNames.Export.Name, Resources.toolExport, Site, False, True), _
-                        New UICommandDefinition(FormCommandNames.ExportExcel.Name, Resources.toolExportExcel, Site & UIFolderNames.Export, FormCommandNames.ExportExcel, Keys.None, "xLicenses.Select"), _
-						New UICommandDefinition(FormCommandNames.Relationships.Name, Resources.toolRelations, Site, False, True) _
+				.Add(New UICommandDefinition("Tasks", Resources.Tasks, Site, True), _
+			            New UICommandDefinition("View", Resources.toolDisplay, Site & ".Tasks", DeklaritCommands.View, Keys.None, "xLicenses.Select;!xLicenses.Update"), _
+				        New UICommandDefinition("Insert", Resources.toolInsert, Site & ".Tasks", DeklaritCommands.Insert, Keys.Insert, "xLicenses.Insert"), _
+			            New UICommandDefinition("Update", Resources.toolUpdate, Site & ".Tasks", DeklaritCommands.Update, Keys.None, "xLicenses.Update"), _
+				        New UICommandDefinition("Delete", Resources.toolDelete, Site & ".Tasks", DeklaritCommands.Delete, Keys.Delete, "xLicenses.Delete"), _
+						New UICommandDefinition("Copy", Resources.toolCopy, Site & ".Tasks", DeklaritCommands.Copy, Keys.None, "xLicenses.Insert"), _
+				        New UICommandDefinition("Refresh", Resources.toolRefresh, Site & ".Tasks", DeklaritCommands.ReLoad, Keys.F5, "xLicenses.Select"), _
+						New UICommandDefinition("FillAll", Resources.toolLoadAll, Site & ".Tasks", DeklaritCommands.FillAll, Keys.F6, "xLicenses.Select"), _
+                        New UICommandDefinition("Print", Resources.toolPrint, Site & ".Tasks", DeklaritCommands.Print, Keys.Control Or Keys.P, "xLicenses.Select"), _
+                        New UICommandDefinition("Export", Resources.toolExport, Site, False, True), _
+                        New UICommandDefinition("ExportExcel", Resources.toolExportExcel, Site & ".Export", DeklaritCommands.ExportToExcel, Keys.None, "xLicenses.Select"), _
+						New UICommandDefinition("Relationships", Resources.toolRelations, Site, False, True) _
 					)
 			End With
 		End Sub

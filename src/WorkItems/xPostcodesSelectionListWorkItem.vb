@@ -37,18 +37,18 @@ Namespace WorkItems
                 ' permission, not an xPostcodes one, and uses the literal "xAddresses" as both
                 ' name and caption.
                 UICommandDefinitionContainer.Add( _
-                    CType(New UICommandDefinition(FormCommandNames.View.Name, Resources.toolDisplay, Site & UIFolderNames.Tasks, FormCommandNames.View, Keys.None, "xPostcodes.Select;!xPostcodes.Update"), UICommandDefinition), _
-                    CType(New UICommandDefinition(FormCommandNames.Insert.Name, Resources.toolInsert, Site & UIFolderNames.Tasks, FormCommandNames.Insert, Keys.Insert, "xPostcodes.Insert"), UICommandDefinition), _
-                    CType(New UICommandDefinition(FormCommandNames.Update.Name, Resources.toolUpdate, Site & UIFolderNames.Tasks, FormCommandNames.Update, Keys.None, "xPostcodes.Update"), UICommandDefinition), _
-                    CType(New UICommandDefinition(FormCommandNames.Delete.Name, Resources.toolDelete, Site & UIFolderNames.Tasks, FormCommandNames.Delete, Keys.Delete, "xPostcodes.Delete"), UICommandDefinition), _
-                    CType(New UICommandDefinition(FormCommandNames.Copy.Name, Resources.toolCopy, Site & UIFolderNames.Tasks, FormCommandNames.Copy, Keys.None, "xPostcodes.Insert"), UICommandDefinition), _
-                    CType(New UICommandDefinition(FormCommandNames.Refresh.Name, Resources.toolRefresh, Site & UIFolderNames.Tasks, FormCommandNames.Refresh, Keys.F5, "xPostcodes.Select"), UICommandDefinition), _
-                    CType(New UICommandDefinition(FormCommandNames.FillAll.Name, Resources.toolLoadAll, Site & UIFolderNames.Tasks, FormCommandNames.FillAll, Keys.F6, "xPostcodes.Select"), UICommandDefinition), _
-                    CType(New UICommandDefinition(FormCommandNames.Print.Name, Resources.toolPrint, Site & UIFolderNames.Tasks, FormCommandNames.Print, Keys.Control Or Keys.P, "xPostcodes.Select"), UICommandDefinition), _
-                    CType(New UICommandDefinition(FormCommandNames.Export.Name, Resources.toolExport, Site, False, True), UICommandDefinition), _
-                    CType(New UICommandDefinition(FormCommandNames.ExportExcel.Name, Resources.toolExportExcel, Site & UIFolderNames.Export, FormCommandNames.ExportExcel, Keys.None, "xPostcodes.Select"), UICommandDefinition), _
-                    CType(New UICommandDefinition("xAddresses", "xAddresses", Site & UIFolderNames.Relationships, FormCommandNames.View, Keys.None, "xAddresses.Select"), UICommandDefinition), _
-                    CType(New UICommandDefinition(FormCommandNames.Relationships.Name, Resources.toolRelations, Site, False, True), UICommandDefinition) _
+                    CType(New UICommandDefinition("View", Resources.toolDisplay, Site & ".Tasks", DeklaritCommands.View, Keys.None, "xPostcodes.Select;!xPostcodes.Update"), UICommandDefinition), _
+                    CType(New UICommandDefinition("Insert", Resources.toolInsert, Site & ".Tasks", DeklaritCommands.Insert, Keys.Insert, "xPostcodes.Insert"), UICommandDefinition), _
+                    CType(New UICommandDefinition("Update", Resources.toolUpdate, Site & ".Tasks", DeklaritCommands.Update, Keys.None, "xPostcodes.Update"), UICommandDefinition), _
+                    CType(New UICommandDefinition("Delete", Resources.toolDelete, Site & ".Tasks", DeklaritCommands.Delete, Keys.Delete, "xPostcodes.Delete"), UICommandDefinition), _
+                    CType(New UICommandDefinition("Copy", Resources.toolCopy, Site & ".Tasks", DeklaritCommands.Copy, Keys.None, "xPostcodes.Insert"), UICommandDefinition), _
+                    CType(New UICommandDefinition("Refresh", Resources.toolRefresh, Site & ".Tasks", DeklaritCommands.ReLoad, Keys.F5, "xPostcodes.Select"), UICommandDefinition), _
+                    CType(New UICommandDefinition("FillAll", Resources.toolLoadAll, Site & ".Tasks", DeklaritCommands.FillAll, Keys.F6, "xPostcodes.Select"), UICommandDefinition), _
+                    CType(New UICommandDefinition("Print", Resources.toolPrint, Site & ".Tasks", DeklaritCommands.Print, Keys.Control Or Keys.P, "xPostcodes.Select"), UICommandDefinition), _
+                    CType(New UICommandDefinition("Export", Resources.toolExport, Site, False, True), UICommandDefinition), _
+                    CType(New UICommandDefinition("ExportExcel", Resources.toolExportExcel, Site & ".Export", DeklaritCommands.ExportToExcel, Keys.None, "xPostcodes.Select"), UICommandDefinition), _
+                    CType(New UICommandDefinition("xAddresses", "xAddresses", Site & ".Relationships", DeklaritCommands.View, Keys.None, "xAddresses.Select"), UICommandDefinition), _
+                    CType(New UICommandDefinition("Relationships", Resources.toolRelations, Site, False, True), UICommandDefinition) _
                 )
             End If
         End Sub

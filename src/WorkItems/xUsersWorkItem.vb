@@ -21,17 +21,17 @@ Namespace WorkItems
             ' This must come before the next line, which reads the xUsers property. That property
             ' looks the form up by this "xUsers" key.
             Me.m_FormDefinitionDictionary.Add("xUsers", New Deklarit.Practices.CompositeUI.WorkItems.FormDefinition(Me, New SmartParts.xUsersFormUserControl, StringResources.xUsersName, StringResources.xUsersDescription, "NetAdvantage"))
-            Me.xUsers.UICommandDefinitionContainer.Add(Constants.StandardCommandDefinitions.GetFormCommands(Me.xUsers.Site))
+            Me.xUsers.UICommandDefinitionContainer.Add(Deklarit.Practices.CompositeUI.Constants.StandardCommandDefinitions.GetFormCommands(Me.xUsers.Site))
 
             Dim _NewCommand As UICommandDefinition = Nothing
             ' The permission is set after construction. New needs xErrorLogging.Insert, and View
             ' below needs xErrorLogging.Select.
-            _NewCommand = New UICommandDefinition("NewxErrorLogging", "xErrorLogging", Me.xUsers.Site & ".New", HiearchicalOrdersCommand.REFRESH, Nothing, DeklaritMode.Relation)
+            _NewCommand = New UICommandDefinition("NewxErrorLogging", "xErrorLogging", Me.xUsers.Site & ".New", ComFunctions.HiearchicalOrdersCommand.REFRESH, Nothing, DeklaritMode.EnableInDisplay)
             _NewCommand.PermissionName = "xErrorLogging.Insert"
             Me.xUsers.UICommandDefinitionContainer.Add(_NewCommand)
 
             Dim _ViewCommand As UICommandDefinition = Nothing
-            _ViewCommand = New UICommandDefinition("ViewxErrorLogging", "xErrorLogging", Me.xUsers.Site & ".View", HiearchicalOrdersCommand.REFRESH, Nothing, DeklaritMode.Relation)
+            _ViewCommand = New UICommandDefinition("ViewxErrorLogging", "xErrorLogging", Me.xUsers.Site & ".View", ComFunctions.HiearchicalOrdersCommand.REFRESH, Nothing, DeklaritMode.EnableInDisplay)
             _ViewCommand.PermissionName = "xErrorLogging.Select"
             Me.xUsers.UICommandDefinitionContainer.Add(_ViewCommand)
 

@@ -25,10 +25,12 @@ Namespace Deklarit.Practices.CompositeUI
         Private m_IsFolder As Boolean
         Private m_Expanded As Boolean
 
-        Private Sub New(ByVal name As String, ByVal caption As String, ByVal parent As String)
+        ''' <summary>A folder, shown as a drop-down.</summary>
+        Public Sub New(ByVal name As String, ByVal caption As String, ByVal parent As String)
             m_Name = name
             m_Caption = caption
             m_Parent = parent
+            m_IsFolder = True
         End Sub
 
         ''' <summary>A folder; an expanded folder shows its commands in line.</summary>
@@ -46,24 +48,26 @@ Namespace Deklarit.Practices.CompositeUI
 
         Public Sub New(ByVal name As String, ByVal caption As String, ByVal parent As String, ByVal image As Integer, Optional ByVal shortcut As Nullable(Of Keys) = Nothing, Optional ByVal permissionName As String = Nothing)
             Me.New(name, caption, parent)
+            m_IsFolder = False
             m_Image = image
             m_Shortcut = shortcut
             m_PermissionName = permissionName
         End Sub
 
         Public Sub New(ByVal name As String, ByVal caption As String, ByVal parent As String, ByVal imageKey As String, ByVal shortcut As Nullable(Of Keys), ByVal permissionName As String)
-            Me.New(name, caption, parent)
+            Me.New(name, caption, parent, 0, shortcut, permissionName)
             m_Image = imageKey
-            m_Shortcut = shortcut
-            m_PermissionName = permissionName
         End Sub
 
         ''' <summary>A command of a form, enabled in the modes that mode names.</summary>
         Public Sub New(ByVal name As String, ByVal caption As String, ByVal parent As String, ByVal image As Integer, ByVal shortcut As Nullable(Of Keys), ByVal mode As DeklaritMode)
-            Me.New(name, caption, parent)
-            m_Image = image
-            m_Shortcut = shortcut
+            Me.New(name, caption, parent, image, shortcut)
             m_Mode = mode
+        End Sub
+
+        Public Sub New(ByVal name As String, ByVal caption As String, ByVal parent As String, ByVal imageKey As String, ByVal shortcut As Nullable(Of Keys), ByVal mode As DeklaritMode)
+            Me.New(name, caption, parent, 0, shortcut, mode)
+            m_Image = imageKey
         End Sub
 
         Public ReadOnly Property Name() As String

@@ -31,9 +31,9 @@ Namespace Deklarit.Practices.CompositeUI
         ''' Copies into row the key values of foreignKeys (a row of the parent the record is made
         ''' for) under the same column names; returns the names of the columns it filled.
         ''' </summary>
-        Public Shared Function CopyForeignKeyValues(ByVal row As DataRow, ByVal foreignKeys As DataRow) As String()
+        Public Shared Function CopyForeignKeyValues(ByVal row As DataRow, ByVal foreignKeys As DataRow) As List(Of String)
             Dim filled As New List(Of String)
-            If row Is Nothing OrElse foreignKeys Is Nothing Then Return filled.ToArray()
+            If row Is Nothing OrElse foreignKeys Is Nothing Then Return filled
             Dim keys As IEnumerable(Of DataColumn) = foreignKeys.Table.PrimaryKey
             If foreignKeys.Table.PrimaryKey.Length = 0 Then keys = foreignKeys.Table.Columns.Cast(Of DataColumn)()
             For Each key As DataColumn In keys
@@ -42,7 +42,7 @@ Namespace Deklarit.Practices.CompositeUI
                 row(column) = foreignKeys(key)
                 filled.Add(column.ColumnName)
             Next
-            Return filled.ToArray()
+            Return filled
         End Function
 
         ''' <summary>Turns the root table's first row into a new row with the same values and new auto numbers.</summary>

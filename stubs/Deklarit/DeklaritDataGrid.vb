@@ -18,6 +18,8 @@ Namespace Deklarit.Controls
         Private m_FillAtStartup As Boolean
         Private m_DataView As DataView
         Private m_GridLoading As Boolean
+        Private m_BindingStrategy As Integer
+        Private m_UseOptimizedBinding As Boolean
 
         Protected MustOverride Function CreateDataSet() As DataSet
 
@@ -63,6 +65,26 @@ Namespace Deklarit.Controls
             End Set
         End Property
 
+        ''' <summary>The grid lays out once per fill instead of while it binds.</summary>
+        Public Property UseOptimizedBinding() As Boolean
+            Get
+                Return m_UseOptimizedBinding
+            End Get
+            Set(ByVal value As Boolean)
+                m_UseOptimizedBinding = value
+            End Set
+        End Property
+
+        ''' <summary>Deklarit.Win.Helper.VariableClass.BidingStrategyForOptimizedBinding: as UseOptimizedBinding.</summary>
+        Public Property BindingStrategy() As Integer
+            Get
+                Return m_BindingStrategy
+            End Get
+            Set(ByVal value As Integer)
+                m_BindingStrategy = value
+            End Set
+        End Property
+
         <Browsable(False)> _
         Public ReadOnly Property DataView() As DataView
             Get
@@ -89,6 +111,8 @@ Namespace Deklarit.Controls
         ''' <summary>Fills a new data set and shows its root table; a database error becomes a Deklarit.Exception.</summary>
         Public Sub Fill()
             m_GridLoading = True
+            Dim optimized As Boolean = m_UseOptimizedBinding OrElse m_BindingStrategy = Deklarit.Win.Helper.VariableClass.BidingStrategyForOptimizedBinding
+            If optimized Then SuspendLayout()
             Try
                 Dim data As DataSet = CreateDataSet()
                 FillDataSet(data, 0, If(m_FillByPage, m_PageSize, -1))
@@ -98,6 +122,7 @@ Namespace Deklarit.Controls
             Catch ex As System.Data.Common.DbException
                 Throw New Deklarit.Exception(ex.Message, ex)
             Finally
+                If optimized Then ResumeLayout()
                 m_GridLoading = False
             End Try
         End Sub

@@ -186,6 +186,16 @@ Namespace Deklarit.Win.Helper
 
     End Class
 
+    Public NotInheritable Class VariableClass
+
+        Private Sub New()
+        End Sub
+
+        ''' <summary>DeklaritDataGrid.BindingStrategy: suspend the grid's layout while it binds a fill.</summary>
+        Public Const BidingStrategyForOptimizedBinding As Integer = 1
+
+    End Class
+
     Public NotInheritable Class FormHelperClass
 
         Private Sub New()
