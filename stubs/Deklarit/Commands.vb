@@ -359,7 +359,10 @@ Namespace Deklarit.Practices.CompositeUI
             Next
         End Sub
 
+        ''' <summary>Runs the command once the edited control has given its value to its binding.</summary>
         Public Sub Run(ByVal definition As UICommandDefinition, ByVal sender As Object)
+            Dim window As Form = FindForm()
+            If window IsNot Nothing Then window.Validate()
             LocalCommands.Execute(m_WorkItem, definition.Name, sender)
             If Not IsDisposed Then RefreshState()
         End Sub

@@ -108,7 +108,8 @@ Namespace Deklarit.Practices.CompositeUI.WorkItems
         Public Function Show(ByVal mode As DeklaritMode, ByVal row As DataRow, Optional ByVal isCopy As Boolean = False) As DialogResult
             BuildUp()
             Dim form As IBusinessComponentUserControl = CType(m_FormControl, IBusinessComponentUserControl)
-            If isCopy Then DataSetUtil.MakeCopy(m_WorkItem.DataSet)
+            Dim data As DataSet = m_WorkItem.DataSet
+            If isCopy Then DataSetUtil.MakeCopy(data)
             form.Initialize(mode, row, isCopy)
             m_WorkItem.Activate()
             Using dialog As New CommandDialog(m_WorkItem, m_UICommandDefinitionContainer, Site, m_FormControl, m_Description, Function() form.Mode)
