@@ -360,9 +360,40 @@ Public Class DeklaritTests
         Assert.Empty(DataSetUtil.CopyForeignKeyValues(item, Nothing))
     End Sub
 
+    Public Class ItemGrid
+        Inherits Deklarit.Controls.DeklaritDataGrid
+        Public Asked As String
+
+        Protected Overrides Function CreateDataSet() As DataSet
+            Return NewItems()
+        End Function
+
+        Protected Overrides Sub FillDataSet(ByVal dataSet As DataSet, ByVal startRow As Integer, ByVal maxRows As Integer)
+            Asked = String.Join(" ", FillMethod, startRow, maxRows)
+            dataSet.Tables(0).Rows.Add(Nothing, 7, "Bolt")
+            dataSet.Tables(0).Rows.Add(Nothing, 7, "Nut")
+        End Sub
+    End Class
+
 #End Region
 
 #Region "Lists, commands and permissions"
+
+    <Fact>
+    Public Sub DataGridFillsAPageOrAllRowsShowsTheRootTableAndActivatesTheFirstRow()
+        Using shell As New Form
+            Dim grid As New ItemGrid With {.PageSize = 25}
+            shell.Controls.Add(grid)
+            shell.Show()
+            grid.Fill()
+            Assert.Equal("Fill 0 25", grid.Asked)
+            Assert.Same(grid.DataView, grid.DataSource)
+            Assert.Equal("Bolt", grid.DataView(grid.CurrentRowIndex)("Name"))
+            grid.FillByPage = False
+            grid.Fill()
+            Assert.Equal("Fill 0 -1", grid.Asked)
+        End Using
+    End Sub
 
     <Fact>
     Public Sub SelectionListReturnsTheChosenRowAndNothingWhenOnlyViewed()
