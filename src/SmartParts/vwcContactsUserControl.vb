@@ -141,11 +141,11 @@ Namespace SmartParts
         End If
 
         ' The grid is read-only; rows cannot be deleted, edited or added from this view.
-        userControlDataGridvwcContacts.DataGrid.DisplayLayout.Override.AllowDelete = DefaultableBoolean.False
-        userControlDataGridvwcContacts.DataGrid.DisplayLayout.Override.AllowUpdate = DefaultableBoolean.False
+        userControlDataGridvwcContacts.DataGrid.DisplayLayout.Override.AllowDelete = Infragistics.Win.DefaultableBoolean.False
+        userControlDataGridvwcContacts.DataGrid.DisplayLayout.Override.AllowUpdate = Infragistics.Win.DefaultableBoolean.False
         userControlDataGridvwcContacts.DataGrid.DisplayLayout.Override.AllowAddNew = AllowAddNew.No
 
-        userControlDataGridvwcContacts.DataGrid.DisplayLayout.Override.AllowRowFiltering = DefaultableBoolean.True
+        userControlDataGridvwcContacts.DataGrid.DisplayLayout.Override.AllowRowFiltering = Infragistics.Win.DefaultableBoolean.True
         userControlDataGridvwcContacts.DataGrid.DisplayLayout.ViewStyleBand = ViewStyleBand.OutlookGroupBy
         userControlDataGridvwcContacts.DataGrid.DisplayLayout.Override.HeaderClickAction = HeaderClickAction.SortMulti
 

@@ -144,10 +144,10 @@ Partial Public Class xDepartmentWorkWith
 
         ' The grid stays read-only here. Changes go only through the controller commands, while
         ' users can still filter and sort by several columns.
-        userControlDataGridxDepartment.DataGrid.DisplayLayout.Override.AllowDelete = DefaultableBoolean.False
-        userControlDataGridxDepartment.DataGrid.DisplayLayout.Override.AllowUpdate = DefaultableBoolean.False
+        userControlDataGridxDepartment.DataGrid.DisplayLayout.Override.AllowDelete = Infragistics.Win.DefaultableBoolean.False
+        userControlDataGridxDepartment.DataGrid.DisplayLayout.Override.AllowUpdate = Infragistics.Win.DefaultableBoolean.False
         userControlDataGridxDepartment.DataGrid.DisplayLayout.Override.AllowAddNew = AllowAddNew.No
-        userControlDataGridxDepartment.DataGrid.DisplayLayout.Override.AllowRowFiltering = DefaultableBoolean.True
+        userControlDataGridxDepartment.DataGrid.DisplayLayout.Override.AllowRowFiltering = Infragistics.Win.DefaultableBoolean.True
         userControlDataGridxDepartment.DataGrid.DisplayLayout.Override.HeaderClickAction = HeaderClickAction.SortMulti
         FillData()
     End Sub

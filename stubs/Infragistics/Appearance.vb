@@ -3,6 +3,23 @@
 Imports System.Drawing
 Imports System.Windows.Forms
 
+Namespace Infragistics.Shared
+
+    Public Class SubObjectBase
+        Private m_Tag As Object
+
+        Public Property Tag() As Object
+            Get
+                Return m_Tag
+            End Get
+            Set(ByVal value As Object)
+                m_Tag = value
+            End Set
+        End Property
+    End Class
+
+End Namespace
+
 Namespace Infragistics.Win
 
     Public Enum DefaultableBoolean
@@ -169,9 +186,10 @@ Namespace Infragistics.Win
     End Class
 
     Public Class ValueList
+        Inherits Infragistics.Shared.SubObjectBase
+
         Private ReadOnly m_Key As String
         Private ReadOnly m_Items As New List(Of ValueListItem)
-        Private m_Tag As Object
 
         Public Sub New(ByVal key As String)
             m_Key = key
@@ -187,15 +205,6 @@ Namespace Infragistics.Win
             Get
                 Return m_Items
             End Get
-        End Property
-
-        Public Property Tag() As Object
-            Get
-                Return m_Tag
-            End Get
-            Set(ByVal value As Object)
-                m_Tag = value
-            End Set
         End Property
     End Class
 

@@ -112,6 +112,17 @@ Namespace Infragistics.Win.UltraWinGrid
             Return list
         End Function
 
+        ''' <summary>A cell's value as the grid shows it: empty for DBNull, else with the column's Format.</summary>
+        Friend Function CellText(ByVal rowIndex As Integer, ByVal column As DataGridViewColumn) As String
+            Dim value As Object = MyBase.Rows(rowIndex).Cells(column.Index).Value
+            If value Is Nothing OrElse IsDBNull(value) Then Return ""
+            Dim format As String = column.DefaultCellStyle.Format
+            If TypeOf value Is IFormattable AndAlso Not String.IsNullOrEmpty(format) Then
+                Return CType(value, IFormattable).ToString(format, Globalization.CultureInfo.CurrentCulture)
+            End If
+            Return Convert.ToString(value, Globalization.CultureInfo.CurrentCulture)
+        End Function
+
         Friend Shared Function KeyOf(ByVal column As DataGridViewColumn) As String
             If String.IsNullOrEmpty(column.DataPropertyName) Then Return column.Name
             Return column.DataPropertyName
@@ -493,6 +504,12 @@ Namespace Infragistics.Win.UltraWinGrid
             m_Columns.Add(column)
         End Sub
 
+        Public Function Add(ByVal key As String) As UltraGridColumn
+            Dim column As New UltraGridColumn(key)
+            m_Columns.Add(column)
+            Return column
+        End Function
+
         Public Sub AddRange(ByVal columns As Object())
             For Each column As UltraGridColumn In columns
                 m_Columns.Add(column)
@@ -576,6 +593,8 @@ Namespace Infragistics.Win.UltraWinGrid
         Private m_CellActivation As Activation = Activation.AllowEdit
         Private m_CellAppearance As AppearanceBase
         Private m_ButtonDisplayStyle As ButtonDisplayStyle = ButtonDisplayStyle.Default
+        Private m_MinValue As Object
+        Private m_MaxValue As Object
 
         Public Sub New(ByVal key As String)
             m_Key = key
@@ -662,6 +681,24 @@ Namespace Infragistics.Win.UltraWinGrid
             End Get
             Set(ByVal value As ButtonDisplayStyle)
                 m_ButtonDisplayStyle = value
+            End Set
+        End Property
+
+        Public Property MinValue() As Object
+            Get
+                Return m_MinValue
+            End Get
+            Set(ByVal value As Object)
+                m_MinValue = value
+            End Set
+        End Property
+
+        Public Property MaxValue() As Object
+            Get
+                Return m_MaxValue
+            End Get
+            Set(ByVal value As Object)
+                m_MaxValue = value
             End Set
         End Property
     End Class
