@@ -270,22 +270,19 @@ Namespace Infragistics.Win.UltraWinEditors
         Inherits UltraNumericEditorBase
     End Class
 
-    ''' <summary>A check box whose Checked shows a DBNull column as unchecked.</summary>
+    ''' <summary>A check box whose Checked takes a DBNull column value as unchecked.</summary>
     Public Class UltraCheckEditor
         Inherits CheckBox
 
-        Public Sub New()
-            AddHandler DataBindings.CollectionChanged, AddressOf BindingsChanged
-        End Sub
-
-        Private Sub BindingsChanged(ByVal sender As Object, ByVal e As System.ComponentModel.CollectionChangeEventArgs)
-            Dim added As Binding = TryCast(e.Element, Binding)
-            If added IsNot Nothing Then AddHandler added.Format, AddressOf FormatNull
-        End Sub
-
-        Private Shared Sub FormatNull(ByVal sender As Object, ByVal e As ConvertEventArgs)
-            If IsDBNull(e.Value) AndAlso e.DesiredType Is GetType(Boolean) Then e.Value = False
-        End Sub
+        ''' <summary>Always a Boolean when read; set from a bound column it may be DBNull.</summary>
+        Public Shadows Property Checked() As Object
+            Get
+                Return MyBase.Checked
+            End Get
+            Set(ByVal value As Object)
+                MyBase.Checked = value IsNot Nothing AndAlso Not IsDBNull(value) AndAlso CBool(value)
+            End Set
+        End Property
     End Class
 
     ''' <summary>A date picker that can be empty: Value is DBNull then, and the picker shows no date.</summary>
