@@ -188,18 +188,7 @@ Namespace Infragistics.Win
     Public Class ValueList
         Inherits Infragistics.Shared.SubObjectBase
 
-        Private ReadOnly m_Key As String
         Private ReadOnly m_Items As New List(Of ValueListItem)
-
-        Public Sub New(ByVal key As String)
-            m_Key = key
-        End Sub
-
-        Public ReadOnly Property Key() As String
-            Get
-                Return m_Key
-            End Get
-        End Property
 
         Public ReadOnly Property ValueListItems() As List(Of ValueListItem)
             Get
@@ -217,7 +206,7 @@ Namespace Infragistics.Win
         End Function
 
         Public Function Add(ByVal key As String) As ValueList
-            Dim list As New ValueList(key)
+            Dim list As New ValueList
             m_Lists.Add(key, list)
             Return list
         End Function
@@ -265,7 +254,6 @@ Namespace Infragistics.Win.UltraWinGrid
 
     Public Enum HeaderClickAction
         [Default]
-        [Select]
         SortSingle
         SortMulti
         SortMultiBand
@@ -273,7 +261,6 @@ Namespace Infragistics.Win.UltraWinGrid
 
     Public Enum ViewStyleBand
         Vertical
-        Horizontal
         OutlookGroupBy
     End Enum
 
@@ -281,21 +268,16 @@ Namespace Infragistics.Win.UltraWinGrid
         [Default]
         None
         [Single]
-        Extended
     End Enum
 
     Public Enum RowLayoutSizing
         [Default]
         None
-        Horizontal
-        Vertical
-        Both
     End Enum
 
     Public Enum AllowMultiCellOperation
         [Default]
         None
-        All
     End Enum
 
 End Namespace

@@ -19,19 +19,19 @@ Namespace Infragistics.Win.UltraWinGrid.ExcelExport
             Using writer As XmlWriter = XmlWriter.Create(fileName, settings)
                 writer.WriteStartDocument()
                 writer.WriteProcessingInstruction("mso-application", "progid=""Excel.Sheet""")
-                writer.WriteStartElement("Workbook", Sheet)
+                writer.WriteStartElement("", "Workbook", Sheet)
                 writer.WriteAttributeString("xmlns", "ss", Nothing, Sheet)
-                writer.WriteStartElement("Styles", Sheet)
-                writer.WriteStartElement("Style", Sheet)
-                writer.WriteAttributeString("ID", Sheet, "date")
-                writer.WriteStartElement("NumberFormat", Sheet)
-                writer.WriteAttributeString("Format", Sheet, "Short Date")
+                writer.WriteStartElement("", "Styles", Sheet)
+                writer.WriteStartElement("", "Style", Sheet)
+                writer.WriteAttributeString("ss", "ID", Sheet, "date")
+                writer.WriteStartElement("", "NumberFormat", Sheet)
+                writer.WriteAttributeString("ss", "Format", Sheet, "Short Date")
                 writer.WriteEndElement()
                 writer.WriteEndElement()
                 writer.WriteEndElement()
-                writer.WriteStartElement("Worksheet", Sheet)
-                writer.WriteAttributeString("Name", Sheet, "Sheet1")
-                writer.WriteStartElement("Table", Sheet)
+                writer.WriteStartElement("", "Worksheet", Sheet)
+                writer.WriteAttributeString("ss", "Name", Sheet, "Sheet1")
+                writer.WriteStartElement("", "Table", Sheet)
                 WriteRow(writer, columns.Select(Function(c) CObj(c.HeaderText)))
                 For i As Integer = 0 To grid.Rows.Count - 1
                     Dim cells As DataGridViewCellCollection = grid.BaseRows(i).Cells
@@ -42,9 +42,9 @@ Namespace Infragistics.Win.UltraWinGrid.ExcelExport
         End Sub
 
         Private Shared Sub WriteRow(ByVal writer As XmlWriter, ByVal values As IEnumerable(Of Object))
-            writer.WriteStartElement("Row", Sheet)
+            writer.WriteStartElement("", "Row", Sheet)
             For Each value As Object In values
-                writer.WriteStartElement("Cell", Sheet)
+                writer.WriteStartElement("", "Cell", Sheet)
                 If value IsNot Nothing AndAlso Not IsDBNull(value) Then
                     Dim kind As String = "String"
                     Dim text As String = Convert.ToString(value, CultureInfo.CurrentCulture)
@@ -58,10 +58,10 @@ Namespace Infragistics.Win.UltraWinGrid.ExcelExport
                         Case TypeCode.DateTime
                             kind = "DateTime"
                             text = CDate(value).ToString("yyyy-MM-ddTHH:mm:ss", CultureInfo.InvariantCulture)
-                            writer.WriteAttributeString("StyleID", Sheet, "date")
+                            writer.WriteAttributeString("ss", "StyleID", Sheet, "date")
                     End Select
-                    writer.WriteStartElement("Data", Sheet)
-                    writer.WriteAttributeString("Type", Sheet, kind)
+                    writer.WriteStartElement("", "Data", Sheet)
+                    writer.WriteAttributeString("ss", "Type", Sheet, kind)
                     writer.WriteString(text)
                     writer.WriteEndElement()
                 End If

@@ -129,8 +129,8 @@ Namespace Infragistics.Win.UltraWinGrid
         End Function
 
         ''' <summary>
-        ''' Makes one column per field of the bound view or table: the first band's columns by VisiblePosition,
-        ''' then the fields the band does not name, in their own order.
+        ''' Makes one column per field of the bound view or table: the first band's columns by
+        ''' VisiblePosition, then the fields the band does not name, in their own order.
         ''' </summary>
         Private Sub BuildColumns()
             Columns.Clear()
@@ -162,6 +162,8 @@ Namespace Infragistics.Win.UltraWinGrid
                 column.DataPropertyName = pair.Value.Name
                 column.HeaderText = pair.Value.Name
                 column.ValueType = pair.Value.PropertyType
+                ' A header click sorts the bound view, so row positions stay those of the view.
+                column.SortMode = DataGridViewColumnSortMode.Automatic
                 Columns.Add(column)
             Next
             ApplyLayout()
@@ -188,11 +190,6 @@ Namespace Infragistics.Win.UltraWinGrid
             For Each column As DataGridViewColumn In Columns
                 Dim layout As UltraGridColumn = Nothing
                 If band IsNot Nothing Then layout = band.Columns.Find(KeyOf(column))
-                If settings.HeaderClickAction = HeaderClickAction.Select Then
-                    column.SortMode = DataGridViewColumnSortMode.NotSortable
-                Else
-                    column.SortMode = DataGridViewColumnSortMode.Automatic
-                End If
                 column.ReadOnly = settings.AllowUpdate = DefaultableBoolean.False OrElse _
                     (layout IsNot Nothing AndAlso layout.CellActivation <> Activation.AllowEdit)
                 If layout IsNot Nothing Then
@@ -387,7 +384,6 @@ Namespace Infragistics.Win.UltraWinGrid
             End Get
             Set(ByVal value As HeaderClickAction)
                 m_HeaderClickAction = value
-                m_Layout.Apply()
             End Set
         End Property
 
@@ -515,12 +511,6 @@ Namespace Infragistics.Win.UltraWinGrid
                 m_Columns.Add(column)
             Next
         End Sub
-
-        Public ReadOnly Property Count() As Integer
-            Get
-                Return m_Columns.Count
-            End Get
-        End Property
 
         Default Public ReadOnly Property Item(ByVal index As Integer) As UltraGridColumn
             Get
@@ -785,12 +775,6 @@ Namespace Infragistics.Win.UltraWinGrid
             m_Row = row
         End Sub
 
-        Public ReadOnly Property Count() As Integer
-            Get
-                Return m_Row.Cells.Count
-            End Get
-        End Property
-
         Default Public ReadOnly Property Item(ByVal index As Integer) As UltraGridCell
             Get
                 Return New UltraGridCell(m_Owner, m_Row.Cells(index))
@@ -824,13 +808,10 @@ Namespace Infragistics.Win.UltraWinGrid
             End Get
         End Property
 
-        Public Property Value() As Object
+        Public ReadOnly Property Value() As Object
             Get
                 Return m_Cell.Value
             End Get
-            Set(ByVal value As Object)
-                m_Cell.Value = value
-            End Set
         End Property
 
         ''' <summary>The value as shown, formatted with the column's Format.</summary>
