@@ -3,6 +3,23 @@
 Imports System.Drawing
 Imports System.Windows.Forms
 
+Namespace Infragistics.Shared
+
+    Public Class SubObjectBase
+        Private m_Tag As Object
+
+        Public Property Tag() As Object
+            Get
+                Return m_Tag
+            End Get
+            Set(ByVal value As Object)
+                m_Tag = value
+            End Set
+        End Property
+    End Class
+
+End Namespace
+
 Namespace Infragistics.Win
 
     Public Enum DefaultableBoolean
@@ -169,33 +186,14 @@ Namespace Infragistics.Win
     End Class
 
     Public Class ValueList
-        Private ReadOnly m_Key As String
+        Inherits Infragistics.Shared.SubObjectBase
+
         Private ReadOnly m_Items As New List(Of ValueListItem)
-        Private m_Tag As Object
-
-        Public Sub New(ByVal key As String)
-            m_Key = key
-        End Sub
-
-        Public ReadOnly Property Key() As String
-            Get
-                Return m_Key
-            End Get
-        End Property
 
         Public ReadOnly Property ValueListItems() As List(Of ValueListItem)
             Get
                 Return m_Items
             End Get
-        End Property
-
-        Public Property Tag() As Object
-            Get
-                Return m_Tag
-            End Get
-            Set(ByVal value As Object)
-                m_Tag = value
-            End Set
         End Property
     End Class
 
@@ -208,7 +206,7 @@ Namespace Infragistics.Win
         End Function
 
         Public Function Add(ByVal key As String) As ValueList
-            Dim list As New ValueList(key)
+            Dim list As New ValueList
             m_Lists.Add(key, list)
             Return list
         End Function
@@ -256,7 +254,6 @@ Namespace Infragistics.Win.UltraWinGrid
 
     Public Enum HeaderClickAction
         [Default]
-        [Select]
         SortSingle
         SortMulti
         SortMultiBand
@@ -264,7 +261,6 @@ Namespace Infragistics.Win.UltraWinGrid
 
     Public Enum ViewStyleBand
         Vertical
-        Horizontal
         OutlookGroupBy
     End Enum
 
@@ -272,21 +268,16 @@ Namespace Infragistics.Win.UltraWinGrid
         [Default]
         None
         [Single]
-        Extended
     End Enum
 
     Public Enum RowLayoutSizing
         [Default]
         None
-        Horizontal
-        Vertical
-        Both
     End Enum
 
     Public Enum AllowMultiCellOperation
         [Default]
         None
-        All
     End Enum
 
 End Namespace
