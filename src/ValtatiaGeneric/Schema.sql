@@ -714,3 +714,545 @@ CREATE TABLE "xLicenseServer" (
 );
 
 -- Data providers
+-- One view per data provider, named after it: the columns its data set shows and the columns
+-- its parameters filter.
+
+-- avwc1EmployeeProcedures: the employees (contacts) qualified for a procedure, with the expiry
+-- date.
+CREATE VIEW "avwc1EmployeeProcedures" AS
+SELECT t."EmployeeProcedureID", c."ContactFirstName", c."ContactLastName", t."ProcedureID",
+    t."EmployeeProcedureExpireDate", t."ContactID"
+FROM "aEmployeeProcedures" t LEFT JOIN "xContacts" c ON c."ContactID" = t."ContactID";
+
+-- avwcEmployeeProcedures: the procedures an employee (contact) is qualified for, with the expiry
+-- date.
+CREATE VIEW "avwcEmployeeProcedures" AS
+SELECT t."EmployeeProcedureID", p."ProcedureDescription", t."EmployeeProcedureExpireDate",
+    t."ContactID", t."ProcedureID"
+FROM "aEmployeeProcedures" t LEFT JOIN "aProcedures" p ON p."ProcedureID" = t."ProcedureID";
+
+-- avwChargeType: charge types by description and category.
+CREATE VIEW "avwChargeType" AS
+SELECT t."ChargeTypeID", t."ChargeTypeDescription", t."ChargeTypeRate", t."ChargeTypeHyRate",
+    t."ChargeTypeCategory"
+FROM "aChargeType" t;
+
+-- avwClientSupply: the material a client supplied for a job.
+CREATE VIEW "avwClientSupply" AS
+SELECT t."ClientSupplyID", t."ClientSupplyDate", t."ClientSupplySupplier",
+    t."ClientSupplyDeliveryDocket", t."ClientSupplyInvoiceNo", t."ClientSupplyQuantity",
+    t."ClientSupplyPartNumber", t."ClientSupplyPartDescription", t."ClientSupplyHeatNumber",
+    t."ClientSupplyQuantityUsed", t."ClientSupplyIsReturn", t."JobID"
+FROM "aClientSupply" t;
+
+-- avwConstructionCodes: construction codes by description.
+CREATE VIEW "avwConstructionCodes" AS
+SELECT t."ConstructionCodeID", t."ConstructionCodeDescription"
+FROM "aConstructionCodes" t;
+
+-- avwContactUser: the contacts linked to a user.
+CREATE VIEW "avwContactUser" AS
+SELECT l."ContactID", t."ContactFirstName", t."ContactLastName", t."ContactEmail",
+    t."ContactPhone1", t."ContactFax", t."ContactPosition", l."UserID"
+FROM "aContactUserLnk" l JOIN "xContacts" t ON t."ContactID" = l."ContactID";
+
+-- avwEmployeeProcedures: the procedures of an employee (contact), with the expiry and the
+-- employee's company.
+CREATE VIEW "avwEmployeeProcedures" AS
+SELECT t."EmployeeProcedureID", p."ProcedureDescription", t."EmployeeProcedureExpireDate",
+    t."EmployeeProcedureIsExpired", c."CompanyID", t."ProcedureID", t."ContactID"
+FROM "aEmployeeProcedures" t
+    LEFT JOIN "aProcedures" p ON p."ProcedureID" = t."ProcedureID"
+    LEFT JOIN "xContacts" c ON c."ContactID" = t."ContactID";
+
+-- avwEquipment: equipment by code, description and whether it is active.
+CREATE VIEW "avwEquipment" AS
+SELECT t."EquipmentID", t."EquipmentCode", t."EquipmentDescription", t."EquipmentRate",
+    t."EquipmentIsActive"
+FROM "aEquipment" t;
+
+-- avwHydroHours: the hydro test hours booked on a job, with their charge type.
+CREATE VIEW "avwHydroHours" AS
+SELECT t."HydroHourID", t."HydroHourDate", t."HydroHourTask", ct."ChargeTypeDescription",
+    t."HydroHourQuantity", t."HydroName", t."JobID"
+FROM "aHydroHours" t LEFT JOIN "aChargeType" ct ON ct."ChargeTypeID" = t."ChargeTypeID";
+
+-- avwHydroSummary: the hydro test summary of a job by charge type.
+CREATE VIEW "avwHydroSummary" AS
+SELECT t."HydroSummaryID", ct."ChargeTypeDescription", ct."ChargeTypeHyRate",
+    t."HydroSummaryCharge", t."HydroSummaryQuantity", t."HydroSummaryQuoteUnit",
+    t."HydroSummaryVariance", t."HydroSummaryTotal", t."HydroSummaryVarianceTotal", t."JobID"
+FROM "aHydroSummary" t LEFT JOIN "aChargeType" ct ON ct."ChargeTypeID" = t."ChargeTypeID";
+
+-- avwHydroSummaryGetID: the hydro summary record of a job for a charge type.
+CREATE VIEW "avwHydroSummaryGetID" AS
+SELECT t."HydroSummaryID", t."HydroSummaryCharge", t."JobID", t."ChargeTypeID"
+FROM "aHydroSummary" t;
+
+-- avwInventory: inventory of the parts, by part, part category and part number.
+CREATE VIEW "avwInventory" AS
+SELECT t."InventoryID", p."PartNumber", p."PartCategoryID", t."InventoryQuantityOnHand",
+    t."InventoryMinimumLevel", t."InventoryMaximumLevel", t."PartID", t."InventoryHeatNo",
+    t."InventoryBatchNo"
+FROM "aInventory" t LEFT JOIN "aParts" p ON p."PartID" = t."PartID";
+
+-- avwJobDetails: a job with its customer.
+CREATE VIEW "avwJobDetails" AS
+SELECT t."JobID", t."JobNumber", t."JobDescription", co."CompanyName"
+FROM "aJobs" t LEFT JOIN "xCompanies" co ON co."CompanyID" = t."CompanyID";
+
+-- avwJobParts: the parts of a job.
+CREATE VIEW "avwJobParts" AS
+SELECT t."JobPartID", p."PartNumber", p."PartName", p."PartDescription", t."JobPartLength",
+    t."JobPartWeld1", t."JobPartWeld2", t."JobPartWeld3", t."JobPartWeld4", t."JobPartWeld5",
+    t."JobPartHeatCertificate", t."JobPartBatchNumber", t."JobID", t."PartID"
+FROM "aJobParts" t LEFT JOIN "aParts" p ON p."PartID" = t."PartID";
+
+-- avwJobs: jobs with customer and status, by job number, description and status.
+CREATE VIEW "avwJobs" AS
+SELECT t."JobID", t."JobNumber", t."JobRevision", t."JobDescription", t."JobDate",
+    co."CompanyName", s."StatusName", t."StatusID"
+FROM "aJobs" t
+    LEFT JOIN "xCompanies" co ON co."CompanyID" = t."CompanyID"
+    LEFT JOIN "xStatus" s ON s."StatusID" = t."StatusID";
+
+-- avwJobSections: the sections of a job.
+CREATE VIEW "avwJobSections" AS
+SELECT t."JobSectionID", t."JobSectionDescription", t."JobSectionSelect", t."JobID"
+FROM "aJobSections" t;
+
+-- avwJobTests: the tests of a job with their percentage.
+CREATE VIEW "avwJobTests" AS
+SELECT t."JobTestID", t."JobTestPercentage", t."JobID", t."TestID"
+FROM "aJobTests" t;
+
+-- avwLocations: locations by description.
+CREATE VIEW "avwLocations" AS
+SELECT t."LocationID", t."LocationDescription"
+FROM "aLocations" t;
+
+-- avwMaterials: materials by description.
+CREATE VIEW "avwMaterials" AS
+SELECT t."MaterialID", t."MaterialDescription"
+FROM "aMaterials" t;
+
+-- avwMeasureUnits: measure units by description.
+CREATE VIEW "avwMeasureUnits" AS
+SELECT t."MeasureUnitID", t."MeasureUnitDescription"
+FROM "aMeasureUnits" t;
+
+-- avwNDTRequest: NDT requests by weld, state and job.
+CREATE VIEW "avwNDTRequest" AS
+SELECT t."NDTRequestID", t."NDTRequestWeldNo", t."NDTRequestSpoolNo", t."NDTRequestDrawing",
+    t."NDTRequestOD", t."NDTRequestWT", t."NDTRequestMaterial", t."NDTRequestWPS",
+    t."NDTRequestWelderCode", t."NDTRequestWeldPass", t."NDTRequestNDTType", t."NDTRequestComment",
+    t."NDTRequestIsComplete", t."NDTRequestIsCancelled", t."NDTRequestJobID", t."WeldID",
+    t."NDTRequestVisual", t."NDTRequestLocation", t."NDTRequestProductionTest", t."NDTRequestCode",
+    t."NDTRequestType"
+FROM "aNDTRequest" t;
+
+-- avwOrderGetID: the ID of the order with this number and description.
+CREATE VIEW "avwOrderGetID" AS
+SELECT t."OrderID", t."OrderNumber", t."OrderDescription"
+FROM "aOrders" t;
+
+-- avwOrderJobs: the jobs of an order, with their customer.
+CREATE VIEW "avwOrderJobs" AS
+SELECT t."OrderJobsID", j."JobNumber", j."JobDescription", j."JobDate", co."CompanyName",
+    t."JobID", t."OrderID"
+FROM "aOrderJobs" t
+    LEFT JOIN "aJobs" j ON j."JobID" = t."JobID"
+    LEFT JOIN "xCompanies" co ON co."CompanyID" = j."CompanyID";
+
+-- avwOrderParts: the parts of an order with the quantities ordered, received and on back order.
+CREATE VIEW "avwOrderParts" AS
+SELECT t."OrderPartID", p."PartNumber", t."OrderPartQuantity", t."OrderID", t."PartID",
+    p."PartDescription", t."OrderPartReceiveQuantity", t."OrderPartBackOrderQuantity"
+FROM "aOrderParts" t LEFT JOIN "aParts" p ON p."PartID" = t."PartID";
+
+-- avwOrders: orders by number, description and whether they are complete.
+CREATE VIEW "avwOrders" AS
+SELECT t."OrderID", t."OrderNumber", t."OrderDescription", t."OrderSupplierID", t."OrderDate",
+    t."OrderComplete"
+FROM "aOrders" t;
+
+-- avwOrdersBySupplier: the orders of a supplier, complete or all.
+CREATE VIEW "avwOrdersBySupplier" AS
+SELECT t."OrderID", t."OrderDescription", t."OrderNumber", t."OrderDate", t."OrderSupplierID",
+    t."OrderComplete"
+FROM "aOrders" t;
+
+-- avwOrderSuppliers: the suppliers of an order.
+CREATE VIEW "avwOrderSuppliers" AS
+SELECT t."OrderSuppliersID", t."OrderSuppliersSupplierID", t."OrderID"
+FROM "aOrderSuppliers" t;
+
+-- avwPartCategories: part categories by description.
+CREATE VIEW "avwPartCategories" AS
+SELECT t."PartCategoryID", t."PartCategoryDescription"
+FROM "aPartCategories" t;
+
+-- avwPartCategoryCheck: the part category with this description, if there is one.
+CREATE VIEW "avwPartCategoryCheck" AS
+SELECT t."PartCategoryID", t."PartCategoryDescription"
+FROM "aPartCategories" t;
+
+-- avwPartCheckNumber: the part with this part number, if there is one.
+CREATE VIEW "avwPartCheckNumber" AS
+SELECT t."PartID", t."PartNumber"
+FROM "aParts" t;
+
+-- avwParts: parts with their category, by part number and category.
+CREATE VIEW "avwParts" AS
+SELECT t."PartID", t."PartNumber", t."PartDescription", pc."PartCategoryDescription",
+    t."PartSubCategory1", t."PartSubCategory2", t."PartCategoryID"
+FROM "aParts" t LEFT JOIN "aPartCategories" pc ON pc."PartCategoryID" = t."PartCategoryID";
+
+-- avwPasses: weld passes by description.
+CREATE VIEW "avwPasses" AS
+SELECT t."PassID", t."PassDescription"
+FROM "aPasses" t;
+
+-- avwProcedures: procedures by description.
+CREATE VIEW "avwProcedures" AS
+SELECT t."ProcedureID", t."ProcedureDescription"
+FROM "aProcedures" t;
+
+-- avwProcesses: processes by description.
+CREATE VIEW "avwProcesses" AS
+SELECT t."ProcessID", t."ProcessDescription"
+FROM "aProcesses" t;
+
+-- avwQuoteCategories: the quote lines of a job section, by group and quote section.
+CREATE VIEW "avwQuoteCategories" AS
+SELECT t."QuoteID", t."QuoteOrder", t."QuoteDescription", t."QuoteOperation", t."QuoteRate",
+    t."QuoteUnit", t."QuoteExt", t."QuoteExtValue", t."QuoteSubbie", t."QuoteERW", t."QuoteLabour",
+    t."QuoteSectionID", t."QuoteGroup", t."JobSectionID"
+FROM "aQuotes" t;
+
+-- avwQuoteCheck: the quote lines of a quote section, to check whether it has any.
+CREATE VIEW "avwQuoteCheck" AS
+SELECT t."QuoteID", t."QuoteSectionID"
+FROM "aQuotes" t;
+
+-- avwQuoteMaterialCheck: the quote material of a job section for a part, if there is one.
+CREATE VIEW "avwQuoteMaterialCheck" AS
+SELECT t."QuoteMaterialID", t."JobSectionID", t."PartID"
+FROM "aQuoteMaterials" t;
+
+-- avwQuoteMaterials: the quote materials of a job section with their part numbers.
+CREATE VIEW "avwQuoteMaterials" AS
+SELECT t."QuoteMaterialID", p."PartNumber", t."QuoteMaterialMarkup", t."QuoteMaterialTotalCost",
+    t."QuoteMaterialSqm", t."QuoteMaterialTotalSqm", t."QuoteMaterialUnit",
+    t."QuoteMaterialUnitCost", t."QuoteMaterialNotes", t."PartID", t."JobSectionID"
+FROM "aQuoteMaterials" t LEFT JOIN "aParts" p ON p."PartID" = t."PartID";
+
+-- avwQuoteSections: quote sections by description.
+CREATE VIEW "avwQuoteSections" AS
+SELECT t."QuoteSectionID", t."QuoteSectionDescription", t."QuoteSectionCode"
+FROM "aQuoteSections" t;
+
+-- avwQuoteSummary: the quote summary of a job.
+CREATE VIEW "avwQuoteSummary" AS
+SELECT t."QuoteSummaryID", t."QuoteSummaryAdministration", t."QuoteSummaryQualification",
+    t."QuoteSummaryFacility", t."QuoteSummaryEquipment", t."QuoteSummarySiteFabrication",
+    t."QuoteSummaryShopFabrication", t."QuoteSummaryDemobilisation", t."QuoteSummaryMaterial",
+    t."QuoteSummaryAdmin", t."QuoteSummaryProfit", t."QuoteSummaryContingency",
+    t."QuoteSummaryInsurance", t."JobID"
+FROM "aQuoteSummary" t;
+
+-- avwSpools: the spools of a job, by number and drawing.
+CREATE VIEW "avwSpools" AS
+SELECT t."SpoolID", t."SpoolDrawing", t."SpoolNumber", t."SpoolDate", t."SpoolRevision",
+    t."SpoolStatusID", t."JobID"
+FROM "aSpools" t;
+
+-- avwSpoolTests: the tests of a spool.
+CREATE VIEW "avwSpoolTests" AS
+SELECT t."SpoolTestID", t."SpoolID", t."TestID"
+FROM "aSpoolTests" t;
+
+-- avwTests: tests with their type, by description and type.
+CREATE VIEW "avwTests" AS
+SELECT t."TestID", t."TestDescription", t."TestWeldType", tt."TestTypeDescription"
+FROM "aTests" t LEFT JOIN "aTestTypes" tt ON tt."TestTypeID" = t."TestTypeID";
+
+-- avwTestTypes: test types by description.
+CREATE VIEW "avwTestTypes" AS
+SELECT t."TestTypeID", t."TestTypeDescription"
+FROM "aTestTypes" t;
+
+-- avwTraceability: the traceability records of a job.
+CREATE VIEW "avwTraceability" AS
+SELECT t."TraceabilityID", t."TraceabilityWeldNumber", t."TraceabilityWelderID1",
+    t."TraceabilityWeldDate", t."TraceabilityProcedure", t."TraceabilityBatch1",
+    t."TraceabilityHeatCert", t."TraceabilityPart", t."TraceabilityHeatNo",
+    t."TraceabilityPartUniqID", t."TraceabilityIsVisual", t."TraceabilityPass1",
+    t."TraceabilityRT", t."TraceabilityMP", t."TraceabilityUT", t."TraceabilityNDTReportNo",
+    t."TraceabilityNDTResult", t."TraceabilityDrawing", t."TraceabilitySpoolNumber", t."JobID"
+FROM "aTraceability" t;
+
+-- avwVariation: the variations of a job with their charge type.
+CREATE VIEW "avwVariation" AS
+SELECT t."VariationID", t."VariationNumber", t."VariationDate", t."VariationDescription",
+    t."VariationQuantity", t."VariationName", ct."ChargeTypeDescription", t."JobID"
+FROM "aVariations" t LEFT JOIN "aChargeType" ct ON ct."ChargeTypeID" = t."ChargeTypeID";
+
+-- avwVariationGetNextNumber: the next variation number of each job (one more than its highest, 1
+-- for its first).
+CREATE VIEW "avwVariationGetNextNumber" AS
+SELECT COALESCE(MAX(v."VariationNumber"), 0) + 1 AS "VariationNumber", t."JobID"
+FROM "aJobs" t LEFT JOIN "aVariations" v ON v."JobID" = t."JobID"
+GROUP BY t."JobID";
+
+-- avwVariationMaterialCalcAmount: the cost and quantity of a variation material, to calculate
+-- its amount.
+CREATE VIEW "avwVariationMaterialCalcAmount" AS
+SELECT t."VariationMaterialID", t."VariationMaterialCostEx", t."VariationMaterialQuantity"
+FROM "aVariationMaterials" t;
+
+-- avwVariationMaterials: the variation materials of a job with their supplier.
+CREATE VIEW "avwVariationMaterials" AS
+SELECT t."VariationMaterialID", t."VariationMaterialPO", t."VariationMaterialDate",
+    co."CompanyName", t."VariationMaterialDD", t."VariationMaterialPart",
+    t."VariationMaterialHeatNo", t."VariationMaterialHeatCert", t."VariationMaterialQuantity",
+    t."VaiationMaterialAmount", t."VariationMaterialCostEx", t."VariationMaterialCostInc",
+    t."JobID"
+FROM "aVariationMaterials" t
+    LEFT JOIN "xCompanies" co ON co."CompanyID" = t."VariationMaterialSupplierID";
+
+-- avwVariationSummary: the variation summary of a job by charge type, for a variation number.
+CREATE VIEW "avwVariationSummary" AS
+SELECT t."VariationSummaryID", ct."ChargeTypeDescription", ct."ChargeTypeRate",
+    t."VariationSummaryCharge", t."VariationSummaryQuantity", t."VariationSummaryQuoted",
+    t."VariationSummaryVariance", t."VariationSummaryTotal", t."VariationSummaryVarianceTotal",
+    t."JobID", t."VariationSummaryNumber"
+FROM "aVariationsSummary" t LEFT JOIN "aChargeType" ct ON ct."ChargeTypeID" = t."ChargeTypeID";
+
+-- avwVariationSummaryDG: the variation summary of a job by charge type, with the charge type
+-- group and order.
+CREATE VIEW "avwVariationSummaryDG" AS
+SELECT t."VariationSummaryID", t."VariationSummaryNumber", ct."ChargeTypeDescription",
+    ct."ChargeTypeRate", t."VariationSummaryQuantity", t."VariationSummaryQuoted",
+    t."VariationSummaryVariance", t."VariationSummaryTotal", t."VariationSummaryVarianceTotal",
+    t."JobID", ct."ChargeTypeGroup", ct."ChargeTypeOrder"
+FROM "aVariationsSummary" t LEFT JOIN "aChargeType" ct ON ct."ChargeTypeID" = t."ChargeTypeID";
+
+-- avwVariationSummaryGetID: the variation summary record of a job for a charge type and
+-- variation number.
+CREATE VIEW "avwVariationSummaryGetID" AS
+SELECT t."VariationSummaryID", t."VariationSummaryCharge", t."VariationSummaryNumber", t."JobID",
+    t."ChargeTypeID"
+FROM "aVariationsSummary" t;
+
+-- avwWeldEmployeeLink: the employees, processes and passes of a weld.
+CREATE VIEW "avwWeldEmployeeLink" AS
+SELECT t."WeldEmployeeLinkID", t."WeldEmployeeLinkEmployeeID", t."WeldEmployeeLinkProcessID",
+    t."WeldEmployeeLinkPassID", t."WeldID"
+FROM "aWeldEmployeeLink" t;
+
+-- avwWeldID: the ID of the weld of a spool with this weld number.
+CREATE VIEW "avwWeldID" AS
+SELECT t."WeldID", t."WeldNumber", t."SpoolID"
+FROM "aWelds" t;
+
+-- avwWeldNumber: the welds of a spool with this weld number, to check whether the number is
+-- taken.
+CREATE VIEW "avwWeldNumber" AS
+SELECT t."WeldID", t."SpoolID", t."WeldNumber", t."WeldOrder", t."WeldIsActive"
+FROM "aWelds" t;
+
+-- avwWeldOrder: the order of the welds of a spool.
+CREATE VIEW "avwWeldOrder" AS
+SELECT t."WeldID", t."WeldOrder", t."WeldNumber", t."SpoolID"
+FROM "aWelds" t;
+
+-- avwWelds: the welds of a spool, active or all.
+CREATE VIEW "avwWelds" AS
+SELECT t."WeldID", t."WeldNumber", t."WeldDate", t."WeldPart1ID", t."WeldPart1Description",
+    t."WeldPart2ID", t."WeldPart2Description", t."WeldProcedureID", t."WeldTypeID", t."SpoolID",
+    t."WeldOrder", t."WeldIsActive"
+FROM "aWelds" t;
+
+-- avwWeldsAll: the welds of a spool with all their details.
+CREATE VIEW "avwWeldsAll" AS
+SELECT t."WeldID", t."WeldNumber", t."SpoolID", t."WeldDate", t."WeldNote", t."WeldStatus",
+    t."WeldHasHistory", t."WeldIsActive", t."WeldCompleteDate", t."WeldIsInspected",
+    t."WeldInspectedDate", t."WeldIsNDTRequired", t."WeldNDTID", t."WeldNDTReportLocation",
+    t."WeldNDTReportName", t."WeldNDTResultPass", t."WeldNDTResultDNC", t."WeldDrawing",
+    t."WeldProcessID", t."WeldProcedureID", t."WeldPart1HeatNumber", t."WeldPart1HeatCert",
+    t."WeldPart1BatchNumber", t."WeldPart2HeatNumber", t."WeldPart2HeatCert",
+    t."WeldPart2BatchNumber", t."WeldPart1ID", t."WeldPart1Index", t."WeldPart2ID",
+    t."WeldPart2Index", t."WeldOrder", t."WeldPart1Description", t."WeldPart2Description",
+    t."WeldTypeID"
+FROM "aWelds" t;
+
+-- avwWeldTests: the tests of a weld.
+CREATE VIEW "avwWeldTests" AS
+SELECT t."WeldTestID", t."WeldID", t."WeldTestTestID"
+FROM "aWeldTests" t;
+
+-- avwWeldType: weld types by description.
+CREATE VIEW "avwWeldType" AS
+SELECT t."WeldTypeID", t."WeldTypeDescription"
+FROM "aWeldTypes" t;
+
+-- avwWorkHours: the work hours booked on a job, with their charge type.
+CREATE VIEW "avwWorkHours" AS
+SELECT t."WorkHourID", t."WorkHourDate", t."WorkHourTask", ct."ChargeTypeDescription",
+    t."WorkHourQuantity", t."WorkHourName", t."JobID"
+FROM "aWorkHours" t LEFT JOIN "aChargeType" ct ON ct."ChargeTypeID" = t."ChargeTypeID";
+
+-- avwWorkSummary: the work summary of a job by charge type.
+CREATE VIEW "avwWorkSummary" AS
+SELECT t."WorkSummaryID", ct."ChargeTypeDescription", ct."ChargeTypeRate", t."WorkSummaryCharge",
+    t."WorkSummaryQuantity", t."WorkSummaryQuotedUnit", t."WorkSummaryVariance",
+    t."WorkSummaryTotal", t."WorkSummaryVarianceTotal", t."JobID"
+FROM "aWorkSummary" t LEFT JOIN "aChargeType" ct ON ct."ChargeTypeID" = t."ChargeTypeID";
+
+-- avwWorkSummaryGetID: the work summary record of a job for a charge type.
+CREATE VIEW "avwWorkSummaryGetID" AS
+SELECT t."WorkSummaryID", t."WorkSummaryCharge", t."JobID", t."ChargeTypeID"
+FROM "aWorkSummary" t;
+
+-- sAttachment: the attachments of a record, with their type.
+CREATE VIEW "sAttachment" AS
+SELECT t."AttachmentID", t."AttachmentFileName", ty."AttachmentTypeDescription", t."ForeignID"
+FROM "xAttachment" t LEFT JOIN "xAttachmentType" ty ON ty."AttachmentTypeID" = t."AttachmentTypeID";
+
+-- sCompanies: the ID of the company with this code and name.
+CREATE VIEW "sCompanies" AS
+SELECT t."CompanyID", t."CompanyCode", t."CompanyName"
+FROM "xCompanies" t;
+
+-- sLogon: the user with this name and password, with the privilege.
+CREATE VIEW "sLogon" AS
+SELECT t."UserID", p."PrivilegeLevel", p."PrivilegeDescription", t."UserIsActive", t."UserName",
+    t."UserPassword"
+FROM "xUsers" t LEFT JOIN "xPrivileges" p ON p."PrivilegeID" = t."PrivilegeID";
+
+-- vwAddress: the addresses of a company with their type, suburb, postcode, state and country.
+CREATE VIEW "vwAddress" AS
+SELECT t."AddressID", ty."AddressTypeName", t."AddressLine1", t."AddressLine2", su."SuburbName",
+    po."PostcodeNumber", st."StateName", cn."CountryName", t."AddressTypeID", t."CompanyID"
+FROM "xAddresses" t
+    LEFT JOIN "xAddressTypes" ty ON ty."AddressTypeID" = t."AddressTypeID"
+    LEFT JOIN "xSuburbs" su ON su."SuburbID" = t."SuburbID"
+    LEFT JOIN "xPostcodes" po ON po."PostcodeID" = t."PostcodeID"
+    LEFT JOIN "xStates" st ON st."StateID" = t."StateID"
+    LEFT JOIN "xCountries" cn ON cn."CountryID" = t."CountryID";
+
+-- vwAddressTypes: address types by name, shown ones or all.
+CREATE VIEW "vwAddressTypes" AS
+SELECT t."AddressTypeID", t."AddressTypeName", t."AddressTypeShow"
+FROM "xAddressTypes" t;
+
+-- vwAttachment: an attachment.
+CREATE VIEW "vwAttachment" AS
+SELECT t."AttachmentID", t."ForeignID", t."AttachmentTypeID", t."AttachmentFileName"
+FROM "xAttachment" t;
+
+-- vwAttachmentType: attachment types by description, active ones or all.
+CREATE VIEW "vwAttachmentType" AS
+SELECT t."AttachmentTypeID", t."AttachmentTypeDescription", t."AttachmentTypeIsActive"
+FROM "xAttachmentType" t;
+
+-- vwcContacts: the contacts of a company with their department.
+CREATE VIEW "vwcContacts" AS
+SELECT t."ContactID", t."ContactFirstName", t."ContactLastName", d."DepartmentName",
+    t."ContactPhone1", t."ContactMobile", t."ContactEmail", t."CompanyID"
+FROM "xContacts" t LEFT JOIN "xDepartment" d ON d."DepartmentID" = t."DepartmentID";
+
+-- vwCompanies: companies with their type, by code, name, type, active and shown type.
+CREATE VIEW "vwCompanies" AS
+SELECT t."CompanyID", t."CompanyCode", t."CompanyName", t."CompanyABN", t."CompanyDate",
+    t."CompanyIsActive", t."CompanyNote", ty."CompanyTypeName", t."CompanyWebsite",
+    t."CompanyEmail", ty."CompanyTypeShow"
+FROM "xCompanies" t LEFT JOIN "xCompanyTypes" ty ON ty."CompanyTypeID" = t."CompanyTypeID";
+
+-- vwCompanyInfoContacts: the contacts of a company with their salutation, active ones or all.
+CREATE VIEW "vwCompanyInfoContacts" AS
+SELECT t."ContactID", t."ContactCode", t."ContactPosition", sa."SalutationName",
+    t."ContactFirstName", t."ContactLastName", t."ContactPhone1", t."ContactPhone2",
+    t."ContactMobile", t."ContactFax", t."ContactEmail", t."ContactNote", t."ContactIsActive",
+    t."CompanyID"
+FROM "xContacts" t LEFT JOIN "xSalutation" sa ON sa."SalutationID" = t."SalutationID";
+
+-- vwCompanyTypes: company types by name, shown ones or all.
+CREATE VIEW "vwCompanyTypes" AS
+SELECT t."CompanyTypeID", t."CompanyTypeName", t."CompanyTypeShow"
+FROM "xCompanyTypes" t;
+
+-- vwConfigurations: configuration settings by key, value and computer.
+CREATE VIEW "vwConfigurations" AS
+SELECT t."ConfigurationKey", t."ConfigurationValue", t."ConfigurationPC"
+FROM "xConfigurations" t;
+
+-- vwContacts: contacts with their salutation, by code, first and last name.
+CREATE VIEW "vwContacts" AS
+SELECT t."ContactID", t."ContactCode", t."ContactPosition", t."ContactFirstName",
+    t."ContactLastName", t."ContactInitials", t."ContactPhone1", t."ContactPhone2",
+    t."ContactMobile", t."ContactFax", t."ContactEmail", t."ContactNote", t."ContactIsActive",
+    sa."SalutationName", t."CompanyID", t."DepartmentID"
+FROM "xContacts" t LEFT JOIN "xSalutation" sa ON sa."SalutationID" = t."SalutationID";
+
+-- vwCountries: countries by code and name.
+CREATE VIEW "vwCountries" AS
+SELECT t."CountryID", t."CountryCode", t."CountryName"
+FROM "xCountries" t;
+
+-- vwcSuburbs: the ID of the suburb with this name.
+CREATE VIEW "vwcSuburbs" AS
+SELECT t."SuburbID", t."SuburbName"
+FROM "xSuburbs" t;
+
+-- vwDefaults: the default with this key.
+CREATE VIEW "vwDefaults" AS
+SELECT t."DefaultID", t."DefaultKey", t."DefaultValue"
+FROM "xDefaults" t;
+
+-- vwDepartment: departments by code and name, active ones or all.
+CREATE VIEW "vwDepartment" AS
+SELECT t."DepartmentID", t."DepartmentCode", t."DepartmentName", t."DepartmentIsActive"
+FROM "xDepartment" t;
+
+-- vwLicenses: the licence with this key and value.
+CREATE VIEW "vwLicenses" AS
+SELECT t."LicenseKey", t."LicenseValue"
+FROM "xLicenses" t;
+
+-- vwPostcodes: postcodes by number.
+CREATE VIEW "vwPostcodes" AS
+SELECT t."PostcodeID", t."PostcodeNumber"
+FROM "xPostcodes" t;
+
+-- vwPrivileges: privileges by description.
+CREATE VIEW "vwPrivileges" AS
+SELECT t."PrivilegeID", t."PrivilegeLevel", t."PrivilegeDescription"
+FROM "xPrivileges" t;
+
+-- vwSalute: salutations by name.
+CREATE VIEW "vwSalute" AS
+SELECT t."SalutationID", t."SalutationName"
+FROM "xSalutation" t;
+
+-- vwStates: states by name.
+CREATE VIEW "vwStates" AS
+SELECT t."StateID", t."StateName"
+FROM "xStates" t;
+
+-- vwStatus: statuses by name.
+CREATE VIEW "vwStatus" AS
+SELECT t."StatusID", t."StatusName"
+FROM "xStatus" t;
+
+-- vwSuburbs: suburbs by name.
+CREATE VIEW "vwSuburbs" AS
+SELECT t."SuburbID", t."SuburbName"
+FROM "xSuburbs" t;
+
+-- vwUsers: users with their privilege, by name, privilege and whether active.
+CREATE VIEW "vwUsers" AS
+SELECT t."UserID", t."UserName", t."UserPassword", p."PrivilegeDescription", t."PrivilegeID",
+    t."UserIsActive"
+FROM "xUsers" t LEFT JOIN "xPrivileges" p ON p."PrivilegeID" = t."PrivilegeID";
