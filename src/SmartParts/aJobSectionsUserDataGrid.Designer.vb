@@ -34,7 +34,7 @@ Partial Class aJobSectionsUserDataGrid
         '
         UltraGridColumn1.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
         UltraGridColumn1.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-        UltraGridColumn1.Header.Caption = Global.Deklarit.Resources.StringResources.aJobSectionsJobSectionIDDescription
+        UltraGridColumn1.Header.Caption = StringResources.aJobSectionsJobSectionIDDescription
         UltraGridColumn1.Width = 112
         Appearance1.TextHAlign = Infragistics.Win.HAlign.Right
         UltraGridColumn1.MaskInput = "{LOC}-nnnnnnnnnnnn"
@@ -48,7 +48,7 @@ Partial Class aJobSectionsUserDataGrid
         '
         UltraGridColumn2.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
         UltraGridColumn2.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-        UltraGridColumn2.Header.Caption = Global.Deklarit.Resources.StringResources.aJobSectionsJobIDDescription
+        UltraGridColumn2.Header.Caption = StringResources.aJobSectionsJobIDDescription
         UltraGridColumn2.Width = 99
         Appearance2.TextHAlign = Infragistics.Win.HAlign.Right
         UltraGridColumn2.MaskInput = "{LOC}-nnnnnnnnnnnn"
@@ -61,7 +61,7 @@ Partial Class aJobSectionsUserDataGrid
         '
         UltraGridColumn3.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
         UltraGridColumn3.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-        UltraGridColumn3.Header.Caption = Global.Deklarit.Resources.StringResources.aJobSectionsJobSectionDescriptionDescription
+        UltraGridColumn3.Header.Caption = StringResources.aJobSectionsJobSectionDescriptionDescription
         UltraGridColumn3.Width = 296
         UltraGridColumn3.Format = ""
         UltraGridColumn3.CellAppearance = Appearance3
@@ -71,7 +71,7 @@ Partial Class aJobSectionsUserDataGrid
         '
         UltraGridColumn4.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
         UltraGridColumn4.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-        UltraGridColumn4.Header.Caption = Global.Deklarit.Resources.StringResources.aJobSectionsJobSectionSelectDescription
+        UltraGridColumn4.Header.Caption = StringResources.aJobSectionsJobSectionSelectDescription
         UltraGridColumn4.Width = 142
         UltraGridColumn4.Format = ""
         UltraGridColumn4.CellAppearance = Appearance4

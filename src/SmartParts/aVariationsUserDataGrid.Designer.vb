@@ -42,7 +42,7 @@ Namespace SmartParts
             Variation = New Infragistics.Win.Appearance
             GridLayoutColumn6.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
             GridLayoutColumn6.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-            GridLayoutColumn6.Header.Caption = DeKlarit.Resources.StringResources.aVariationsVariationIDDescription
+            GridLayoutColumn6.Header.Caption = StringResources.aVariationsVariationIDDescription
             GridLayoutColumn6.Width = 99
             Variation.TextHAlign = Infragistics.Win.HAlign.Right
             GridLayoutColumn6.MaskInput = "{LOC}-nnnnnnnnnnnn"
@@ -53,7 +53,7 @@ Namespace SmartParts
             Variation7 = New Infragistics.Win.Appearance
             GridLayoutColumn7.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
             GridLayoutColumn7.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-            GridLayoutColumn7.Header.Caption = DeKlarit.Resources.StringResources.aVariationsVariationNumberDescription
+            GridLayoutColumn7.Header.Caption = StringResources.aVariationsVariationNumberDescription
             GridLayoutColumn7.Width = 126
             Variation7.TextHAlign = Infragistics.Win.HAlign.Right
             GridLayoutColumn7.MaskInput = "{LOC}-nnnnn"
@@ -63,7 +63,7 @@ Namespace SmartParts
             Variation8 = New Infragistics.Win.Appearance
             GridLayoutColumn8.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
             GridLayoutColumn8.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-            GridLayoutColumn8.Header.Caption = DeKlarit.Resources.StringResources.aVariationsVariationDateDescription
+            GridLayoutColumn8.Header.Caption = StringResources.aVariationsVariationDateDescription
             GridLayoutColumn8.Width = 114
             GridLayoutColumn8.MinValue = Date.MinValue
             GridLayoutColumn8.MaxValue = Date.MaxValue
@@ -72,14 +72,14 @@ Namespace SmartParts
             Variation9 = New Infragistics.Win.Appearance
             GridLayoutColumn9.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
             GridLayoutColumn9.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-            GridLayoutColumn9.Header.Caption = DeKlarit.Resources.StringResources.aVariationsVariationDescriptionDescription
+            GridLayoutColumn9.Header.Caption = StringResources.aVariationsVariationDescriptionDescription
             GridLayoutColumn9.Width = 296
             GridLayoutColumn9.Format = ""
             GridLayoutColumn9.CellAppearance = Variation9
             Variation10 = New Infragistics.Win.Appearance
             GridLayoutColumn10.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
             GridLayoutColumn10.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-            GridLayoutColumn10.Header.Caption = DeKlarit.Resources.StringResources.aVariationsVariationQuantityDescription
+            GridLayoutColumn10.Header.Caption = StringResources.aVariationsVariationQuantityDescription
             GridLayoutColumn10.Width = 139
             Variation10.TextHAlign = Infragistics.Win.HAlign.Right
             GridLayoutColumn10.MaskInput = "{LOC}-nnnnn"
@@ -89,7 +89,7 @@ Namespace SmartParts
             Variation11 = New Infragistics.Win.Appearance
             GridLayoutColumn3.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
             GridLayoutColumn3.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-            GridLayoutColumn3.Header.Caption = DeKlarit.Resources.StringResources.aVariationsChargeTypeIDDescription
+            GridLayoutColumn3.Header.Caption = StringResources.aVariationsChargeTypeIDDescription
             GridLayoutColumn3.Width = 112
             Variation11.TextHAlign = Infragistics.Win.HAlign.Right
             GridLayoutColumn3.MaskInput = "{LOC}-nnnnnnnnnnnn"
@@ -99,7 +99,7 @@ Namespace SmartParts
             Variation12 = New Infragistics.Win.Appearance
             GridLayoutColumn1.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
             GridLayoutColumn1.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-            GridLayoutColumn1.Header.Caption = DeKlarit.Resources.StringResources.aVariationsJobIDDescription
+            GridLayoutColumn1.Header.Caption = StringResources.aVariationsJobIDDescription
             GridLayoutColumn1.Width = 99
             Variation12.TextHAlign = Infragistics.Win.HAlign.Right
             GridLayoutColumn1.MaskInput = "{LOC}-nnnnnnnnnnnn"
@@ -109,7 +109,7 @@ Namespace SmartParts
             Variation13 = New Infragistics.Win.Appearance
             GridLayoutColumn11.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
             GridLayoutColumn11.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-            GridLayoutColumn11.Header.Caption = DeKlarit.Resources.StringResources.aVariationsVariationNameDescription
+            GridLayoutColumn11.Header.Caption = StringResources.aVariationsVariationNameDescription
             GridLayoutColumn11.Width = 296
             GridLayoutColumn11.Format = ""
             GridLayoutColumn11.CellAppearance = Variation13

@@ -50,7 +50,7 @@ Partial Class avwEmployeeProceduresUserDataGrid
     	'
     	ContactTextColumn.CellActivation = Infragistics.Win.UltraWinGrid.Activation.AllowEdit
     	ContactTextColumn.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.Always
-    	ContactTextColumn.Header.Caption = Global.NetAdvantage.My.Resources.StringResources.avwEmployeeProceduresEmployeeProcedureIDDescription
+    	ContactTextColumn.Header.Caption = StringResources.avwEmployeeProceduresEmployeeProcedureIDDescription
     	ContactTextColumn.Width = 159
     	Appearance7.TextHAlign = Infragistics.Win.HAlign.Right
     	ContactTextColumn.MaskInput = "{LOC}-nnnnnnnnnnnn"
@@ -66,7 +66,7 @@ Partial Class avwEmployeeProceduresUserDataGrid
     	'
     	CompanyComboBoxColumn.CellActivation = Infragistics.Win.UltraWinGrid.Activation.AllowEdit
     	CompanyComboBoxColumn.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.Always
-    	CompanyComboBoxColumn.Header.Caption = Global.NetAdvantage.My.Resources.StringResources.avwEmployeeProceduresProcedureDescriptionDescription
+    	CompanyComboBoxColumn.Header.Caption = StringResources.avwEmployeeProceduresProcedureDescriptionDescription
     	CompanyComboBoxColumn.Width = 296
     	CompanyComboBoxColumn.Format = ""
     	CompanyComboBoxColumn.CellAppearance = Appearance2
@@ -79,7 +79,7 @@ Partial Class avwEmployeeProceduresUserDataGrid
     	'
     	ContactDateTimeColumn.CellActivation = Infragistics.Win.UltraWinGrid.Activation.AllowEdit
     	ContactDateTimeColumn.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.Always
-    	ContactDateTimeColumn.Header.Caption = Global.NetAdvantage.My.Resources.StringResources.avwEmployeeProceduresEmployeeProcedureExpireDateDescription
+    	ContactDateTimeColumn.Header.Caption = StringResources.avwEmployeeProceduresEmployeeProcedureExpireDateDescription
     	ContactDateTimeColumn.Width = 226
     	ContactDateTimeColumn.MinValue = Date.MinValue
     	ContactDateTimeColumn.MaxValue = Date.MaxValue
@@ -94,7 +94,7 @@ Partial Class avwEmployeeProceduresUserDataGrid
     	'
     	TypeCheckBoxColumn.CellActivation = Infragistics.Win.UltraWinGrid.Activation.AllowEdit
     	TypeCheckBoxColumn.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.Always
-    	TypeCheckBoxColumn.Header.Caption = Global.NetAdvantage.My.Resources.StringResources.avwEmployeeProceduresEmployeeProcedureIsExpiredDescription
+    	TypeCheckBoxColumn.Header.Caption = StringResources.avwEmployeeProceduresEmployeeProcedureIsExpiredDescription
     	TypeCheckBoxColumn.Width = 219
     	TypeCheckBoxColumn.Format = ""
     	TypeCheckBoxColumn.CellAppearance = Appearance6
@@ -107,7 +107,7 @@ Partial Class avwEmployeeProceduresUserDataGrid
     	'
     	ContactComboBoxColumn.CellActivation = Infragistics.Win.UltraWinGrid.Activation.AllowEdit
     	ContactComboBoxColumn.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.Always
-    	ContactComboBoxColumn.Header.Caption = My.Resources.StringResources.avwEmployeeProceduresCompanyIDDescription
+    	ContactComboBoxColumn.Header.Caption = StringResources.avwEmployeeProceduresCompanyIDDescription
     	ContactComboBoxColumn.Width = 99
     	Appearance1.TextHAlign = Infragistics.Win.HAlign.Right
     	ContactComboBoxColumn.MaskInput = "{LOC}-nnnnnnnnnnnn"
@@ -123,7 +123,7 @@ Partial Class avwEmployeeProceduresUserDataGrid
     	'
     	TextColumn1.CellActivation = Infragistics.Win.UltraWinGrid.Activation.AllowEdit
     	TextColumn1.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.Always
-    	TextColumn1.Header.Caption = My.Resources.StringResources.PrSCADocumentsProcedureDescription
+    	TextColumn1.Header.Caption = StringResources.avwEmployeeProceduresProcedureIDDescription
     	TextColumn1.Width = 99
     	Appearance5.TextHAlign = Infragistics.Win.HAlign.Right
     	TextColumn1.MaskInput = "{LOC}-nnnnnnnnnnnn"

@@ -2,7 +2,7 @@ Option Strict On
 Option Explicit On 
 
 Imports System
-Imports StringResources
+Imports NetAdvantage.StringResources
 
 Namespace SmartParts
 Partial Public Class avwMaterialsUserDataGrid

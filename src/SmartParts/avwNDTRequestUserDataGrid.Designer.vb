@@ -1,7 +1,7 @@
 Option Strict Off
 Option Explicit On
 
-Imports DeklaritResources = DeKlarit.Resources
+Imports DeklaritResources = NetAdvantage
 
 Namespace SmartParts
 	Partial Public Class avwNDTRequestUserDataGrid

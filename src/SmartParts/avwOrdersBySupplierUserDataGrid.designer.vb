@@ -40,7 +40,7 @@ Partial Class avwOrdersBySupplierUserDataGrid
         Dim Appearance4 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
         UltraGridColumn1.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
         UltraGridColumn1.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-        UltraGridColumn1.Header.Caption = Global.StringResources.avwOrdersBySupplierOrderIDDescription
+        UltraGridColumn1.Header.Caption = StringResources.avwOrdersBySupplierOrderIDDescription
         UltraGridColumn1.Width = 99
         Appearance4.TextHAlign = Infragistics.Win.HAlign.Right
         UltraGridColumn1.MaskInput = "{LOC}-nnnnnnnnnnnn"
@@ -53,7 +53,7 @@ Partial Class avwOrdersBySupplierUserDataGrid
         Dim Appearance5 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
         UltraGridColumn3.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
         UltraGridColumn3.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-        UltraGridColumn3.Header.Caption = Global.StringResources.avwOrdersBySupplierOrderDescriptionDescription
+        UltraGridColumn3.Header.Caption = StringResources.avwOrdersBySupplierOrderDescriptionDescription
         UltraGridColumn3.Width = 296
         UltraGridColumn3.Format = ""
         UltraGridColumn3.CellAppearance = Appearance5
@@ -63,7 +63,7 @@ Partial Class avwOrdersBySupplierUserDataGrid
         Dim Appearance6 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
         UltraGridColumn5.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
         UltraGridColumn5.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-        UltraGridColumn5.Header.Caption = Global.StringResources.avwOrdersBySupplierOrderNumberDescription
+        UltraGridColumn5.Header.Caption = StringResources.avwOrdersBySupplierOrderNumberDescription
         UltraGridColumn5.Width = 296
         UltraGridColumn5.Format = ""
         UltraGridColumn5.CellAppearance = Appearance6
@@ -73,7 +73,7 @@ Partial Class avwOrdersBySupplierUserDataGrid
         Dim Appearance7 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
         UltraGridColumn6.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
         UltraGridColumn6.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-        UltraGridColumn6.Header.Caption = Global.StringResources.avwOrdersBySupplierOrderDateDescription
+        UltraGridColumn6.Header.Caption = StringResources.avwOrdersBySupplierOrderDateDescription
         UltraGridColumn6.Width = 100
         UltraGridColumn6.MinValue = System.DateTime.MinValue
         UltraGridColumn6.MaxValue = System.DateTime.MaxValue
@@ -85,7 +85,7 @@ Partial Class avwOrdersBySupplierUserDataGrid
         Dim Appearance8 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
         UltraGridColumn13.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
         UltraGridColumn13.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-        UltraGridColumn13.Header.Caption = Global.StringResources.avwOrdersBySupplierOrderSupplierIDDescription
+        UltraGridColumn13.Header.Caption = StringResources.avwOrdersBySupplierOrderSupplierIDDescription
         UltraGridColumn13.Width = 132
         Appearance8.TextHAlign = Infragistics.Win.HAlign.Right
         UltraGridColumn13.MaskInput = "{LOC}-nnnnnnnnnnnn"
@@ -98,7 +98,7 @@ Partial Class avwOrdersBySupplierUserDataGrid
         Dim Appearance9 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
         UltraGridColumn12.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
         UltraGridColumn12.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-        UltraGridColumn12.Header.Caption = Global.StringResources.avwOrdersBySupplierOrderCompleteDescription
+        UltraGridColumn12.Header.Caption = StringResources.avwOrdersBySupplierOrderCompleteDescription
         UltraGridColumn12.Width = 114
         UltraGridColumn12.Format = ""
         UltraGridColumn12.CellAppearance = Appearance9

@@ -34,7 +34,7 @@ Partial Class avwPartCategoryCheckUserDataGrid
         Dim Appearance1 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
         PartCategoryID.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
         PartCategoryID.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-        PartCategoryID.Header.Caption = NetAdvantage.My.Resources.StringResources.avwPartCategoryCheckPartCategoryIDDescription
+        PartCategoryID.Header.Caption = NetAdvantage.StringResources.avwPartCategoryCheckPartCategoryIDDescription
         PartCategoryID.Width = 126
         Appearance1.TextHAlign = Infragistics.Win.HAlign.Right
         PartCategoryID.MaskInput = "{LOC}-nnnnnnnnnnnn"

@@ -51,7 +51,7 @@ Partial Class avwWorkSummaryUserDataGrid
         WorkSummaryIDAppearance = New Infragistics.Win.Appearance
         WorkSummaryID.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
         WorkSummaryID.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-        WorkSummaryID.Header.Caption = DeKlarit.Resources.StringResources.avwWorkSummaryWorkSummaryIDDescription
+        WorkSummaryID.Header.Caption = StringResources.avwWorkSummaryWorkSummaryIDDescription
         WorkSummaryID.Width = 119
         WorkSummaryIDAppearance.TextHAlign = Infragistics.Win.HAlign.Right
         WorkSummaryID.MaskInput = "{LOC}-nnnnnnnnnnnn"
@@ -64,7 +64,7 @@ Partial Class avwWorkSummaryUserDataGrid
         ChargeTypeDescriptionAppearance = New Infragistics.Win.Appearance
         ChargeTypeDescription.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
         ChargeTypeDescription.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-        ChargeTypeDescription.Header.Caption = DeKlarit.Resources.StringResources.avwWorkSummaryChargeTypeDescriptionDescription
+        ChargeTypeDescription.Header.Caption = StringResources.avwWorkSummaryChargeTypeDescriptionDescription
         ChargeTypeDescription.Width = 296
         ChargeTypeDescription.Format = ""
         ChargeTypeDescription.CellAppearance = ChargeTypeDescriptionAppearance
@@ -74,7 +74,7 @@ Partial Class avwWorkSummaryUserDataGrid
         ChargeTypeRateAppearance = New Infragistics.Win.Appearance
         ChargeTypeRate.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
         ChargeTypeRate.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-        ChargeTypeRate.Header.Caption = DeKlarit.Resources.StringResources.avwWorkSummaryChargeTypeRateDescription
+        ChargeTypeRate.Header.Caption = StringResources.avwWorkSummaryChargeTypeRateDescription
         ChargeTypeRate.Width = 129
         ChargeTypeRateAppearance.TextHAlign = Infragistics.Win.HAlign.Right
         ChargeTypeRate.MaskInput = "{LOC}-nnnnnnnn.nn"
@@ -87,7 +87,7 @@ Partial Class avwWorkSummaryUserDataGrid
         WorkSummaryChargeAppearance = New Infragistics.Win.Appearance
         WorkSummaryCharge.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
         WorkSummaryCharge.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-        WorkSummaryCharge.Header.Caption = DeKlarit.Resources.StringResources.avwWorkSummaryWorkSummaryChargeDescription
+        WorkSummaryCharge.Header.Caption = StringResources.avwWorkSummaryWorkSummaryChargeDescription
         WorkSummaryCharge.Width = 150
         WorkSummaryChargeAppearance.TextHAlign = Infragistics.Win.HAlign.Right
         WorkSummaryCharge.MaskInput = "{LOC}-nnnnnnnn.nn"
@@ -100,7 +100,7 @@ Partial Class avwWorkSummaryUserDataGrid
         WorkSummaryQuantityAppearance = New Infragistics.Win.Appearance
         WorkSummaryQuantity.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
         WorkSummaryQuantity.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-        WorkSummaryQuantity.Header.Caption = DeKlarit.Resources.StringResources.avwWorkSummaryWorkSummaryQuantityDescription
+        WorkSummaryQuantity.Header.Caption = StringResources.avwWorkSummaryWorkSummaryQuantityDescription
         WorkSummaryQuantity.Width = 159
         WorkSummaryQuantityAppearance.TextHAlign = Infragistics.Win.HAlign.Right
         WorkSummaryQuantity.MaskInput = "{LOC}-nnnnn"
@@ -113,7 +113,7 @@ Partial Class avwWorkSummaryUserDataGrid
         WorkSummaryQuotedUnitAppearance = New Infragistics.Win.Appearance
         WorkSummaryQuotedUnit.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
         WorkSummaryQuotedUnit.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-        WorkSummaryQuotedUnit.Header.Caption = DeKlarit.Resources.StringResources.avwWorkSummaryWorkSummaryQuotedUnitDescription
+        WorkSummaryQuotedUnit.Header.Caption = StringResources.avwWorkSummaryWorkSummaryQuotedUnitDescription
         WorkSummaryQuotedUnit.Width = 180
         WorkSummaryQuotedUnitAppearance.TextHAlign = Infragistics.Win.HAlign.Right
         WorkSummaryQuotedUnit.MaskInput = "{LOC}-nnnnn"
@@ -126,7 +126,7 @@ Partial Class avwWorkSummaryUserDataGrid
         WorkSummaryVarianceAppearance = New Infragistics.Win.Appearance
         WorkSummaryVariance.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
         WorkSummaryVariance.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-        WorkSummaryVariance.Header.Caption = DeKlarit.Resources.StringResources.avwWorkSummaryWorkSummaryVarianceDescription
+        WorkSummaryVariance.Header.Caption = StringResources.avwWorkSummaryWorkSummaryVarianceDescription
         WorkSummaryVariance.Width = 159
         WorkSummaryVarianceAppearance.TextHAlign = Infragistics.Win.HAlign.Right
         WorkSummaryVariance.MaskInput = "{LOC}-nnnnn"
@@ -139,7 +139,7 @@ Partial Class avwWorkSummaryUserDataGrid
         WorkSummaryTotalAppearance = New Infragistics.Win.Appearance
         WorkSummaryTotal.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
         WorkSummaryTotal.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-        WorkSummaryTotal.Header.Caption = DeKlarit.Resources.StringResources.avwWorkSummaryWorkSummaryTotalDescription
+        WorkSummaryTotal.Header.Caption = StringResources.avwWorkSummaryWorkSummaryTotalDescription
         WorkSummaryTotal.Width = 143
         WorkSummaryTotalAppearance.TextHAlign = Infragistics.Win.HAlign.Right
         WorkSummaryTotal.MaskInput = "{LOC}-nnnnnnnn.nn"
@@ -152,7 +152,7 @@ Partial Class avwWorkSummaryUserDataGrid
         WorkSummaryVarianceTotalAppearance = New Infragistics.Win.Appearance
         WorkSummaryVarianceTotal.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
         WorkSummaryVarianceTotal.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-        WorkSummaryVarianceTotal.Header.Caption = DeKlarit.Resources.StringResources.avwWorkSummaryWorkSummaryVarianceTotalDescription
+        WorkSummaryVarianceTotal.Header.Caption = StringResources.avwWorkSummaryWorkSummaryVarianceTotalDescription
         WorkSummaryVarianceTotal.Width = 204
         WorkSummaryVarianceTotalAppearance.TextHAlign = Infragistics.Win.HAlign.Right
         WorkSummaryVarianceTotal.MaskInput = "{LOC}-nnnnnnnn.nn"

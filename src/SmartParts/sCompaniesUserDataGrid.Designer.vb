@@ -31,7 +31,7 @@ Partial Class sCompaniesUserDataGrid
         Dim Appearance1 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
         UltraGridColumn1.CellActivation = Infragistics.Win.UltraWinGrid.Activation.Disabled
         UltraGridColumn1.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-        UltraGridColumn1.Header.Caption = Global.StringResources.sCompaniesCompanyIDDescription
+        UltraGridColumn1.Header.Caption = StringResources.sCompaniesCompanyIDDescription
         UltraGridColumn1.Width = 99
         Appearance1.TextHAlign = Infragistics.Win.HAlign.Right
         UltraGridColumn1.MaskInput = "{LOC}-nnnnnnnnnnnn"

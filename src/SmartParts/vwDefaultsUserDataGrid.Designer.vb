@@ -46,7 +46,7 @@ Partial Public Class vwDefaultsUserDataGrid
         Appearance1 = New Infragistics.Win.Appearance
         UltraGridColumn1.CellActivation = Infragistics.Win.UltraWinGrid.Activation.ActivateOnly
         UltraGridColumn1.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-        UltraGridColumn1.Header.Caption = DeKlarit.Resources.StringResources.vwDefaultsDefaultIDDescription
+        UltraGridColumn1.Header.Caption = StringResources.vwDefaultsDefaultIDDescription
         UltraGridColumn1.Width = 99
         Appearance1.TextHAlign = Infragistics.Win.HAlign.Center
         UltraGridColumn1.MaskInput = "{LOC}-nnnnnnnnnnnn"
@@ -59,7 +59,7 @@ Partial Public Class vwDefaultsUserDataGrid
         Appearance2 = New Infragistics.Win.Appearance
         UltraGridColumn2.CellActivation = Infragistics.Win.UltraWinGrid.Activation.ActivateOnly
         UltraGridColumn2.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-        UltraGridColumn2.Header.Caption = DeKlarit.Resources.StringResources.vwDefaultsDefaultKeyDescription
+        UltraGridColumn2.Header.Caption = StringResources.vwDefaultsDefaultKeyDescription
         UltraGridColumn2.Width = 296
         UltraGridColumn2.Format = ""
         UltraGridColumn2.CellAppearance = Appearance2
@@ -69,7 +69,7 @@ Partial Public Class vwDefaultsUserDataGrid
         Dim Appearance3 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
         UltraGridColumn3.CellActivation = Infragistics.Win.UltraWinGrid.Activation.ActivateOnly
         UltraGridColumn3.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-        UltraGridColumn3.Header.Caption = DeKlarit.Resources.StringResources.vwDefaultsDefaultValueDescription
+        UltraGridColumn3.Header.Caption = StringResources.vwDefaultsDefaultValueDescription
         UltraGridColumn3.Width = 296
         UltraGridColumn3.Format = ""
         UltraGridColumn3.CellAppearance = Appearance3

@@ -52,7 +52,7 @@ Partial Class xAddressesUserDataGrid
 		UltraGridColumn12 = New Infragistics.Win.Appearance
 		xAddressesAddressLine1.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
 		xAddressesAddressLine1.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-		xAddressesAddressLine1.Header.Caption = My.Resources.StringResources.xAddressesAddressLine1Description
+		xAddressesAddressLine1.Header.Caption = StringResources.xAddressesAddressLine1Description
 		xAddressesAddressLine1.Width = 296
 		xAddressesAddressLine1.Format = ""
 		xAddressesAddressLine1.CellAppearance = UltraGridColumn12
@@ -62,7 +62,7 @@ Partial Class xAddressesUserDataGrid
 		UltraGridColumn13 = New Infragistics.Win.Appearance
 		xAddressesAddressLine2.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
 		xAddressesAddressLine2.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-		xAddressesAddressLine2.Header.Caption = My.Resources.StringResources.xAddressesAddressLine2Description
+		xAddressesAddressLine2.Header.Caption = StringResources.xAddressesAddressLine2Description
 		xAddressesAddressLine2.Width = 296
 		xAddressesAddressLine2.Format = ""
 		xAddressesAddressLine2.CellAppearance = UltraGridColumn13
@@ -72,7 +72,7 @@ Partial Class xAddressesUserDataGrid
 		UltraGridColumn14 = New Infragistics.Win.Appearance
 		xAddressesAddressTypeID.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
 		xAddressesAddressTypeID.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-		xAddressesAddressTypeID.Header.Caption = My.Resources.StringResources.xAddressesAddressTypeIDDescription
+		xAddressesAddressTypeID.Header.Caption = StringResources.xAddressesAddressTypeIDDescription
 		xAddressesAddressTypeID.Width = 119
 		UltraGridColumn14.TextHAlign = Infragistics.Win.HAlign.Right
 		xAddressesAddressTypeID.MaskInput = "{LOC}-nnnnnnnnnnnn"
@@ -85,7 +85,7 @@ Partial Class xAddressesUserDataGrid
 		Dim UltraGridColumn11 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
 		xAddressesSuburbID.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
 		xAddressesSuburbID.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-		xAddressesSuburbID.Header.Caption = My.Resources.StringResources.xAddressesSuburbIDDescription
+		xAddressesSuburbID.Header.Caption = StringResources.xAddressesSuburbIDDescription
 		xAddressesSuburbID.Width = 99
 		UltraGridColumn11.TextHAlign = Infragistics.Win.HAlign.Right
 		xAddressesSuburbID.MaskInput = "{LOC}-nnnnnnnnnnnn"
@@ -98,7 +98,7 @@ Partial Class xAddressesUserDataGrid
 		UltraGridColumn8 = New Infragistics.Win.Appearance
 		UltraGridColumn7.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
 		UltraGridColumn7.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-		UltraGridColumn7.Header.Caption = My.Resources.StringResources.xAddressesStateIDDescription
+		UltraGridColumn7.Header.Caption = StringResources.xAddressesStateIDDescription
 		UltraGridColumn7.Width = 99
 		UltraGridColumn8.TextHAlign = Infragistics.Win.HAlign.Right
 		UltraGridColumn7.MaskInput = "{LOC}-nnnnnnnnnnnn"
@@ -111,7 +111,7 @@ Partial Class xAddressesUserDataGrid
 		UltraGridColumn6 = New Infragistics.Win.Appearance
 		UltraGridColumn5.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
 		UltraGridColumn5.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-		UltraGridColumn5.Header.Caption = My.Resources.StringResources.xAddressesPostcodeIDDescription
+		UltraGridColumn5.Header.Caption = StringResources.xAddressesPostcodeIDDescription
 		UltraGridColumn5.Width = 99
 		UltraGridColumn6.TextHAlign = Infragistics.Win.HAlign.Right
 		UltraGridColumn5.MaskInput = "{LOC}-nnnnnnnnnnnn"
@@ -124,7 +124,7 @@ Partial Class xAddressesUserDataGrid
 		UltraGridColumn4 = New Infragistics.Win.Appearance
 		UltraGridColumn3.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
 		UltraGridColumn3.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-		UltraGridColumn3.Header.Caption = My.Resources.StringResources.xAddressesCountryIDDescription
+		UltraGridColumn3.Header.Caption = StringResources.xAddressesCountryIDDescription
 		UltraGridColumn3.Width = 99
 		UltraGridColumn4.TextHAlign = Infragistics.Win.HAlign.Right
 		UltraGridColumn3.MaskInput = "{LOC}-nnnnnnnnnnnn"
@@ -137,7 +137,7 @@ Partial Class xAddressesUserDataGrid
 		Dim UltraGridColumn2 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
 		UltraGridColumn9.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
 		UltraGridColumn9.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-		UltraGridColumn9.Header.Caption = My.Resources.StringResources.xAddressesCompanyIDDescription
+		UltraGridColumn9.Header.Caption = StringResources.xAddressesCompanyIDDescription
 		UltraGridColumn9.Width = 99
 		UltraGridColumn2.TextHAlign = Infragistics.Win.HAlign.Right
 		UltraGridColumn9.MaskInput = "{LOC}-nnnnnnnnnnnn"
@@ -151,7 +151,7 @@ Partial Class xAddressesUserDataGrid
 		Dim UltraGridColumn As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
 		UltraGridColumn1.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
 		UltraGridColumn1.ButtonDisplayStyle = Infragistics.Win.UltraWinGrid.ButtonDisplayStyle.OnCellActivate
-		UltraGridColumn1.Header.Caption = My.Resources.StringResources.xAddressesAddressIDDescription
+		UltraGridColumn1.Header.Caption = StringResources.xAddressesAddressIDDescription
 		UltraGridColumn1.Width = 99
 		UltraGridColumn.TextHAlign = Infragistics.Win.HAlign.Right
 		UltraGridColumn1.MaskInput = "{LOC}-nnnnnnnnnnnn"
