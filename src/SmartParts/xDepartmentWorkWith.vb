@@ -122,7 +122,7 @@ Partial Public Class xDepartmentWorkWith
 
     Private Sub SetSmartPartInfoInformation()
 
-        If m_WorkWithMode = WorkWithMode.Select Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             smartPartInfo1.Title = String.Format("{0} xDepartment ", Deklarit.Resources.Resources.Select)
         Else
             smartPartInfo1.Title = String.Format("{0} xDepartment ", Deklarit.Resources.Resources.Workwith)
@@ -136,7 +136,7 @@ Partial Public Class xDepartmentWorkWith
 
         ' In Select mode a double-click anywhere on the grid selects the current row. In other
         ' modes a double-click on a row opens it for update.
-        If m_WorkWithMode = WorkWithMode.Select Then
+        If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             AddHandler Me.userControlDataGridxDepartment.DataGrid.DoubleClick, AddressOf Select_Click
         Else
             AddHandler userControlDataGridxDepartment.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
@@ -144,10 +144,10 @@ Partial Public Class xDepartmentWorkWith
 
         ' The grid stays read-only here. Changes go only through the controller commands, while
         ' users can still filter and sort by several columns.
-        userControlDataGridxDepartment.DataGrid.DisplayLayout.Override.AllowDelete = DefaultableBoolean.False
-        userControlDataGridxDepartment.DataGrid.DisplayLayout.Override.AllowUpdate = DefaultableBoolean.False
+        userControlDataGridxDepartment.DataGrid.DisplayLayout.Override.AllowDelete = Infragistics.Win.DefaultableBoolean.False
+        userControlDataGridxDepartment.DataGrid.DisplayLayout.Override.AllowUpdate = Infragistics.Win.DefaultableBoolean.False
         userControlDataGridxDepartment.DataGrid.DisplayLayout.Override.AllowAddNew = AllowAddNew.No
-        userControlDataGridxDepartment.DataGrid.DisplayLayout.Override.AllowRowFiltering = DefaultableBoolean.True
+        userControlDataGridxDepartment.DataGrid.DisplayLayout.Override.AllowRowFiltering = Infragistics.Win.DefaultableBoolean.True
         userControlDataGridxDepartment.DataGrid.DisplayLayout.Override.HeaderClickAction = HeaderClickAction.SortMulti
         FillData()
     End Sub
@@ -168,7 +168,7 @@ Partial Public Class xDepartmentWorkWith
 
             Me.userControlDataGridxDepartment.Fill()
 
-            If m_WorkWithMode = WorkWithMode.Select Then
+            If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 CType(Controller.WorkItem, WorkItems.xDepartmentSelectionListWorkItem).DataSet = Me.userControlDataGridxDepartment.DataView.Table.DataSet
             Else
                 CType(Controller.WorkItem, WorkItems.xDepartmentWorkWithWorkItem).DataSet = Me.userControlDataGridxDepartment.DataView.Table.DataSet
