@@ -1,7 +1,7 @@
 Option Strict Off
 Option Explicit On
 
-Imports DeklaritResources = NetAdvantage
+Imports DeklaritResources = DeKlarit.Resources
 
 Namespace SmartParts
 	Partial Public Class avwNDTRequestUserDataGrid
