@@ -17,11 +17,23 @@ Public Class aContactUserLnkDataGrid
         Dim adapter As ValtatiaGeneric.aContactUserLnkDataAdapter = ValtatiaGeneric.DataAdapterFactory.GetaContactUserLnkDataAdapter()
         Select Case FillMethod
             Case "FillByContactID"
-                If maxRows < 0 Then adapter.FillByContactID(dataSet, FillByContactIDContactID) Else adapter.FillPageByContactID(dataSet, FillByContactIDContactID, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.FillByContactID(dataSet, FillByContactIDContactID)
+                Else
+                    adapter.FillPageByContactID(dataSet, FillByContactIDContactID, startRow, maxRows)
+                End If
             Case "FillByUserID"
-                If maxRows < 0 Then adapter.FillByUserID(dataSet, FillByUserIDUserID) Else adapter.FillPageByUserID(dataSet, FillByUserIDUserID, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.FillByUserID(dataSet, FillByUserIDUserID)
+                Else
+                    adapter.FillPageByUserID(dataSet, FillByUserIDUserID, startRow, maxRows)
+                End If
             Case Else
-                If maxRows < 0 Then adapter.Fill(dataSet) Else adapter.FillPage(dataSet, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.Fill(dataSet)
+                Else
+                    adapter.FillPage(dataSet, startRow, maxRows)
+                End If
         End Select
     End Sub
 End Class

@@ -17,11 +17,23 @@ Public Class aEmployeeProceduresDataGrid
         Dim adapter As ValtatiaGeneric.aEmployeeProceduresDataAdapter = ValtatiaGeneric.DataAdapterFactory.GetaEmployeeProceduresDataAdapter()
         Select Case FillMethod
             Case "FillByContactID"
-                If maxRows < 0 Then adapter.FillByContactID(dataSet, FillByContactIDContactID) Else adapter.FillPageByContactID(dataSet, FillByContactIDContactID, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.FillByContactID(dataSet, FillByContactIDContactID)
+                Else
+                    adapter.FillPageByContactID(dataSet, FillByContactIDContactID, startRow, maxRows)
+                End If
             Case "FillByProcedureID"
-                If maxRows < 0 Then adapter.FillByProcedureID(dataSet, FillByProcedureIDProcedureID) Else adapter.FillPageByProcedureID(dataSet, FillByProcedureIDProcedureID, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.FillByProcedureID(dataSet, FillByProcedureIDProcedureID)
+                Else
+                    adapter.FillPageByProcedureID(dataSet, FillByProcedureIDProcedureID, startRow, maxRows)
+                End If
             Case Else
-                If maxRows < 0 Then adapter.Fill(dataSet) Else adapter.FillPage(dataSet, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.Fill(dataSet)
+                Else
+                    adapter.FillPage(dataSet, startRow, maxRows)
+                End If
         End Select
     End Sub
 End Class

@@ -17,11 +17,23 @@ Public Class aHydroSummaryDataGrid
         Dim adapter As ValtatiaGeneric.aHydroSummaryDataAdapter = ValtatiaGeneric.DataAdapterFactory.GetaHydroSummaryDataAdapter()
         Select Case FillMethod
             Case "FillByJobID"
-                If maxRows < 0 Then adapter.FillByJobID(dataSet, FillByJobIDJobID) Else adapter.FillPageByJobID(dataSet, FillByJobIDJobID, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.FillByJobID(dataSet, FillByJobIDJobID)
+                Else
+                    adapter.FillPageByJobID(dataSet, FillByJobIDJobID, startRow, maxRows)
+                End If
             Case "FillByChargeTypeID"
-                If maxRows < 0 Then adapter.FillByChargeTypeID(dataSet, FillByChargeTypeIDChargeTypeID) Else adapter.FillPageByChargeTypeID(dataSet, FillByChargeTypeIDChargeTypeID, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.FillByChargeTypeID(dataSet, FillByChargeTypeIDChargeTypeID)
+                Else
+                    adapter.FillPageByChargeTypeID(dataSet, FillByChargeTypeIDChargeTypeID, startRow, maxRows)
+                End If
             Case Else
-                If maxRows < 0 Then adapter.Fill(dataSet) Else adapter.FillPage(dataSet, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.Fill(dataSet)
+                Else
+                    adapter.FillPage(dataSet, startRow, maxRows)
+                End If
         End Select
     End Sub
 End Class

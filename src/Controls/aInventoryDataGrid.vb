@@ -17,11 +17,23 @@ Public Class aInventoryDataGrid
         Dim adapter As ValtatiaGeneric.aInventoryDataAdapter = ValtatiaGeneric.DataAdapterFactory.GetaInventoryDataAdapter()
         Select Case FillMethod
             Case "FillByLocationID"
-                If maxRows < 0 Then adapter.FillByLocationID(dataSet, FillByLocationIDLocationID) Else adapter.FillPageByLocationID(dataSet, FillByLocationIDLocationID, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.FillByLocationID(dataSet, FillByLocationIDLocationID)
+                Else
+                    adapter.FillPageByLocationID(dataSet, FillByLocationIDLocationID, startRow, maxRows)
+                End If
             Case "FillByPartID"
-                If maxRows < 0 Then adapter.FillByPartID(dataSet, FillByPartIDPartID) Else adapter.FillPageByPartID(dataSet, FillByPartIDPartID, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.FillByPartID(dataSet, FillByPartIDPartID)
+                Else
+                    adapter.FillPageByPartID(dataSet, FillByPartIDPartID, startRow, maxRows)
+                End If
             Case Else
-                If maxRows < 0 Then adapter.Fill(dataSet) Else adapter.FillPage(dataSet, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.Fill(dataSet)
+                Else
+                    adapter.FillPage(dataSet, startRow, maxRows)
+                End If
         End Select
     End Sub
 End Class

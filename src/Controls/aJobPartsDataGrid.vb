@@ -17,11 +17,23 @@ Public Class aJobPartsDataGrid
         Dim adapter As ValtatiaGeneric.aJobPartsDataAdapter = ValtatiaGeneric.DataAdapterFactory.GetaJobPartsDataAdapter()
         Select Case FillMethod
             Case "FillByJobID"
-                If maxRows < 0 Then adapter.FillByJobID(dataSet, FillByJobIDJobID) Else adapter.FillPageByJobID(dataSet, FillByJobIDJobID, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.FillByJobID(dataSet, FillByJobIDJobID)
+                Else
+                    adapter.FillPageByJobID(dataSet, FillByJobIDJobID, startRow, maxRows)
+                End If
             Case "FillByPartID"
-                If maxRows < 0 Then adapter.FillByPartID(dataSet, FillByPartIDPartID) Else adapter.FillPageByPartID(dataSet, FillByPartIDPartID, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.FillByPartID(dataSet, FillByPartIDPartID)
+                Else
+                    adapter.FillPageByPartID(dataSet, FillByPartIDPartID, startRow, maxRows)
+                End If
             Case Else
-                If maxRows < 0 Then adapter.Fill(dataSet) Else adapter.FillPage(dataSet, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.Fill(dataSet)
+                Else
+                    adapter.FillPage(dataSet, startRow, maxRows)
+                End If
         End Select
     End Sub
 End Class

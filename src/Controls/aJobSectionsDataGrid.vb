@@ -16,9 +16,17 @@ Public Class aJobSectionsDataGrid
         Dim adapter As ValtatiaGeneric.aJobSectionsDataAdapter = ValtatiaGeneric.DataAdapterFactory.GetaJobSectionsDataAdapter()
         Select Case FillMethod
             Case "FillByJobID"
-                If maxRows < 0 Then adapter.FillByJobID(dataSet, FillByJobIDJobID) Else adapter.FillPageByJobID(dataSet, FillByJobIDJobID, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.FillByJobID(dataSet, FillByJobIDJobID)
+                Else
+                    adapter.FillPageByJobID(dataSet, FillByJobIDJobID, startRow, maxRows)
+                End If
             Case Else
-                If maxRows < 0 Then adapter.Fill(dataSet) Else adapter.FillPage(dataSet, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.Fill(dataSet)
+                Else
+                    adapter.FillPage(dataSet, startRow, maxRows)
+                End If
         End Select
     End Sub
 End Class

@@ -17,11 +17,23 @@ Public Class aJobTestsDataGrid
         Dim adapter As ValtatiaGeneric.aJobTestsDataAdapter = ValtatiaGeneric.DataAdapterFactory.GetaJobTestsDataAdapter()
         Select Case FillMethod
             Case "FillByJobID"
-                If maxRows < 0 Then adapter.FillByJobID(dataSet, FillByJobIDJobID) Else adapter.FillPageByJobID(dataSet, FillByJobIDJobID, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.FillByJobID(dataSet, FillByJobIDJobID)
+                Else
+                    adapter.FillPageByJobID(dataSet, FillByJobIDJobID, startRow, maxRows)
+                End If
             Case "FillByTestID"
-                If maxRows < 0 Then adapter.FillByTestID(dataSet, FillByTestIDTestID) Else adapter.FillPageByTestID(dataSet, FillByTestIDTestID, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.FillByTestID(dataSet, FillByTestIDTestID)
+                Else
+                    adapter.FillPageByTestID(dataSet, FillByTestIDTestID, startRow, maxRows)
+                End If
             Case Else
-                If maxRows < 0 Then adapter.Fill(dataSet) Else adapter.FillPage(dataSet, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.Fill(dataSet)
+                Else
+                    adapter.FillPage(dataSet, startRow, maxRows)
+                End If
         End Select
     End Sub
 End Class

@@ -20,15 +20,35 @@ Public Class aJobsDataGrid
         Dim adapter As ValtatiaGeneric.aJobsDataAdapter = ValtatiaGeneric.DataAdapterFactory.GetaJobsDataAdapter()
         Select Case FillMethod
             Case "FillByCompanyID"
-                If maxRows < 0 Then adapter.FillByCompanyID(dataSet, FillByCompanyIDCompanyID) Else adapter.FillPageByCompanyID(dataSet, FillByCompanyIDCompanyID, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.FillByCompanyID(dataSet, FillByCompanyIDCompanyID)
+                Else
+                    adapter.FillPageByCompanyID(dataSet, FillByCompanyIDCompanyID, startRow, maxRows)
+                End If
             Case "FillByMaterialID"
-                If maxRows < 0 Then adapter.FillByMaterialID(dataSet, FillByMaterialIDMaterialID) Else adapter.FillPageByMaterialID(dataSet, FillByMaterialIDMaterialID, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.FillByMaterialID(dataSet, FillByMaterialIDMaterialID)
+                Else
+                    adapter.FillPageByMaterialID(dataSet, FillByMaterialIDMaterialID, startRow, maxRows)
+                End If
             Case "FillByConstructionCodeID"
-                If maxRows < 0 Then adapter.FillByConstructionCodeID(dataSet, FillByConstructionCodeIDConstructionCodeID) Else adapter.FillPageByConstructionCodeID(dataSet, FillByConstructionCodeIDConstructionCodeID, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.FillByConstructionCodeID(dataSet, FillByConstructionCodeIDConstructionCodeID)
+                Else
+                    adapter.FillPageByConstructionCodeID(dataSet, FillByConstructionCodeIDConstructionCodeID, startRow, maxRows)
+                End If
             Case "FillByStatusID"
-                If maxRows < 0 Then adapter.FillByStatusID(dataSet, FillByStatusIDStatusID) Else adapter.FillPageByStatusID(dataSet, FillByStatusIDStatusID, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.FillByStatusID(dataSet, FillByStatusIDStatusID)
+                Else
+                    adapter.FillPageByStatusID(dataSet, FillByStatusIDStatusID, startRow, maxRows)
+                End If
             Case Else
-                If maxRows < 0 Then adapter.Fill(dataSet) Else adapter.FillPage(dataSet, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.Fill(dataSet)
+                Else
+                    adapter.FillPage(dataSet, startRow, maxRows)
+                End If
         End Select
     End Sub
 End Class

@@ -17,11 +17,23 @@ Public Class aOrderJobsDataGrid
         Dim adapter As ValtatiaGeneric.aOrderJobsDataAdapter = ValtatiaGeneric.DataAdapterFactory.GetaOrderJobsDataAdapter()
         Select Case FillMethod
             Case "FillByOrderID"
-                If maxRows < 0 Then adapter.FillByOrderID(dataSet, FillByOrderIDOrderID) Else adapter.FillPageByOrderID(dataSet, FillByOrderIDOrderID, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.FillByOrderID(dataSet, FillByOrderIDOrderID)
+                Else
+                    adapter.FillPageByOrderID(dataSet, FillByOrderIDOrderID, startRow, maxRows)
+                End If
             Case "FillByJobID"
-                If maxRows < 0 Then adapter.FillByJobID(dataSet, FillByJobIDJobID) Else adapter.FillPageByJobID(dataSet, FillByJobIDJobID, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.FillByJobID(dataSet, FillByJobIDJobID)
+                Else
+                    adapter.FillPageByJobID(dataSet, FillByJobIDJobID, startRow, maxRows)
+                End If
             Case Else
-                If maxRows < 0 Then adapter.Fill(dataSet) Else adapter.FillPage(dataSet, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.Fill(dataSet)
+                Else
+                    adapter.FillPage(dataSet, startRow, maxRows)
+                End If
         End Select
     End Sub
 End Class

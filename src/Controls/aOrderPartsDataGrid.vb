@@ -17,11 +17,23 @@ Public Class aOrderPartsDataGrid
         Dim adapter As ValtatiaGeneric.aOrderPartsDataAdapter = ValtatiaGeneric.DataAdapterFactory.GetaOrderPartsDataAdapter()
         Select Case FillMethod
             Case "FillByOrderID"
-                If maxRows < 0 Then adapter.FillByOrderID(dataSet, FillByOrderIDOrderID) Else adapter.FillPageByOrderID(dataSet, FillByOrderIDOrderID, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.FillByOrderID(dataSet, FillByOrderIDOrderID)
+                Else
+                    adapter.FillPageByOrderID(dataSet, FillByOrderIDOrderID, startRow, maxRows)
+                End If
             Case "FillByPartID"
-                If maxRows < 0 Then adapter.FillByPartID(dataSet, FillByPartIDPartID) Else adapter.FillPageByPartID(dataSet, FillByPartIDPartID, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.FillByPartID(dataSet, FillByPartIDPartID)
+                Else
+                    adapter.FillPageByPartID(dataSet, FillByPartIDPartID, startRow, maxRows)
+                End If
             Case Else
-                If maxRows < 0 Then adapter.Fill(dataSet) Else adapter.FillPage(dataSet, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.Fill(dataSet)
+                Else
+                    adapter.FillPage(dataSet, startRow, maxRows)
+                End If
         End Select
     End Sub
 End Class

@@ -17,11 +17,23 @@ Public Class aPartsDataGrid
         Dim adapter As ValtatiaGeneric.aPartsDataAdapter = ValtatiaGeneric.DataAdapterFactory.GetaPartsDataAdapter()
         Select Case FillMethod
             Case "FillByMeasureUnitID"
-                If maxRows < 0 Then adapter.FillByMeasureUnitID(dataSet, FillByMeasureUnitIDMeasureUnitID) Else adapter.FillPageByMeasureUnitID(dataSet, FillByMeasureUnitIDMeasureUnitID, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.FillByMeasureUnitID(dataSet, FillByMeasureUnitIDMeasureUnitID)
+                Else
+                    adapter.FillPageByMeasureUnitID(dataSet, FillByMeasureUnitIDMeasureUnitID, startRow, maxRows)
+                End If
             Case "FillByPartCategoryID"
-                If maxRows < 0 Then adapter.FillByPartCategoryID(dataSet, FillByPartCategoryIDPartCategoryID) Else adapter.FillPageByPartCategoryID(dataSet, FillByPartCategoryIDPartCategoryID, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.FillByPartCategoryID(dataSet, FillByPartCategoryIDPartCategoryID)
+                Else
+                    adapter.FillPageByPartCategoryID(dataSet, FillByPartCategoryIDPartCategoryID, startRow, maxRows)
+                End If
             Case Else
-                If maxRows < 0 Then adapter.Fill(dataSet) Else adapter.FillPage(dataSet, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.Fill(dataSet)
+                Else
+                    adapter.FillPage(dataSet, startRow, maxRows)
+                End If
         End Select
     End Sub
 End Class

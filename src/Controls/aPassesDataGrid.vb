@@ -11,7 +11,11 @@ Public Class aPassesDataGrid
 
     Protected Overrides Sub FillDataSet(ByVal dataSet As DataSet, ByVal startRow As Integer, ByVal maxRows As Integer)
         Dim adapter As ValtatiaGeneric.aPassesDataAdapter = ValtatiaGeneric.DataAdapterFactory.GetaPassesDataAdapter()
-        If maxRows < 0 Then adapter.Fill(dataSet) Else adapter.FillPage(dataSet, startRow, maxRows)
+        If maxRows < 0 Then
+            adapter.Fill(dataSet)
+        Else
+            adapter.FillPage(dataSet, startRow, maxRows)
+        End If
     End Sub
 End Class
 End Namespace

@@ -17,11 +17,23 @@ Public Class aQuoteMaterialsDataGrid
         Dim adapter As ValtatiaGeneric.aQuoteMaterialsDataAdapter = ValtatiaGeneric.DataAdapterFactory.GetaQuoteMaterialsDataAdapter()
         Select Case FillMethod
             Case "FillByJobSectionID"
-                If maxRows < 0 Then adapter.FillByJobSectionID(dataSet, FillByJobSectionIDJobSectionID) Else adapter.FillPageByJobSectionID(dataSet, FillByJobSectionIDJobSectionID, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.FillByJobSectionID(dataSet, FillByJobSectionIDJobSectionID)
+                Else
+                    adapter.FillPageByJobSectionID(dataSet, FillByJobSectionIDJobSectionID, startRow, maxRows)
+                End If
             Case "FillByPartID"
-                If maxRows < 0 Then adapter.FillByPartID(dataSet, FillByPartIDPartID) Else adapter.FillPageByPartID(dataSet, FillByPartIDPartID, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.FillByPartID(dataSet, FillByPartIDPartID)
+                Else
+                    adapter.FillPageByPartID(dataSet, FillByPartIDPartID, startRow, maxRows)
+                End If
             Case Else
-                If maxRows < 0 Then adapter.Fill(dataSet) Else adapter.FillPage(dataSet, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.Fill(dataSet)
+                Else
+                    adapter.FillPage(dataSet, startRow, maxRows)
+                End If
         End Select
     End Sub
 End Class

@@ -17,11 +17,23 @@ Public Class aQuotesDataGrid
         Dim adapter As ValtatiaGeneric.aQuotesDataAdapter = ValtatiaGeneric.DataAdapterFactory.GetaQuotesDataAdapter()
         Select Case FillMethod
             Case "FillByJobSectionID"
-                If maxRows < 0 Then adapter.FillByJobSectionID(dataSet, FillByJobSectionIDJobSectionID) Else adapter.FillPageByJobSectionID(dataSet, FillByJobSectionIDJobSectionID, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.FillByJobSectionID(dataSet, FillByJobSectionIDJobSectionID)
+                Else
+                    adapter.FillPageByJobSectionID(dataSet, FillByJobSectionIDJobSectionID, startRow, maxRows)
+                End If
             Case "FillByQuoteSectionID"
-                If maxRows < 0 Then adapter.FillByQuoteSectionID(dataSet, FillByQuoteSectionIDQuoteSectionID) Else adapter.FillPageByQuoteSectionID(dataSet, FillByQuoteSectionIDQuoteSectionID, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.FillByQuoteSectionID(dataSet, FillByQuoteSectionIDQuoteSectionID)
+                Else
+                    adapter.FillPageByQuoteSectionID(dataSet, FillByQuoteSectionIDQuoteSectionID, startRow, maxRows)
+                End If
             Case Else
-                If maxRows < 0 Then adapter.Fill(dataSet) Else adapter.FillPage(dataSet, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.Fill(dataSet)
+                Else
+                    adapter.FillPage(dataSet, startRow, maxRows)
+                End If
         End Select
     End Sub
 End Class

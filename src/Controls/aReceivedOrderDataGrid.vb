@@ -16,9 +16,17 @@ Public Class aReceivedOrderDataGrid
         Dim adapter As ValtatiaGeneric.aReceivedOrderDataAdapter = ValtatiaGeneric.DataAdapterFactory.GetaReceivedOrderDataAdapter()
         Select Case FillMethod
             Case "FillByOrderID"
-                If maxRows < 0 Then adapter.FillByOrderID(dataSet, FillByOrderIDOrderID) Else adapter.FillPageByOrderID(dataSet, FillByOrderIDOrderID, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.FillByOrderID(dataSet, FillByOrderIDOrderID)
+                Else
+                    adapter.FillPageByOrderID(dataSet, FillByOrderIDOrderID, startRow, maxRows)
+                End If
             Case Else
-                If maxRows < 0 Then adapter.Fill(dataSet) Else adapter.FillPage(dataSet, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.Fill(dataSet)
+                Else
+                    adapter.FillPage(dataSet, startRow, maxRows)
+                End If
         End Select
     End Sub
 End Class

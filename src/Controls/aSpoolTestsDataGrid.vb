@@ -17,11 +17,23 @@ Public Class aSpoolTestsDataGrid
         Dim adapter As ValtatiaGeneric.aSpoolTestsDataAdapter = ValtatiaGeneric.DataAdapterFactory.GetaSpoolTestsDataAdapter()
         Select Case FillMethod
             Case "FillBySpoolID"
-                If maxRows < 0 Then adapter.FillBySpoolID(dataSet, FillBySpoolIDSpoolID) Else adapter.FillPageBySpoolID(dataSet, FillBySpoolIDSpoolID, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.FillBySpoolID(dataSet, FillBySpoolIDSpoolID)
+                Else
+                    adapter.FillPageBySpoolID(dataSet, FillBySpoolIDSpoolID, startRow, maxRows)
+                End If
             Case "FillByTestID"
-                If maxRows < 0 Then adapter.FillByTestID(dataSet, FillByTestIDTestID) Else adapter.FillPageByTestID(dataSet, FillByTestIDTestID, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.FillByTestID(dataSet, FillByTestIDTestID)
+                Else
+                    adapter.FillPageByTestID(dataSet, FillByTestIDTestID, startRow, maxRows)
+                End If
             Case Else
-                If maxRows < 0 Then adapter.Fill(dataSet) Else adapter.FillPage(dataSet, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.Fill(dataSet)
+                Else
+                    adapter.FillPage(dataSet, startRow, maxRows)
+                End If
         End Select
     End Sub
 End Class

@@ -16,9 +16,17 @@ Public Class aTestsDataGrid
         Dim adapter As ValtatiaGeneric.aTestsDataAdapter = ValtatiaGeneric.DataAdapterFactory.GetaTestsDataAdapter()
         Select Case FillMethod
             Case "FillByTestTypeID"
-                If maxRows < 0 Then adapter.FillByTestTypeID(dataSet, FillByTestTypeIDTestTypeID) Else adapter.FillPageByTestTypeID(dataSet, FillByTestTypeIDTestTypeID, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.FillByTestTypeID(dataSet, FillByTestTypeIDTestTypeID)
+                Else
+                    adapter.FillPageByTestTypeID(dataSet, FillByTestTypeIDTestTypeID, startRow, maxRows)
+                End If
             Case Else
-                If maxRows < 0 Then adapter.Fill(dataSet) Else adapter.FillPage(dataSet, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.Fill(dataSet)
+                Else
+                    adapter.FillPage(dataSet, startRow, maxRows)
+                End If
         End Select
     End Sub
 End Class

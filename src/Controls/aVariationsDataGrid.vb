@@ -19,13 +19,29 @@ Public Class aVariationsDataGrid
         Dim adapter As ValtatiaGeneric.aVariationsDataAdapter = ValtatiaGeneric.DataAdapterFactory.GetaVariationsDataAdapter()
         Select Case FillMethod
             Case "FillByVariationNumber"
-                If maxRows < 0 Then adapter.FillByVariationNumber(dataSet, FillByVariationNumberVariationNumber) Else adapter.FillPageByVariationNumber(dataSet, FillByVariationNumberVariationNumber, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.FillByVariationNumber(dataSet, FillByVariationNumberVariationNumber)
+                Else
+                    adapter.FillPageByVariationNumber(dataSet, FillByVariationNumberVariationNumber, startRow, maxRows)
+                End If
             Case "FillByChargeTypeID"
-                If maxRows < 0 Then adapter.FillByChargeTypeID(dataSet, FillByChargeTypeIDChargeTypeID) Else adapter.FillPageByChargeTypeID(dataSet, FillByChargeTypeIDChargeTypeID, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.FillByChargeTypeID(dataSet, FillByChargeTypeIDChargeTypeID)
+                Else
+                    adapter.FillPageByChargeTypeID(dataSet, FillByChargeTypeIDChargeTypeID, startRow, maxRows)
+                End If
             Case "FillByJobID"
-                If maxRows < 0 Then adapter.FillByJobID(dataSet, FillByJobIDJobID) Else adapter.FillPageByJobID(dataSet, FillByJobIDJobID, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.FillByJobID(dataSet, FillByJobIDJobID)
+                Else
+                    adapter.FillPageByJobID(dataSet, FillByJobIDJobID, startRow, maxRows)
+                End If
             Case Else
-                If maxRows < 0 Then adapter.Fill(dataSet) Else adapter.FillPage(dataSet, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.Fill(dataSet)
+                Else
+                    adapter.FillPage(dataSet, startRow, maxRows)
+                End If
         End Select
     End Sub
 End Class

@@ -16,9 +16,17 @@ Public Class aWeldEmployeeLinkDataGrid
         Dim adapter As ValtatiaGeneric.aWeldEmployeeLinkDataAdapter = ValtatiaGeneric.DataAdapterFactory.GetaWeldEmployeeLinkDataAdapter()
         Select Case FillMethod
             Case "FillByWeldID"
-                If maxRows < 0 Then adapter.FillByWeldID(dataSet, FillByWeldIDWeldID) Else adapter.FillPageByWeldID(dataSet, FillByWeldIDWeldID, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.FillByWeldID(dataSet, FillByWeldIDWeldID)
+                Else
+                    adapter.FillPageByWeldID(dataSet, FillByWeldIDWeldID, startRow, maxRows)
+                End If
             Case Else
-                If maxRows < 0 Then adapter.Fill(dataSet) Else adapter.FillPage(dataSet, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.Fill(dataSet)
+                Else
+                    adapter.FillPage(dataSet, startRow, maxRows)
+                End If
         End Select
     End Sub
 End Class

@@ -17,11 +17,23 @@ Public Class aWeldsDataGrid
         Dim adapter As ValtatiaGeneric.aWeldsDataAdapter = ValtatiaGeneric.DataAdapterFactory.GetaWeldsDataAdapter()
         Select Case FillMethod
             Case "FillByWeldTypeID"
-                If maxRows < 0 Then adapter.FillByWeldTypeID(dataSet, FillByWeldTypeIDWeldTypeID) Else adapter.FillPageByWeldTypeID(dataSet, FillByWeldTypeIDWeldTypeID, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.FillByWeldTypeID(dataSet, FillByWeldTypeIDWeldTypeID)
+                Else
+                    adapter.FillPageByWeldTypeID(dataSet, FillByWeldTypeIDWeldTypeID, startRow, maxRows)
+                End If
             Case "FillBySpoolID"
-                If maxRows < 0 Then adapter.FillBySpoolID(dataSet, FillBySpoolIDSpoolID) Else adapter.FillPageBySpoolID(dataSet, FillBySpoolIDSpoolID, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.FillBySpoolID(dataSet, FillBySpoolIDSpoolID)
+                Else
+                    adapter.FillPageBySpoolID(dataSet, FillBySpoolIDSpoolID, startRow, maxRows)
+                End If
             Case Else
-                If maxRows < 0 Then adapter.Fill(dataSet) Else adapter.FillPage(dataSet, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.Fill(dataSet)
+                Else
+                    adapter.FillPage(dataSet, startRow, maxRows)
+                End If
         End Select
     End Sub
 End Class

@@ -1,6 +1,7 @@
 Namespace Controls
 ''' <summary>
-''' The rows of the avwClientSupply data provider for the Parameter values (an empty value filters nothing).
+''' The rows of the avwClientSupply data provider for the Parameter values (an empty value filters
+''' nothing).
 ''' </summary>
 Public Class avwClientSupplyDataGrid
     Inherits Deklarit.Controls.DeklaritDataGrid
@@ -15,7 +16,11 @@ Public Class avwClientSupplyDataGrid
 
     Protected Overrides Sub FillDataSet(ByVal dataSet As DataSet, ByVal startRow As Integer, ByVal maxRows As Integer)
         Dim provider As ValtatiaGeneric.avwClientSupplyDataProvider = ValtatiaGeneric.DataAdapterFactory.GetavwClientSupplyDataProvider()
-        If maxRows < 0 Then provider.Fill(dataSet, ParameterintJobID, ParameterstrPartNumber, ParameterstrPartDescription) Else provider.FillPage(dataSet, ParameterintJobID, ParameterstrPartNumber, ParameterstrPartDescription, startRow, maxRows)
+        If maxRows < 0 Then
+            provider.Fill(dataSet, ParameterintJobID, ParameterstrPartNumber, ParameterstrPartDescription)
+        Else
+            provider.FillPage(dataSet, ParameterintJobID, ParameterstrPartNumber, ParameterstrPartDescription, startRow, maxRows)
+        End If
     End Sub
 End Class
 End Namespace

@@ -1,6 +1,7 @@
 Namespace Controls
 ''' <summary>
-''' The rows of the avwContactUser data provider for the Parameter values (an empty value filters nothing).
+''' The rows of the avwContactUser data provider for the Parameter values (an empty value filters
+''' nothing).
 ''' </summary>
 Public Class avwContactUserDataGrid
     Inherits Deklarit.Controls.DeklaritDataGrid
@@ -13,7 +14,11 @@ Public Class avwContactUserDataGrid
 
     Protected Overrides Sub FillDataSet(ByVal dataSet As DataSet, ByVal startRow As Integer, ByVal maxRows As Integer)
         Dim provider As ValtatiaGeneric.avwContactUserDataProvider = ValtatiaGeneric.DataAdapterFactory.GetavwContactUserDataProvider()
-        If maxRows < 0 Then provider.Fill(dataSet, ParameterlngUserID) Else provider.FillPage(dataSet, ParameterlngUserID, startRow, maxRows)
+        If maxRows < 0 Then
+            provider.Fill(dataSet, ParameterlngUserID)
+        Else
+            provider.FillPage(dataSet, ParameterlngUserID, startRow, maxRows)
+        End If
     End Sub
 End Class
 End Namespace

@@ -1,6 +1,7 @@
 Namespace Controls
 ''' <summary>
-''' The rows of the avwEmployeeProcedures data provider for the Parameter values (an empty value filters nothing).
+''' The rows of the avwEmployeeProcedures data provider for the Parameter values (an empty value
+''' filters nothing).
 ''' </summary>
 Public Class avwEmployeeProceduresDataGrid
     Inherits Deklarit.Controls.DeklaritDataGrid
@@ -13,7 +14,11 @@ Public Class avwEmployeeProceduresDataGrid
 
     Protected Overrides Sub FillDataSet(ByVal dataSet As DataSet, ByVal startRow As Integer, ByVal maxRows As Integer)
         Dim provider As ValtatiaGeneric.avwEmployeeProceduresDataProvider = ValtatiaGeneric.DataAdapterFactory.GetavwEmployeeProceduresDataProvider()
-        If maxRows < 0 Then provider.Fill(dataSet, ParameterintContactID) Else provider.FillPage(dataSet, ParameterintContactID, startRow, maxRows)
+        If maxRows < 0 Then
+            provider.Fill(dataSet, ParameterintContactID)
+        Else
+            provider.FillPage(dataSet, ParameterintContactID, startRow, maxRows)
+        End If
     End Sub
 End Class
 End Namespace

@@ -1,6 +1,7 @@
 Namespace Controls
 ''' <summary>
-''' The rows of the avwHydroHours data provider for the Parameter values (an empty value filters nothing).
+''' The rows of the avwHydroHours data provider for the Parameter values (an empty value filters
+''' nothing).
 ''' </summary>
 Public Class avwHydroHoursDataGrid
     Inherits Deklarit.Controls.DeklaritDataGrid
@@ -13,7 +14,11 @@ Public Class avwHydroHoursDataGrid
 
     Protected Overrides Sub FillDataSet(ByVal dataSet As DataSet, ByVal startRow As Integer, ByVal maxRows As Integer)
         Dim provider As ValtatiaGeneric.avwHydroHoursDataProvider = ValtatiaGeneric.DataAdapterFactory.GetavwHydroHoursDataProvider()
-        If maxRows < 0 Then provider.Fill(dataSet, ParameterintJobID) Else provider.FillPage(dataSet, ParameterintJobID, startRow, maxRows)
+        If maxRows < 0 Then
+            provider.Fill(dataSet, ParameterintJobID)
+        Else
+            provider.FillPage(dataSet, ParameterintJobID, startRow, maxRows)
+        End If
     End Sub
 End Class
 End Namespace

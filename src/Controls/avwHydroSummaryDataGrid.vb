@@ -1,6 +1,7 @@
 Namespace Controls
 ''' <summary>
-''' The rows of the avwHydroSummary data provider for the Parameter values (an empty value filters nothing).
+''' The rows of the avwHydroSummary data provider for the Parameter values (an empty value filters
+''' nothing).
 ''' </summary>
 Public Class avwHydroSummaryDataGrid
     Inherits Deklarit.Controls.DeklaritDataGrid
@@ -13,7 +14,11 @@ Public Class avwHydroSummaryDataGrid
 
     Protected Overrides Sub FillDataSet(ByVal dataSet As DataSet, ByVal startRow As Integer, ByVal maxRows As Integer)
         Dim provider As ValtatiaGeneric.avwHydroSummaryDataProvider = ValtatiaGeneric.DataAdapterFactory.GetavwHydroSummaryDataProvider()
-        If maxRows < 0 Then provider.Fill(dataSet, ParameterlngJobID) Else provider.FillPage(dataSet, ParameterlngJobID, startRow, maxRows)
+        If maxRows < 0 Then
+            provider.Fill(dataSet, ParameterlngJobID)
+        Else
+            provider.FillPage(dataSet, ParameterlngJobID, startRow, maxRows)
+        End If
     End Sub
 End Class
 End Namespace

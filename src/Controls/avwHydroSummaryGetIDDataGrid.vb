@@ -1,6 +1,7 @@
 Namespace Controls
 ''' <summary>
-''' The rows of the avwHydroSummaryGetID data provider for the Parameter values (an empty value filters nothing).
+''' The rows of the avwHydroSummaryGetID data provider for the Parameter values (an empty value
+''' filters nothing).
 ''' </summary>
 Public Class avwHydroSummaryGetIDDataGrid
     Inherits Deklarit.Controls.DeklaritDataGrid
@@ -14,7 +15,11 @@ Public Class avwHydroSummaryGetIDDataGrid
 
     Protected Overrides Sub FillDataSet(ByVal dataSet As DataSet, ByVal startRow As Integer, ByVal maxRows As Integer)
         Dim provider As ValtatiaGeneric.avwHydroSummaryGetIDDataProvider = ValtatiaGeneric.DataAdapterFactory.GetavwHydroSummaryGetIDDataProvider()
-        If maxRows < 0 Then provider.Fill(dataSet, ParameterlngJobID, ParameterlngTypeID) Else provider.FillPage(dataSet, ParameterlngJobID, ParameterlngTypeID, startRow, maxRows)
+        If maxRows < 0 Then
+            provider.Fill(dataSet, ParameterlngJobID, ParameterlngTypeID)
+        Else
+            provider.FillPage(dataSet, ParameterlngJobID, ParameterlngTypeID, startRow, maxRows)
+        End If
     End Sub
 End Class
 End Namespace

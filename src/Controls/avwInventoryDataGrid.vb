@@ -1,6 +1,7 @@
 Namespace Controls
 ''' <summary>
-''' The rows of the avwInventory data provider for the Parameter values (an empty value filters nothing).
+''' The rows of the avwInventory data provider for the Parameter values (an empty value filters
+''' nothing).
 ''' </summary>
 Public Class avwInventoryDataGrid
     Inherits Deklarit.Controls.DeklaritDataGrid
@@ -15,7 +16,11 @@ Public Class avwInventoryDataGrid
 
     Protected Overrides Sub FillDataSet(ByVal dataSet As DataSet, ByVal startRow As Integer, ByVal maxRows As Integer)
         Dim provider As ValtatiaGeneric.avwInventoryDataProvider = ValtatiaGeneric.DataAdapterFactory.GetavwInventoryDataProvider()
-        If maxRows < 0 Then provider.Fill(dataSet, ParameterlngPartID, ParameterlngCategoryID, ParameterstrPartNumber) Else provider.FillPage(dataSet, ParameterlngPartID, ParameterlngCategoryID, ParameterstrPartNumber, startRow, maxRows)
+        If maxRows < 0 Then
+            provider.Fill(dataSet, ParameterlngPartID, ParameterlngCategoryID, ParameterstrPartNumber)
+        Else
+            provider.FillPage(dataSet, ParameterlngPartID, ParameterlngCategoryID, ParameterstrPartNumber, startRow, maxRows)
+        End If
     End Sub
 End Class
 End Namespace

@@ -1,6 +1,7 @@
 Namespace Controls
 ''' <summary>
-''' The rows of the avwJobParts data provider for the Parameter values (an empty value filters nothing).
+''' The rows of the avwJobParts data provider for the Parameter values (an empty value filters
+''' nothing).
 ''' </summary>
 Public Class avwJobPartsDataGrid
     Inherits Deklarit.Controls.DeklaritDataGrid
@@ -14,7 +15,11 @@ Public Class avwJobPartsDataGrid
 
     Protected Overrides Sub FillDataSet(ByVal dataSet As DataSet, ByVal startRow As Integer, ByVal maxRows As Integer)
         Dim provider As ValtatiaGeneric.avwJobPartsDataProvider = ValtatiaGeneric.DataAdapterFactory.GetavwJobPartsDataProvider()
-        If maxRows < 0 Then provider.Fill(dataSet, ParameterlngJobID, ParameterlngPartID) Else provider.FillPage(dataSet, ParameterlngJobID, ParameterlngPartID, startRow, maxRows)
+        If maxRows < 0 Then
+            provider.Fill(dataSet, ParameterlngJobID, ParameterlngPartID)
+        Else
+            provider.FillPage(dataSet, ParameterlngJobID, ParameterlngPartID, startRow, maxRows)
+        End If
     End Sub
 End Class
 End Namespace

@@ -15,7 +15,11 @@ Public Class avwJobsDataGrid
 
     Protected Overrides Sub FillDataSet(ByVal dataSet As DataSet, ByVal startRow As Integer, ByVal maxRows As Integer)
         Dim provider As ValtatiaGeneric.avwJobsDataProvider = ValtatiaGeneric.DataAdapterFactory.GetavwJobsDataProvider()
-        If maxRows < 0 Then provider.Fill(dataSet, ParameterstrJobNumber, ParameterstrDescription, ParameterlngStatusID) Else provider.FillPage(dataSet, ParameterstrJobNumber, ParameterstrDescription, ParameterlngStatusID, startRow, maxRows)
+        If maxRows < 0 Then
+            provider.Fill(dataSet, ParameterstrJobNumber, ParameterstrDescription, ParameterlngStatusID)
+        Else
+            provider.FillPage(dataSet, ParameterstrJobNumber, ParameterstrDescription, ParameterlngStatusID, startRow, maxRows)
+        End If
     End Sub
 End Class
 End Namespace

@@ -1,6 +1,7 @@
 Namespace Controls
 ''' <summary>
-''' The rows of the avwMaterials data provider for the Parameter values (an empty value filters nothing).
+''' The rows of the avwMaterials data provider for the Parameter values (an empty value filters
+''' nothing).
 ''' </summary>
 Public Class avwMaterialsDataGrid
     Inherits Deklarit.Controls.DeklaritDataGrid
@@ -13,7 +14,11 @@ Public Class avwMaterialsDataGrid
 
     Protected Overrides Sub FillDataSet(ByVal dataSet As DataSet, ByVal startRow As Integer, ByVal maxRows As Integer)
         Dim provider As ValtatiaGeneric.avwMaterialsDataProvider = ValtatiaGeneric.DataAdapterFactory.GetavwMaterialsDataProvider()
-        If maxRows < 0 Then provider.Fill(dataSet, ParameterstrMaterial) Else provider.FillPage(dataSet, ParameterstrMaterial, startRow, maxRows)
+        If maxRows < 0 Then
+            provider.Fill(dataSet, ParameterstrMaterial)
+        Else
+            provider.FillPage(dataSet, ParameterstrMaterial, startRow, maxRows)
+        End If
     End Sub
 End Class
 End Namespace

@@ -1,6 +1,7 @@
 Namespace Controls
 ''' <summary>
-''' The rows of the avwOrderGetID data provider for the Parameter values (an empty value filters nothing).
+''' The rows of the avwOrderGetID data provider for the Parameter values (an empty value filters
+''' nothing).
 ''' </summary>
 Public Class avwOrderGetIDDataGrid
     Inherits Deklarit.Controls.DeklaritDataGrid
@@ -14,7 +15,11 @@ Public Class avwOrderGetIDDataGrid
 
     Protected Overrides Sub FillDataSet(ByVal dataSet As DataSet, ByVal startRow As Integer, ByVal maxRows As Integer)
         Dim provider As ValtatiaGeneric.avwOrderGetIDDataProvider = ValtatiaGeneric.DataAdapterFactory.GetavwOrderGetIDDataProvider()
-        If maxRows < 0 Then provider.Fill(dataSet, ParameterstrNumber, ParameterstrDescription) Else provider.FillPage(dataSet, ParameterstrNumber, ParameterstrDescription, startRow, maxRows)
+        If maxRows < 0 Then
+            provider.Fill(dataSet, ParameterstrNumber, ParameterstrDescription)
+        Else
+            provider.FillPage(dataSet, ParameterstrNumber, ParameterstrDescription, startRow, maxRows)
+        End If
     End Sub
 End Class
 End Namespace

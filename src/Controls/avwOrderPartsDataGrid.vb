@@ -1,6 +1,7 @@
 Namespace Controls
 ''' <summary>
-''' The rows of the avwOrderParts data provider for the Parameter values (an empty value filters nothing).
+''' The rows of the avwOrderParts data provider for the Parameter values (an empty value filters
+''' nothing).
 ''' </summary>
 Public Class avwOrderPartsDataGrid
     Inherits Deklarit.Controls.DeklaritDataGrid
@@ -14,7 +15,11 @@ Public Class avwOrderPartsDataGrid
 
     Protected Overrides Sub FillDataSet(ByVal dataSet As DataSet, ByVal startRow As Integer, ByVal maxRows As Integer)
         Dim provider As ValtatiaGeneric.avwOrderPartsDataProvider = ValtatiaGeneric.DataAdapterFactory.GetavwOrderPartsDataProvider()
-        If maxRows < 0 Then provider.Fill(dataSet, ParameterlngOrderID, ParameterlngPartID) Else provider.FillPage(dataSet, ParameterlngOrderID, ParameterlngPartID, startRow, maxRows)
+        If maxRows < 0 Then
+            provider.Fill(dataSet, ParameterlngOrderID, ParameterlngPartID)
+        Else
+            provider.FillPage(dataSet, ParameterlngOrderID, ParameterlngPartID, startRow, maxRows)
+        End If
     End Sub
 End Class
 End Namespace

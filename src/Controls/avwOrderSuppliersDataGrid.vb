@@ -1,6 +1,7 @@
 Namespace Controls
 ''' <summary>
-''' The rows of the avwOrderSuppliers data provider for the Parameter values (an empty value filters nothing).
+''' The rows of the avwOrderSuppliers data provider for the Parameter values (an empty value filters
+''' nothing).
 ''' </summary>
 Public Class avwOrderSuppliersDataGrid
     Inherits Deklarit.Controls.DeklaritDataGrid
@@ -14,7 +15,11 @@ Public Class avwOrderSuppliersDataGrid
 
     Protected Overrides Sub FillDataSet(ByVal dataSet As DataSet, ByVal startRow As Integer, ByVal maxRows As Integer)
         Dim provider As ValtatiaGeneric.avwOrderSuppliersDataProvider = ValtatiaGeneric.DataAdapterFactory.GetavwOrderSuppliersDataProvider()
-        If maxRows < 0 Then provider.Fill(dataSet, ParameterlngOrderID, ParameterlngSupplierID) Else provider.FillPage(dataSet, ParameterlngOrderID, ParameterlngSupplierID, startRow, maxRows)
+        If maxRows < 0 Then
+            provider.Fill(dataSet, ParameterlngOrderID, ParameterlngSupplierID)
+        Else
+            provider.FillPage(dataSet, ParameterlngOrderID, ParameterlngSupplierID, startRow, maxRows)
+        End If
     End Sub
 End Class
 End Namespace

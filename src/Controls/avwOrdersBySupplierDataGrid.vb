@@ -1,6 +1,7 @@
 Namespace Controls
 ''' <summary>
-''' The rows of the avwOrdersBySupplier data provider for the Parameter values (an empty value filters nothing).
+''' The rows of the avwOrdersBySupplier data provider for the Parameter values (an empty value
+''' filters nothing).
 ''' </summary>
 Public Class avwOrdersBySupplierDataGrid
     Inherits Deklarit.Controls.DeklaritDataGrid
@@ -14,7 +15,11 @@ Public Class avwOrdersBySupplierDataGrid
 
     Protected Overrides Sub FillDataSet(ByVal dataSet As DataSet, ByVal startRow As Integer, ByVal maxRows As Integer)
         Dim provider As ValtatiaGeneric.avwOrdersBySupplierDataProvider = ValtatiaGeneric.DataAdapterFactory.GetavwOrdersBySupplierDataProvider()
-        If maxRows < 0 Then provider.Fill(dataSet, ParameterlngSupplierID, ParameterblnComplete) Else provider.FillPage(dataSet, ParameterlngSupplierID, ParameterblnComplete, startRow, maxRows)
+        If maxRows < 0 Then
+            provider.Fill(dataSet, ParameterlngSupplierID, ParameterblnComplete)
+        Else
+            provider.FillPage(dataSet, ParameterlngSupplierID, ParameterblnComplete, startRow, maxRows)
+        End If
     End Sub
 End Class
 End Namespace

@@ -1,6 +1,7 @@
 Namespace Controls
 ''' <summary>
-''' The rows of the avwPasses data provider for the Parameter values (an empty value filters nothing).
+''' The rows of the avwPasses data provider for the Parameter values (an empty value filters
+''' nothing).
 ''' </summary>
 Public Class avwPassesDataGrid
     Inherits Deklarit.Controls.DeklaritDataGrid
@@ -13,7 +14,11 @@ Public Class avwPassesDataGrid
 
     Protected Overrides Sub FillDataSet(ByVal dataSet As DataSet, ByVal startRow As Integer, ByVal maxRows As Integer)
         Dim provider As ValtatiaGeneric.avwPassesDataProvider = ValtatiaGeneric.DataAdapterFactory.GetavwPassesDataProvider()
-        If maxRows < 0 Then provider.Fill(dataSet, ParameterstrDescription) Else provider.FillPage(dataSet, ParameterstrDescription, startRow, maxRows)
+        If maxRows < 0 Then
+            provider.Fill(dataSet, ParameterstrDescription)
+        Else
+            provider.FillPage(dataSet, ParameterstrDescription, startRow, maxRows)
+        End If
     End Sub
 End Class
 End Namespace

@@ -1,6 +1,7 @@
 Namespace Controls
 ''' <summary>
-''' The rows of the avwProcesses data provider for the Parameter values (an empty value filters nothing).
+''' The rows of the avwProcesses data provider for the Parameter values (an empty value filters
+''' nothing).
 ''' </summary>
 Public Class avwProcessesDataGrid
     Inherits Deklarit.Controls.DeklaritDataGrid
@@ -13,7 +14,11 @@ Public Class avwProcessesDataGrid
 
     Protected Overrides Sub FillDataSet(ByVal dataSet As DataSet, ByVal startRow As Integer, ByVal maxRows As Integer)
         Dim provider As ValtatiaGeneric.avwProcessesDataProvider = ValtatiaGeneric.DataAdapterFactory.GetavwProcessesDataProvider()
-        If maxRows < 0 Then provider.Fill(dataSet, ParameterstrDescription) Else provider.FillPage(dataSet, ParameterstrDescription, startRow, maxRows)
+        If maxRows < 0 Then
+            provider.Fill(dataSet, ParameterstrDescription)
+        Else
+            provider.FillPage(dataSet, ParameterstrDescription, startRow, maxRows)
+        End If
     End Sub
 End Class
 End Namespace

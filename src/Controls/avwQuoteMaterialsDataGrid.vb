@@ -1,6 +1,7 @@
 Namespace Controls
 ''' <summary>
-''' The rows of the avwQuoteMaterials data provider for the Parameter values (an empty value filters nothing).
+''' The rows of the avwQuoteMaterials data provider for the Parameter values (an empty value filters
+''' nothing).
 ''' </summary>
 Public Class avwQuoteMaterialsDataGrid
     Inherits Deklarit.Controls.DeklaritDataGrid
@@ -13,7 +14,11 @@ Public Class avwQuoteMaterialsDataGrid
 
     Protected Overrides Sub FillDataSet(ByVal dataSet As DataSet, ByVal startRow As Integer, ByVal maxRows As Integer)
         Dim provider As ValtatiaGeneric.avwQuoteMaterialsDataProvider = ValtatiaGeneric.DataAdapterFactory.GetavwQuoteMaterialsDataProvider()
-        If maxRows < 0 Then provider.Fill(dataSet, ParameterlngJobSectionID) Else provider.FillPage(dataSet, ParameterlngJobSectionID, startRow, maxRows)
+        If maxRows < 0 Then
+            provider.Fill(dataSet, ParameterlngJobSectionID)
+        Else
+            provider.FillPage(dataSet, ParameterlngJobSectionID, startRow, maxRows)
+        End If
     End Sub
 End Class
 End Namespace

@@ -1,6 +1,7 @@
 Namespace Controls
 ''' <summary>
-''' The rows of the avwSpoolTests data provider for the Parameter values (an empty value filters nothing).
+''' The rows of the avwSpoolTests data provider for the Parameter values (an empty value filters
+''' nothing).
 ''' </summary>
 Public Class avwSpoolTestsDataGrid
     Inherits Deklarit.Controls.DeklaritDataGrid
@@ -14,7 +15,11 @@ Public Class avwSpoolTestsDataGrid
 
     Protected Overrides Sub FillDataSet(ByVal dataSet As DataSet, ByVal startRow As Integer, ByVal maxRows As Integer)
         Dim provider As ValtatiaGeneric.avwSpoolTestsDataProvider = ValtatiaGeneric.DataAdapterFactory.GetavwSpoolTestsDataProvider()
-        If maxRows < 0 Then provider.Fill(dataSet, ParameterlngSpoolID, ParameterlngTestID) Else provider.FillPage(dataSet, ParameterlngSpoolID, ParameterlngTestID, startRow, maxRows)
+        If maxRows < 0 Then
+            provider.Fill(dataSet, ParameterlngSpoolID, ParameterlngTestID)
+        Else
+            provider.FillPage(dataSet, ParameterlngSpoolID, ParameterlngTestID, startRow, maxRows)
+        End If
     End Sub
 End Class
 End Namespace

@@ -1,6 +1,7 @@
 Namespace Controls
 ''' <summary>
-''' The rows of the avwSpools data provider for the Parameter values (an empty value filters nothing).
+''' The rows of the avwSpools data provider for the Parameter values (an empty value filters
+''' nothing).
 ''' </summary>
 Public Class avwSpoolsDataGrid
     Inherits Deklarit.Controls.DeklaritDataGrid
@@ -15,7 +16,11 @@ Public Class avwSpoolsDataGrid
 
     Protected Overrides Sub FillDataSet(ByVal dataSet As DataSet, ByVal startRow As Integer, ByVal maxRows As Integer)
         Dim provider As ValtatiaGeneric.avwSpoolsDataProvider = ValtatiaGeneric.DataAdapterFactory.GetavwSpoolsDataProvider()
-        If maxRows < 0 Then provider.Fill(dataSet, ParameterlngJobID, ParameterstrNumber, ParameterstrDrawing) Else provider.FillPage(dataSet, ParameterlngJobID, ParameterstrNumber, ParameterstrDrawing, startRow, maxRows)
+        If maxRows < 0 Then
+            provider.Fill(dataSet, ParameterlngJobID, ParameterstrNumber, ParameterstrDrawing)
+        Else
+            provider.FillPage(dataSet, ParameterlngJobID, ParameterstrNumber, ParameterstrDrawing, startRow, maxRows)
+        End If
     End Sub
 End Class
 End Namespace

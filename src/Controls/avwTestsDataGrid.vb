@@ -1,6 +1,7 @@
 Namespace Controls
 ''' <summary>
-''' The rows of the avwTests data provider for the Parameter values (an empty value filters nothing).
+''' The rows of the avwTests data provider for the Parameter values (an empty value filters
+''' nothing).
 ''' </summary>
 Public Class avwTestsDataGrid
     Inherits Deklarit.Controls.DeklaritDataGrid
@@ -14,7 +15,11 @@ Public Class avwTestsDataGrid
 
     Protected Overrides Sub FillDataSet(ByVal dataSet As DataSet, ByVal startRow As Integer, ByVal maxRows As Integer)
         Dim provider As ValtatiaGeneric.avwTestsDataProvider = ValtatiaGeneric.DataAdapterFactory.GetavwTestsDataProvider()
-        If maxRows < 0 Then provider.Fill(dataSet, ParameterstrDescription, ParameterstrType) Else provider.FillPage(dataSet, ParameterstrDescription, ParameterstrType, startRow, maxRows)
+        If maxRows < 0 Then
+            provider.Fill(dataSet, ParameterstrDescription, ParameterstrType)
+        Else
+            provider.FillPage(dataSet, ParameterstrDescription, ParameterstrType, startRow, maxRows)
+        End If
     End Sub
 End Class
 End Namespace

@@ -1,6 +1,7 @@
 Namespace Controls
 ''' <summary>
-''' The rows of the avwVariation data provider for the Parameter values (an empty value filters nothing).
+''' The rows of the avwVariation data provider for the Parameter values (an empty value filters
+''' nothing).
 ''' </summary>
 Public Class avwVariationDataGrid
     Inherits Deklarit.Controls.DeklaritDataGrid
@@ -13,7 +14,11 @@ Public Class avwVariationDataGrid
 
     Protected Overrides Sub FillDataSet(ByVal dataSet As DataSet, ByVal startRow As Integer, ByVal maxRows As Integer)
         Dim provider As ValtatiaGeneric.avwVariationDataProvider = ValtatiaGeneric.DataAdapterFactory.GetavwVariationDataProvider()
-        If maxRows < 0 Then provider.Fill(dataSet, ParameterlngJobID) Else provider.FillPage(dataSet, ParameterlngJobID, startRow, maxRows)
+        If maxRows < 0 Then
+            provider.Fill(dataSet, ParameterlngJobID)
+        Else
+            provider.FillPage(dataSet, ParameterlngJobID, startRow, maxRows)
+        End If
     End Sub
 End Class
 End Namespace

@@ -1,6 +1,7 @@
 Namespace Controls
 ''' <summary>
-''' The rows of the avwVariationSummaryGetID data provider for the Parameter values (an empty value filters nothing).
+''' The rows of the avwVariationSummaryGetID data provider for the Parameter values (an empty value
+''' filters nothing).
 ''' </summary>
 Public Class avwVariationSummaryGetIDDataGrid
     Inherits Deklarit.Controls.DeklaritDataGrid
@@ -15,7 +16,11 @@ Public Class avwVariationSummaryGetIDDataGrid
 
     Protected Overrides Sub FillDataSet(ByVal dataSet As DataSet, ByVal startRow As Integer, ByVal maxRows As Integer)
         Dim provider As ValtatiaGeneric.avwVariationSummaryGetIDDataProvider = ValtatiaGeneric.DataAdapterFactory.GetavwVariationSummaryGetIDDataProvider()
-        If maxRows < 0 Then provider.Fill(dataSet, ParameterlngJobID, ParameterlngTypeID, ParameterlintVarNumber) Else provider.FillPage(dataSet, ParameterlngJobID, ParameterlngTypeID, ParameterlintVarNumber, startRow, maxRows)
+        If maxRows < 0 Then
+            provider.Fill(dataSet, ParameterlngJobID, ParameterlngTypeID, ParameterlintVarNumber)
+        Else
+            provider.FillPage(dataSet, ParameterlngJobID, ParameterlngTypeID, ParameterlintVarNumber, startRow, maxRows)
+        End If
     End Sub
 End Class
 End Namespace

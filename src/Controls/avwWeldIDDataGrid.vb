@@ -1,6 +1,7 @@
 Namespace Controls
 ''' <summary>
-''' The rows of the avwWeldID data provider for the Parameter values (an empty value filters nothing).
+''' The rows of the avwWeldID data provider for the Parameter values (an empty value filters
+''' nothing).
 ''' </summary>
 Public Class avwWeldIDDataGrid
     Inherits Deklarit.Controls.DeklaritDataGrid
@@ -14,7 +15,11 @@ Public Class avwWeldIDDataGrid
 
     Protected Overrides Sub FillDataSet(ByVal dataSet As DataSet, ByVal startRow As Integer, ByVal maxRows As Integer)
         Dim provider As ValtatiaGeneric.avwWeldIDDataProvider = ValtatiaGeneric.DataAdapterFactory.GetavwWeldIDDataProvider()
-        If maxRows < 0 Then provider.Fill(dataSet, ParameterlngSpoolID, ParameterstrWeldNumber) Else provider.FillPage(dataSet, ParameterlngSpoolID, ParameterstrWeldNumber, startRow, maxRows)
+        If maxRows < 0 Then
+            provider.Fill(dataSet, ParameterlngSpoolID, ParameterstrWeldNumber)
+        Else
+            provider.FillPage(dataSet, ParameterlngSpoolID, ParameterstrWeldNumber, startRow, maxRows)
+        End If
     End Sub
 End Class
 End Namespace

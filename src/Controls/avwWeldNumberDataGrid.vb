@@ -1,6 +1,7 @@
 Namespace Controls
 ''' <summary>
-''' The rows of the avwWeldNumber data provider for the Parameter values (an empty value filters nothing).
+''' The rows of the avwWeldNumber data provider for the Parameter values (an empty value filters
+''' nothing).
 ''' </summary>
 Public Class avwWeldNumberDataGrid
     Inherits Deklarit.Controls.DeklaritDataGrid
@@ -15,7 +16,11 @@ Public Class avwWeldNumberDataGrid
 
     Protected Overrides Sub FillDataSet(ByVal dataSet As DataSet, ByVal startRow As Integer, ByVal maxRows As Integer)
         Dim provider As ValtatiaGeneric.avwWeldNumberDataProvider = ValtatiaGeneric.DataAdapterFactory.GetavwWeldNumberDataProvider()
-        If maxRows < 0 Then provider.Fill(dataSet, ParameterlngSpoolID, ParameterstrWeldNumber, ParameterblnIsActive) Else provider.FillPage(dataSet, ParameterlngSpoolID, ParameterstrWeldNumber, ParameterblnIsActive, startRow, maxRows)
+        If maxRows < 0 Then
+            provider.Fill(dataSet, ParameterlngSpoolID, ParameterstrWeldNumber, ParameterblnIsActive)
+        Else
+            provider.FillPage(dataSet, ParameterlngSpoolID, ParameterstrWeldNumber, ParameterblnIsActive, startRow, maxRows)
+        End If
     End Sub
 End Class
 End Namespace

@@ -1,6 +1,7 @@
 Namespace Controls
 ''' <summary>
-''' The rows of the avwWeldOrder data provider for the Parameter values (an empty value filters nothing).
+''' The rows of the avwWeldOrder data provider for the Parameter values (an empty value filters
+''' nothing).
 ''' </summary>
 Public Class avwWeldOrderDataGrid
     Inherits Deklarit.Controls.DeklaritDataGrid
@@ -15,7 +16,11 @@ Public Class avwWeldOrderDataGrid
 
     Protected Overrides Sub FillDataSet(ByVal dataSet As DataSet, ByVal startRow As Integer, ByVal maxRows As Integer)
         Dim provider As ValtatiaGeneric.avwWeldOrderDataProvider = ValtatiaGeneric.DataAdapterFactory.GetavwWeldOrderDataProvider()
-        If maxRows < 0 Then provider.Fill(dataSet, ParameterlngSpoolID, ParameterlngWeldID, ParameterstrWeldNumber) Else provider.FillPage(dataSet, ParameterlngSpoolID, ParameterlngWeldID, ParameterstrWeldNumber, startRow, maxRows)
+        If maxRows < 0 Then
+            provider.Fill(dataSet, ParameterlngSpoolID, ParameterlngWeldID, ParameterstrWeldNumber)
+        Else
+            provider.FillPage(dataSet, ParameterlngSpoolID, ParameterlngWeldID, ParameterstrWeldNumber, startRow, maxRows)
+        End If
     End Sub
 End Class
 End Namespace

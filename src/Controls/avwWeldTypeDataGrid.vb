@@ -1,6 +1,7 @@
 Namespace Controls
 ''' <summary>
-''' The rows of the avwWeldType data provider for the Parameter values (an empty value filters nothing).
+''' The rows of the avwWeldType data provider for the Parameter values (an empty value filters
+''' nothing).
 ''' </summary>
 Public Class avwWeldTypeDataGrid
     Inherits Deklarit.Controls.DeklaritDataGrid
@@ -13,7 +14,11 @@ Public Class avwWeldTypeDataGrid
 
     Protected Overrides Sub FillDataSet(ByVal dataSet As DataSet, ByVal startRow As Integer, ByVal maxRows As Integer)
         Dim provider As ValtatiaGeneric.avwWeldTypeDataProvider = ValtatiaGeneric.DataAdapterFactory.GetavwWeldTypeDataProvider()
-        If maxRows < 0 Then provider.Fill(dataSet, ParameterstrType) Else provider.FillPage(dataSet, ParameterstrType, startRow, maxRows)
+        If maxRows < 0 Then
+            provider.Fill(dataSet, ParameterstrType)
+        Else
+            provider.FillPage(dataSet, ParameterstrType, startRow, maxRows)
+        End If
     End Sub
 End Class
 End Namespace

@@ -1,6 +1,7 @@
 Namespace Controls
 ''' <summary>
-''' The rows of the avwWelds data provider for the Parameter values (an empty value filters nothing).
+''' The rows of the avwWelds data provider for the Parameter values (an empty value filters
+''' nothing).
 ''' </summary>
 Public Class avwWeldsDataGrid
     Inherits Deklarit.Controls.DeklaritDataGrid
@@ -14,7 +15,11 @@ Public Class avwWeldsDataGrid
 
     Protected Overrides Sub FillDataSet(ByVal dataSet As DataSet, ByVal startRow As Integer, ByVal maxRows As Integer)
         Dim provider As ValtatiaGeneric.avwWeldsDataProvider = ValtatiaGeneric.DataAdapterFactory.GetavwWeldsDataProvider()
-        If maxRows < 0 Then provider.Fill(dataSet, ParameterlngSpoolID, ParameterblnIsActive) Else provider.FillPage(dataSet, ParameterlngSpoolID, ParameterblnIsActive, startRow, maxRows)
+        If maxRows < 0 Then
+            provider.Fill(dataSet, ParameterlngSpoolID, ParameterblnIsActive)
+        Else
+            provider.FillPage(dataSet, ParameterlngSpoolID, ParameterblnIsActive, startRow, maxRows)
+        End If
     End Sub
 End Class
 End Namespace

@@ -1,6 +1,7 @@
 Namespace Controls
 ''' <summary>
-''' The rows of the avwcEmployeeProcedures data provider for the Parameter values (an empty value filters nothing).
+''' The rows of the avwcEmployeeProcedures data provider for the Parameter values (an empty value
+''' filters nothing).
 ''' </summary>
 Public Class avwcEmployeeProceduresDataGrid
     Inherits Deklarit.Controls.DeklaritDataGrid
@@ -14,7 +15,11 @@ Public Class avwcEmployeeProceduresDataGrid
 
     Protected Overrides Sub FillDataSet(ByVal dataSet As DataSet, ByVal startRow As Integer, ByVal maxRows As Integer)
         Dim provider As ValtatiaGeneric.avwcEmployeeProceduresDataProvider = ValtatiaGeneric.DataAdapterFactory.GetavwcEmployeeProceduresDataProvider()
-        If maxRows < 0 Then provider.Fill(dataSet, ParameterintContactID, ParameterintProcedureID) Else provider.FillPage(dataSet, ParameterintContactID, ParameterintProcedureID, startRow, maxRows)
+        If maxRows < 0 Then
+            provider.Fill(dataSet, ParameterintContactID, ParameterintProcedureID)
+        Else
+            provider.FillPage(dataSet, ParameterintContactID, ParameterintProcedureID, startRow, maxRows)
+        End If
     End Sub
 End Class
 End Namespace

@@ -1,6 +1,7 @@
 Namespace Controls
 ''' <summary>
-''' The rows of the sAttachment data provider for the Parameter values (an empty value filters nothing).
+''' The rows of the sAttachment data provider for the Parameter values (an empty value filters
+''' nothing).
 ''' </summary>
 Public Class sAttachmentDataGrid
     Inherits Deklarit.Controls.DeklaritDataGrid
@@ -13,7 +14,11 @@ Public Class sAttachmentDataGrid
 
     Protected Overrides Sub FillDataSet(ByVal dataSet As DataSet, ByVal startRow As Integer, ByVal maxRows As Integer)
         Dim provider As ValtatiaGeneric.sAttachmentDataProvider = ValtatiaGeneric.DataAdapterFactory.GetsAttachmentDataProvider()
-        If maxRows < 0 Then provider.Fill(dataSet, ParameterintForeignID) Else provider.FillPage(dataSet, ParameterintForeignID, startRow, maxRows)
+        If maxRows < 0 Then
+            provider.Fill(dataSet, ParameterintForeignID)
+        Else
+            provider.FillPage(dataSet, ParameterintForeignID, startRow, maxRows)
+        End If
     End Sub
 End Class
 End Namespace

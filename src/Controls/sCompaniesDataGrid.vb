@@ -1,6 +1,7 @@
 Namespace Controls
 ''' <summary>
-''' The rows of the sCompanies data provider for the Parameter values (an empty value filters nothing).
+''' The rows of the sCompanies data provider for the Parameter values (an empty value filters
+''' nothing).
 ''' </summary>
 Public Class sCompaniesDataGrid
     Inherits Deklarit.Controls.DeklaritDataGrid
@@ -14,7 +15,11 @@ Public Class sCompaniesDataGrid
 
     Protected Overrides Sub FillDataSet(ByVal dataSet As DataSet, ByVal startRow As Integer, ByVal maxRows As Integer)
         Dim provider As ValtatiaGeneric.sCompaniesDataProvider = ValtatiaGeneric.DataAdapterFactory.GetsCompaniesDataProvider()
-        If maxRows < 0 Then provider.Fill(dataSet, ParameterstrCode, ParameterstrName) Else provider.FillPage(dataSet, ParameterstrCode, ParameterstrName, startRow, maxRows)
+        If maxRows < 0 Then
+            provider.Fill(dataSet, ParameterstrCode, ParameterstrName)
+        Else
+            provider.FillPage(dataSet, ParameterstrCode, ParameterstrName, startRow, maxRows)
+        End If
     End Sub
 End Class
 End Namespace

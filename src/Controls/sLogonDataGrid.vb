@@ -15,7 +15,11 @@ Public Class sLogonDataGrid
 
     Protected Overrides Sub FillDataSet(ByVal dataSet As DataSet, ByVal startRow As Integer, ByVal maxRows As Integer)
         Dim provider As ValtatiaGeneric.sLogonDataProvider = ValtatiaGeneric.DataAdapterFactory.GetsLogonDataProvider()
-        If maxRows < 0 Then provider.Fill(dataSet, ParameterstrName, ParameterstrPassword, ParameterblnIsActive) Else provider.FillPage(dataSet, ParameterstrName, ParameterstrPassword, ParameterblnIsActive, startRow, maxRows)
+        If maxRows < 0 Then
+            provider.Fill(dataSet, ParameterstrName, ParameterstrPassword, ParameterblnIsActive)
+        Else
+            provider.FillPage(dataSet, ParameterstrName, ParameterstrPassword, ParameterblnIsActive, startRow, maxRows)
+        End If
     End Sub
 End Class
 End Namespace

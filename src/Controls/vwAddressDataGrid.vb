@@ -1,6 +1,7 @@
 Namespace Controls
 ''' <summary>
-''' The rows of the vwAddress data provider for the Parameter values (an empty value filters nothing).
+''' The rows of the vwAddress data provider for the Parameter values (an empty value filters
+''' nothing).
 ''' </summary>
 Public Class vwAddressDataGrid
     Inherits Deklarit.Controls.DeklaritDataGrid
@@ -13,7 +14,11 @@ Public Class vwAddressDataGrid
 
     Protected Overrides Sub FillDataSet(ByVal dataSet As DataSet, ByVal startRow As Integer, ByVal maxRows As Integer)
         Dim provider As ValtatiaGeneric.vwAddressDataProvider = ValtatiaGeneric.DataAdapterFactory.GetvwAddressDataProvider()
-        If maxRows < 0 Then provider.Fill(dataSet, ParameterintCompanyID) Else provider.FillPage(dataSet, ParameterintCompanyID, startRow, maxRows)
+        If maxRows < 0 Then
+            provider.Fill(dataSet, ParameterintCompanyID)
+        Else
+            provider.FillPage(dataSet, ParameterintCompanyID, startRow, maxRows)
+        End If
     End Sub
 End Class
 End Namespace

@@ -1,6 +1,7 @@
 Namespace Controls
 ''' <summary>
-''' The rows of the vwAddressTypes data provider for the Parameter values (an empty value filters nothing).
+''' The rows of the vwAddressTypes data provider for the Parameter values (an empty value filters
+''' nothing).
 ''' </summary>
 Public Class vwAddressTypesDataGrid
     Inherits Deklarit.Controls.DeklaritDataGrid
@@ -14,7 +15,11 @@ Public Class vwAddressTypesDataGrid
 
     Protected Overrides Sub FillDataSet(ByVal dataSet As DataSet, ByVal startRow As Integer, ByVal maxRows As Integer)
         Dim provider As ValtatiaGeneric.vwAddressTypesDataProvider = ValtatiaGeneric.DataAdapterFactory.GetvwAddressTypesDataProvider()
-        If maxRows < 0 Then provider.Fill(dataSet, ParameterstrAddressType, ParameterblnIsActive) Else provider.FillPage(dataSet, ParameterstrAddressType, ParameterblnIsActive, startRow, maxRows)
+        If maxRows < 0 Then
+            provider.Fill(dataSet, ParameterstrAddressType, ParameterblnIsActive)
+        Else
+            provider.FillPage(dataSet, ParameterstrAddressType, ParameterblnIsActive, startRow, maxRows)
+        End If
     End Sub
 End Class
 End Namespace

@@ -1,6 +1,7 @@
 Namespace Controls
 ''' <summary>
-''' The rows of the vwAttachment data provider for the Parameter values (an empty value filters nothing).
+''' The rows of the vwAttachment data provider for the Parameter values (an empty value filters
+''' nothing).
 ''' </summary>
 Public Class vwAttachmentDataGrid
     Inherits Deklarit.Controls.DeklaritDataGrid
@@ -13,7 +14,11 @@ Public Class vwAttachmentDataGrid
 
     Protected Overrides Sub FillDataSet(ByVal dataSet As DataSet, ByVal startRow As Integer, ByVal maxRows As Integer)
         Dim provider As ValtatiaGeneric.vwAttachmentDataProvider = ValtatiaGeneric.DataAdapterFactory.GetvwAttachmentDataProvider()
-        If maxRows < 0 Then provider.Fill(dataSet, ParameterintAttachmentID) Else provider.FillPage(dataSet, ParameterintAttachmentID, startRow, maxRows)
+        If maxRows < 0 Then
+            provider.Fill(dataSet, ParameterintAttachmentID)
+        Else
+            provider.FillPage(dataSet, ParameterintAttachmentID, startRow, maxRows)
+        End If
     End Sub
 End Class
 End Namespace

@@ -1,6 +1,7 @@
 Namespace Controls
 ''' <summary>
-''' The rows of the vwCompanies data provider for the Parameter values (an empty value filters nothing).
+''' The rows of the vwCompanies data provider for the Parameter values (an empty value filters
+''' nothing).
 ''' </summary>
 Public Class vwCompaniesDataGrid
     Inherits Deklarit.Controls.DeklaritDataGrid
@@ -17,7 +18,11 @@ Public Class vwCompaniesDataGrid
 
     Protected Overrides Sub FillDataSet(ByVal dataSet As DataSet, ByVal startRow As Integer, ByVal maxRows As Integer)
         Dim provider As ValtatiaGeneric.vwCompaniesDataProvider = ValtatiaGeneric.DataAdapterFactory.GetvwCompaniesDataProvider()
-        If maxRows < 0 Then provider.Fill(dataSet, ParameterstrCode, ParameterstrName, ParameterstrCompanyType, ParameterblnIsActive, ParameterblnShow) Else provider.FillPage(dataSet, ParameterstrCode, ParameterstrName, ParameterstrCompanyType, ParameterblnIsActive, ParameterblnShow, startRow, maxRows)
+        If maxRows < 0 Then
+            provider.Fill(dataSet, ParameterstrCode, ParameterstrName, ParameterstrCompanyType, ParameterblnIsActive, ParameterblnShow)
+        Else
+            provider.FillPage(dataSet, ParameterstrCode, ParameterstrName, ParameterstrCompanyType, ParameterblnIsActive, ParameterblnShow, startRow, maxRows)
+        End If
     End Sub
 End Class
 End Namespace

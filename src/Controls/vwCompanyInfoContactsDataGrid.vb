@@ -1,6 +1,7 @@
 Namespace Controls
 ''' <summary>
-''' The rows of the vwCompanyInfoContacts data provider for the Parameter values (an empty value filters nothing).
+''' The rows of the vwCompanyInfoContacts data provider for the Parameter values (an empty value
+''' filters nothing).
 ''' </summary>
 Public Class vwCompanyInfoContactsDataGrid
     Inherits Deklarit.Controls.DeklaritDataGrid
@@ -14,7 +15,11 @@ Public Class vwCompanyInfoContactsDataGrid
 
     Protected Overrides Sub FillDataSet(ByVal dataSet As DataSet, ByVal startRow As Integer, ByVal maxRows As Integer)
         Dim provider As ValtatiaGeneric.vwCompanyInfoContactsDataProvider = ValtatiaGeneric.DataAdapterFactory.GetvwCompanyInfoContactsDataProvider()
-        If maxRows < 0 Then provider.Fill(dataSet, ParameterintCompanyID, ParameterblnActive) Else provider.FillPage(dataSet, ParameterintCompanyID, ParameterblnActive, startRow, maxRows)
+        If maxRows < 0 Then
+            provider.Fill(dataSet, ParameterintCompanyID, ParameterblnActive)
+        Else
+            provider.FillPage(dataSet, ParameterintCompanyID, ParameterblnActive, startRow, maxRows)
+        End If
     End Sub
 End Class
 End Namespace

@@ -1,6 +1,7 @@
 Namespace Controls
 ''' <summary>
-''' The rows of the vwContacts data provider for the Parameter values (an empty value filters nothing).
+''' The rows of the vwContacts data provider for the Parameter values (an empty value filters
+''' nothing).
 ''' </summary>
 Public Class vwContactsDataGrid
     Inherits Deklarit.Controls.DeklaritDataGrid
@@ -15,7 +16,11 @@ Public Class vwContactsDataGrid
 
     Protected Overrides Sub FillDataSet(ByVal dataSet As DataSet, ByVal startRow As Integer, ByVal maxRows As Integer)
         Dim provider As ValtatiaGeneric.vwContactsDataProvider = ValtatiaGeneric.DataAdapterFactory.GetvwContactsDataProvider()
-        If maxRows < 0 Then provider.Fill(dataSet, ParameterstrCode, ParameterstrFirstName, ParameterstrLastName) Else provider.FillPage(dataSet, ParameterstrCode, ParameterstrFirstName, ParameterstrLastName, startRow, maxRows)
+        If maxRows < 0 Then
+            provider.Fill(dataSet, ParameterstrCode, ParameterstrFirstName, ParameterstrLastName)
+        Else
+            provider.FillPage(dataSet, ParameterstrCode, ParameterstrFirstName, ParameterstrLastName, startRow, maxRows)
+        End If
     End Sub
 End Class
 End Namespace

@@ -1,6 +1,7 @@
 Namespace Controls
 ''' <summary>
-''' The rows of the vwDefaults data provider for the Parameter values (an empty value filters nothing).
+''' The rows of the vwDefaults data provider for the Parameter values (an empty value filters
+''' nothing).
 ''' </summary>
 Public Class vwDefaultsDataGrid
     Inherits Deklarit.Controls.DeklaritDataGrid
@@ -13,7 +14,11 @@ Public Class vwDefaultsDataGrid
 
     Protected Overrides Sub FillDataSet(ByVal dataSet As DataSet, ByVal startRow As Integer, ByVal maxRows As Integer)
         Dim provider As ValtatiaGeneric.vwDefaultsDataProvider = ValtatiaGeneric.DataAdapterFactory.GetvwDefaultsDataProvider()
-        If maxRows < 0 Then provider.Fill(dataSet, ParameterstrKey) Else provider.FillPage(dataSet, ParameterstrKey, startRow, maxRows)
+        If maxRows < 0 Then
+            provider.Fill(dataSet, ParameterstrKey)
+        Else
+            provider.FillPage(dataSet, ParameterstrKey, startRow, maxRows)
+        End If
     End Sub
 End Class
 End Namespace

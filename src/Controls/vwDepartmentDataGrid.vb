@@ -1,6 +1,7 @@
 Namespace Controls
 ''' <summary>
-''' The rows of the vwDepartment data provider for the Parameter values (an empty value filters nothing).
+''' The rows of the vwDepartment data provider for the Parameter values (an empty value filters
+''' nothing).
 ''' </summary>
 Public Class vwDepartmentDataGrid
     Inherits Deklarit.Controls.DeklaritDataGrid
@@ -15,7 +16,11 @@ Public Class vwDepartmentDataGrid
 
     Protected Overrides Sub FillDataSet(ByVal dataSet As DataSet, ByVal startRow As Integer, ByVal maxRows As Integer)
         Dim provider As ValtatiaGeneric.vwDepartmentDataProvider = ValtatiaGeneric.DataAdapterFactory.GetvwDepartmentDataProvider()
-        If maxRows < 0 Then provider.Fill(dataSet, ParameterstrCode, ParameterstrName, ParameterblnIsActive) Else provider.FillPage(dataSet, ParameterstrCode, ParameterstrName, ParameterblnIsActive, startRow, maxRows)
+        If maxRows < 0 Then
+            provider.Fill(dataSet, ParameterstrCode, ParameterstrName, ParameterblnIsActive)
+        Else
+            provider.FillPage(dataSet, ParameterstrCode, ParameterstrName, ParameterblnIsActive, startRow, maxRows)
+        End If
     End Sub
 End Class
 End Namespace

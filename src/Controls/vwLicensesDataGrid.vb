@@ -1,6 +1,7 @@
 Namespace Controls
 ''' <summary>
-''' The rows of the vwLicenses data provider for the Parameter values (an empty value filters nothing).
+''' The rows of the vwLicenses data provider for the Parameter values (an empty value filters
+''' nothing).
 ''' </summary>
 Public Class vwLicensesDataGrid
     Inherits Deklarit.Controls.DeklaritDataGrid
@@ -14,7 +15,11 @@ Public Class vwLicensesDataGrid
 
     Protected Overrides Sub FillDataSet(ByVal dataSet As DataSet, ByVal startRow As Integer, ByVal maxRows As Integer)
         Dim provider As ValtatiaGeneric.vwLicensesDataProvider = ValtatiaGeneric.DataAdapterFactory.GetvwLicensesDataProvider()
-        If maxRows < 0 Then provider.Fill(dataSet, ParameterstrKey, ParameterstrValue) Else provider.FillPage(dataSet, ParameterstrKey, ParameterstrValue, startRow, maxRows)
+        If maxRows < 0 Then
+            provider.Fill(dataSet, ParameterstrKey, ParameterstrValue)
+        Else
+            provider.FillPage(dataSet, ParameterstrKey, ParameterstrValue, startRow, maxRows)
+        End If
     End Sub
 End Class
 End Namespace

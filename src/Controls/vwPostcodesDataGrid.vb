@@ -1,6 +1,7 @@
 Namespace Controls
 ''' <summary>
-''' The rows of the vwPostcodes data provider for the Parameter values (an empty value filters nothing).
+''' The rows of the vwPostcodes data provider for the Parameter values (an empty value filters
+''' nothing).
 ''' </summary>
 Public Class vwPostcodesDataGrid
     Inherits Deklarit.Controls.DeklaritDataGrid
@@ -13,7 +14,11 @@ Public Class vwPostcodesDataGrid
 
     Protected Overrides Sub FillDataSet(ByVal dataSet As DataSet, ByVal startRow As Integer, ByVal maxRows As Integer)
         Dim provider As ValtatiaGeneric.vwPostcodesDataProvider = ValtatiaGeneric.DataAdapterFactory.GetvwPostcodesDataProvider()
-        If maxRows < 0 Then provider.Fill(dataSet, ParameterstrPostcodeNumber) Else provider.FillPage(dataSet, ParameterstrPostcodeNumber, startRow, maxRows)
+        If maxRows < 0 Then
+            provider.Fill(dataSet, ParameterstrPostcodeNumber)
+        Else
+            provider.FillPage(dataSet, ParameterstrPostcodeNumber, startRow, maxRows)
+        End If
     End Sub
 End Class
 End Namespace

@@ -1,6 +1,7 @@
 Namespace Controls
 ''' <summary>
-''' The rows of the vwPrivileges data provider for the Parameter values (an empty value filters nothing).
+''' The rows of the vwPrivileges data provider for the Parameter values (an empty value filters
+''' nothing).
 ''' </summary>
 Public Class vwPrivilegesDataGrid
     Inherits Deklarit.Controls.DeklaritDataGrid
@@ -13,7 +14,11 @@ Public Class vwPrivilegesDataGrid
 
     Protected Overrides Sub FillDataSet(ByVal dataSet As DataSet, ByVal startRow As Integer, ByVal maxRows As Integer)
         Dim provider As ValtatiaGeneric.vwPrivilegesDataProvider = ValtatiaGeneric.DataAdapterFactory.GetvwPrivilegesDataProvider()
-        If maxRows < 0 Then provider.Fill(dataSet, ParameterstrDescription) Else provider.FillPage(dataSet, ParameterstrDescription, startRow, maxRows)
+        If maxRows < 0 Then
+            provider.Fill(dataSet, ParameterstrDescription)
+        Else
+            provider.FillPage(dataSet, ParameterstrDescription, startRow, maxRows)
+        End If
     End Sub
 End Class
 End Namespace

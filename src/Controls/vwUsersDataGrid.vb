@@ -15,7 +15,11 @@ Public Class vwUsersDataGrid
 
     Protected Overrides Sub FillDataSet(ByVal dataSet As DataSet, ByVal startRow As Integer, ByVal maxRows As Integer)
         Dim provider As ValtatiaGeneric.vwUsersDataProvider = ValtatiaGeneric.DataAdapterFactory.GetvwUsersDataProvider()
-        If maxRows < 0 Then provider.Fill(dataSet, ParameterstrName, ParameterstrDescription, ParameterblnIsActive) Else provider.FillPage(dataSet, ParameterstrName, ParameterstrDescription, ParameterblnIsActive, startRow, maxRows)
+        If maxRows < 0 Then
+            provider.Fill(dataSet, ParameterstrName, ParameterstrDescription, ParameterblnIsActive)
+        Else
+            provider.FillPage(dataSet, ParameterstrName, ParameterstrDescription, ParameterblnIsActive, startRow, maxRows)
+        End If
     End Sub
 End Class
 End Namespace

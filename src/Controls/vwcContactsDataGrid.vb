@@ -1,6 +1,7 @@
 Namespace Controls
 ''' <summary>
-''' The rows of the vwcContacts data provider for the Parameter values (an empty value filters nothing).
+''' The rows of the vwcContacts data provider for the Parameter values (an empty value filters
+''' nothing).
 ''' </summary>
 Public Class vwcContactsDataGrid
     Inherits Deklarit.Controls.DeklaritDataGrid
@@ -13,7 +14,11 @@ Public Class vwcContactsDataGrid
 
     Protected Overrides Sub FillDataSet(ByVal dataSet As DataSet, ByVal startRow As Integer, ByVal maxRows As Integer)
         Dim provider As ValtatiaGeneric.vwcContactsDataProvider = ValtatiaGeneric.DataAdapterFactory.GetvwcContactsDataProvider()
-        If maxRows < 0 Then provider.Fill(dataSet, ParameterintCompanyID) Else provider.FillPage(dataSet, ParameterintCompanyID, startRow, maxRows)
+        If maxRows < 0 Then
+            provider.Fill(dataSet, ParameterintCompanyID)
+        Else
+            provider.FillPage(dataSet, ParameterintCompanyID, startRow, maxRows)
+        End If
     End Sub
 End Class
 End Namespace

@@ -1,6 +1,7 @@
 Namespace Controls
 ''' <summary>
-''' The rows of the vwcSuburbs data provider for the Parameter values (an empty value filters nothing).
+''' The rows of the vwcSuburbs data provider for the Parameter values (an empty value filters
+''' nothing).
 ''' </summary>
 Public Class vwcSuburbsDataGrid
     Inherits Deklarit.Controls.DeklaritDataGrid
@@ -13,7 +14,11 @@ Public Class vwcSuburbsDataGrid
 
     Protected Overrides Sub FillDataSet(ByVal dataSet As DataSet, ByVal startRow As Integer, ByVal maxRows As Integer)
         Dim provider As ValtatiaGeneric.vwcSuburbsDataProvider = ValtatiaGeneric.DataAdapterFactory.GetvwcSuburbsDataProvider()
-        If maxRows < 0 Then provider.Fill(dataSet, ParameterstrSuburb) Else provider.FillPage(dataSet, ParameterstrSuburb, startRow, maxRows)
+        If maxRows < 0 Then
+            provider.Fill(dataSet, ParameterstrSuburb)
+        Else
+            provider.FillPage(dataSet, ParameterstrSuburb, startRow, maxRows)
+        End If
     End Sub
 End Class
 End Namespace

@@ -22,19 +22,47 @@ Public Class xAddressesDataGrid
         Dim adapter As ValtatiaGeneric.xAddressesDataAdapter = ValtatiaGeneric.DataAdapterFactory.GetxAddressesDataAdapter()
         Select Case FillMethod
             Case "FillByCompanyID"
-                If maxRows < 0 Then adapter.FillByCompanyID(dataSet, FillByCompanyIDCompanyID) Else adapter.FillPageByCompanyID(dataSet, FillByCompanyIDCompanyID, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.FillByCompanyID(dataSet, FillByCompanyIDCompanyID)
+                Else
+                    adapter.FillPageByCompanyID(dataSet, FillByCompanyIDCompanyID, startRow, maxRows)
+                End If
             Case "FillByCountryID"
-                If maxRows < 0 Then adapter.FillByCountryID(dataSet, FillByCountryIDCountryID) Else adapter.FillPageByCountryID(dataSet, FillByCountryIDCountryID, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.FillByCountryID(dataSet, FillByCountryIDCountryID)
+                Else
+                    adapter.FillPageByCountryID(dataSet, FillByCountryIDCountryID, startRow, maxRows)
+                End If
             Case "FillBySuburbID"
-                If maxRows < 0 Then adapter.FillBySuburbID(dataSet, FillBySuburbIDSuburbID) Else adapter.FillPageBySuburbID(dataSet, FillBySuburbIDSuburbID, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.FillBySuburbID(dataSet, FillBySuburbIDSuburbID)
+                Else
+                    adapter.FillPageBySuburbID(dataSet, FillBySuburbIDSuburbID, startRow, maxRows)
+                End If
             Case "FillByStateID"
-                If maxRows < 0 Then adapter.FillByStateID(dataSet, FillByStateIDStateID) Else adapter.FillPageByStateID(dataSet, FillByStateIDStateID, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.FillByStateID(dataSet, FillByStateIDStateID)
+                Else
+                    adapter.FillPageByStateID(dataSet, FillByStateIDStateID, startRow, maxRows)
+                End If
             Case "FillByAddressTypeID"
-                If maxRows < 0 Then adapter.FillByAddressTypeID(dataSet, FillByAddressTypeIDAddressTypeID) Else adapter.FillPageByAddressTypeID(dataSet, FillByAddressTypeIDAddressTypeID, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.FillByAddressTypeID(dataSet, FillByAddressTypeIDAddressTypeID)
+                Else
+                    adapter.FillPageByAddressTypeID(dataSet, FillByAddressTypeIDAddressTypeID, startRow, maxRows)
+                End If
             Case "FillByPostcodeID"
-                If maxRows < 0 Then adapter.FillByPostcodeID(dataSet, FillByPostcodeIDPostcodeID) Else adapter.FillPageByPostcodeID(dataSet, FillByPostcodeIDPostcodeID, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.FillByPostcodeID(dataSet, FillByPostcodeIDPostcodeID)
+                Else
+                    adapter.FillPageByPostcodeID(dataSet, FillByPostcodeIDPostcodeID, startRow, maxRows)
+                End If
             Case Else
-                If maxRows < 0 Then adapter.Fill(dataSet) Else adapter.FillPage(dataSet, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.Fill(dataSet)
+                Else
+                    adapter.FillPage(dataSet, startRow, maxRows)
+                End If
         End Select
     End Sub
 End Class

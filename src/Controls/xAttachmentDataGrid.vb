@@ -16,9 +16,17 @@ Public Class xAttachmentDataGrid
         Dim adapter As ValtatiaGeneric.xAttachmentDataAdapter = ValtatiaGeneric.DataAdapterFactory.GetxAttachmentDataAdapter()
         Select Case FillMethod
             Case "FillByAttachmentTypeID"
-                If maxRows < 0 Then adapter.FillByAttachmentTypeID(dataSet, FillByAttachmentTypeIDAttachmentTypeID) Else adapter.FillPageByAttachmentTypeID(dataSet, FillByAttachmentTypeIDAttachmentTypeID, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.FillByAttachmentTypeID(dataSet, FillByAttachmentTypeIDAttachmentTypeID)
+                Else
+                    adapter.FillPageByAttachmentTypeID(dataSet, FillByAttachmentTypeIDAttachmentTypeID, startRow, maxRows)
+                End If
             Case Else
-                If maxRows < 0 Then adapter.Fill(dataSet) Else adapter.FillPage(dataSet, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.Fill(dataSet)
+                Else
+                    adapter.FillPage(dataSet, startRow, maxRows)
+                End If
         End Select
     End Sub
 End Class

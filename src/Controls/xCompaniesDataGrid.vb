@@ -16,9 +16,17 @@ Public Class xCompaniesDataGrid
         Dim adapter As ValtatiaGeneric.xCompaniesDataAdapter = ValtatiaGeneric.DataAdapterFactory.GetxCompaniesDataAdapter()
         Select Case FillMethod
             Case "FillByCompanyTypeID"
-                If maxRows < 0 Then adapter.FillByCompanyTypeID(dataSet, FillByCompanyTypeIDCompanyTypeID) Else adapter.FillPageByCompanyTypeID(dataSet, FillByCompanyTypeIDCompanyTypeID, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.FillByCompanyTypeID(dataSet, FillByCompanyTypeIDCompanyTypeID)
+                Else
+                    adapter.FillPageByCompanyTypeID(dataSet, FillByCompanyTypeIDCompanyTypeID, startRow, maxRows)
+                End If
             Case Else
-                If maxRows < 0 Then adapter.Fill(dataSet) Else adapter.FillPage(dataSet, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.Fill(dataSet)
+                Else
+                    adapter.FillPage(dataSet, startRow, maxRows)
+                End If
         End Select
     End Sub
 End Class

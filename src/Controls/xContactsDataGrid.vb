@@ -19,13 +19,29 @@ Public Class xContactsDataGrid
         Dim adapter As ValtatiaGeneric.xContactsDataAdapter = ValtatiaGeneric.DataAdapterFactory.GetxContactsDataAdapter()
         Select Case FillMethod
             Case "FillByDepartmentID"
-                If maxRows < 0 Then adapter.FillByDepartmentID(dataSet, FillByDepartmentIDDepartmentID) Else adapter.FillPageByDepartmentID(dataSet, FillByDepartmentIDDepartmentID, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.FillByDepartmentID(dataSet, FillByDepartmentIDDepartmentID)
+                Else
+                    adapter.FillPageByDepartmentID(dataSet, FillByDepartmentIDDepartmentID, startRow, maxRows)
+                End If
             Case "FillBySalutationID"
-                If maxRows < 0 Then adapter.FillBySalutationID(dataSet, FillBySalutationIDSalutationID) Else adapter.FillPageBySalutationID(dataSet, FillBySalutationIDSalutationID, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.FillBySalutationID(dataSet, FillBySalutationIDSalutationID)
+                Else
+                    adapter.FillPageBySalutationID(dataSet, FillBySalutationIDSalutationID, startRow, maxRows)
+                End If
             Case "FillByCompanyID"
-                If maxRows < 0 Then adapter.FillByCompanyID(dataSet, FillByCompanyIDCompanyID) Else adapter.FillPageByCompanyID(dataSet, FillByCompanyIDCompanyID, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.FillByCompanyID(dataSet, FillByCompanyIDCompanyID)
+                Else
+                    adapter.FillPageByCompanyID(dataSet, FillByCompanyIDCompanyID, startRow, maxRows)
+                End If
             Case Else
-                If maxRows < 0 Then adapter.Fill(dataSet) Else adapter.FillPage(dataSet, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.Fill(dataSet)
+                Else
+                    adapter.FillPage(dataSet, startRow, maxRows)
+                End If
         End Select
     End Sub
 End Class

@@ -16,9 +16,17 @@ Public Class xErrorLoggingDataGrid
         Dim adapter As ValtatiaGeneric.xErrorLoggingDataAdapter = ValtatiaGeneric.DataAdapterFactory.GetxErrorLoggingDataAdapter()
         Select Case FillMethod
             Case "FillByUserID"
-                If maxRows < 0 Then adapter.FillByUserID(dataSet, FillByUserIDUserID) Else adapter.FillPageByUserID(dataSet, FillByUserIDUserID, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.FillByUserID(dataSet, FillByUserIDUserID)
+                Else
+                    adapter.FillPageByUserID(dataSet, FillByUserIDUserID, startRow, maxRows)
+                End If
             Case Else
-                If maxRows < 0 Then adapter.Fill(dataSet) Else adapter.FillPage(dataSet, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.Fill(dataSet)
+                Else
+                    adapter.FillPage(dataSet, startRow, maxRows)
+                End If
         End Select
     End Sub
 End Class

@@ -16,9 +16,17 @@ Public Class xUsersDataGrid
         Dim adapter As ValtatiaGeneric.xUsersDataAdapter = ValtatiaGeneric.DataAdapterFactory.GetxUsersDataAdapter()
         Select Case FillMethod
             Case "FillByPrivilegeID"
-                If maxRows < 0 Then adapter.FillByPrivilegeID(dataSet, FillByPrivilegeIDPrivilegeID) Else adapter.FillPageByPrivilegeID(dataSet, FillByPrivilegeIDPrivilegeID, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.FillByPrivilegeID(dataSet, FillByPrivilegeIDPrivilegeID)
+                Else
+                    adapter.FillPageByPrivilegeID(dataSet, FillByPrivilegeIDPrivilegeID, startRow, maxRows)
+                End If
             Case Else
-                If maxRows < 0 Then adapter.Fill(dataSet) Else adapter.FillPage(dataSet, startRow, maxRows)
+                If maxRows < 0 Then
+                    adapter.Fill(dataSet)
+                Else
+                    adapter.FillPage(dataSet, startRow, maxRows)
+                End If
         End Select
     End Sub
 End Class
