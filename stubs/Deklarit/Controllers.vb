@@ -22,7 +22,7 @@ Namespace Deklarit.Practices.CompositeUI.Controllers
 
         ''' <summary>
         ''' Ends the edit, saves through DoUpdate and publishes
-        ''' topic://module/BusinessComponentUpdated/name; a database error is shown and gives False.
+        ''' topic://module/BusinessComponentUpdated/component; a database error is shown and gives False.
         ''' </summary>
         Public Function Update(ByVal form As Object) As Boolean
             Dim data As DataSet = CType(State("InstanceDataSet"), DataSet)
@@ -44,9 +44,10 @@ Namespace Deklarit.Practices.CompositeUI.Controllers
             End If
             Dim formWorkItem As FormWorkItemBase = TryCast(WorkItem, FormWorkItemBase)
             If formWorkItem IsNot Nothing Then
-                Dim definition As FormDefinition = formWorkItem.RootForm
-                WorkItem.EventTopics("topic://" & definition.ModuleName & "/BusinessComponentUpdated/" & definition.Name).Fire( _
-                    Me, New ComponentEventArgs(definition.Name), WorkItem, PublicationScope.Global)
+                ' the business component is named by its record's table (the form's Name is a caption)
+                Dim component As String = DataSetUtil.GetRootTable(formWorkItem.DataSet).TableName
+                WorkItem.EventTopics("topic://" & formWorkItem.RootForm.ModuleName & "/BusinessComponentUpdated/" & component).Fire( _
+                    Me, New ComponentEventArgs(component), WorkItem, PublicationScope.Global)
             End If
             Return True
         End Function

@@ -128,7 +128,7 @@ Public Class DeklaritTests
         End Function
 
         Protected Overrides Sub OnInitialized()
-            m_FormDefinitionDictionary.Add("Item", New FormDefinition(Me, New ItemForm, "Item", "Items", "NetAdvantage"))
+            m_FormDefinitionDictionary.Add("Item", New FormDefinition(Me, New ItemForm, "Items", "Items of a spool", "NetAdvantage"))
             RootForm.UICommandDefinitionContainer.Add(StandardCommandDefinitions.GetFormCommands(RootForm.Site))
             RootForm.UICommandDefinitionContainer.Add(New UICommandDefinition("NewChild", "Child", RootForm.Site & ".New", 3, Nothing, DeklaritMode.EnableInDisplay))
             MyBase.OnInitialized()
