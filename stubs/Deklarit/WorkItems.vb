@@ -60,12 +60,6 @@ Namespace Deklarit.Practices.CompositeUI.WorkItems
             m_UICommandDefinitionContainer = New UICommandDefinitionContainer(workItem)
         End Sub
 
-        Public ReadOnly Property Name() As String
-            Get
-                Return m_Name
-            End Get
-        End Property
-
         Public ReadOnly Property Description() As String
             Get
                 Return m_Description
@@ -78,7 +72,7 @@ Namespace Deklarit.Practices.CompositeUI.WorkItems
             End Get
         End Property
 
-        ''' <summary>The path the form's commands hang under.</summary>
+        ''' <summary>The path the form's commands hang under (the form's name).</summary>
         Public ReadOnly Property Site() As String
             Get
                 Return m_Name
