@@ -1,6 +1,6 @@
 ' Stands in for the Infragistics controls: the editors of Infragistics.Win.UltraWinEditors over the
-' Windows Forms TextBox, CheckBox and DateTimePicker. Their Text, Value, Checked and DateTime
-' carry a bound column's value both ways, DBNull included.
+' Windows Forms TextBox, CheckBox and DateTimePicker. The Value of the number and date editors
+' carries a bound column's value both ways, DBNull included.
 Imports System.Globalization
 Imports System.Windows.Forms
 
@@ -17,6 +17,13 @@ Namespace Infragistics.Win.UltraWinEditors
         Private m_Key As String
         Private m_Text As String
         Private m_Tag As Object
+
+        Public Sub New()
+        End Sub
+
+        Public Sub New(ByVal key As String)
+            m_Key = key
+        End Sub
 
         Public Property Key() As String
             Get
@@ -270,19 +277,8 @@ Namespace Infragistics.Win.UltraWinEditors
         Inherits UltraNumericEditorBase
     End Class
 
-    ''' <summary>A check box whose Checked takes a DBNull column value as unchecked.</summary>
     Public Class UltraCheckEditor
         Inherits CheckBox
-
-        ''' <summary>Always a Boolean when read; set from a bound column it may be DBNull.</summary>
-        Public Shadows Property Checked() As Object
-            Get
-                Return MyBase.Checked
-            End Get
-            Set(ByVal value As Object)
-                MyBase.Checked = value IsNot Nothing AndAlso Not IsDBNull(value) AndAlso CBool(value)
-            End Set
-        End Property
     End Class
 
     ''' <summary>A date picker that can be empty: Value is DBNull then, and the picker shows no date.</summary>

@@ -47,6 +47,7 @@ Namespace Infragistics.Win.UltraWinGrid
         Private ReadOnly m_Rows As RowsCollection
         ' Position of the row AfterRowActivate was last raised for; -1 after a rebind.
         Private m_ActiveIndex As Integer = -1
+        Private m_UseTextBoxControlAsEditor As Boolean = True
 
         Public Event InitializeRow As InitializeRowEventHandler
         Public Event AfterRowActivate As EventHandler
@@ -95,6 +96,16 @@ Namespace Infragistics.Win.UltraWinGrid
                 If row Is Nothing OrElse CurrentCell Is Nothing Then Return Nothing
                 Return row.Cells(CurrentCell.ColumnIndex)
             End Get
+        End Property
+
+        ''' <summary>How the cells are edited; the grid's own text box edits them here either way.</summary>
+        Public Property UseTextBoxControlAsEditor() As Boolean
+            Get
+                Return m_UseTextBoxControlAsEditor
+            End Get
+            Set(ByVal value As Boolean)
+                m_UseTextBoxControlAsEditor = value
+            End Set
         End Property
 
         Friend ReadOnly Property BaseRows() As DataGridViewRowCollection
