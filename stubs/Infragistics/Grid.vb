@@ -112,14 +112,25 @@ Namespace Infragistics.Win.UltraWinGrid
             Return list
         End Function
 
+        ''' <summary>A cell's value as the grid shows it: empty for DBNull, else with the column's Format.</summary>
+        Friend Function CellText(ByVal rowIndex As Integer, ByVal column As DataGridViewColumn) As String
+            Dim value As Object = MyBase.Rows(rowIndex).Cells(column.Index).Value
+            If value Is Nothing OrElse IsDBNull(value) Then Return ""
+            Dim format As String = column.DefaultCellStyle.Format
+            If TypeOf value Is IFormattable AndAlso Not String.IsNullOrEmpty(format) Then
+                Return CType(value, IFormattable).ToString(format, Globalization.CultureInfo.CurrentCulture)
+            End If
+            Return Convert.ToString(value, Globalization.CultureInfo.CurrentCulture)
+        End Function
+
         Friend Shared Function KeyOf(ByVal column As DataGridViewColumn) As String
             If String.IsNullOrEmpty(column.DataPropertyName) Then Return column.Name
             Return column.DataPropertyName
         End Function
 
         ''' <summary>
-        ''' Makes one column per field of the bound view or table: the first band's columns by VisiblePosition,
-        ''' then the fields the band does not name, in their own order.
+        ''' Makes one column per field of the bound view or table: the first band's columns by
+        ''' VisiblePosition, then the fields the band does not name, in their own order.
         ''' </summary>
         Private Sub BuildColumns()
             Columns.Clear()
@@ -151,6 +162,8 @@ Namespace Infragistics.Win.UltraWinGrid
                 column.DataPropertyName = pair.Value.Name
                 column.HeaderText = pair.Value.Name
                 column.ValueType = pair.Value.PropertyType
+                ' A header click sorts the bound view, so row positions stay those of the view.
+                column.SortMode = DataGridViewColumnSortMode.Automatic
                 Columns.Add(column)
             Next
             ApplyLayout()
@@ -177,11 +190,6 @@ Namespace Infragistics.Win.UltraWinGrid
             For Each column As DataGridViewColumn In Columns
                 Dim layout As UltraGridColumn = Nothing
                 If band IsNot Nothing Then layout = band.Columns.Find(KeyOf(column))
-                If settings.HeaderClickAction = HeaderClickAction.Select Then
-                    column.SortMode = DataGridViewColumnSortMode.NotSortable
-                Else
-                    column.SortMode = DataGridViewColumnSortMode.Automatic
-                End If
                 column.ReadOnly = settings.AllowUpdate = DefaultableBoolean.False OrElse _
                     (layout IsNot Nothing AndAlso layout.CellActivation <> Activation.AllowEdit)
                 If layout IsNot Nothing Then
@@ -376,7 +384,6 @@ Namespace Infragistics.Win.UltraWinGrid
             End Get
             Set(ByVal value As HeaderClickAction)
                 m_HeaderClickAction = value
-                m_Layout.Apply()
             End Set
         End Property
 
@@ -493,17 +500,17 @@ Namespace Infragistics.Win.UltraWinGrid
             m_Columns.Add(column)
         End Sub
 
+        Public Function Add(ByVal key As String) As UltraGridColumn
+            Dim column As New UltraGridColumn(key)
+            m_Columns.Add(column)
+            Return column
+        End Function
+
         Public Sub AddRange(ByVal columns As Object())
             For Each column As UltraGridColumn In columns
                 m_Columns.Add(column)
             Next
         End Sub
-
-        Public ReadOnly Property Count() As Integer
-            Get
-                Return m_Columns.Count
-            End Get
-        End Property
 
         Default Public ReadOnly Property Item(ByVal index As Integer) As UltraGridColumn
             Get
@@ -576,6 +583,8 @@ Namespace Infragistics.Win.UltraWinGrid
         Private m_CellActivation As Activation = Activation.AllowEdit
         Private m_CellAppearance As AppearanceBase
         Private m_ButtonDisplayStyle As ButtonDisplayStyle = ButtonDisplayStyle.Default
+        Private m_MinValue As Object
+        Private m_MaxValue As Object
 
         Public Sub New(ByVal key As String)
             m_Key = key
@@ -664,6 +673,24 @@ Namespace Infragistics.Win.UltraWinGrid
                 m_ButtonDisplayStyle = value
             End Set
         End Property
+
+        Public Property MinValue() As Object
+            Get
+                Return m_MinValue
+            End Get
+            Set(ByVal value As Object)
+                m_MinValue = value
+            End Set
+        End Property
+
+        Public Property MaxValue() As Object
+            Get
+                Return m_MaxValue
+            End Get
+            Set(ByVal value As Object)
+                m_MaxValue = value
+            End Set
+        End Property
     End Class
 
     ''' <summary>The grid's data rows (the add-new row left out).</summary>
@@ -748,12 +775,6 @@ Namespace Infragistics.Win.UltraWinGrid
             m_Row = row
         End Sub
 
-        Public ReadOnly Property Count() As Integer
-            Get
-                Return m_Row.Cells.Count
-            End Get
-        End Property
-
         Default Public ReadOnly Property Item(ByVal index As Integer) As UltraGridCell
             Get
                 Return New UltraGridCell(m_Owner, m_Row.Cells(index))
@@ -787,13 +808,10 @@ Namespace Infragistics.Win.UltraWinGrid
             End Get
         End Property
 
-        Public Property Value() As Object
+        Public ReadOnly Property Value() As Object
             Get
                 Return m_Cell.Value
             End Get
-            Set(ByVal value As Object)
-                m_Cell.Value = value
-            End Set
         End Property
 
         ''' <summary>The value as shown, formatted with the column's Format.</summary>
