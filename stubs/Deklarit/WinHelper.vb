@@ -9,7 +9,7 @@ Imports System.Windows.Forms
 Imports Deklarit.Practices.CompositeUI
 Imports Microsoft.Practices.CompositeUI
 
-Namespace DeKlarit.Win.Helper
+Namespace Deklarit.Win.Helper
 
     ''' <summary>
     ''' The mode rules of a form user control: which editors of its record's columns are read-only,
@@ -183,6 +183,16 @@ Namespace DeKlarit.Win.Helper
             If readOnlyProperty IsNot Nothing Then Return CBool(readOnlyProperty.GetValue(editor, Nothing))
             Return Not editor.Enabled
         End Function
+
+    End Class
+
+    Public NotInheritable Class VariableClass
+
+        Private Sub New()
+        End Sub
+
+        ''' <summary>DeklaritDataGrid.BindingStrategy: suspend the grid's layout while it binds a fill.</summary>
+        Public Const BidingStrategyForOptimizedBinding As Integer = 1
 
     End Class
 
