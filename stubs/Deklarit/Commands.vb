@@ -361,8 +361,15 @@ Namespace Deklarit.Practices.CompositeUI
 
         ''' <summary>Runs the command once the edited control has given its value to its binding.</summary>
         Public Sub Run(ByVal definition As UICommandDefinition, ByVal sender As Object)
-            Dim window As Form = FindForm()
-            If window IsNot Nothing Then window.Validate()
+            Dim edited As Control = FindForm()
+            While TypeOf edited Is ContainerControl AndAlso CType(edited, ContainerControl).ActiveControl IsNot Nothing
+                edited = CType(edited, ContainerControl).ActiveControl
+            End While
+            If edited IsNot Nothing Then
+                For Each binding As Binding In edited.DataBindings
+                    binding.WriteValue()
+                Next
+            End If
             LocalCommands.Execute(m_WorkItem, definition.Name, sender)
             If Not IsDisposed Then RefreshState()
         End Sub

@@ -239,7 +239,7 @@ End Namespace
 
 Namespace Deklarit.Win
 
-    ''' <summary>Tells whether an ErrorProvider shows an error on a control of its container.</summary>
+    ''' <summary>Tells whether an ErrorProvider shows an error: a row of its data source with errors.</summary>
     Public Class ErrorProviderValidator
         Inherits Component
 
@@ -263,17 +263,15 @@ Namespace Deklarit.Win
 
         Public ReadOnly Property HasErrors() As Boolean
             Get
-                If m_ErrorProvider Is Nothing OrElse m_ErrorProvider.ContainerControl Is Nothing Then Return False
-                Return HasError(m_ErrorProvider.ContainerControl.Controls)
+                If m_ErrorProvider Is Nothing OrElse m_ErrorProvider.DataSource Is Nothing Then Return False
+                Dim rows As IList = ListBindingHelper.GetList(m_ErrorProvider.DataSource, m_ErrorProvider.DataMember)
+                If rows Is Nothing Then Return False
+                For Each item As Object In rows
+                    If TypeOf item Is DataRowView AndAlso CType(item, DataRowView).Row.HasErrors Then Return True
+                Next
+                Return False
             End Get
         End Property
-
-        Private Function HasError(ByVal controls As Control.ControlCollection) As Boolean
-            For Each control As Control In controls
-                If m_ErrorProvider.GetError(control).Length > 0 OrElse HasError(control.Controls) Then Return True
-            Next
-            Return False
-        End Function
 
     End Class
 

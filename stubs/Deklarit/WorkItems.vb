@@ -128,7 +128,7 @@ Namespace Deklarit.Practices.CompositeUI.WorkItems
             ShowInTaskbar = False
             MinimizeBox = False
             KeyPreview = True
-            Dim size As Size = If(content.PreferredSize.Width > content.Width, content.PreferredSize, content.Size)
+            Dim size As Size = If(content.AutoSize, content.PreferredSize, New Size(Math.Max(content.Width, 640), Math.Max(content.Height, 420)))
             ClientSize = New Size(Math.Max(size.Width, 400), Math.Max(size.Height, 150) + m_ToolStrip.PreferredSize.Height)
             content.Dock = DockStyle.Fill
             Controls.Add(content)
