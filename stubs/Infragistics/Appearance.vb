@@ -134,7 +134,8 @@ Namespace Infragistics.Win
             Return ToContentAlignment(m_TextHAlign, m_TextVAlign, fallback)
         End Function
 
-        Friend Shared Function ToContentAlignment(ByVal h As HAlign, ByVal v As VAlign, ByVal fallback As ContentAlignment) As ContentAlignment
+        Friend Shared Function ToContentAlignment(ByVal h As HAlign, ByVal v As VAlign, _
+                                                  ByVal fallback As ContentAlignment) As ContentAlignment
             If h = HAlign.Default AndAlso v = VAlign.Default Then Return fallback
             Dim column As Integer = 0
             If h = HAlign.Center Then column = 1

@@ -49,7 +49,8 @@ Namespace Infragistics.Win.UltraWinGrid.ExcelExport
                     Dim kind As String = "String"
                     Dim text As String = Convert.ToString(value, CultureInfo.CurrentCulture)
                     Select Case Type.GetTypeCode(value.GetType())
-                        Case TypeCode.Byte, TypeCode.Int16, TypeCode.Int32, TypeCode.Int64, TypeCode.Single, TypeCode.Double, TypeCode.Decimal
+                        Case TypeCode.Byte, TypeCode.Int16, TypeCode.Int32, TypeCode.Int64, _
+                             TypeCode.Single, TypeCode.Double, TypeCode.Decimal
                             kind = "Number"
                             text = Convert.ToString(value, CultureInfo.InvariantCulture)
                         Case TypeCode.Boolean

@@ -55,7 +55,8 @@ Namespace Infragistics.Win.Misc
             If Not m_Appearance.BackColor.IsEmpty Then BackColor = m_Appearance.BackColor
             TextAlign = m_Appearance.TextAlign(ContentAlignment.TopLeft)
             Image = TryCast(m_Appearance.Image, Image)
-            ImageAlign = AppearanceBase.ToContentAlignment(m_Appearance.ImageHAlign, VAlign.Middle, ContentAlignment.MiddleCenter)
+            ImageAlign = AppearanceBase.ToContentAlignment(m_Appearance.ImageHAlign, VAlign.Middle, _
+                                                           ContentAlignment.MiddleCenter)
         End Sub
     End Class
 

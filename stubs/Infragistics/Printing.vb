@@ -44,34 +44,37 @@ Namespace Infragistics.Win.UltraWinGrid
             Dim total As Integer = columns.Sum(Function(c) c.Width)
             Dim scale As Single = 1
             If total > area.Width Then scale = CSng(area.Width / total)
-            Using font As New Font(FontFamily.GenericSansSerif, 8), bold As New Font(FontFamily.GenericSansSerif, 8, FontStyle.Bold)
-                Dim height As Single = font.GetHeight(e.Graphics) + 4
-                Dim top As Single = area.Top
-                PrintLine(e.Graphics, bold, columns, columns.Select(Function(c) c.HeaderText).ToList(), area.Left, top, height, scale)
-                top += height
-                e.Graphics.DrawLine(Pens.Black, area.Left, top - 2, area.Right, top - 2)
-                While m_NextRow < m_Grid.Rows.Count AndAlso top + height <= area.Bottom
+            Using font As New Font(FontFamily.GenericSansSerif, 8), bold As New Font(font, FontStyle.Bold)
+                Dim line As New RectangleF(area.Left, area.Top, area.Width, font.GetHeight(e.Graphics) + 4)
+                PrintLine(e.Graphics, bold, columns, columns.Select(Function(c) c.HeaderText), line, scale)
+                line.Y += line.Height
+                e.Graphics.DrawLine(Pens.Black, line.Left, line.Top - 2, line.Right, line.Top - 2)
+                While m_NextRow < m_Grid.Rows.Count AndAlso line.Bottom <= area.Bottom
                     Dim row As Integer = m_NextRow
-                    PrintLine(e.Graphics, font, columns, columns.Select(Function(c) m_Grid.CellText(row, c)).ToList(), area.Left, top, height, scale)
-                    top += height
+                    PrintLine(e.Graphics, font, columns, columns.Select(Function(c) m_Grid.CellText(row, c)), line, scale)
+                    line.Y += line.Height
                     m_NextRow += 1
                 End While
             End Using
             e.HasMorePages = m_NextRow < m_Grid.Rows.Count
         End Sub
 
-        Private Shared Sub PrintLine(ByVal graphics As Graphics, ByVal font As Font, ByVal columns As List(Of DataGridViewColumn), ByVal texts As List(Of String), ByVal left As Single, ByVal top As Single, ByVal height As Single, ByVal scale As Single)
+        Private Shared Sub PrintLine(ByVal graphics As Graphics, ByVal font As Font, ByVal columns As List(Of DataGridViewColumn), _
+                                     ByVal texts As IEnumerable(Of String), ByVal line As RectangleF, ByVal scale As Single)
+            Dim text As List(Of String) = texts.ToList()
+            Dim left As Single = line.Left
             Using format As New StringFormat(StringFormatFlags.NoWrap)
                 format.Trimming = StringTrimming.EllipsisCharacter
                 For i As Integer = 0 To columns.Count - 1
                     Dim width As Single = columns(i).Width * scale
                     Select Case columns(i).DefaultCellStyle.Alignment
-                        Case DataGridViewContentAlignment.TopRight, DataGridViewContentAlignment.MiddleRight, DataGridViewContentAlignment.BottomRight
+                        Case DataGridViewContentAlignment.TopRight, DataGridViewContentAlignment.MiddleRight, _
+                             DataGridViewContentAlignment.BottomRight
                             format.Alignment = StringAlignment.Far
                         Case Else
                             format.Alignment = StringAlignment.Near
                     End Select
-                    graphics.DrawString(texts(i), font, Brushes.Black, New RectangleF(left, top, width - 2, height), format)
+                    graphics.DrawString(text(i), font, Brushes.Black, New RectangleF(left, line.Top, width - 2, line.Height), format)
                     left += width
                 Next
             End Using
