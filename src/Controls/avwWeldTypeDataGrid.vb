@@ -7,6 +7,8 @@ Public Class avwWeldTypeDataGrid
     Inherits Deklarit.Controls.DeklaritDataGrid
 
     Public Property ParameterstrType() As String = ""
+    ''' <summary>The designer of avwWeldTypeUserDataGrid sets this (to Nothing); nothing reads it.</summary>
+    Public Property DataGrid() As Deklarit.Controls.DeklaritDataGrid
 
     Protected Overrides Function CreateDataSet() As DataSet
         Return New ValtatiaGeneric.avwWeldTypeDataSet()
