@@ -34,6 +34,91 @@ Public Class aJobsController
         End Get
     End Property
 #End Region
+#Region "ForeignKey Functions"
+    ' The selection list is modal; the row chosen in it is kept before Terminate and given back
+    ' (Nothing when the list is closed without a choice).
+    Public Function SelectaConstructionCodesConstructionCodeID(ByVal fillMethod As String, ByVal fillByRow As DataRow) As DataRow
+        Dim wit As aConstructionCodesSelectionListWorkItem = WorkItem.Items.AddNew(Of aConstructionCodesSelectionListWorkItem)()
+        Dim row As DataRow = wit.ShowModal(True, fillMethod, fillByRow)
+        wit.Terminate()
+        WorkItem.Activate()
+        Return row
+    End Function
+
+    ' Shows the referenced record, read by the key the current row holds, and gives it back when
+    ' the dialog closes with OK.
+    Public Function ShowaConstructionCodesConstructionCodeID(ByVal fillByRow As DataRow) As DataRow
+        Dim wit As aConstructionCodesWorkItem = WorkItem.Items.AddNew(Of aConstructionCodesWorkItem)()
+        ValtatiaGeneric.DataAdapterFactory.GetaConstructionCodesDataAdapter().Fill(wit.DataSet, fillByRow("ConstructionCodeID"))
+        Dim row As DataRow = Nothing
+        If wit.RootForm.Show(DeklaritMode.ViewDialog, fillByRow, False) = DialogResult.OK Then
+            row = DataSetUtil.GetRootTable(wit.DataSet).Rows(0)
+        End If
+        wit.Terminate()
+        WorkItem.Activate()
+        Return row
+    End Function
+
+    Public Function SelectaMaterialsMaterialID(ByVal fillMethod As String, ByVal fillByRow As DataRow) As DataRow
+        Dim wit As aMaterialsSelectionListWorkItem = WorkItem.Items.AddNew(Of aMaterialsSelectionListWorkItem)()
+        Dim row As DataRow = wit.ShowModal(True, fillMethod, fillByRow)
+        wit.Terminate()
+        WorkItem.Activate()
+        Return row
+    End Function
+
+    Public Function ShowaMaterialsMaterialID(ByVal fillByRow As DataRow) As DataRow
+        Dim wit As aMaterialsWorkItem = WorkItem.Items.AddNew(Of aMaterialsWorkItem)()
+        ValtatiaGeneric.DataAdapterFactory.GetaMaterialsDataAdapter().Fill(wit.DataSet, fillByRow("MaterialID"))
+        Dim row As DataRow = Nothing
+        If wit.RootForm.Show(DeklaritMode.ViewDialog, fillByRow, False) = DialogResult.OK Then
+            row = DataSetUtil.GetRootTable(wit.DataSet).Rows(0)
+        End If
+        wit.Terminate()
+        WorkItem.Activate()
+        Return row
+    End Function
+
+    Public Function SelectxCompaniesCompanyID(ByVal fillMethod As String, ByVal fillByRow As DataRow) As DataRow
+        Dim wit As xCompaniesSelectionListWorkItem = WorkItem.Items.AddNew(Of xCompaniesSelectionListWorkItem)()
+        Dim row As DataRow = wit.ShowModal(True, fillMethod, fillByRow)
+        wit.Terminate()
+        WorkItem.Activate()
+        Return row
+    End Function
+
+    Public Function ShowxCompaniesCompanyID(ByVal fillByRow As DataRow) As DataRow
+        Dim wit As xCompaniesWorkItem = WorkItem.Items.AddNew(Of xCompaniesWorkItem)()
+        ValtatiaGeneric.DataAdapterFactory.GetxCompaniesDataAdapter().Fill(wit.DataSet, fillByRow("CompanyID"))
+        Dim row As DataRow = Nothing
+        If wit.RootForm.Show(DeklaritMode.ViewDialog, fillByRow, False) = DialogResult.OK Then
+            row = DataSetUtil.GetRootTable(wit.DataSet).Rows(0)
+        End If
+        wit.Terminate()
+        WorkItem.Activate()
+        Return row
+    End Function
+
+    Public Function SelectxStatusStatusID(ByVal fillMethod As String, ByVal fillByRow As DataRow) As DataRow
+        Dim wit As xStatusSelectionListWorkItem = WorkItem.Items.AddNew(Of xStatusSelectionListWorkItem)()
+        Dim row As DataRow = wit.ShowModal(True, fillMethod, fillByRow)
+        wit.Terminate()
+        WorkItem.Activate()
+        Return row
+    End Function
+
+    Public Function ShowxStatusStatusID(ByVal fillByRow As DataRow) As DataRow
+        Dim wit As xStatusWorkItem = WorkItem.Items.AddNew(Of xStatusWorkItem)()
+        ValtatiaGeneric.DataAdapterFactory.GetxStatusDataAdapter().Fill(wit.DataSet, fillByRow("StatusID"))
+        Dim row As DataRow = Nothing
+        If wit.RootForm.Show(DeklaritMode.ViewDialog, fillByRow, False) = DialogResult.OK Then
+            row = DataSetUtil.GetRootTable(wit.DataSet).Rows(0)
+        End If
+        wit.Terminate()
+        WorkItem.Activate()
+        Return row
+    End Function
+#End Region
 #Region "ChildForm Functions"
     ' New opens the child form linked to row; View lists the children of row.
     Public Sub NewaClientSupply(ByVal row As DataRow)

@@ -44,6 +44,20 @@ Public Class aTraceabilityController
         WorkItem.Activate()
         Return row
     End Function
+
+    ' Shows the referenced record, read by the key the current row holds, and gives it back when
+    ' the dialog closes with OK.
+    Public Function ShowaJobsJobID(ByVal fillByRow As DataRow) As DataRow
+        Dim wit As aJobsWorkItem = WorkItem.Items.AddNew(Of aJobsWorkItem)()
+        ValtatiaGeneric.DataAdapterFactory.GetaJobsDataAdapter().Fill(wit.DataSet, fillByRow("JobID"))
+        Dim row As DataRow = Nothing
+        If wit.RootForm.Show(DeklaritMode.ViewDialog, fillByRow, False) = DialogResult.OK Then
+            row = DataSetUtil.GetRootTable(wit.DataSet).Rows(0)
+        End If
+        wit.Terminate()
+        WorkItem.Activate()
+        Return row
+    End Function
 #End Region
 
 End Class

@@ -34,6 +34,31 @@ Public Class xCompaniesController
         End Get
     End Property
 #End Region
+#Region "ForeignKey Functions"
+    ' The selection list is modal; the row chosen in it is kept before Terminate and given back
+    ' (Nothing when the list is closed without a choice).
+    Public Function SelectxCompanyTypesCompanyTypeID(ByVal fillMethod As String, ByVal fillByRow As DataRow) As DataRow
+        Dim wit As xCompanyTypesSelectionListWorkItem = WorkItem.Items.AddNew(Of xCompanyTypesSelectionListWorkItem)()
+        Dim row As DataRow = wit.ShowModal(True, fillMethod, fillByRow)
+        wit.Terminate()
+        WorkItem.Activate()
+        Return row
+    End Function
+
+    ' Shows the referenced record, read by the key the current row holds, and gives it back when
+    ' the dialog closes with OK.
+    Public Function ShowxCompanyTypesCompanyTypeID(ByVal fillByRow As DataRow) As DataRow
+        Dim wit As xCompanyTypesWorkItem = WorkItem.Items.AddNew(Of xCompanyTypesWorkItem)()
+        ValtatiaGeneric.DataAdapterFactory.GetxCompanyTypesDataAdapter().Fill(wit.DataSet, fillByRow("CompanyTypeID"))
+        Dim row As DataRow = Nothing
+        If wit.RootForm.Show(DeklaritMode.ViewDialog, fillByRow, False) = DialogResult.OK Then
+            row = DataSetUtil.GetRootTable(wit.DataSet).Rows(0)
+        End If
+        wit.Terminate()
+        WorkItem.Activate()
+        Return row
+    End Function
+#End Region
 #Region "ChildForm Functions"
     ' New opens the child form linked to row; View lists the children of row.
     Public Sub NewaJobs(ByVal row As DataRow)
