@@ -34,6 +34,25 @@ Public Class aWeldsController
         End Get
     End Property
 #End Region
+#Region "ForeignKey Functions"
+    ' The selection list is modal; the row chosen in it is kept before Terminate and given back
+    ' (Nothing when the list is closed without a choice).
+    Public Function SelectaSpoolsSpoolID(ByVal fillMethod As String, ByVal fillByRow As DataRow) As DataRow
+        Dim wit As aSpoolsSelectionListWorkItem = WorkItem.Items.AddNew(Of aSpoolsSelectionListWorkItem)()
+        Dim row As DataRow = wit.ShowModal(True, fillMethod, fillByRow)
+        wit.Terminate()
+        WorkItem.Activate()
+        Return row
+    End Function
+
+    Public Function SelectaWeldTypesWeldTypeID(ByVal fillMethod As String, ByVal fillByRow As DataRow) As DataRow
+        Dim wit As aWeldTypesSelectionListWorkItem = WorkItem.Items.AddNew(Of aWeldTypesSelectionListWorkItem)()
+        Dim row As DataRow = wit.ShowModal(True, fillMethod, fillByRow)
+        wit.Terminate()
+        WorkItem.Activate()
+        Return row
+    End Function
+#End Region
 #Region "ChildForm Functions"
     ' New opens the child form linked to row; View lists the children of row.
     Public Sub NewaNDTRequest(ByVal row As DataRow)
