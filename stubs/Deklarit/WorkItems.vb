@@ -285,6 +285,7 @@ Namespace Deklarit.Practices.CompositeUI.WorkItems
             list.WorkWithMode = WorkWithMode.Select
             list.FillMethod = fillMethod
             list.FillByRow = row
+            If view.IsHandleCreated Then list.FillData()
             Dim commands As New UICommandDefinitionContainer(Me)
             If allowSelect Then commands.Add(New UICommandDefinition("Select", Deklarit.Resources.Resources.Select, Site, DeklaritCommands.View, Keys.Enter))
             commands.Add(m_UICommandDefinitionContainer.ToArray())
