@@ -97,7 +97,7 @@ Namespace SmartParts
         End Property
 
         ''' <summary>
-        ''' View mode is the selection list, so its title uses the Select text.
+        ''' Select mode is the selection list, so its title uses the Select text.
         ''' </summary>
         Private Sub SetSmartPartInfoInformation()
             If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
@@ -110,7 +110,7 @@ Namespace SmartParts
         Private Sub xDefaultsWorkWith_Load(ByVal sender As Object, ByVal e As System.EventArgs)
             'find xDefaults Record.
             If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-                ' In View mode a double click anywhere on the grid selects. Other modes open the
+                ' In Select mode a double click anywhere on the grid selects. Other modes open the
                 ' current row for update only through a row double click.
                 AddHandler userControlDataGridxDefaults.DataGrid.DoubleClick, AddressOf Select_Click
             Else
