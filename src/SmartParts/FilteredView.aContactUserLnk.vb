@@ -122,7 +122,7 @@ Namespace SmartParts
             Me.SelectHandler(sender, e)
         End Sub
 
-        Public Overridable Sub FillData()
+        Public Overridable Sub FillData() Implements Deklarit.Practices.CompositeUI.IFilteredView.FillData
             Try
 
                 ' An empty FillMethod loads every row through "Fill". The filter methods read

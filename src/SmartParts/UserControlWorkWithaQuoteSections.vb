@@ -184,7 +184,7 @@ Namespace SmartParts
         ''' <summary>
         ''' The grid's fill method is reset to "Fill" on every call.
         ''' </summary>
-        Public Overridable Sub FillData()
+        Public Overridable Sub FillData() Implements Deklarit.Practices.CompositeUI.IFilteredView.FillData
             Try
 
                 'save current value of FillByMethod

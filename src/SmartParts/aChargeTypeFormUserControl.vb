@@ -84,7 +84,7 @@ Namespace SmartParts
 #End Region
 #Region "Mode region"
         Private m_Mode As DeklaritMode
-        Public Property Mode() As DeklaritMode
+        Public Property Mode() As DeklaritMode Implements IBusinessComponentUserControl.Mode
             Get
                 Return m_Mode
             End Get
@@ -95,7 +95,7 @@ Namespace SmartParts
 #End Region
 #Region "Register User Controls"
         <Deklarit.Practices.CompositeUI.BuilderStrategies.OnBuiltUp()> _
-          Public Sub RegisterUserControls()
+          Public Sub RegisterUserControls() Implements IBusinessComponentUserControl.RegisterUserControls
 
         End Sub
 
@@ -129,7 +129,7 @@ Namespace SmartParts
         ''' RegisterBindingSources also needs m_Controller, so the controller must already be
         ''' injected.
         ''' </summary>
-        Public Sub Initialize(ByVal mode As DeklaritMode, ByVal foreignKeys As DataRow, ByVal isCopy As Boolean)
+        Public Sub Initialize(ByVal mode As DeklaritMode, ByVal foreignKeys As DataRow, ByVal isCopy As Boolean) Implements IBusinessComponentUserControl.Initialize
             'Change Binding
             ChangeBinding()
             m_ForeignKeys = foreignKeys
@@ -185,7 +185,7 @@ Namespace SmartParts
         ''' Both the binding source and dsaChargeTypeDataSet1 must point at the same dataset. Delete
         ''' and ResumeBindingPostUpdate read the field, not the binding source.
         ''' </summary>
-        Public Sub ChangeBinding()
+        Public Sub ChangeBinding() Implements IBusinessComponentUserControl.ChangeBinding
             bindingSourceaChargeType.DataSource = m_Controller.DataSet
             dsaChargeTypeDataSet1 = m_Controller.DataSet
         End Sub
@@ -263,7 +263,7 @@ Namespace SmartParts
 #End Region
 
 #Region "Resume Bind post update"
-        Public Sub ResumeBindingPostUpdate()
+        Public Sub ResumeBindingPostUpdate() Implements IBusinessComponentUserControl.ResumeBindingPostUpdate
             ' After an inserted record is saved, the form switches to Update mode so later saves
             ' update that row instead of inserting another.
             If Not dsaChargeTypeDataSet1.aChargeType.Rows(0) Is Nothing Then

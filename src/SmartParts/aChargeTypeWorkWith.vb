@@ -71,27 +71,27 @@ Namespace SmartParts
         ''' Set this before Load. Load reads the mode to pick the double-click handler, and FillData
         ''' reads it to choose the work item type.
         ''' </summary>
-        Public WriteOnly Property WorkWithMode() As WorkWithMode
+        Public WriteOnly Property WorkWithMode() As WorkWithMode Implements IFilteredView.WorkWithMode
             Set(ByVal Value As WorkWithMode)
                 m_WorkWithMode = Value
                 SetSmartPartInfoInformation()
             End Set
         End Property
 
-        Public WriteOnly Property FillMethod() As String
+        Public WriteOnly Property FillMethod() As String Implements IFilteredView.FillMethod
             Set(ByVal Value As String)
                 m_FillByMethod = Value
             End Set
         End Property
 
-        Public WriteOnly Property FillByRow() As DataRow
+        Public WriteOnly Property FillByRow() As DataRow Implements IFilteredView.FillByRow
             Set(ByVal Value As DataRow)
                 m_FillByRow = Value
                 SetSmartPartInfoInformation()
             End Set
         End Property
 
-        Public ReadOnly Property SelectedRow() As DataRow
+        Public ReadOnly Property SelectedRow() As DataRow Implements IFilteredView.SelectedRow
             Get
                 Return m_RowSelected
             End Get
@@ -149,7 +149,7 @@ Namespace SmartParts
         ''' aChargeTypeWorkWithWorkItem. A mismatch throws InvalidCastException, which the catch
         ''' below does not handle.
         ''' </summary>
-        Overridable Sub FillData()
+        Overridable Sub FillData() Implements IFilteredView.FillData
             Try
                 Dim TempFillMethod As String = m_FillByMethod
                 Me.userControlDataGridaChargeType.FillMethod = "Fill"

@@ -112,7 +112,7 @@ Partial Public Class aClientSupplyFormUserControl
         End If
     End Sub
 
-    Public Sub ChangeBinding()
+    Public Sub ChangeBinding() Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.ChangeBinding
         ' Both the binding source and the field must be repointed. Delete and
         ' ResumeBindingPostUpdate read dsaClientSupplyDataSet1 and would otherwise act on the old
         ' dataset.
@@ -185,7 +185,7 @@ Partial Public Class aClientSupplyFormUserControl
 
 #Region " Binding resume "
 
-    Public Sub ResumeBindingPostUpdate()
+    Public Sub ResumeBindingPostUpdate() Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.ResumeBindingPostUpdate
         If Not dsaClientSupplyDataSet1.aClientSupply.Rows(0) Is Nothing Then
             ' Once a new row has been saved, the form switches from insert to update mode and
             ' reapplies the display state for that mode.

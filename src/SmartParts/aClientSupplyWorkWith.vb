@@ -61,27 +61,27 @@ Public Class aClientSupplyWorkWith
     m_Controller.WorkItem.Services.Add(GetType(Deklarit.Practices.CompositeUI.Services.ISelectedRowsProviderService), selectedRowsProviderService)
   End Sub
 
-  Public WriteOnly Property WorkWithMode() As Deklarit.Practices.CompositeUI.WorkWithMode
+  Public WriteOnly Property WorkWithMode() As Deklarit.Practices.CompositeUI.WorkWithMode Implements Deklarit.Practices.CompositeUI.IFilteredView.WorkWithMode
     Set(ByVal Value As Deklarit.Practices.CompositeUI.WorkWithMode)
       m_WorkWithMode = Value
       SetSmartPartInfoInformation()
     End Set
   End Property
 
-  Public WriteOnly Property FillMethod() As String
+  Public WriteOnly Property FillMethod() As String Implements Deklarit.Practices.CompositeUI.IFilteredView.FillMethod
     Set(ByVal Value As String)
       m_FillByMethod = Value
     End Set
   End Property
 
-  Public WriteOnly Property FillByRow() As DataRow
+  Public WriteOnly Property FillByRow() As DataRow Implements Deklarit.Practices.CompositeUI.IFilteredView.FillByRow
     Set(ByVal Value As DataRow)
       m_FillByRow = Value
       SetSmartPartInfoInformation()
     End Set
   End Property
 
-  Public ReadOnly Property SelectedRow() As System.Data.DataRow
+  Public ReadOnly Property SelectedRow() As System.Data.DataRow Implements Deklarit.Practices.CompositeUI.IFilteredView.SelectedRow
     Get
       Return m_RowSelected
     End Get
@@ -126,7 +126,7 @@ Public Class aClientSupplyWorkWith
     SelectHandler(sender, e)
   End Sub
 
-  Public Overridable Sub FillData()
+  Public Overridable Sub FillData() Implements Deklarit.Practices.CompositeUI.IFilteredView.FillData
     Try
       ' Only "FillByJobID" filters; any other value, including the empty default, loads every
       ' record through "Fill".

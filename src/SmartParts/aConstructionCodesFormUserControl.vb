@@ -71,7 +71,7 @@ Partial Public Class aConstructionCodesFormUserControl
         End Set
     End Property
 
-    Public Property Mode() As DeklaritMode
+    Public Property Mode() As DeklaritMode Implements IBusinessComponentUserControl.Mode
         Get
             Return Me.m_Mode
         End Get
@@ -83,7 +83,7 @@ Partial Public Class aConstructionCodesFormUserControl
 
 #Region "Child Register Method"
     <OnBuiltUp()> _
-    Public Sub RegisterUserControls()
+    Public Sub RegisterUserControls() Implements IBusinessComponentUserControl.RegisterUserControls
     End Sub
 #End Region
 

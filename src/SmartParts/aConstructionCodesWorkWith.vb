@@ -173,7 +173,7 @@ Namespace SmartParts
     'set a specific filter.
     'All arguments are set up outside this method. It's the responsability
     'of the developer to set up and clean FillMethod and FillByRow.
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements Deklarit.Practices.CompositeUI.IFilteredView.FillData
         Try
             Dim aux As String = m_FillByMethod
             ' FillMethod is reset to Fill on every call, so each refresh uses the plain Fill.

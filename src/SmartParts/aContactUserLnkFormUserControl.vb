@@ -77,7 +77,7 @@ Partial Public Class aContactUserLnkFormUserControl
 		End Set
 	End Property
 
-	Public Property Mode() As DeklaritMode
+	Public Property Mode() As DeklaritMode Implements IBusinessComponentUserControl.Mode
 		Get
 			Return m_Mode
 		End Get
@@ -87,7 +87,7 @@ Partial Public Class aContactUserLnkFormUserControl
 	End Property
 
 
-	<OnBuiltUp()> Public Sub RegisterUserControls()
+	<OnBuiltUp()> Public Sub RegisterUserControls() Implements IBusinessComponentUserControl.RegisterUserControls
 	End Sub
 #End Region
 
@@ -99,7 +99,7 @@ Partial Public Class aContactUserLnkFormUserControl
 #End Region
 #Region "Initialize"
     Public Sub Initialize(ByVal mode As Deklarit.Practices.CompositeUI.DeklaritMode, _
-                          ByVal foreignKeys As DataRow, ByVal isCopy As Boolean)
+                          ByVal foreignKeys As DataRow, ByVal isCopy As Boolean) Implements IBusinessComponentUserControl.Initialize
         ' This must run first. It swaps the designer's data set for the controller's, so
         ' everything after, including GenericFormClass, works on the controller's data. The
         ' controller must already be injected, or this line fails on Nothing.
@@ -156,7 +156,7 @@ Partial Public Class aContactUserLnkFormUserControl
 
 #End Region
 #Region "Set BindingSource to DataSet from Controller"
-    Public Sub ChangeBinding()
+    Public Sub ChangeBinding() Implements IBusinessComponentUserControl.ChangeBinding
         bindingSourceaContactUserLnk.DataSource = m_Controller.DataSet
         dsaContactUserLnkDataSet1 = m_Controller.DataSet
     End Sub
@@ -228,7 +228,7 @@ Partial Public Class aContactUserLnkFormUserControl
 		End If
 	End Sub
 
-	Public Sub ResumeBindingPostUpdate()
+	Public Sub ResumeBindingPostUpdate() Implements IBusinessComponentUserControl.ResumeBindingPostUpdate
 		If Not dsaContactUserLnkDataSet1.aContactUserLnk.Rows(0) Is Nothing AndAlso m_BaseMethods.IsInsert() Then
 			' After a successful insert, the form switches to Update mode and restyles itself for
 			' editing the row it just inserted.

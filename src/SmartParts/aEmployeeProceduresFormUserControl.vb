@@ -123,7 +123,7 @@ Namespace SmartParts
         ''' </summary>
         ''' <remarks></remarks>
         <OnBuiltUp()> _
-        Public Sub RegisterUserControls()
+        Public Sub RegisterUserControls() Implements IBusinessComponentUserControl.RegisterUserControls
         End Sub
 
 #End Region
@@ -163,7 +163,7 @@ Namespace SmartParts
         '
         'If you're binding to a changing object you must implement this method
         '
-        Public Sub ChangeBinding()
+        Public Sub ChangeBinding() Implements IBusinessComponentUserControl.ChangeBinding
             ' Do the binding of each control to the new instance provided by the controller
             Me.bindingSourceaEmployeeProcedures.DataSource = m_Controller.DataSet
             ' Keeps this field on the same dataset as the binding source, since Delete and
@@ -255,7 +255,7 @@ Namespace SmartParts
         ''' </summary>
         ''' <remarks>
         ''' </remarks>
-        Public Sub ResumeBindingPostUpdate()
+        Public Sub ResumeBindingPostUpdate() Implements IBusinessComponentUserControl.ResumeBindingPostUpdate
             ' Assumes the table holds at least one row; only a record being inserted moves on to
             ' Update mode here.
             Dim CurrentRow As System.Data.DataRow = dsaEmployeeProceduresDataSet1.aEmployeeProcedures.Rows(0)

@@ -69,7 +69,7 @@ Namespace SmartParts
             End Get
         End Property
 
-        Public Property Mode() As DeklaritMode
+        Public Property Mode() As DeklaritMode Implements IBusinessComponentUserControl.Mode
             Set(ByVal Value As DeklaritMode)
                 m_Mode = Value
             End Set
@@ -80,7 +80,7 @@ Namespace SmartParts
 
 
         <OnBuiltUp()> _
-        Public Sub RegisterUserControls()
+        Public Sub RegisterUserControls() Implements IBusinessComponentUserControl.RegisterUserControls
 
         End Sub
 
@@ -110,7 +110,7 @@ Namespace SmartParts
         ''' Delete and ResumeBindingPostUpdate read dsaEquipmentDataSet1, so it must point to the
         ''' same data set as the binding source.
         ''' </summary>
-        Public Sub ChangeBinding()
+        Public Sub ChangeBinding() Implements IBusinessComponentUserControl.ChangeBinding
             Me.bindingSourceaEquipment.DataSource = Me.m_Controller.DataSet
             Me.dsaEquipmentDataSet1 = Me.m_Controller.DataSet
 
@@ -179,7 +179,7 @@ Namespace SmartParts
             End If
         End Sub
 
-        Public Sub ResumeBindingPostUpdate()
+        Public Sub ResumeBindingPostUpdate() Implements IBusinessComponentUserControl.ResumeBindingPostUpdate
             If Not Me.dsaEquipmentDataSet1.aEquipment.Rows.Item(0) Is Nothing Then
                 ' After an insert has been saved, both this control and m_BaseMethods switch to
                 ' Update and the form style is reloaded.

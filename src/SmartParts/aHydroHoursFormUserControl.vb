@@ -99,7 +99,7 @@ Public Class aHydroHoursFormUserControl
 #Region "Register User Controls for EntityLocator"
 
     <OnBuiltUp()> _
-        Public Sub RegisterUserControls()
+        Public Sub RegisterUserControls() Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.RegisterUserControls
 
     End Sub
 
@@ -134,7 +134,7 @@ Public Class aHydroHoursFormUserControl
 
 #Region "Change the DataSet as well as the binding source."
 
-    Public Sub ChangeBinding()
+    Public Sub ChangeBinding() Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.ChangeBinding
         bindingSourceaHydroHours.DataSource = m_Controller.DataSet
         ' The field must follow the binding source. Delete and ResumeBindingPostUpdate read this
         ' field, not the controller's DataSet.
@@ -211,7 +211,7 @@ Public Class aHydroHoursFormUserControl
 
 #Region "ResumeBindingPostUpdate Method"
 
-    Public Sub ResumeBindingPostUpdate()
+    Public Sub ResumeBindingPostUpdate() Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.ResumeBindingPostUpdate
         ' Once an inserted record is saved, the form switches to Update mode and restyles. After
         ' that, the record is treated as existing.
         If Not dsaHydroHoursDataSet1.aHydroHours(0) Is Nothing Then

@@ -179,7 +179,7 @@ Partial Public Class aHydroHoursWorkWith
     End Sub
 
 #Region "FillData Methods"
-    Overridable Sub FillData()
+    Overridable Sub FillData() Implements DeKlarit.Practices.CompositeUI.IFilteredView.FillData
         Try
             Select Case m_FillByMethod
                 Case "FillByJobID"

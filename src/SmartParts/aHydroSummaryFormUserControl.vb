@@ -85,7 +85,7 @@ Public Class aHydroSummaryFormUserControl
         End Set
     End Property
 
-    <OnBuiltUp()> Public Sub RegisterUserControls()
+    <OnBuiltUp()> Public Sub RegisterUserControls() Implements IBusinessComponentUserControl.RegisterUserControls
 
     End Sub
     Private Sub aHydroSummaryFormUserControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -224,7 +224,7 @@ Public Class aHydroSummaryFormUserControl
 
     End Sub
 
-    Public Sub ResumeBindingPostUpdate()
+    Public Sub ResumeBindingPostUpdate() Implements IBusinessComponentUserControl.ResumeBindingPostUpdate
 
         If Not Me.dsaHydroSummaryDataSet1.aHydroSummary.Rows.Item(0) Is Nothing Then
             ' After a successful insert the form switches to View mode and restyles, so the saved

@@ -115,7 +115,7 @@ Partial Public Class aHydroSummaryWorkWith
         End Set
     End Property
 
-    Public ReadOnly Property SelectedRow() As DataRow
+    Public ReadOnly Property SelectedRow() As DataRow Implements IFilteredView.SelectedRow
         Get
             Return Me.m_RowSelected
         End Get
@@ -159,7 +159,7 @@ Partial Public Class aHydroSummaryWorkWith
         SelectHandler(sender, e)
     End Sub
 
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements IFilteredView.FillData
         Dim myDeklaritException As Deklarit.Exception
         Try
             ' Any FillMethod other than the two filter names lists all records. Both filter

@@ -119,7 +119,7 @@ Namespace SmartParts
             End If
 
         End Sub
-        Public Sub ChangeBinding()
+        Public Sub ChangeBinding() Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.ChangeBinding
             ' The binding source and the dataset field must always point at the same dataset.
             ' Change them together.
             Me.bindingSourceaInventory.DataSource = Me.m_Controller.DataSet
@@ -203,7 +203,7 @@ Namespace SmartParts
         End Sub
 
         'Rebind in case of insertion.
-        Public Sub ResumeBindingPostUpdate()
+        Public Sub ResumeBindingPostUpdate() Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.ResumeBindingPostUpdate
             Dim dr As DataRow = Me.dsaInventoryDataSet1.aInventory.Rows(0)
             If Not dr Is Nothing Then
                 ' After the first successful save of a new record, the mode becomes Edit and the

@@ -76,7 +76,7 @@ Partial Public Class aInventoryWorkWith : Inherits System.Windows.Forms.UserCont
         Dim service As UltraGridSelectedRowsProviderService(Of aInventoryDataSet) = New UltraGridSelectedRowsProviderService(Of aInventoryDataSet)(userControlDataGridaInventory.DataGrid)
         m_Controller.WorkItem.Services.Add(GetType(Deklarit.Practices.CompositeUI.Services.ISelectedRowsProviderService), service)
     End Sub
-    Public WriteOnly Property WorkWithMode() As Deklarit.Practices.CompositeUI.WorkWithMode
+    Public WriteOnly Property WorkWithMode() As Deklarit.Practices.CompositeUI.WorkWithMode Implements IFilteredView.WorkWithMode
         Set(ByVal Value As Deklarit.Practices.CompositeUI.WorkWithMode)
             m_WorkWithMode = Value
             ' The title depends on the mode, so it is recomputed on every change.
@@ -84,19 +84,19 @@ Partial Public Class aInventoryWorkWith : Inherits System.Windows.Forms.UserCont
         End Set
     End Property
 
-    Public WriteOnly Property FillMethod() As String
+    Public WriteOnly Property FillMethod() As String Implements IFilteredView.FillMethod
         Set(ByVal Value As String)
             m_FillByMethod = Value
         End Set
     End Property
-    Public WriteOnly Property FillByRow() As DataRow
+    Public WriteOnly Property FillByRow() As DataRow Implements IFilteredView.FillByRow
         Set(ByVal Value As DataRow)
             m_FillByRow = Value
             SetSmartPartInfoInformation()
         End Set
     End Property
 
-    Public ReadOnly Property SelectedRow() As DataRow
+    Public ReadOnly Property SelectedRow() As DataRow Implements IFilteredView.SelectedRow
         Get
             Return m_RowSelected
         End Get
@@ -137,7 +137,7 @@ Partial Public Class aInventoryWorkWith : Inherits System.Windows.Forms.UserCont
         SelectHandler(sender, e)
     End Sub
 
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements IFilteredView.FillData
         Try
             ' An empty or unrecognised method name falls through to "Fill", which loads all rows.
             ' m_FillByMethod defaults to "".

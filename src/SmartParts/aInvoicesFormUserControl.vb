@@ -69,7 +69,7 @@ Public Class aInvoicesFormUserControl
     End Property
 
     <OnBuiltUp()> _
-    Public Sub RegisterUserControls()
+    Public Sub RegisterUserControls() Implements IBusinessComponentUserControl.RegisterUserControls
     End Sub
 
     Private Sub aInvoicesFormUserControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -122,7 +122,7 @@ Public Class aInvoicesFormUserControl
         End If
     End Sub
 
-    Public Sub ChangeBinding()
+    Public Sub ChangeBinding() Implements IBusinessComponentUserControl.ChangeBinding
         bindingSourceaInvoices.DataSource = m_Controller.DataSet
         dsaInvoicesDataSet1 = m_Controller.DataSet
     End Sub
@@ -179,7 +179,7 @@ Public Sub Delete(ByVal sender As Object, ByVal e As EventArgs)
         End If
 
     End Sub
-    Public Sub ResumeBindingPostUpdate()
+    Public Sub ResumeBindingPostUpdate() Implements IBusinessComponentUserControl.ResumeBindingPostUpdate
         If Not Me.dsaInvoicesDataSet1.aInvoices.Rows.Item(0) Is Nothing Then
             ' After an insert is saved, the form switches to update mode so later saves update the
             ' same row.

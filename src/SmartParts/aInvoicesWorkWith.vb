@@ -74,7 +74,7 @@ Namespace SmartParts
         End Sub
 
         'Initiate the mode of the work with for the current aInvoices ( WorkWithModeType.Select or WorkWithModeType.WorkWith )
-        Public WriteOnly Property WorkWithMode() As Deklarit.Practices.CompositeUI.WorkWithMode
+        Public WriteOnly Property WorkWithMode() As Deklarit.Practices.CompositeUI.WorkWithMode Implements Deklarit.Practices.CompositeUI.IFilteredView.WorkWithMode
             Set(ByVal Value As Deklarit.Practices.CompositeUI.WorkWithMode)
                 m_WorkWithMode = Value
                 ' The title depends only on the mode, so it is rebuilt each time the mode changes.
@@ -82,20 +82,20 @@ Namespace SmartParts
             End Set
         End Property
         'Initiate the Method used to fill the Grid
-        Public WriteOnly Property FillMethod() As String
+        Public WriteOnly Property FillMethod() As String Implements Deklarit.Practices.CompositeUI.IFilteredView.FillMethod
             Set(ByVal Value As String)
                 m_FillByMethod = Value
             End Set
         End Property
         'Initiate the DataRow filtering the Selection of aInvoices
-        Public WriteOnly Property FillByRow() As DataRow
+        Public WriteOnly Property FillByRow() As DataRow Implements Deklarit.Practices.CompositeUI.IFilteredView.FillByRow
             Set(ByVal Value As DataRow)
                 m_FillByRow = Value
                 SetSmartPartInfoInformation()
             End Set
         End Property
         'Value of the Selected Row
-        Public ReadOnly Property SelectedRow() As DataRow
+        Public ReadOnly Property SelectedRow() As DataRow Implements Deklarit.Practices.CompositeUI.IFilteredView.SelectedRow
             Get
                 Return m_RowSelected
             End Get
@@ -168,7 +168,7 @@ Namespace SmartParts
         ''' aInvoicesWorkWithWorkItem. A mismatch throws InvalidCastException, which the Catch below
         ''' does not handle.
         ''' </summary>
-        Public Overridable Sub FillData()
+        Public Overridable Sub FillData() Implements Deklarit.Practices.CompositeUI.IFilteredView.FillData
             Try
                 Dim FillByMethod As String = m_FillByMethod
                 userControlDataGridaInvoices.FillMethod = "Fill"

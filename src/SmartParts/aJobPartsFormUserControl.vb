@@ -108,7 +108,7 @@ Namespace SmartParts
         End Property
 
         <OnBuiltUp()> _
-        Public Sub RegisterUserControls()
+        Public Sub RegisterUserControls() Implements IBusinessComponentUserControl.RegisterUserControls
         End Sub
 
         Private Sub aJobPartsFormUserControl_Load(ByVal sender As Object, ByVal e As EventArgs)
@@ -134,7 +134,7 @@ Namespace SmartParts
 
 #End Region
 
-        Public Sub ChangeBinding()
+        Public Sub ChangeBinding() Implements IBusinessComponentUserControl.ChangeBinding
             ' Both the binding source and dsaJobPartsDataSet1 must point at the controller's
             ' dataset. Delete and ResumeBindingPostUpdate read the field, so switching only one
             ' would make them work on a different dataset.
@@ -208,7 +208,7 @@ Namespace SmartParts
             End If
         End Sub
 
-        Public Sub ResumeBindingPostUpdate()
+        Public Sub ResumeBindingPostUpdate() Implements IBusinessComponentUserControl.ResumeBindingPostUpdate
             ' Assumes the table holds at least one row.
             If Not dsaJobPartsDataSet1.aJobParts.Rows.Item(0) Is Nothing Then
                 ' After a successful insert the form switches to Update mode, so a later Save

@@ -97,7 +97,7 @@ Namespace SmartParts
 
         ' Método que define el esquema de filtrado que se debe aplicar al dataset del grid. 
         ' Este Metodo gestiona un evento que se disparara Desde un comando.
-        WriteOnly Property FillMethod() As String
+        WriteOnly Property FillMethod() As String Implements IFilteredView.FillMethod
             Set(ByVal Value As String)
                 m_FillByMethod = value
             End Set
@@ -168,7 +168,7 @@ Namespace SmartParts
         End Sub
 
         ' Método principal que rellena el grid y carga todas sus constraints
-        Public Overridable Sub FillData()
+        Public Overridable Sub FillData() Implements IFilteredView.FillData
             Try
                 ' The match is exact and case-sensitive. The default empty string, or any name
                 ' other than these two, falls to Case Else and loads every row.

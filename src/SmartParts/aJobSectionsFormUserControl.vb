@@ -83,7 +83,7 @@ Partial Public Class aJobSectionsFormUserControl
 
     'The method is invoked when the WorkItem that owns this smart part has been added to its parent. 
     'Use this method instead of constructors
-    <OnBuiltUp()> Public Sub RegisterUserControls()
+    <OnBuiltUp()> Public Sub RegisterUserControls() Implements IBusinessComponentUserControl.RegisterUserControls
 
     End Sub
 
@@ -132,7 +132,7 @@ Partial Public Class aJobSectionsFormUserControl
     ''' The binding source and the local dataset field both point at the controller's dataset. This
     ''' way Delete and ResumeBindingPostUpdate act on the same rows that Update sends.
     ''' </summary>
-    Public Sub ChangeBinding()
+    Public Sub ChangeBinding() Implements IBusinessComponentUserControl.ChangeBinding
 
         Me.bindingSourceaJobSections.DataSource = m_Controller.DataSet
         Me.dsaJobSectionsDataSet1 = m_Controller.DataSet
@@ -206,7 +206,7 @@ Partial Public Class aJobSectionsFormUserControl
     End Sub
 
     'Actions to be executed after the binding source Update method has been invoked by the Controller
-    Public Sub ResumeBindingPostUpdate()
+    Public Sub ResumeBindingPostUpdate() Implements IBusinessComponentUserControl.ResumeBindingPostUpdate
 
         If Not Me.dsaJobSectionsDataSet1.aJobSections.Rows(0) Is Nothing Then
             If Me.m_BaseMethods.IsInsert Then

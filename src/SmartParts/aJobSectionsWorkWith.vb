@@ -172,7 +172,7 @@ Public Class aJobSectionsWorkWith
 
 #Region "Default Business Methods"
 
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements IFilteredView.FillData
         Try
             ' The match is case-sensitive.
             Select Case m_FillByMethod

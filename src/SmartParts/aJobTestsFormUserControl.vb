@@ -74,7 +74,7 @@ Partial Public Class aJobTestsFormUserControl
 
 
     <OnBuiltUp()> _
-    Public Sub RegisterUserControls()
+    Public Sub RegisterUserControls() Implements IBusinessComponentUserControl.RegisterUserControls
 
 
     End Sub    

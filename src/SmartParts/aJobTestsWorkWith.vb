@@ -160,7 +160,7 @@ Partial Public Class aJobTestsWorkWith
     ''' before Fill runs. Only Deklarit.Exception is caught and shown in a message box; any other
     ''' exception reaches the caller.
     ''' </summary>
-    Public Overridable Sub [FillData]()
+    Public Overridable Sub [FillData]() Implements Deklarit.Practices.CompositeUI.IFilteredView.FillData
 
 
         Try

@@ -112,7 +112,7 @@ Namespace SmartParts
 #End Region
 
 
-        Public WriteOnly Property WorkWithMode() As WorkWithMode
+        Public WriteOnly Property WorkWithMode() As WorkWithMode Implements IFilteredView.WorkWithMode
             Set(ByVal Value As WorkWithMode)
                 m_WorkWithMode = Value
                 SetSmartPartInfoInformation()
@@ -134,7 +134,7 @@ Namespace SmartParts
             End Set
         End Property
 
-        Public ReadOnly Property SelectedRow() As DataRow
+        Public ReadOnly Property SelectedRow() As DataRow Implements IFilteredView.SelectedRow
             Get
                 Return m_RowSelected
             End Get
@@ -192,7 +192,7 @@ Namespace SmartParts
         End Sub
 
 
-        Public Overridable Sub FillData()
+        Public Overridable Sub FillData() Implements IFilteredView.FillData
             Try
                 ' Any FillMethod value other than these four names falls through to the unfiltered
                 ' "Fill", including the default empty string. Each filtered branch sets the grid's

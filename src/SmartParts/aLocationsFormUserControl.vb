@@ -62,7 +62,7 @@ Partial Public Class aLocationsFormUserControl
         End Set
     End Property
 
-    Public Property Mode() As DeklaritMode
+    Public Property Mode() As DeklaritMode Implements IBusinessComponentUserControl.Mode
         Get
             Return m_Mode
         End Get
@@ -86,7 +86,7 @@ Partial Public Class aLocationsFormUserControl
 
 
     <OnBuiltUp()> _
-    Public Sub RegisterUserControls()
+    Public Sub RegisterUserControls() Implements IBusinessComponentUserControl.RegisterUserControls
     End Sub
 
     Private Sub aLocationsFormUserControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -95,7 +95,7 @@ Partial Public Class aLocationsFormUserControl
     End Sub
 
     Public Sub Initialize(ByVal mode As DeklaritMode, ByVal foreignKeys As DataRow, _
-                         ByVal isCopy As Boolean)
+                         ByVal isCopy As Boolean) Implements IBusinessComponentUserControl.Initialize
 
         ' The dataset is swapped first, so that the binding source registered next, and the
         ' GenericFormClass built below, both use the controller's dataset rather than the
@@ -157,7 +157,7 @@ Partial Public Class aLocationsFormUserControl
         End If
     End Sub
 
-    Public Sub ChangeBinding()
+    Public Sub ChangeBinding() Implements IBusinessComponentUserControl.ChangeBinding
         Me.bindingSourceaLocations.DataSource = m_Controller.DataSet
         Me.dsaLocationsDataSet1 = m_Controller.DataSet
     End Sub
@@ -237,7 +237,7 @@ Partial Public Class aLocationsFormUserControl
     ''' After a successful insert, the mode switches to update and the form style is reloaded, so
     ''' the screen now treats the saved row as existing.
     ''' </summary>
-    Public Sub ResumeBindingPostUpdate()
+    Public Sub ResumeBindingPostUpdate() Implements IBusinessComponentUserControl.ResumeBindingPostUpdate
 
         If Not Me.dsaLocationsDataSet1.aLocations.Rows(0) Is Nothing Then
             If Me.m_BaseMethods.IsInsert() Then

@@ -84,13 +84,13 @@ Namespace SmartParts
         ''' Set this before the control loads, because Load reads the mode only once to choose the
         ''' double-click handler. A later change updates the title but does not rewire the handlers.
         ''' </summary>
-        Public WriteOnly Property WorkWithMode() As Deklarit.Practices.CompositeUI.WorkWithMode
+        Public WriteOnly Property WorkWithMode() As Deklarit.Practices.CompositeUI.WorkWithMode Implements IFilteredView.WorkWithMode
             Set(ByVal Value As Deklarit.Practices.CompositeUI.WorkWithMode)
                 m_WorkWithMode = Value
                 SetSmartPartInfoInformation()
             End Set
         End Property
-        Public WriteOnly Property FillMethod() As String
+        Public WriteOnly Property FillMethod() As String Implements IFilteredView.FillMethod
             Set(ByVal Value As String)
                 m_FillByMethod = Value
             End Set
@@ -99,13 +99,13 @@ Namespace SmartParts
         ''' <summary>
         ''' Passed unchanged to the controller on Insert. It stays Nothing unless a caller sets it.
         ''' </summary>
-        Public WriteOnly Property FillByRow() As System.Data.DataRow
+        Public WriteOnly Property FillByRow() As System.Data.DataRow Implements IFilteredView.FillByRow
             Set(ByVal Value As System.Data.DataRow)
                 m_FillByRow = Value
                 SetSmartPartInfoInformation()
             End Set
         End Property
-        Public ReadOnly Property SelectedRow() As System.Data.DataRow
+        Public ReadOnly Property SelectedRow() As System.Data.DataRow Implements IFilteredView.SelectedRow
             Get
                 Return m_RowSelected
             End Get
@@ -164,7 +164,7 @@ Namespace SmartParts
         ''' aLocationsWorkWithWorkItem. A mismatch throws InvalidCastException, which the Catch
         ''' below does not handle.
         ''' </summary>
-        Public Overridable Sub FillData()
+        Public Overridable Sub FillData() Implements IFilteredView.FillData
             Try
                 Dim currentfillmethod As String = m_FillByMethod
                 Me.userControlDataGridaLocations.FillMethod = "Fill"

@@ -60,7 +60,7 @@ Namespace SmartParts
                 Me.m_Controller = Value
             End Set
         End Property
-        Public Property Mode() As DeklaritMode
+        Public Property Mode() As DeklaritMode Implements IBusinessComponentUserControl.Mode
             Get
                 Return Me.m_Mode
             End Get
@@ -210,7 +210,7 @@ Namespace SmartParts
         ''' reapplies its style. Without this, the next save would try to insert the same record
         ''' again.
         ''' </summary>
-        Public Sub ResumeBindingPostUpdate()
+        Public Sub ResumeBindingPostUpdate() Implements IBusinessComponentUserControl.ResumeBindingPostUpdate
             'cuando hace un insert hay que rehacer el current row
             If Not (dsaMaterialsDataSet1.aMaterials.Rows(0) Is Nothing) Then
                 If Me.m_BaseMethods.IsInsert Then

@@ -168,7 +168,7 @@ Partial Public Class aMaterialsWorkWith
     ''' mode, or it throws InvalidCastException. Only Deklarit exceptions are caught and shown; any
     ''' other exception reaches the caller.
     ''' </summary>
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements Deklarit.Practices.CompositeUI.IFilteredView.FillData
         Try
 
             Dim sFillByMethod As String = m_FillByMethod 'ya no tiene sentido

@@ -75,7 +75,7 @@ Partial Public Class aMeasureUnitsFormUserControl
     End Property
 
     <Deklarit.Practices.CompositeUI.BuilderStrategies.OnBuiltUp()> _
-    Public Sub RegisterUserControls()
+    Public Sub RegisterUserControls() Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.RegisterUserControls
 
     End Sub
 
@@ -147,7 +147,7 @@ Partial Public Class aMeasureUnitsFormUserControl
 
     End Sub
 
-    Public Sub ChangeBinding()
+    Public Sub ChangeBinding() Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.ChangeBinding
         Me.bindingSourceaMeasureUnits.DataSource = m_Controller.DataSet()
         Me.dsaMeasureUnitsDataSet1 = m_Controller.DataSet()
     End Sub

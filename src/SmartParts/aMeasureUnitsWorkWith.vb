@@ -136,7 +136,7 @@ Public Class aMeasureUnitsWorkWith
         Me.SelectHandler(sender, e)
     End Sub
 
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements Deklarit.Practices.CompositeUI.IFilteredView.FillData
         Try
 
             Dim fillMethod As String = m_FillByMethod

@@ -123,7 +123,7 @@ Partial Public Class aNDTRequestFormUserControl
 
     ' --- Deklarit Mode
 
-    Public Property Mode() As DeklaritMode
+    Public Property Mode() As DeklaritMode Implements IBusinessComponentUserControl.Mode
 
         Get
             Return m_Mode
@@ -134,7 +134,7 @@ Partial Public Class aNDTRequestFormUserControl
 
     End Property
 
-    <OnBuiltUp()> Public Sub RegisterUserControls()
+    <OnBuiltUp()> Public Sub RegisterUserControls() Implements IBusinessComponentUserControl.RegisterUserControls
 
         ' Register nested UserControls
 
@@ -166,7 +166,7 @@ Partial Public Class aNDTRequestFormUserControl
 
     End Sub
 
-    Public Sub ChangeBinding()
+    Public Sub ChangeBinding() Implements IBusinessComponentUserControl.ChangeBinding
 
         ' The binding source and dsaNDTRequestDataSet1 both point at the controller's dataset.
         ' Delete and ResumeBindingPostUpdate then act on the rows the controls show.
@@ -240,7 +240,7 @@ Partial Public Class aNDTRequestFormUserControl
 
     End Sub
 
-    Public Sub ResumeBindingPostUpdate()
+    Public Sub ResumeBindingPostUpdate() Implements IBusinessComponentUserControl.ResumeBindingPostUpdate
         Dim row As DataRow = dsaNDTRequestDataSet1.aNDTRequest.Rows(0)
         If row Is Nothing Then
             Exit Sub

@@ -72,7 +72,7 @@ Public Class aNDTRequestWorkWith
     Private m_FillByMethod As String = ""
     Private m_FillByRow As DataRow
 
-    Public WriteOnly Property WorkWithMode() As Deklarit.Practices.CompositeUI.WorkWithMode
+    Public WriteOnly Property WorkWithMode() As Deklarit.Practices.CompositeUI.WorkWithMode Implements Deklarit.Practices.CompositeUI.IFilteredView.WorkWithMode
         Set(ByVal Value As Deklarit.Practices.CompositeUI.WorkWithMode)
             m_WorkWithMode = Value
             ' The title changes with the mode, so it is rebuilt whenever the mode or fill row is
@@ -81,20 +81,20 @@ Public Class aNDTRequestWorkWith
         End Set
     End Property
 
-    Public WriteOnly Property FillMethod() As String
+    Public WriteOnly Property FillMethod() As String Implements Deklarit.Practices.CompositeUI.IFilteredView.FillMethod
         Set(ByVal Value As String)
             m_FillByMethod = Value
         End Set
     End Property
 
-    Public WriteOnly Property FillByRow() As DataRow
+    Public WriteOnly Property FillByRow() As DataRow Implements Deklarit.Practices.CompositeUI.IFilteredView.FillByRow
         Set(ByVal Value As DataRow)
             m_FillByRow = Value
             SetSmartPartInfoInformation()
         End Set
     End Property
 
-    Public ReadOnly Property SelectedRow() As DataRow
+    Public ReadOnly Property SelectedRow() As DataRow Implements Deklarit.Practices.CompositeUI.IFilteredView.SelectedRow
         Get
             Return m_RowSelected
         End Get
@@ -146,7 +146,7 @@ Public Class aNDTRequestWorkWith
 
 #Region " Functions "
 
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements Deklarit.Practices.CompositeUI.IFilteredView.FillData
 
         Try
             ' Any value other than "FillByWeldID", including the empty default, loads every

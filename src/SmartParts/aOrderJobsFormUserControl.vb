@@ -70,7 +70,7 @@ Partial Public Class aOrderJobsFormUserControl
     End Property
 
     <Deklarit.Practices.CompositeUI.BuilderStrategies.OnBuiltUp()> _
-    Public Sub RegisterUserControls()
+    Public Sub RegisterUserControls() Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.RegisterUserControls
     End Sub
 
     Private Sub aOrderJobsFormUserControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -80,7 +80,7 @@ Partial Public Class aOrderJobsFormUserControl
 
     End Sub
 
-    Public Sub Initialize(ByVal mode As DeklaritMode, ByVal foreignKeys As System.Data.DataRow, ByVal isCopy As Boolean)
+    Public Sub Initialize(ByVal mode As DeklaritMode, ByVal foreignKeys As System.Data.DataRow, ByVal isCopy As Boolean) Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.Initialize
         ' ChangeBinding must run first. The binding source, the data set field and
         ' GenericFormClass then all use the controller's data set rather than the one the designer
         ' created.
@@ -122,7 +122,7 @@ Partial Public Class aOrderJobsFormUserControl
         End If
     End Sub
 
-    Public Sub ChangeBinding()
+    Public Sub ChangeBinding() Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.ChangeBinding
         bindingSourceaOrderJobs.DataSource = m_Controller.DataSet
         dsaOrderJobsDataSet1 = m_Controller.DataSet
     End Sub
@@ -187,7 +187,7 @@ Partial Public Class aOrderJobsFormUserControl
         End If
     End Sub
 
-    Public Sub ResumeBindingPostUpdate()
+    Public Sub ResumeBindingPostUpdate() Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.ResumeBindingPostUpdate
         ' Si la operacion es DELETE, no hay fila corriente   
         If Me.dsaOrderJobsDataSet1.aOrderJobs.Rows(0) Is Nothing Then
             Exit Sub

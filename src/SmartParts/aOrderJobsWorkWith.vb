@@ -195,7 +195,7 @@ Namespace SmartParts
 
 #Region "FillData"
 
-        Public Overridable Sub FillData()
+        Public Overridable Sub FillData() Implements IFilteredView.FillData
             Try
 
 

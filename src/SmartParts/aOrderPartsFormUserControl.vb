@@ -58,7 +58,7 @@ Partial Public Class aOrderPartsFormUserControl
         End Set
     End Property
 
-    Public Property Mode() As DeklaritMode
+    Public Property Mode() As DeklaritMode Implements IBusinessComponentUserControl.Mode
         Get
             Return m_Mode
         End Get
@@ -67,7 +67,7 @@ Partial Public Class aOrderPartsFormUserControl
         End Set
     End Property
 
-    <OnBuiltUp()> Public Sub RegisterUserControls()
+    <OnBuiltUp()> Public Sub RegisterUserControls() Implements IBusinessComponentUserControl.RegisterUserControls
     End Sub
 
     Private Sub aOrderPartsFormUserControl_Load(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -88,7 +88,7 @@ Partial Public Class aOrderPartsFormUserControl
         End If
     End Sub
 
-    Public Sub ChangeBinding()
+    Public Sub ChangeBinding() Implements IBusinessComponentUserControl.ChangeBinding
         'The data source of the binding source must be changed 
         'because the controller has been assigned a new dataset
         bindingSourceaOrderParts.DataSource = m_Controller.DataSet
@@ -159,7 +159,7 @@ Partial Public Class aOrderPartsFormUserControl
         End If
     End Sub
 
-    Public Sub ResumeBindingPostUpdate()
+    Public Sub ResumeBindingPostUpdate() Implements IBusinessComponentUserControl.ResumeBindingPostUpdate
 
         ' This method contains the actions executed after a successful update. 
         ' The UI is setup from a dataset that contains the updated values 

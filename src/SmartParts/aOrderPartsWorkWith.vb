@@ -115,7 +115,7 @@ Public Class aOrderPartsWorkWith
     ''' Only Deklarit.Exception is caught and shown in a message box; other exceptions propagate to
     ''' the caller.
     ''' </summary>
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements IFilteredView.FillData
         Try
             'Aggiunta gestione della Fill nei - Dettaglio su DataGrid
             'Spostamento di gestione FillBy verso alto

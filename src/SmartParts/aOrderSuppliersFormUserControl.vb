@@ -58,7 +58,7 @@ Namespace SmartParts
     Private m_BaseMethods As GenericFormClass
     Private m_FrameworkDescription As String = StringResources.aOrderSuppliersDescription 'caption
     Private m_CurrentRow As aOrderSuppliersDataSet.aOrderSuppliersRow
-    Public Property Mode() As DeklaritMode
+    Public Property Mode() As DeklaritMode Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.Mode
         Get
             Return Me.m_Mode
         End Get
@@ -72,7 +72,7 @@ Namespace SmartParts
     Dim m_AutoNumber As Boolean = True 'for autonumbering
     Dim m_ForeignKeys As DataRow
 
-    <OnBuiltUp()> Public Sub RegisterUserControls()
+    <OnBuiltUp()> Public Sub RegisterUserControls() Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.RegisterUserControls
 
     End Sub
 
@@ -92,7 +92,7 @@ Namespace SmartParts
     ''' Keeps the binding source and the local dataset field on the same dataset, since Delete and
     ''' ResumeBindingPostUpdate read the field.
     ''' </summary>
-    Public Sub ChangeBinding()
+    Public Sub ChangeBinding() Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.ChangeBinding
         Me.bindingSourceaOrderSuppliers.DataSource = m_Controller.DataSet
         Me.dsaOrderSuppliersDataSet1 = m_Controller.DataSet
     End Sub
@@ -157,7 +157,7 @@ Namespace SmartParts
     ''' After an update, puts the form back into insert mode when the base methods still report an
     ''' insert.
     ''' </summary>
-    Public Sub ResumeBindingPostUpdate()
+    Public Sub ResumeBindingPostUpdate() Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.ResumeBindingPostUpdate
         If dsaOrderSuppliersDataSet1.aOrderSuppliers.Rows.Item(0) IsNot Nothing Then
             If m_BaseMethods.IsInsert() Then
                 m_Mode = DeklaritMode.Insert

@@ -64,7 +64,7 @@ Public Class aOrdersFormUserControl
     End Property
 
     Private m_Mode As DeklaritMode
-    Public Property Mode() As DeklaritMode
+    Public Property Mode() As DeklaritMode Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.Mode
         Get
             Return m_Mode
         End Get
@@ -75,7 +75,7 @@ Public Class aOrdersFormUserControl
 
 #Region "Shared Event Handling"
     <OnBuiltUp()> _
-   Public Sub RegisterUserControls()
+   Public Sub RegisterUserControls() Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.RegisterUserControls
     End Sub
 #End Region
 
@@ -108,7 +108,7 @@ Public Class aOrdersFormUserControl
 #End Region
 
 #Region "Changes Databinding whenever the DataSet instance changes"
-    Public Sub ChangeBinding()
+    Public Sub ChangeBinding() Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.ChangeBinding
         ' Both the binding source and the dataset field must switch. Delete and
         ' ResumeBindingPostUpdate read the field, so a stale field would act on the old dataset.
         Me.bindingSourceaOrders.DataSource = Me.m_Controller.DataSet
@@ -193,7 +193,7 @@ End Sub
 #End Region
 
     'Si es tracta una inserció, convertim la forma en edició.
-    Public Sub ResumeBindingPostUpdate()
+    Public Sub ResumeBindingPostUpdate() Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.ResumeBindingPostUpdate
         ' Only an insert switches the form to edit mode, and the base methods get the same mode so
         ' their behaviour matches the form's.
         If Me.dsaOrdersDataSet1.aOrders.Rows(0) IsNot Nothing Then

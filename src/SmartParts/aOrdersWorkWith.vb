@@ -109,7 +109,7 @@ Namespace SmartParts
             SelectHandler(sender, e)
         End Sub
 
-        Public Overridable Sub FillData()
+        Public Overridable Sub FillData() Implements IFilteredView.FillData
             Try
                 Dim fillByMethodn As String = m_FillByMethod
 

@@ -50,7 +50,7 @@ Public Class aPartCategoriesFormUserControl
     ''' </summary>
     Private m_Controller As NetAdvantage.Controllers.aPartCategoriesController    'Controller for this control
 
-    Public Property Mode() As DeklaritMode
+    Public Property Mode() As DeklaritMode Implements IBusinessComponentUserControl.Mode
         Get
             Return m_Mode
         End Get
@@ -97,7 +97,7 @@ Public Class aPartCategoriesFormUserControl
     ''' </summary>
     ''' <remarks>Put definitions in here</remarks>
     <Deklarit.Practices.CompositeUI.BuilderStrategies.OnBuiltUp()> _
-    Public Sub RegisterUserControls()
+    Public Sub RegisterUserControls() Implements IBusinessComponentUserControl.RegisterUserControls
 
     End Sub
 
@@ -113,7 +113,7 @@ Public Class aPartCategoriesFormUserControl
     ''' <param name="mode">The mode for this form instance</param>
     ''' <param name="foreignKeys">DataRow containing foreign keys related to the aPartCategories table serve as input for filtering</param>
     ''' <remarks>Put definitions in here</remarks>
-    Public Sub Initialize(ByVal mode As DeklaritMode, ByVal foreignKeys As DataRow, ByVal isCopy As Boolean)
+    Public Sub Initialize(ByVal mode As DeklaritMode, ByVal foreignKeys As DataRow, ByVal isCopy As Boolean) Implements IBusinessComponentUserControl.Initialize
         Dim fk As String
         'change the binding sources to point to the controllers dataset
         Me.ChangeBinding()
@@ -194,7 +194,7 @@ Public Class aPartCategoriesFormUserControl
     ''' <summary>
     ''' Replace the bindingsources in this class with the bindingsources from the controller
     ''' </summary>
-    Public Sub ChangeBinding()
+    Public Sub ChangeBinding() Implements IBusinessComponentUserControl.ChangeBinding
         Me.bindingSourceaPartCategories.DataSource = m_Controller.DataSet  'change binding
         ' Point both the binding source and the field at the controller's dataset. Later calls and
         ' every command read the field, so leaving it on the designer dataset would bind the
@@ -326,7 +326,7 @@ Public Class aPartCategoriesFormUserControl
     ''' Refresh the form binding
     ''' </summary>
     ''' <remarks>Put definitions in here</remarks>
-    Public Sub ResumeBindingPostUpdate()
+    Public Sub ResumeBindingPostUpdate() Implements IBusinessComponentUserControl.ResumeBindingPostUpdate
 
         ' if the controller did not throw an exception and complete the save
         ' it is safe to change the mode form insert to update

@@ -137,7 +137,7 @@ Namespace SmartParts
       SelectHandler(sender, e)
    End Sub
 
-   Public Overridable Sub FillData()
+   Public Overridable Sub FillData() Implements Deklarit.Practices.CompositeUI.IFilteredView.FillData
     Try
 
       Dim fillByMethod As String = m_FillByMethod

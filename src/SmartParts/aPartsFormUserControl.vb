@@ -117,7 +117,7 @@ Public Class aPartsFormUserControl
     ''' Runs once the builder has finished building the control.
     ''' </summary>
     <OnBuiltUp()> _
-    Public Sub RegisterUserControls()
+    Public Sub RegisterUserControls() Implements IBusinessComponentUserControl.RegisterUserControls
     End Sub
 
 #End Region
@@ -152,7 +152,7 @@ Public Class aPartsFormUserControl
 
 #Region "--- CHANGE BINDING DATASET ----"
 
-    Public Sub ChangeBinding()
+    Public Sub ChangeBinding() Implements IBusinessComponentUserControl.ChangeBinding
         bindingSourceaParts.DataSource = m_Controller.DataSet
         ' Keep this field in step with the binding source. Delete and ResumeBindingPostUpdate read
         ' rows from it, not from the binding source.
@@ -226,7 +226,7 @@ Public Class aPartsFormUserControl
 
 #Region "--- RESUME BINDING POSTUPDATE ---"
 
-    Public Sub ResumeBindingPostUpdate()
+    Public Sub ResumeBindingPostUpdate() Implements IBusinessComponentUserControl.ResumeBindingPostUpdate
 
         If Me.dsaPartsDataSet1.aParts.Rows(0) Is Nothing Then
             Return

@@ -76,7 +76,7 @@ Public Class aPartsWorkWith
     ''' The title depends only on the mode. FillByRow calls the same refresh, but the row does not
     ''' change the title.
     ''' </summary>
-    WriteOnly Property WorkWithMode() As WorkWithMode
+    WriteOnly Property WorkWithMode() As WorkWithMode Implements IFilteredView.WorkWithMode
         Set(ByVal Value As WorkWithMode)
             m_WorkWithMode = Value
             SetSmartPartInfoInformation()
@@ -84,7 +84,7 @@ Public Class aPartsWorkWith
     End Property
 
     Private m_RowSelected As DataRow
-    Public ReadOnly Property SelectedRow() As DataRow
+    Public ReadOnly Property SelectedRow() As DataRow Implements IFilteredView.SelectedRow
         Get
             Return m_RowSelected
         End Get
@@ -94,14 +94,14 @@ Public Class aPartsWorkWith
     ''' An empty value means a normal unfiltered load.
     ''' </summary>
     Private m_FillByMethod As String = ""
-    Public WriteOnly Property FillMethod() As String
+    Public WriteOnly Property FillMethod() As String Implements IFilteredView.FillMethod
         Set(ByVal Value As String)
             m_FillByMethod = Value
         End Set
     End Property
 
     Private m_FillByRow As DataRow
-    Public WriteOnly Property FillByRow() As DataRow
+    Public WriteOnly Property FillByRow() As DataRow Implements IFilteredView.FillByRow
         Set(ByVal Value As DataRow)
             m_FillByRow = Value
             SetSmartPartInfoInformation()
@@ -154,7 +154,7 @@ Public Class aPartsWorkWith
 
     'Filldata is the Sub designed to fill the Dataset
     'with the information that we want in our window:
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements IFilteredView.FillData
         ' Only Deklarit.Exception is caught and shown; any other exception propagates to the
         ' caller.
         Try

@@ -85,7 +85,7 @@ Namespace SmartParts
 
 
         <OnBuiltUp()> _
-        Public Sub RegisterUserControls()
+        Public Sub RegisterUserControls() Implements IBusinessComponentUserControl.RegisterUserControls
         End Sub
 
         Private Sub aPassesFormUserControl_Load(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -111,7 +111,7 @@ Namespace SmartParts
         ''' GenericFormClass built below all share that DataSet. The controller must already be
         ''' injected, or this call fails.
         ''' </summary>
-        Public Sub Initialize(ByVal mode As DeklaritMode, ByVal foreignKeys As DataRow, ByVal isCopy As Boolean)
+        Public Sub Initialize(ByVal mode As DeklaritMode, ByVal foreignKeys As DataRow, ByVal isCopy As Boolean) Implements IBusinessComponentUserControl.Initialize
             ChangeBinding()
 
             m_ForeignKeys = foreignKeys
@@ -171,7 +171,7 @@ Namespace SmartParts
             End If
         End Sub
 
-        Public Sub ChangeBinding()
+        Public Sub ChangeBinding() Implements IBusinessComponentUserControl.ChangeBinding
             Me.bindingSourceaPasses.DataSource = Me.m_Controller.DataSet
             Me.dsaPassesDataSet1 = Me.m_Controller.DataSet
         End Sub
@@ -245,7 +245,7 @@ Namespace SmartParts
         ''' After an insert is saved, the form switches to edit mode, so a later Save updates the
         ''' stored row instead of inserting it again.
         ''' </summary>
-        Public Sub ResumeBindingPostUpdate()
+        Public Sub ResumeBindingPostUpdate() Implements IBusinessComponentUserControl.ResumeBindingPostUpdate
             'Hacer bind de nuevo del DS con los datos que acaban de ser borrados
             If dsaPassesDataSet1.aPasses.Rows(0) IsNot Nothing Then
                 If m_BaseMethods.IsInsert Then

@@ -135,7 +135,7 @@ Partial Public Class aPassesWorkWith
 #End Region ' Operations Actions
 
 
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements IFilteredView.FillData
 
         Try
             Dim tempFillMethod As String = m_FillByMethod

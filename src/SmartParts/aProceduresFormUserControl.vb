@@ -75,7 +75,7 @@ Partial Public Class aProceduresFormUserControl
         End Set
     End Property
 
-    <BuilderStrategies.OnBuiltUp()> Public Sub RegisterUserControls()
+    <BuilderStrategies.OnBuiltUp()> Public Sub RegisterUserControls() Implements IBusinessComponentUserControl.RegisterUserControls
 
     End Sub
 
@@ -99,7 +99,7 @@ Partial Public Class aProceduresFormUserControl
     ''' needs to be set as data source to the corresponding BindingSource components.
     ''' </summary>
 
-    Public Sub ChangeBinding()
+    Public Sub ChangeBinding() Implements IBusinessComponentUserControl.ChangeBinding
         ' The binding source and this field must both point to the controller's data set, because
         ' Delete and ResumeBindingPostUpdate read the field directly.
         Me.bindingSourceaProcedures.DataSource = Me.m_Controller.DataSet
@@ -162,7 +162,7 @@ Partial Public Class aProceduresFormUserControl
         End If
     End Sub
 
-    Public Sub ResumeBindingPostUpdate()
+    Public Sub ResumeBindingPostUpdate() Implements IBusinessComponentUserControl.ResumeBindingPostUpdate
         If Not Me.dsaProceduresDataSet1.aProcedures.Rows(0) Is Nothing Then
             ' After a successful insert the form switches to modify mode and reapplies the style
             ' for that mode.

@@ -137,7 +137,7 @@ Namespace SmartParts
     'myLoadDeclarationEnd
 
 
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements Deklarit.Practices.CompositeUI.IFilteredView.FillData
         ' Only Deklarit.Exception is caught and shown in a message box. Any other exception
         ' propagates to the caller.
         Try

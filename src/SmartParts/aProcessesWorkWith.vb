@@ -194,7 +194,7 @@ Partial Public Class aProcessesWorkWith
         SelectHandler(sender, e)
     End Sub
 
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements Deklarit.Practices.CompositeUI.IFilteredView.FillData
 
         Try
             'Saving fill method information

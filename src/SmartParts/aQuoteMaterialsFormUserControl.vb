@@ -85,7 +85,7 @@ Public Class aQuoteMaterialsFormUserControl
     End Property
 
     <Deklarit.Practices.CompositeUI.BuilderStrategies.OnBuiltUp()> _
-    Public Sub RegisterUserControls()
+    Public Sub RegisterUserControls() Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.RegisterUserControls
     End Sub
 
     Private Sub aQuoteMaterialsFormUserControl_Load(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -105,7 +105,7 @@ Public Class aQuoteMaterialsFormUserControl
         End If
     End Sub
 
-    Public Sub ChangeBinding()
+    Public Sub ChangeBinding() Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.ChangeBinding
         ' dsaQuoteMaterialsDataSet1 is replaced along with the binding source so both keep
         ' referring to the controller's dataset.
         Me.bindingSourceaQuoteMaterials.DataSource = Me.m_Controller.DataSet
@@ -176,7 +176,7 @@ Public Class aQuoteMaterialsFormUserControl
     End Sub
 
     'Called after calling Update method of Controller
-    Public Sub ResumeBindingPostUpdate()
+    Public Sub ResumeBindingPostUpdate() Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.ResumeBindingPostUpdate
         If Not (Me.dsaQuoteMaterialsDataSet1.aQuoteMaterials.Rows(0) Is Nothing) Then
             ' After a successful update the form is put back into insert mode and restyled when
             ' the base methods report an insert.

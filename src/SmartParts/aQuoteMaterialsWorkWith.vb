@@ -154,7 +154,7 @@ Namespace SmartParts
 
 #Region "Private MEthods"
 
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements IFilteredView.FillData
       Try
 
         ' Any other name, including the empty default, falls back to the unfiltered "Fill".

@@ -150,7 +150,7 @@ Namespace SmartParts
             End If
         End Sub
 
-        Public Sub ChangeBinding()
+        Public Sub ChangeBinding() Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.ChangeBinding
             ' Both assignments are needed. The binding source drives the editors, while the field
             ' is what Delete, ResumeBindingPostUpdate and the Item(0) lookups read.
             Me.bindingSourceaQuotePrices.DataSource = m_Controller.DataSet

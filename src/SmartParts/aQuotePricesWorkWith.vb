@@ -154,7 +154,7 @@ Namespace SmartParts
         ''' <summary>
         ''' Fill the associated datagrid within this workwith
         ''' </summary>
-        Public Overridable Sub FillData()
+        Public Overridable Sub FillData() Implements Deklarit.Practices.CompositeUI.IFilteredView.FillData
             ' FillMethod must be assigned before Fill. Only Deklarit.Exception is caught and
             ' shown; any other exception propagates. The WorkItem cast must match the mode, or it
             ' throws InvalidCastException.

@@ -81,7 +81,7 @@ Public Class aQuoteSectionsFormUserControl
 #Region "OnBuildUp Handlers"
 
   <OnBuiltUp()> _
-  Public Sub RegisterUserControls()
+  Public Sub RegisterUserControls() Implements IBusinessComponentUserControl.RegisterUserControls
 
   End Sub
 
@@ -129,7 +129,7 @@ Public Class aQuoteSectionsFormUserControl
   ''' and the row read below are the controller's dataset, not the one the designer created.
   ''' m_Controller must already be set, or the first line fails.
   ''' </summary>
-  Public Sub Initialize(ByVal mode As DeklaritMode, ByVal foreignKeys As DataRow, ByVal isCopy As Boolean)
+  Public Sub Initialize(ByVal mode As DeklaritMode, ByVal foreignKeys As DataRow, ByVal isCopy As Boolean) Implements IBusinessComponentUserControl.Initialize
     ChangeBinding()
     m_ForeignKeys = foreignKeys
     RegisterBindingSources()
@@ -172,7 +172,7 @@ Public Class aQuoteSectionsFormUserControl
     End If
   End Sub
 
-  Public Sub ChangeBinding()
+  Public Sub ChangeBinding() Implements IBusinessComponentUserControl.ChangeBinding
     ' The binding source and the field must move together. SaveAndNew depends on this after it
     ' replaces the controller's dataset.
     Me.bindingSourceaQuoteSections.DataSource = m_Controller.DataSet
@@ -283,7 +283,7 @@ Public Class aQuoteSectionsFormUserControl
   '     If the rows stay as new row, the command handlers for save and save and close doesn't
   '     work (get an error in the binding source with the open column to avoid update)
   ' ---------------------------------------------------------------------------
-  Public Sub ResumeBindingPostUpdate()
+  Public Sub ResumeBindingPostUpdate() Implements IBusinessComponentUserControl.ResumeBindingPostUpdate
     ' After a saved insert, the form switches to Update mode so a later save does not insert the
     ' row a second time. Other modes are left as they are.
     If Me.dsaQuoteSectionsDataSet1.aQuoteSections.Rows(0) IsNot Nothing Then

@@ -104,7 +104,7 @@ Namespace SmartParts
     End Property
 
     <OnBuiltUp()> _
-    Public Sub RegisterUserControls()
+    Public Sub RegisterUserControls() Implements IBusinessComponentUserControl.RegisterUserControls
     End Sub
 
     Private Sub aQuoteSummaryFormUserControl_Load(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -182,7 +182,7 @@ Namespace SmartParts
 
     End Sub
 
-    Public Sub ChangeBinding()
+    Public Sub ChangeBinding() Implements IBusinessComponentUserControl.ChangeBinding
         Me.bindingSourceaQuoteSummary.DataSource() = Me.m_Controller.DataSet
         Me.dsaQuoteSummaryDataSet1 = Me.m_Controller.DataSet
 

@@ -125,7 +125,7 @@ Public Class aQuoteSummaryWorkWith
     ''' <summary>
     ''' Overridable, so a subclass can change how the list is loaded.
     ''' </summary>
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements Deklarit.Practices.CompositeUI.IFilteredView.FillData
         Try
             Select Case m_FillByMethod
                 Case "FillByJobID"

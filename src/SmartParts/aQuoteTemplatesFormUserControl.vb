@@ -80,7 +80,7 @@ Partial Public Class aQuoteTemplatesFormUserControl
     End Property
 
     <Deklarit.Practices.CompositeUI.BuilderStrategies.OnBuiltUp()> _
-        Public Sub RegisterUserControls()
+        Public Sub RegisterUserControls() Implements IBusinessComponentUserControl.RegisterUserControls
     End Sub
 
     Private m_Controller As aQuoteTemplatesController

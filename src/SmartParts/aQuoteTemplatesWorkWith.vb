@@ -90,7 +90,7 @@ Namespace SmartParts
         ' to the user selected mode
         ' NOTE: WorkWithMode can be set using the model Visualization tool  
         ' (right click in the DebugView/Layers/ClassLayer/Project/WorkWithView and select Properties)
-        Public WriteOnly Property WorkWithMode() As WorkWithMode
+        Public WriteOnly Property WorkWithMode() As WorkWithMode Implements IFilteredView.WorkWithMode
             Set(ByVal Value As WorkWithMode)
                 Me.m_WorkWithMode = Value
                 SetSmartPartInfoInformation()
@@ -104,7 +104,7 @@ Namespace SmartParts
         ' Fills the view using the specified stored procedure
         ' Add <MethodName> : to the smartPart Title
 
-        Public WriteOnly Property FillMethod() As String
+        Public WriteOnly Property FillMethod() As String Implements IFilteredView.FillMethod
             Set(ByVal Value As String)
                 Me.m_FillByMethod = Value
             End Set
@@ -120,7 +120,7 @@ Namespace SmartParts
         End Property
 
         ' Shows the selected row
-        Public ReadOnly Property SelectedRow() As System.Data.DataRow
+        Public ReadOnly Property SelectedRow() As System.Data.DataRow Implements IFilteredView.SelectedRow
             Get
                 Return Me.m_RowSelected
             End Get
@@ -178,7 +178,7 @@ Namespace SmartParts
             SelectHandler(sender, e)
         End Sub
 
-        Public Overridable Sub FillData()
+        Public Overridable Sub FillData() Implements IFilteredView.FillData
             Try
 
                 Dim oldFillMethod As String = m_FillByMethod

@@ -94,7 +94,7 @@ Namespace SmartParts
         End Set
     End Property
 
-    <OnBuiltUp()> Public Sub RegisterUserControls()
+    <OnBuiltUp()> Public Sub RegisterUserControls() Implements IBusinessComponentUserControl.RegisterUserControls
     End Sub
 
 
@@ -107,7 +107,7 @@ Namespace SmartParts
 
 
     Public Sub Initialize(ByVal mode As DeklaritMode, ByVal foreignKeys As System.Data.DataRow, _
-                                        ByVal isCopy As Boolean)
+                                        ByVal isCopy As Boolean) Implements IBusinessComponentUserControl.Initialize
         ' Re-register data component controller 
         ChangeBinding()
         m_ForeignKeys = foreignKeys
@@ -156,7 +156,7 @@ Namespace SmartParts
         End If
     End Sub
 
-    Public Sub ChangeBinding()
+    Public Sub ChangeBinding() Implements IBusinessComponentUserControl.ChangeBinding
         bindingSourceaQuotes.DataSource = m_Controller.DataSet
         Me.dsaQuotesDataSet1 = m_Controller.DataSet
     End Sub
@@ -217,7 +217,7 @@ Namespace SmartParts
     End Sub
 
     ' Called after each update: an inserted record switches the form to update mode
-    Public Sub ResumeBindingPostUpdate()
+    Public Sub ResumeBindingPostUpdate() Implements IBusinessComponentUserControl.ResumeBindingPostUpdate
         If Not dsaQuotesDataSet1.aQuotes.Rows(0) Is Nothing Then
             ' If an insert Resume a Select Setup
             If m_BaseMethods.IsInsert Then

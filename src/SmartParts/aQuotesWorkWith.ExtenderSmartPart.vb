@@ -170,7 +170,7 @@ Namespace SmartParts
 
         End Sub
 
-        Public Overridable Sub FillData()
+        Public Overridable Sub FillData() Implements IFilteredView.FillData
             Try
                 ' An unrecognised or empty FillByMethod falls back to the unfiltered "Fill". The
                 ' two filter branches read m_FillByRow, so FillByRow must be set before they run.

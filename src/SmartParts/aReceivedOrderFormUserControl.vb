@@ -90,7 +90,7 @@ Partial Public Class aReceivedOrderFormUserControl
 #End Region
 
     <OnBuiltUp()> _
-    Public Sub RegisterUserControls()
+    Public Sub RegisterUserControls() Implements IBusinessComponentUserControl.RegisterUserControls
 
     End Sub
 
@@ -112,7 +112,7 @@ Partial Public Class aReceivedOrderFormUserControl
 
 #Region "Command handler methods..."
 
-    Public Sub ChangeBinding()
+    Public Sub ChangeBinding() Implements IBusinessComponentUserControl.ChangeBinding
         ' Both references must move together, since Delete walks dsaReceivedOrderDataSet1 rather
         ' than the binding source.
         Me.bindingSourceaReceivedOrder.DataSource = Me.m_Controller.DataSet
@@ -179,7 +179,7 @@ Partial Public Class aReceivedOrderFormUserControl
         End If
     End Sub
 
-    Public Sub ResumeBindingPostUpdate()
+    Public Sub ResumeBindingPostUpdate() Implements IBusinessComponentUserControl.ResumeBindingPostUpdate
 
         If Me.dsaReceivedOrderDataSet1.aReceivedOrder.Rows(0) IsNot Nothing Then
             ' The mode switches to Insert only when the base methods report an insert.

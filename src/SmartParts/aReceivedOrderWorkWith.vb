@@ -100,7 +100,7 @@ Public Partial Class aReceivedOrderWorkWith
       End Set
     End Property
 
-    Public WriteOnly Property FillMethod() As String
+    Public WriteOnly Property FillMethod() As String Implements IFilteredView.FillMethod
       Set(ByVal Value As String)
         m_FillByMethod = Value
       End Set
@@ -158,7 +158,7 @@ Public Partial Class aReceivedOrderWorkWith
       SelectHandler(sender, e)
     End Sub
 
-  Public Overridable Sub FillData()
+  Public Overridable Sub FillData() Implements IFilteredView.FillData
     Try
       ' Any other method name, including the default "", falls back to the unfiltered "Fill".
       Select Case m_FillByMethod

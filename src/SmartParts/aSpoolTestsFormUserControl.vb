@@ -86,7 +86,7 @@ Public Partial Class aSpoolTestsFormUserControl
     End Property
 
     <Deklarit.Practices.CompositeUI.BuilderStrategies.OnBuiltUp()> _
-    Public Sub RegisterUserControls()
+    Public Sub RegisterUserControls() Implements IBusinessComponentUserControl.RegisterUserControls
     End Sub
 
     Private Sub aSpoolTestsFormUserControl_Load(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -139,7 +139,7 @@ Public Partial Class aSpoolTestsFormUserControl
     ''' Call again whenever m_Controller.DataSet is replaced, or the editors and
     ''' dsaSpoolTestsDataSet1 keep pointing at the old DataSet.
     ''' </summary>
-    Public Sub ChangeBinding()
+    Public Sub ChangeBinding() Implements IBusinessComponentUserControl.ChangeBinding
         bindingSourceaSpoolTests.DataSource = m_Controller.DataSet
         dsaSpoolTestsDataSet1 = m_Controller.DataSet
     End Sub
@@ -188,7 +188,7 @@ Public Partial Class aSpoolTestsFormUserControl
         End If
     End Sub
 
-    Public Sub ResumeBindingPostUpdate()
+    Public Sub ResumeBindingPostUpdate() Implements IBusinessComponentUserControl.ResumeBindingPostUpdate
         ' After a successful insert the form is restyled in Update mode for the row just saved.
         If (Me.dsaSpoolTestsDataSet1.aSpoolTests.Rows(0) IsNot Nothing) Then
             If m_BaseMethods.IsInsert() Then

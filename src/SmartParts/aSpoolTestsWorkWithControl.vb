@@ -171,7 +171,7 @@ Namespace SmartParts
         ''' otherwise an aSpoolTestsWorkWithWorkItem, or DirectCast throws. Only Deklarit.Exception
         ''' is caught and shown; any other exception propagates.
         ''' </summary>
-        Public Overridable Sub FillData()
+        Public Overridable Sub FillData() Implements Deklarit.Practices.CompositeUI.IFilteredView.FillData
 
             Dim oValtatiaException As Deklarit.Exception
 

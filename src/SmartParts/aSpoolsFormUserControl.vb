@@ -85,7 +85,7 @@ Public Class aSpoolsFormUserControl
         End Set
     End Property
 
-    Public Property Mode() As DeklaritMode
+    Public Property Mode() As DeklaritMode Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.Mode
         Get
             Return m_Mode
         End Get
@@ -98,7 +98,7 @@ Public Class aSpoolsFormUserControl
     ''' ObjectBuilder calls this once all injection is finished.
     ''' </summary>
     <OnBuiltUp()> _
-    Public Sub RegisterUserControls()
+    Public Sub RegisterUserControls() Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.RegisterUserControls
     End Sub
 
     Private Sub aSpoolsFormUserControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -119,7 +119,7 @@ Public Class aSpoolsFormUserControl
     End Sub
 
 
-    Public Sub ChangeBinding()
+    Public Sub ChangeBinding() Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.ChangeBinding
         ' The binding source and the field are swapped together, so Delete and
         ' ResumeBindingPostUpdate use the controller's dataset and not the one the designer
         ' created.
@@ -186,7 +186,7 @@ Public Class aSpoolsFormUserControl
         End If
     End Sub 
 
-    Public Sub ResumeBindingPostUpdate()
+    Public Sub ResumeBindingPostUpdate() Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.ResumeBindingPostUpdate
         If Not Me.dsaSpoolsDataSet1.aSpools.Rows(0) Is Nothing Then
             ' After a successful update, when the base still reports insert, the form is put back
             ' into insert mode and its insert styling is reapplied.

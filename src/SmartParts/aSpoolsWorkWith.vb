@@ -101,7 +101,7 @@ Namespace SmartParts
         '''<Summary>
         '''Fila seleccionada antes de bajar a realizar el fill 
         '''</Summary>
-        Public WriteOnly Property FillByRow() As DataRow
+        Public WriteOnly Property FillByRow() As DataRow Implements IFilteredView.FillByRow
             Set(ByVal Value As DataRow)
                 m_FillByRow = Value
                 SetSmartPartInfoInformation()
@@ -174,7 +174,7 @@ Namespace SmartParts
         End Sub
 
 
-        Public Overridable Sub FillData()
+        Public Overridable Sub FillData() Implements IFilteredView.FillData
             Try
 
                 ' Any value other than "FillByJobID", including the default empty string, loads

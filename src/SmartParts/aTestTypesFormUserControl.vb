@@ -102,7 +102,7 @@ Implements IBusinessComponentUserControl
     ''' </summary>
     ''' <remarks>Registro de Controles, no necesario en esta version</remarks>
     ''' 
-    <OnBuiltUp()> Public Sub RegisterUserControls()
+    <OnBuiltUp()> Public Sub RegisterUserControls() Implements IBusinessComponentUserControl.RegisterUserControls
 
     End Sub
 
@@ -127,7 +127,7 @@ Implements IBusinessComponentUserControl
     ''' con los Data Sources. Realiza la carga del Data Set.
     ''' </summary>
     ''' <remarks></remarks>
-        Public Sub Initialize(ByVal mode As DeklaritMode, ByVal foreignKeys As DataRow, ByVal isCopy As Boolean)
+        Public Sub Initialize(ByVal mode As DeklaritMode, ByVal foreignKeys As DataRow, ByVal isCopy As Boolean) Implements IBusinessComponentUserControl.Initialize
 
             ' ChangeBinding must run first. It replaces dsaTestTypesDataSet1 with the controller's
             ' DataSet, and GenericFormClass and the row lookups below read that field.
@@ -181,7 +181,7 @@ Implements IBusinessComponentUserControl
         End If
     End Sub
 
-    Public Sub ChangeBinding()
+    Public Sub ChangeBinding() Implements IBusinessComponentUserControl.ChangeBinding
         bindingSourceaTestTypes.DataSource = Me.m_Controller.DataSet
         Me.dsaTestTypesDataSet1 = Me.m_Controller.DataSet
     End Sub
@@ -290,7 +290,7 @@ Implements IBusinessComponentUserControl
     ''' Resume Binding Post Update
     ''' </summary>
     ''' <remarks></remarks>
-    Public Sub ResumeBindingPostUpdate()
+    Public Sub ResumeBindingPostUpdate() Implements IBusinessComponentUserControl.ResumeBindingPostUpdate
 
         If Not Me.dsaTestTypesDataSet1.aTestTypes.Rows(0) Is Nothing Then
 

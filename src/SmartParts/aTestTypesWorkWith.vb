@@ -74,7 +74,7 @@ Public Class aTestTypesWorkWith
     ''' <summary>
     ''' Must be assigned before Load, which reads it once to pick the double-click handler.
     ''' </summary>
-    Public WriteOnly Property WorkWithMode() As Deklarit.Practices.CompositeUI.WorkWithMode
+    Public WriteOnly Property WorkWithMode() As Deklarit.Practices.CompositeUI.WorkWithMode Implements IFilteredView.WorkWithMode
         Set(ByVal Value As Deklarit.Practices.CompositeUI.WorkWithMode)
             m_WorkWithMode = Value
             SetSmartPartInfoInformation()
@@ -82,7 +82,7 @@ Public Class aTestTypesWorkWith
     End Property
 
 
-    Public WriteOnly Property FillMethod() As String
+    Public WriteOnly Property FillMethod() As String Implements IFilteredView.FillMethod
         Set(ByVal Value As String)
             m_FillByMethod = Value
         End Set
@@ -90,14 +90,14 @@ Public Class aTestTypesWorkWith
     ''' <summary>
     ''' Handed unchanged to the controller on Insert; may be Nothing.
     ''' </summary>
-    Public WriteOnly Property FillByRow() As DataRow
+    Public WriteOnly Property FillByRow() As DataRow Implements IFilteredView.FillByRow
         Set(ByVal Value As DataRow)
             m_FillByRow = Value
             SetSmartPartInfoInformation()
         End Set
     End Property
 
-    Public ReadOnly Property SelectedRow() As DataRow
+    Public ReadOnly Property SelectedRow() As DataRow Implements IFilteredView.SelectedRow
         Get
             Return m_RowSelected
         End Get
@@ -143,7 +143,7 @@ Public Class aTestTypesWorkWith
     ''' Always fills with the grid's "Fill" method. Only Deklarit.Exception is caught and shown; any
     ''' other exception reaches the caller.
     ''' </summary>
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements IFilteredView.FillData
         Try
             Dim filter As String = m_FillByMethod
             userControlDataGridaTestTypes.FillMethod = "Fill"

@@ -99,7 +99,7 @@ Namespace SmartParts
 		End Property
 
   <Deklarit.Practices.CompositeUI.BuilderStrategies.OnBuiltUp()> _
-  Public Sub RegisterUserControls()
+  Public Sub RegisterUserControls() Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.RegisterUserControls
 
   End Sub
 

@@ -161,7 +161,7 @@ Public Class aTestsWorkWith
     ''' back to "Fill". Only Deklarit.Exception is caught, so other errors reach the caller. The
     ''' work item must match the mode, SelectionList or work-with, or the cast fails.
     ''' </summary>
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements IFilteredView.FillData
         Try
 
             Select Case m_FillByMethod

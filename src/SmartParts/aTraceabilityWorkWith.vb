@@ -154,7 +154,7 @@ Namespace SmartParts
     End Sub
 
     'Llena el UserDataGrid con los datos correspondientes
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements Deklarit.Practices.CompositeUI.IFilteredView.FillData
         Try
             ' An empty or unknown fill method falls back to the unfiltered "Fill".
             Select Case m_FillByMethod

@@ -94,7 +94,7 @@ Namespace SmartParts
         End Property
 
         <OnBuiltUp()> _
-        Public Sub RegisterUserControls()
+        Public Sub RegisterUserControls() Implements IBusinessComponentUserControl.RegisterUserControls
 
         End Sub
 

@@ -148,7 +148,7 @@ Namespace SmartParts
 		End Sub
 
 #Region "Fill Data in Data Grid"
-		Public Overridable Sub FillData() 
+		Public Overridable Sub FillData() Implements IFilteredView.FillData
 
 			Try
 				Select Case m_FillByMethod

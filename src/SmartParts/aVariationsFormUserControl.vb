@@ -65,7 +65,7 @@ Partial Public Class aVariationsFormUserControl
             End Set
         End Property
 
-        Public Property Mode() As Deklarit.Practices.CompositeUI.DeklaritMode
+        Public Property Mode() As Deklarit.Practices.CompositeUI.DeklaritMode Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.Mode
             Get
                 Return m_Mode
             End Get
@@ -75,7 +75,7 @@ Partial Public Class aVariationsFormUserControl
         End Property
 
         <OnBuiltUp()> _
-        Public Sub RegisterUserControls()
+        Public Sub RegisterUserControls() Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.RegisterUserControls
         End Sub
 
         Private Sub aVariationsFormUserControl_Load(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -97,7 +97,7 @@ Partial Public Class aVariationsFormUserControl
         ''' The binding source and the field are both repointed at the controller's data set. Delete
         ''' and ResumeBindingPostUpdate read the field, so it must follow the bound data.
         ''' </summary>
-        Public Sub ChangeBinding()
+        Public Sub ChangeBinding() Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.ChangeBinding
             bindingSourceaVariations.DataSource = m_Controller.DataSet
             dsaVariationsDataSet1 = m_Controller.DataSet
         End Sub
@@ -155,7 +155,7 @@ Partial Public Class aVariationsFormUserControl
             End If
         End Sub
 
-        Public Sub ResumeBindingPostUpdate()
+        Public Sub ResumeBindingPostUpdate() Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.ResumeBindingPostUpdate
             ' After the first successful save of a new record, this switches the form from insert
             ' to update mode, so a later save updates that row rather than inserting it again.
             If dsaVariationsDataSet1.aVariations.Rows(0) IsNot Nothing Then

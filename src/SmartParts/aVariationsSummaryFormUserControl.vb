@@ -132,7 +132,7 @@ Public Class aVariationsSummaryFormUserControl
 	''' </summary>
 	''' -----------------------------------------------------------------------------
 	<OnBuiltUp()> _
-	Public Sub RegisterUserControls()
+	Public Sub RegisterUserControls() Implements IBusinessComponentUserControl.RegisterUserControls
         
 	End Sub
 

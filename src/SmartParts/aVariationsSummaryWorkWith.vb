@@ -68,7 +68,7 @@ Partial Public Class aVariationsSummaryWorkWith
         Dim svc As New Deklarit.Practices.CompositeUI.NetAdvantage.Services.UltraGridSelectedRowsProviderService(Of aVariationsSummaryDataSet)(userControlDataGridaVariationsSummary.DataGrid)
         m_Controller.WorkItem.Services.Add(GetType(ISelectedRowsProviderService), svc)
     End Sub
-    Public WriteOnly Property WorkWithMode() As WorkWithMode
+    Public WriteOnly Property WorkWithMode() As WorkWithMode Implements Deklarit.Practices.CompositeUI.IFilteredView.WorkWithMode
         Set(ByVal Value As WorkWithMode)
             m_WorkWithMode = Value
             ' Changing the mode also changes the Select/Work With title and description.
@@ -76,13 +76,13 @@ Partial Public Class aVariationsSummaryWorkWith
         End Set
     End Property
 
-    Public WriteOnly Property FillMethod() As String
+    Public WriteOnly Property FillMethod() As String Implements Deklarit.Practices.CompositeUI.IFilteredView.FillMethod
         Set(ByVal Value As String)
             m_FillByMethod = Value
         End Set
     End Property
 
-    Public WriteOnly Property FillByRow() As DataRow
+    Public WriteOnly Property FillByRow() As DataRow Implements Deklarit.Practices.CompositeUI.IFilteredView.FillByRow
         Set(ByVal Value As DataRow)
             m_FillByRow = Value
             'Since the fillby was set, adjust the description and title
@@ -90,7 +90,7 @@ Partial Public Class aVariationsSummaryWorkWith
         End Set
     End Property
 
-    Public ReadOnly Property SelectedRow() As DataRow
+    Public ReadOnly Property SelectedRow() As DataRow Implements Deklarit.Practices.CompositeUI.IFilteredView.SelectedRow
         Get
             Return m_RowSelected
         End Get
@@ -128,7 +128,7 @@ Partial Public Class aVariationsSummaryWorkWith
         Me.SelectHandler(sender, e)
     End Sub
 
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements Deklarit.Practices.CompositeUI.IFilteredView.FillData
         Try
             ' An empty or unrecognised method name falls back to an unfiltered Fill; "" is the
             ' default.

@@ -76,7 +76,7 @@ Public Class aWeldEmployeeLinkFormUserControl
 
     ' This Method is invoked by OnUserControlBuildUp event
     <OnBuiltUp()> _
-    Public Sub RegisterUserControls()
+    Public Sub RegisterUserControls() Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.RegisterUserControls
     End Sub
 
     Private Sub aWeldEmployeeLinkFormUserControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -126,7 +126,7 @@ Public Class aWeldEmployeeLinkFormUserControl
         End If
     End Sub
 
-    Public Sub ChangeBinding()
+    Public Sub ChangeBinding() Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.ChangeBinding
         Me.bindingSourceaWeldEmployeeLink.DataSource = m_Controller.DataSet
         dsaWeldEmployeeLinkDataSet1 = m_Controller.DataSet
     End Sub

@@ -165,7 +165,7 @@ Namespace SmartParts
 
 #Region " Private methods "
 
-        Public Overridable Sub FillData()
+        Public Overridable Sub FillData() Implements IFilteredView.FillData
             Try
                 ' Only "FillByWeldID" applies a filter. Any other value, including the default
                 ' empty string, loads every record.

@@ -105,7 +105,7 @@ Public Class aWeldTestsFormUserControl
 #Region "RegisterUserControls"
 
     <BuilderStrategies.OnBuiltUp()> _
-    Public Sub RegisterUserControls()
+    Public Sub RegisterUserControls() Implements IBusinessComponentUserControl.RegisterUserControls
     End Sub
 
 #End Region
@@ -236,7 +236,7 @@ Public Class aWeldTestsFormUserControl
         End If
     End Sub
 
-    Public Sub ResumeBindingPostUpdate()
+    Public Sub ResumeBindingPostUpdate() Implements IBusinessComponentUserControl.ResumeBindingPostUpdate
         ' Once an inserted record is saved, the form switches to Update mode, so later saves
         ' update that record instead of inserting it again.
         If Not Me.dsaWeldTestsDataSet1.aWeldTests.Rows(0) Is Nothing Then

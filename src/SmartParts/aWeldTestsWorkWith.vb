@@ -188,7 +188,7 @@ Public Class aWeldTestsWorkWith
   ''' item of the other type raises InvalidCastException. Only Deklarit exceptions are shown as a
   ''' message; others propagate.
   ''' </summary>
-  Public Overridable Sub FillData()
+  Public Overridable Sub FillData() Implements IFilteredView.FillData
     Try
       Select Case m_FillByMethod
         Case "FillByWeldID"

@@ -79,7 +79,7 @@ Namespace SmartParts
         End Property
 
         <OnBuiltUp()> _
-        Public Sub RegisterUserControls()
+        Public Sub RegisterUserControls() Implements IBusinessComponentUserControl.RegisterUserControls
 
 
         End Sub
@@ -89,7 +89,7 @@ Namespace SmartParts
             Me.errorProvider1.ContainerControl = Me
         End Sub
 
-        Public Sub Initialize(ByVal mode As Deklarit.Practices.CompositeUI.DeklaritMode, ByVal foreignKeys As System.Data.DataRow, ByVal isCopy As Boolean)
+        Public Sub Initialize(ByVal mode As Deklarit.Practices.CompositeUI.DeklaritMode, ByVal foreignKeys As System.Data.DataRow, ByVal isCopy As Boolean) Implements IBusinessComponentUserControl.Initialize
             ' ChangeBinding runs first so that dsaWeldTypesDataSet1 already points at the
             ' controller's DataSet when GenericFormClass is built below. m_Controller must be
             ' injected before Initialize is called.
@@ -137,7 +137,7 @@ Namespace SmartParts
             End If
         End Sub
 
-        Public Sub ChangeBinding()
+        Public Sub ChangeBinding() Implements IBusinessComponentUserControl.ChangeBinding
 
             ' The designer bindings point at the binding source, so changing its DataSource moves
             ' the text box onto the controller's DataSet.
@@ -205,7 +205,7 @@ Namespace SmartParts
             End If
         End Sub
 
-        Public Sub ResumeBindingPostUpdate()
+        Public Sub ResumeBindingPostUpdate() Implements IBusinessComponentUserControl.ResumeBindingPostUpdate
             If Not Me.dsaWeldTypesDataSet1.aWeldTypes.Rows(0) Is Nothing Then
                 ' After an insert is saved, the form switches to Update mode so a later save
                 ' updates that row instead of inserting it again.

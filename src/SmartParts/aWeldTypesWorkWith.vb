@@ -130,7 +130,7 @@ Public Class aWeldTypesWorkWith
     SelectHandler(sender, e)
   End Sub
 
-  Public Overridable Sub FillData()
+  Public Overridable Sub FillData() Implements CompositeUIAttributes.IFilteredView.FillData
     Try
       Dim m_FillByMethod As String = Me.m_FillByMethod
 

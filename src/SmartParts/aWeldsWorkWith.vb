@@ -166,7 +166,7 @@ Namespace SmartParts
 
 #Region "Private Methods"
 
-        Public Overridable Sub FillData()
+        Public Overridable Sub FillData() Implements IFilteredView.FillData
             Try
 
                 ' These strings must match the fill method names understood by aWeldsUserDataGrid.

@@ -75,7 +75,7 @@ Namespace SmartParts
         End Property
 
         <Deklarit.Practices.CompositeUI.BuilderStrategies.OnBuiltUp()> _
-        Public Sub RegisterUserControls()
+        Public Sub RegisterUserControls() Implements IBusinessComponentUserControl.RegisterUserControls
         End Sub
 
         Private Sub aWorkHoursFormUserControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -107,7 +107,7 @@ Namespace SmartParts
         ''' The binding source and dsaWorkHoursDataSet1 must point at the same data set. Delete
         ''' iterates the field, so call this whenever the controller's data set is replaced.
         ''' </summary>
-        Public Sub ChangeBinding()
+        Public Sub ChangeBinding() Implements IBusinessComponentUserControl.ChangeBinding
             bindingSourceaWorkHours.DataSource = m_Controller.DataSet
             dsaWorkHoursDataSet1 = m_Controller.DataSet
 
@@ -186,7 +186,7 @@ Namespace SmartParts
         ''' Runs after a controller update. Only an insert resets the mode to Insert and reapplies
         ''' the form load style.
         ''' </summary>
-        Public Sub ResumeBindingPostUpdate()
+        Public Sub ResumeBindingPostUpdate() Implements IBusinessComponentUserControl.ResumeBindingPostUpdate
             If dsaWorkHoursDataSet1.aWorkHours.Rows(0) Is Nothing Then
                 Return
             End If

@@ -149,7 +149,7 @@ Partial Public Class aWorkSummaryFormUserControl
         End If
     End Sub
 
-    Public Sub ChangeBinding()
+    Public Sub ChangeBinding() Implements IBusinessComponentUserControl.ChangeBinding
         Me.bindingSourceaWorkSummary.DataSource = Me.m_Controller.DataSet
         Me.dsaWorkSummaryDataSet1 = m_Controller.DataSet
     End Sub

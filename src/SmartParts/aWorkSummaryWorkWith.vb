@@ -73,7 +73,7 @@ Public Class aWorkSummaryWorkWith
     ''' <summary>
     ''' Setting the mode also refreshes the title and description shown by the host.
     ''' </summary>
-    Public WriteOnly Property WorkWithMode() As WorkWithMode
+    Public WriteOnly Property WorkWithMode() As WorkWithMode Implements Deklarit.Practices.CompositeUI.IFilteredView.WorkWithMode
         Set(ByVal Value As WorkWithMode)
             m_WorkWithMode = Value
             SetSmartPartInfoInformation()
@@ -84,13 +84,13 @@ Public Class aWorkSummaryWorkWith
 
 #Region "Form Events"
 
-    Public WriteOnly Property FillMethod() As String
+    Public WriteOnly Property FillMethod() As String Implements Deklarit.Practices.CompositeUI.IFilteredView.FillMethod
         Set(ByVal Value As String)
             m_FillByMethod = Value
         End Set
     End Property
 
-    Public WriteOnly Property FillByRow() As DataRow
+    Public WriteOnly Property FillByRow() As DataRow Implements Deklarit.Practices.CompositeUI.IFilteredView.FillByRow
         Set(ByVal Value As DataRow)
             m_FillByRow = Value
             SetSmartPartInfoInformation()
@@ -107,7 +107,7 @@ Public Class aWorkSummaryWorkWith
         smartPartInfo1.Description = smartPartInfo1.Title
     End Sub
 
-    Public ReadOnly Property SelectedRow() As DataRow
+    Public ReadOnly Property SelectedRow() As DataRow Implements Deklarit.Practices.CompositeUI.IFilteredView.SelectedRow
         Get
             Return m_RowSelected
         End Get
@@ -137,7 +137,7 @@ Public Class aWorkSummaryWorkWith
     ''' The fill method decides which filter is used. Set FillMethod and FillByRow before Load or a
     ''' refresh, or the grid shows the unfiltered list.
     ''' </summary>
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements Deklarit.Practices.CompositeUI.IFilteredView.FillData
         Try
             ' according to the Flag indicating the Child Table, we fill the grid
             Select Case m_FillByMethod

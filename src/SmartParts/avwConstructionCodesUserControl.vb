@@ -193,7 +193,7 @@ Public Class avwConstructionCodesUserControl
         SelectHandler(sender, e)
     End Sub
 
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements IFilteredView.FillData
         Try
             Me.userControlDataGridavwConstructionCodes.ParameterstrDescription = Me.textstrDescription.Text
             

@@ -219,7 +219,7 @@ Namespace SmartParts
             SelectHandler(sender, e)
         End Sub
 
-        Public Overridable Sub FillData()
+        Public Overridable Sub FillData() Implements IFilteredView.FillData
             Try
                 ' Only Deklarit.Exception is turned into a message box; any other exception goes
                 ' to the caller. The editor holds a Double, but the value is parsed as Int64 in

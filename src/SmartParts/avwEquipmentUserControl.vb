@@ -100,7 +100,7 @@ Namespace SmartParts
 #End Region
 #Region "Presentation Methods"
 
-        Public WriteOnly Property WorkWithMode() As Deklarit.Practices.CompositeUI.WorkWithMode
+        Public WriteOnly Property WorkWithMode() As Deklarit.Practices.CompositeUI.WorkWithMode Implements Deklarit.Practices.CompositeUI.IFilteredView.WorkWithMode
             Set(ByVal Value As Deklarit.Practices.CompositeUI.WorkWithMode)
                 m_WorkWithMode = Value
                 ' The title is recomputed on each set, so it follows the last value assigned.
@@ -108,7 +108,7 @@ Namespace SmartParts
             End Set
         End Property
 
-        Public WriteOnly Property FillMethod() As String
+        Public WriteOnly Property FillMethod() As String Implements Deklarit.Practices.CompositeUI.IFilteredView.FillMethod
             Set(ByVal Value As String)
                 ' The value is stored, but FillData never reads it.
                 m_FillByMethod = Value
@@ -116,14 +116,14 @@ Namespace SmartParts
             End Set
         End Property
 
-        Public WriteOnly Property FillByRow() As DataRow
+        Public WriteOnly Property FillByRow() As DataRow Implements Deklarit.Practices.CompositeUI.IFilteredView.FillByRow
             Set(ByVal Value As DataRow)
                 m_FillByRow = Value
                 SetSmartPartInfoInformation()
             End Set
         End Property
 
-        Public ReadOnly Property SelectedRow() As DataRow
+        Public ReadOnly Property SelectedRow() As DataRow Implements Deklarit.Practices.CompositeUI.IFilteredView.SelectedRow
             Get
                 Return Me.m_RowSelected
             End Get
@@ -228,7 +228,7 @@ Namespace SmartParts
             SelectHandler(sender, e)
         End Sub
 
-        Public Overridable Sub FillData()
+        Public Overridable Sub FillData() Implements Deklarit.Practices.CompositeUI.IFilteredView.FillData
             Try
                 userControlDataGridavwEquipment.ParameterstrCode = Me.textstrCode.Text
                 userControlDataGridavwEquipment.ParameterstrDescription = Me.textstrDescription.Text

@@ -256,7 +256,7 @@ Namespace SmartParts
             SelectHandler(sender, e)
         End Sub
 
-        Public Overridable Sub FillData()
+        Public Overridable Sub FillData() Implements Deklarit.Practices.CompositeUI.IFilteredView.FillData
 
             Try
                 ' Set Parameters and Fill the Grid

@@ -188,7 +188,7 @@ Public Class avwHydroSummaryGetIDUserControl
     ''' The editors hold integers, so Value.ToString() parses back to Long. Only Deklarit.Exception
     ''' is shown to the user; any other exception reaches the caller.
     ''' </summary>
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements IFilteredView.FillData
 
         Try
             Me.userControlDataGridavwHydroSummaryGetID.ParameterlngJobID = Long.Parse(textlngJobID.Value.ToString(), Globalization.CultureInfo.CurrentCulture)

@@ -71,7 +71,7 @@ Namespace SmartParts
             End Set
         End Property
 #Region "FillMethod"
-        Public WriteOnly Property FillMethod() As String
+        Public WriteOnly Property FillMethod() As String Implements Deklarit.Practices.CompositeUI.IFilteredView.FillMethod
             Set(ByVal Value As String)
                 m_FillByMethod = Value
             End Set
@@ -87,7 +87,7 @@ Namespace SmartParts
         End Property
 #End Region
 
-        Public ReadOnly Property SelectedRow() As System.Data.DataRow
+        Public ReadOnly Property SelectedRow() As System.Data.DataRow Implements Deklarit.Practices.CompositeUI.IFilteredView.SelectedRow
             Get
                 Return m_RowSelected
             End Get
@@ -192,7 +192,7 @@ Namespace SmartParts
         ''' 999,999,999,999. Only Deklarit.Exception is caught and shown; any other exception
         ''' propagates to the caller.
         ''' </summary>
-        Public Overridable Sub FillData()
+        Public Overridable Sub FillData() Implements Deklarit.Practices.CompositeUI.IFilteredView.FillData
             Try
                 userControlDataGridavwInventory.ParameterlngPartID = Long.Parse(Me.textlngPartID.Value.ToString, System.Globalization.CultureInfo.CurrentCulture)
                 userControlDataGridavwInventory.ParameterlngCategoryID = Long.Parse(Me.textlngCategoryID.Value.ToString, System.Globalization.CultureInfo.CurrentCulture)

@@ -192,7 +192,7 @@ Partial Public Class avwJobDetailsUserControl
         Me.SelectHandler(sender, e)
     End Sub
 
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements Deklarit.Practices.CompositeUI.IFilteredView.FillData
         Try
 
             ' Only Deklarit.Exception is caught below, so a value Long.Parse cannot read

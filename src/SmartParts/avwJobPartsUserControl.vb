@@ -102,7 +102,7 @@ Partial Public Class avwJobPartsUserControl
     ''' </summary>
     ''' <value></value>
     ''' <remarks>Disenhador</remarks>
-    Public WriteOnly Property WorkWithMode() As WorkWithMode
+    Public WriteOnly Property WorkWithMode() As WorkWithMode Implements IFilteredView.WorkWithMode
         Set(ByVal Value As WorkWithMode)
             m_WorkWithMode = Value
             ' The title depends only on m_WorkWithMode, so it is recomputed each time the mode or
@@ -116,7 +116,7 @@ Partial Public Class avwJobPartsUserControl
     ''' </summary>
     ''' <value></value>
     ''' <remarks>Disenhador</remarks>
-    Public WriteOnly Property FillMethod() As String
+    Public WriteOnly Property FillMethod() As String Implements IFilteredView.FillMethod
         Set(ByVal Value As String)
             m_FillByMethod = Value
         End Set
@@ -127,7 +127,7 @@ Partial Public Class avwJobPartsUserControl
     ''' </summary>
     ''' <value></value>
     ''' <remarks>Disenhador</remarks>
-    Public WriteOnly Property FillByRow() As DataRow
+    Public WriteOnly Property FillByRow() As DataRow Implements IFilteredView.FillByRow
         Set(ByVal Value As DataRow)
             m_FillByRow = Value
             SetSmartPartInfoInformation()
@@ -139,7 +139,7 @@ Partial Public Class avwJobPartsUserControl
     ''' </summary>
     ''' <value></value>
     ''' <remarks>Disenhador</remarks>
-    Public ReadOnly Property SelectedRow() As DataRow
+    Public ReadOnly Property SelectedRow() As DataRow Implements IFilteredView.SelectedRow
         Get
             Return m_RowSelected
         End Get
@@ -256,7 +256,7 @@ Partial Public Class avwJobPartsUserControl
         SelectHandler(sender, e)
     End Sub
 
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements IFilteredView.FillData
         Try
             'Puebla la grilla con los datos
             userControlDataGridavwJobParts.ParameterlngJobID = Long.Parse(textlngJobID.Value.ToString, CultureInfo.CurrentCulture)

@@ -68,7 +68,7 @@ Namespace SmartParts
 #End Region
 
 #Region "Properties"
-        Public WriteOnly Property WorkWithMode() As WorkWithMode
+        Public WriteOnly Property WorkWithMode() As WorkWithMode Implements IFilteredView.WorkWithMode
             Set(ByVal Value As WorkWithMode)
                 m_WorkWithMode = Value
                 SetSmartPartInfoInformation()
@@ -76,20 +76,20 @@ Namespace SmartParts
         End Property
 
 
-        Public WriteOnly Property FillMethod() As String
+        Public WriteOnly Property FillMethod() As String Implements IFilteredView.FillMethod
             Set(ByVal Value As String)
                 m_FillByMethod = Value
             End Set
         End Property
 
-        Public WriteOnly Property FillByRow() As DataRow
+        Public WriteOnly Property FillByRow() As DataRow Implements IFilteredView.FillByRow
             Set(ByVal Value As DataRow)
                 m_FillByRow = Value
                 SetSmartPartInfoInformation()
             End Set
         End Property
 
-        Public ReadOnly Property SelectedRow() As DataRow
+        Public ReadOnly Property SelectedRow() As DataRow Implements IFilteredView.SelectedRow
             Get
                 Return m_RowSelected
             End Get
@@ -190,7 +190,7 @@ Namespace SmartParts
 
 #Region "Public methods"
 
-        Public Overridable Sub FillData()
+        Public Overridable Sub FillData() Implements IFilteredView.FillData
             Try
                 ' Long.Parse accepts only whole-number text, though the editor's NumericType is
                 ' Double. Only Deklarit.Exception becomes a message box; any other exception,

@@ -196,7 +196,7 @@ Namespace SmartParts
             SelectHandler(sender, e)                        
         End Sub
 
-        Public overridable Sub FillData()
+        Public overridable Sub FillData() Implements IFilteredView.FillData
             Try
                 'Load data using the filters and sort criteria
                 userControlDataGridavwJobs.ParameterstrJobNumber = textstrJobNumber.Text

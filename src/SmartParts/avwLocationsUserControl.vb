@@ -182,7 +182,7 @@ Namespace SmartParts
         End Sub
 
 
-        Public Overridable Sub FillData()
+        Public Overridable Sub FillData() Implements Deklarit.Practices.CompositeUI.IFilteredView.FillData
             Try
 
 

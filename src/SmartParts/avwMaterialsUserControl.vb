@@ -96,7 +96,7 @@ Partial Public Class avwMaterialsUserControl
 
 #Region "IWorkWithView Interface Implementation"
 
-    Public WriteOnly Property WorkWithMode() As WorkWithMode
+    Public WriteOnly Property WorkWithMode() As WorkWithMode Implements IFilteredView.WorkWithMode
         Set(ByVal Value As WorkWithMode)
             ' Changing the mode re-titles the view at once, because the info provider holds this
             ' same SmartPartInfo object.
@@ -118,7 +118,7 @@ Partial Public Class avwMaterialsUserControl
         End Set
     End Property
 
-    Public ReadOnly Property SelectedRow() As DataRow
+    Public ReadOnly Property SelectedRow() As DataRow Implements IFilteredView.SelectedRow
         Get
             Return m_RowSelected
         End Get
@@ -223,7 +223,7 @@ Partial Public Class avwMaterialsUserControl
 
 #Region "Data Retrieving"
 
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements IFilteredView.FillData
         'FILL THE PARAMETERS AND DataView
         Try
             ' An empty Text is passed through as an empty filter. LoadDefault sets "" unless the

@@ -69,7 +69,7 @@ Public Class avwMeasureUnitsUserControl
 
 
     Private m_WorkWithMode As WorkWithMode
-    Public WriteOnly Property WorkWithMode() As WorkWithMode
+    Public WriteOnly Property WorkWithMode() As WorkWithMode Implements IFilteredView.WorkWithMode
         Set(ByVal Value As WorkWithMode)
             m_WorkWithMode = Value
             SetSmartPartInfoInformation()
@@ -80,19 +80,19 @@ Public Class avwMeasureUnitsUserControl
     ''' An empty string is the default when no fill method is assigned.
     ''' </summary>
     Private m_FillByMethod As String = ""
-    Public WriteOnly Property FillMethod() As String
+    Public WriteOnly Property FillMethod() As String Implements IFilteredView.FillMethod
         Set(ByVal Value As String)
             m_FillByMethod = Value
         End Set
     End Property
     Private m_FillByRow As DataRow
-    Public WriteOnly Property FillByRow() As DataRow
+    Public WriteOnly Property FillByRow() As DataRow Implements IFilteredView.FillByRow
         Set(ByVal Value As DataRow)
             m_FillByRow = Value
             SetSmartPartInfoInformation()
         End Set
     End Property
-    Public ReadOnly Property SelectedRow() As DataRow
+    Public ReadOnly Property SelectedRow() As DataRow Implements IFilteredView.SelectedRow
         Get
             Return m_RowSelected
         End Get
@@ -177,7 +177,7 @@ Public Class avwMeasureUnitsUserControl
         SelectHandler(sender, e)
     End Sub
 
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements IFilteredView.FillData
         ' FillData catches only Deklarit.Exception and shows it as a message. Any other exception
         ' propagates to the caller.
         Try

@@ -222,7 +222,7 @@ Namespace SmartParts
         ''' <summary>
         ''' If there's no parameters, the datagrid is filled with all data, else data is filtered with parameters
         ''' </summary>
-        Public Overridable Sub FillData()
+        Public Overridable Sub FillData() Implements IFilteredView.FillData
             Try
                 ' Parameters always come from the editor text, visible or not.
                 userControlDataGridavwOrderGetID.ParameterstrNumber = textstrNumber.Text

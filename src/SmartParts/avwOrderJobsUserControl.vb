@@ -176,7 +176,7 @@ Public Class avwOrderJobsUserControl
     End Sub
 
 
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements IFilteredView.FillData
         Try
             ' Value is parsed back with CurrentCulture to match the culture ToString uses. Only
             ' Deklarit.Exception is shown as a message; any other exception reaches the caller.

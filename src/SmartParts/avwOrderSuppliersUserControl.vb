@@ -227,7 +227,7 @@ Public Class avwOrderSuppliersUserControl
 
     Private parameterSeted As Boolean
 
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements IFilteredView.FillData
         Try
             ' Only Deklarit.Exception is caught below. A parse error here goes to the caller.
             userControlDataGridavwOrderSuppliers.ParameterlngOrderID = Long.Parse(Me.textlngOrderID.Value.ToString(), CultureInfo.CurrentCulture)

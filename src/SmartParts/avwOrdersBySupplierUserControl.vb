@@ -103,7 +103,7 @@ Namespace SmartParts
     Private m_WorkWithMode As WorkWithMode
     Private m_RowSelected As DataRow
 
-    WriteOnly Property WorkWithMode() As WorkWithMode
+    WriteOnly Property WorkWithMode() As WorkWithMode Implements IFilteredView.WorkWithMode
         Set(ByVal Value As WorkWithMode)
             m_WorkWithMode = Value
             SetSmartPartInfoInformation()
@@ -118,14 +118,14 @@ Namespace SmartParts
     End Property
 
     Private m_FillByRow As DataRow
-    WriteOnly Property FillByRow() As DataRow
+    WriteOnly Property FillByRow() As DataRow Implements IFilteredView.FillByRow
         Set(ByVal Value As DataRow)
             m_FillByRow = Value
             SetSmartPartInfoInformation()
         End Set
     End Property
 
-    ReadOnly Property SelectedRow() As DataRow
+    ReadOnly Property SelectedRow() As DataRow Implements IFilteredView.SelectedRow
         Get
             Return m_RowSelected
         End Get
@@ -259,7 +259,7 @@ Namespace SmartParts
     ''' Deklarit.Exception is caught and shown; any other error, including a parse failure, goes to
     ''' the caller.
     ''' </summary>
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements IFilteredView.FillData
 
         Try
             'Hacer el Fill cuando un padre lo requiera.

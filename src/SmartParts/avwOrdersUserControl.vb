@@ -233,7 +233,7 @@ Partial Public Class avwOrdersUserControl
   ''' that hold values preset by LoadDefault. Only Deklarit.Exception is caught and shown; any other
   ''' exception propagates to the caller.
   ''' </summary>
-  Public Overridable Sub FillData()
+  Public Overridable Sub FillData() Implements IFilteredView.FillData
     Try
       userControlDataGridavwOrders.ParameterstrNumber = textstrNumber.Text
       userControlDataGridavwOrders.ParameterstrDescription = textstrDescription.Text

@@ -76,20 +76,20 @@ Public Class avwPartCategoriesUserControl
         m_Controller.WorkItem.Services.Add(GetType( _
           Deklarit.Practices.CompositeUI.Services.ISelectedRowsProviderService), selectRowService)
     End Sub
-    Public WriteOnly Property WorkWithMode() As Deklarit.Practices.CompositeUI.WorkWithMode
+    Public WriteOnly Property WorkWithMode() As Deklarit.Practices.CompositeUI.WorkWithMode Implements Deklarit.Practices.CompositeUI.IFilteredView.WorkWithMode
         Set(ByVal Value As Deklarit.Practices.CompositeUI.WorkWithMode)
             m_WorkWithMode = Value
             ' The title depends on the mode, so it is rebuilt on every change.
             SetSmartPartInfoInformation()
         End Set
     End Property
-    Public WriteOnly Property FillMethod() As String
+    Public WriteOnly Property FillMethod() As String Implements Deklarit.Practices.CompositeUI.IFilteredView.FillMethod
         Set(ByVal Value As String)
 
             m_FillByMethod = Value
         End Set
     End Property
-    Public WriteOnly Property FillByRow() As DataRow
+    Public WriteOnly Property FillByRow() As DataRow Implements Deklarit.Practices.CompositeUI.IFilteredView.FillByRow
         Set(ByVal Value As DataRow)
 
             m_FillByRow = Value
@@ -97,7 +97,7 @@ Public Class avwPartCategoriesUserControl
             SetSmartPartInfoInformation()
         End Set
     End Property
-    Public ReadOnly Property SelectedRow() As DataRow
+    Public ReadOnly Property SelectedRow() As DataRow Implements Deklarit.Practices.CompositeUI.IFilteredView.SelectedRow
         Get
             Return m_RowSelected
         End Get
@@ -194,7 +194,7 @@ Public Class avwPartCategoriesUserControl
         SelectHandler(sender, e)
 
     End Sub
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements Deklarit.Practices.CompositeUI.IFilteredView.FillData
         Try
 
             ' The filter text goes to the grid before Fill, so every fill uses what the box holds

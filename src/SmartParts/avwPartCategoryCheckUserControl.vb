@@ -188,7 +188,7 @@ Namespace SmartParts
             SelectHandler(sender, e)
 
         End Sub
-        Public Overridable Sub FillData()
+        Public Overridable Sub FillData() Implements IFilteredView.FillData
             Try
                 Me.userControlDataGridavwPartCategoryCheck.ParameterstrDescription = Me.textstrDescription.Text
 

@@ -181,7 +181,7 @@ Partial Public Class avwPartCheckNumberUserControl
         SelectHandler(sender, e)
     End Sub
 
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements IFilteredView.FillData
         Try
             Me.userControlDataGridavwPartCheckNumber.ParameterstrNumber = Me.textstrNumber.Text
             Me.userControlDataGridavwPartCheckNumber.Fill()

@@ -176,7 +176,7 @@ Namespace SmartParts
             Me.SelectHandler(sender, e)
         End Sub
 
-        Public Overridable Sub FillData()
+        Public Overridable Sub FillData() Implements Deklarit.Practices.CompositeUI.IFilteredView.FillData
             ' Only Deklarit.Exception is caught and shown to the user. Any other exception reaches
             ' the caller.
             Try

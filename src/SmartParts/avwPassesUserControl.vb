@@ -117,7 +117,7 @@ Public Class avwPassesUserControl
     ''' </summary>
     ''' <remarks>
     ''' </remarks>
-    Public ReadOnly Property SelectedRow() As DataRow
+    Public ReadOnly Property SelectedRow() As DataRow Implements IFilteredView.SelectedRow
         Get
             Return m_RowSelected
         End Get
@@ -198,7 +198,7 @@ Public Class avwPassesUserControl
         SelectHandler(sender, e)
     End Sub
 
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements IFilteredView.FillData
         Try
             ' The grid reads its filter from this parameter, so it must be assigned before Fill.
             Me.userControlDataGridavwPasses.ParameterstrDescription = textstrDescription.Text

@@ -187,7 +187,7 @@ Partial Public Class avwProceduresUserControl
 
 #Region "Form actions methods"
 
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements IFilteredView.FillData
         Try
             ' When the editor is hidden, this text is the value copied from FillByRow.
             Me.userControlDataGridavwProcedures.ParameterstrDescription = Me.textstrDescription.Text

@@ -201,7 +201,7 @@ Public Class avwProcessesUserControl
         SelectHandler(sender, e)
     End Sub
 
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements IFilteredView.FillData
         Try
             ' The text box value is always sent as the parameter, even when it is empty or hidden.
             userControlDataGridavwProcesses.ParameterstrDescription = textstrDescription.Text

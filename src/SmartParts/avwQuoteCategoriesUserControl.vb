@@ -139,7 +139,7 @@ Namespace SmartParts
         End Sub
 #Region "IFilteredview members"
 
-        Public Overridable Sub FillData()
+        Public Overridable Sub FillData() Implements IFilteredView.FillData
 
             Try
 
@@ -300,7 +300,7 @@ Namespace SmartParts
             End If
             smartPartInfo1.Description = Me.smartPartInfo1.Title
         End Sub
-        Public WriteOnly Property WorkWithMode() As Deklarit.Practices.CompositeUI.WorkWithMode
+        Public WriteOnly Property WorkWithMode() As Deklarit.Practices.CompositeUI.WorkWithMode Implements IFilteredView.WorkWithMode
             Set(ByVal Value As Deklarit.Practices.CompositeUI.WorkWithMode)
                 m_WorkWithMode = Value
                 SetSmartPartInfoInformation()
@@ -309,7 +309,7 @@ Namespace SmartParts
             End Set
         End Property
         Private m_FillByMethod As String = ""
-        Public WriteOnly Property FillMethod() As String
+        Public WriteOnly Property FillMethod() As String Implements IFilteredView.FillMethod
             Set(ByVal Value As String)
                 m_FillByMethod = Value
 
@@ -321,14 +321,14 @@ Namespace SmartParts
         ''' <summary>
         ''' Set this before Load. LoadDefault reads it only once, during Load.
         ''' </summary>
-        Public WriteOnly Property FillByRow() As DataRow
+        Public WriteOnly Property FillByRow() As DataRow Implements IFilteredView.FillByRow
             Set(ByVal Value As DataRow)
                 m_FillByRow = Value
                 SetSmartPartInfoInformation()
             End Set
         End Property
 
-        Public ReadOnly Property SelectedRow() As DataRow
+        Public ReadOnly Property SelectedRow() As DataRow Implements IFilteredView.SelectedRow
             Get
                 Return m_RowSelected
             End Get

@@ -206,7 +206,7 @@ Partial Public Class avwQuoteCheckUserControl
 #End Region
 
 
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements Deklarit.Practices.CompositeUI.IFilteredView.FillData
 
         Try
             ' Only Deklarit.Exception is caught below. Any other exception, including one from

@@ -197,7 +197,7 @@ Partial Public Class avwQuoteMaterialCheckUserControl
         SelectHandler(sender, e)
     End Sub
 
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements IFilteredView.FillData
         Try
 
             Me.userControlDataGridavwQuoteMaterialCheck.ParameterlngJobSectionID = Long.Parse(Me.textlngJobSectionID.Value.ToString(), System.Globalization.CultureInfo.CurrentCulture)

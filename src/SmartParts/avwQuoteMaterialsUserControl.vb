@@ -169,7 +169,7 @@ Public Class avwQuoteMaterialsUserControl
         Me.SelectHandler(sender, e)
     End Sub
 
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements Deklarit.Practices.CompositeUI.IFilteredView.FillData
         Try
             ' Only Deklarit.Exception is caught and shown. A parse failure or any other exception
             ' goes up to the caller.

@@ -204,7 +204,7 @@ Partial Public Class avwQuoteSectionsUserControl
 
 #End Region
 
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements Deklarit.Practices.CompositeUI.IFilteredView.FillData
 
         Try
             ' The text box is copied into the grid parameter on every fill, so Refresh uses

@@ -35,7 +35,7 @@ Partial Public Class avwQuoteSummaryUserControl
   ' Member for work with mode 
   Private m_WorkWithMode As WorkWithMode
   Private m_RowSelected As DataRow
-  Public WriteOnly Property WorkWithMode() As Deklarit.Practices.CompositeUI.WorkWithMode
+  Public WriteOnly Property WorkWithMode() As Deklarit.Practices.CompositeUI.WorkWithMode Implements IFilteredView.WorkWithMode
     Set(ByVal Value As Deklarit.Practices.CompositeUI.WorkWithMode)
       m_WorkWithMode = Value
       ' The title is rebuilt on every assignment, so the value set last decides whether the title
@@ -206,7 +206,7 @@ Partial Public Class avwQuoteSummaryUserControl
     Me.SelectHandler(sender, e)
   End Sub
 
-  Public Overridable Sub FillData()
+  Public Overridable Sub FillData() Implements IFilteredView.FillData
 
     Try
       ' The editor value goes through its string form and the current culture to reach the Long

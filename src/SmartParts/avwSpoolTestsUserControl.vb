@@ -177,7 +177,7 @@ Partial Public Class avwSpoolTestsUserControl
         SelectHandler(sender, e)
     End Sub
 
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements IFilteredView.FillData
         Try
             ' Editor values go through Long.Parse with the current culture. Only
             ' Deklarit.Exception is caught below and shown to the user; other exceptions propagate

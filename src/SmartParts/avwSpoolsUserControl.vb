@@ -288,7 +288,7 @@ Namespace SmartParts
 
 #Region " FillData "
 
-        Public Overridable Sub FillData()
+        Public Overridable Sub FillData() Implements IFilteredView.FillData
             Try
                 ' The mask allows up to 12 digits and no decimal part, so the Double value fits a
                 ' Long. Only Deklarit.Exception is caught below. Any other exception, including

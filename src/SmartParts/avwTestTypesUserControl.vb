@@ -74,7 +74,7 @@ Partial Public Class avwTestTypesUserControl
 		m_Controller.WorkItem.Services.Add(GetType(ISelectedRowsProviderService), selectedRowProvider)
 	End Sub
 
-    Public WriteOnly Property WorkWithMode() As Deklarit.Practices.CompositeUI.WorkWithMode
+    Public WriteOnly Property WorkWithMode() As Deklarit.Practices.CompositeUI.WorkWithMode Implements IFilteredView.WorkWithMode
         Set(ByVal Value As Deklarit.Practices.CompositeUI.WorkWithMode)
             m_WorkWithMode = Value
             ' The title depends only on the mode, so it is recomputed whenever the mode or the
@@ -83,20 +83,20 @@ Partial Public Class avwTestTypesUserControl
         End Set
     End Property
 
-    Public WriteOnly Property FillMethod() As String
+    Public WriteOnly Property FillMethod() As String Implements IFilteredView.FillMethod
         Set(ByVal Value As String)
             m_FillByMethod = Value
         End Set
     End Property
 
-    Public WriteOnly Property FillByRow() As DataRow
+    Public WriteOnly Property FillByRow() As DataRow Implements IFilteredView.FillByRow
         Set(ByVal Value As DataRow)
             m_FillByRow = Value
             SetSmartPartInfoInformation()
         End Set
     End Property
 
-    Public ReadOnly Property SelectedRow() As DataRow
+    Public ReadOnly Property SelectedRow() As DataRow Implements IFilteredView.SelectedRow
         Get
             Return m_RowSelected
         End Get
@@ -174,7 +174,7 @@ Partial Public Class avwTestTypesUserControl
 		SelectHandler(sender, e)
 	End Sub
 
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements IFilteredView.FillData
         Try
             ' The current filter text is pushed to the grid before every fill.
             userControlDataGridavwTestTypes.ParameterstrType = Me.textstrType.Text

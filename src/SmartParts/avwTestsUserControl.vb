@@ -183,7 +183,7 @@ Public Class avwTestsUserControl
         SelectHandler(sender, e)
     End Sub
 
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements IFilteredView.FillData
         Try
             ' The editor texts are passed as the grid's parameters. Empty text is passed as it is.
             userControlDataGridavwTests.ParameterstrDescription = Me.textstrDescription.Text

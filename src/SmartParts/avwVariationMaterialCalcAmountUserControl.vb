@@ -187,7 +187,7 @@ Namespace SmartParts
 
 #Region "Fill Data using DataGrid FillMethods"
 
-  Public Overridable Sub FillData()
+  Public Overridable Sub FillData() Implements IFilteredView.FillData
     ' Only DeKlarit.Exception is caught and shown as a message. Parse and cast errors propagate to
     ' the caller.
     Try

@@ -198,7 +198,7 @@ Namespace SmartParts
             SelectHandler(sender, e)
         End Sub
 
-        Public Overridable Sub FillData()
+        Public Overridable Sub FillData() Implements IFilteredView.FillData
             Try
                 ' The editor value is parsed as a Long in the current culture, the same type as
                 ' the intJobID parameter column. Only Deklarit.Exception is caught and shown to

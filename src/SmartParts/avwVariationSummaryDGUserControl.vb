@@ -115,7 +115,7 @@ Public Partial Class avwVariationSummaryDGUserControl
 #Region " WorkWithMode property "
 
     ' WorkWithMode
-    Public WriteOnly Property WorkWithMode() As Deklarit.Practices.CompositeUI.WorkWithMode
+    Public WriteOnly Property WorkWithMode() As Deklarit.Practices.CompositeUI.WorkWithMode Implements IFilteredView.WorkWithMode
         Set(ByVal Value As Deklarit.Practices.CompositeUI.WorkWithMode)
             m_WorkWithMode = Value
             ' The title depends on the current mode, so it is recomputed whenever the mode or the
@@ -129,7 +129,7 @@ Public Partial Class avwVariationSummaryDGUserControl
 #Region " FillMethod property "
 
     ' FillMethod
-    Public WriteOnly Property [FillMethod]() As String
+    Public WriteOnly Property [FillMethod]() As String Implements IFilteredView.FillMethod
 
         Set(ByVal Value As String)
 
@@ -144,7 +144,7 @@ Public Partial Class avwVariationSummaryDGUserControl
 
     ' FillbyRow
 
-    Public WriteOnly Property FillByRow() As System.Data.DataRow
+    Public WriteOnly Property FillByRow() As System.Data.DataRow Implements IFilteredView.FillByRow
 
         Set(ByVal Value As System.Data.DataRow)
 
@@ -160,7 +160,7 @@ Public Partial Class avwVariationSummaryDGUserControl
 #Region " SelectedRow property "
 
     ' SelectedRow
-    Public ReadOnly Property SelectedRow() As System.Data.DataRow
+    Public ReadOnly Property SelectedRow() As System.Data.DataRow Implements IFilteredView.SelectedRow
         Get
             Return m_RowSelected
         End Get
@@ -301,7 +301,7 @@ Public Partial Class avwVariationSummaryDGUserControl
 #Region " FillData function "
 
     ' fills data from database
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements IFilteredView.FillData
 
         Try
 

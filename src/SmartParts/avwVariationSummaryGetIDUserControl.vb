@@ -72,7 +72,7 @@ Public Partial Class avwVariationSummaryGetIDUserControl
     End Set
   End Property
 
-  Public ReadOnly Property SelectedRow() As System.Data.DataRow
+  Public ReadOnly Property SelectedRow() As System.Data.DataRow Implements Deklarit.Practices.CompositeUI.IFilteredView.SelectedRow
     Get
       Return m_RowSelected
     End Get
@@ -228,7 +228,7 @@ Public Partial Class avwVariationSummaryGetIDUserControl
   End Sub
 
 
-  Public Overridable Sub FillData()
+  Public Overridable Sub FillData() Implements Deklarit.Practices.CompositeUI.IFilteredView.FillData
 
     Try
 

@@ -86,14 +86,14 @@ Namespace SmartParts
         ''' <summary>
         ''' Setting the mode also renames the smart part title, so set it before the view is shown.
         ''' </summary>
-        Public WriteOnly Property WorkWithMode() As Deklarit.Practices.CompositeUI.WorkWithMode
+        Public WriteOnly Property WorkWithMode() As Deklarit.Practices.CompositeUI.WorkWithMode Implements IFilteredView.WorkWithMode
             Set(ByVal Value As Deklarit.Practices.CompositeUI.WorkWithMode)
                 Me.m_WorkWithMode = Value
                 SetSmartPartInfoInformation()
             End Set
         End Property
 
-        Public WriteOnly Property FillMethod() As String
+        Public WriteOnly Property FillMethod() As String Implements IFilteredView.FillMethod
             Set(ByVal Value As String)
                 Me.m_FillByMethod = Value
             End Set
@@ -102,7 +102,7 @@ Namespace SmartParts
         ''' <summary>
         ''' A non-null row locks the matching filter fields to its values when the control loads.
         ''' </summary>
-        Public WriteOnly Property FillByRow() As System.Data.DataRow
+        Public WriteOnly Property FillByRow() As System.Data.DataRow Implements IFilteredView.FillByRow
             Set(ByVal Value As DataRow)
                 Me.m_FillByRow = Value
                 SetSmartPartInfoInformation()
@@ -110,7 +110,7 @@ Namespace SmartParts
         End Property
 
 
-        Public ReadOnly Property SelectedRow() As DataRow
+        Public ReadOnly Property SelectedRow() As DataRow Implements IFilteredView.SelectedRow
             Get
                 Return Me.m_RowSelected
             End Get
@@ -217,7 +217,7 @@ Namespace SmartParts
         Private Sub Select_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
             SelectHandler(sender, e)
         End Sub
-        Public Overridable Sub FillData()
+        Public Overridable Sub FillData() Implements IFilteredView.FillData
             Try
 
                 ' Parsing uses the current culture, the same as GetParameterRow.

@@ -210,7 +210,7 @@ Public Class avwWeldEmployeeLinkUserControl
     End Sub
 
 #Region "FillData"
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements IFilteredView.FillData
         Try
             ' The editor holds "0" unless LoadDefault replaced it, so the filter defaults to weld
             ' 0. Only a Deklarit.Exception is turned into a message; a parse failure here goes on

@@ -296,7 +296,7 @@ Namespace SmartParts
             Me.SelectHandler(sender, e)
         End Sub
 
-        Public Overridable Sub FillData()
+        Public Overridable Sub FillData() Implements IFilteredView.FillData
 
 
             Try

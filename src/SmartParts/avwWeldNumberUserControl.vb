@@ -91,27 +91,27 @@ Partial Public Class avwWeldNumberUserControl
         End Set
     End Property
 
-    Public WriteOnly Property WorkWithMode() As DeKlarit.Practices.CompositeUI.WorkWithMode
+    Public WriteOnly Property WorkWithMode() As DeKlarit.Practices.CompositeUI.WorkWithMode Implements DeKlarit.Practices.CompositeUI.IFilteredView.WorkWithMode
         Set(ByVal Value As DeKlarit.Practices.CompositeUI.WorkWithMode)
             m_WorkWithMode = Value
             SetSmartPartInfoInformation()
         End Set
     End Property
 
-    Public WriteOnly Property FillMethod() As String
+    Public WriteOnly Property FillMethod() As String Implements DeKlarit.Practices.CompositeUI.IFilteredView.FillMethod
         Set(ByVal Value As String)
             m_FillByMethod = Value
         End Set
     End Property
 
-    Public WriteOnly Property FillByRow() As DataRow
+    Public WriteOnly Property FillByRow() As DataRow Implements DeKlarit.Practices.CompositeUI.IFilteredView.FillByRow
         Set(ByVal Value As DataRow)
             m_FillByRow = Value
             SetSmartPartInfoInformation()
         End Set
     End Property
 
-    Public ReadOnly Property SelectedRow() As DataRow
+    Public ReadOnly Property SelectedRow() As DataRow Implements DeKlarit.Practices.CompositeUI.IFilteredView.SelectedRow
         Get
             Return m_RowSelected
         End Get
@@ -241,7 +241,7 @@ Partial Public Class avwWeldNumberUserControl
 
 #Region " Data Grid Event Handlers "
 
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements DeKlarit.Practices.CompositeUI.IFilteredView.FillData
         Try
             ' The editor mask allows a sign and at most 12 digits, so the value always fits in a
             ' Long. An empty editor has no such guarantee.

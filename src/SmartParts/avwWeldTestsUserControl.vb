@@ -215,7 +215,7 @@ Partial Public Class avwWeldTestsUserControl
 #End Region
 
 #Region "Private User Action Method"
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements IFilteredView.FillData
 
         ' Only Deklarit.Exception is shown as a message; any other exception goes to the caller.
         Try

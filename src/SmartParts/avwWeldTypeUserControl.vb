@@ -198,7 +198,7 @@ Public Class avwWeldTypeUserControl
         SelectHandler(sender, e)
     End Sub
 
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements Deklarit.Practices.CompositeUI.IFilteredView.FillData
         Try
             ' The editor text is passed as the strType parameter before every fill.
             Me.userControlDataGridavwWeldType.ParameterstrType = Me.textstrType.Text

@@ -204,7 +204,7 @@ Namespace SmartParts
         SelectHandler(sender, e)
     End Sub
 
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements Deklarit.Practices.CompositeUI.IFilteredView.FillData
         Try
             ' The editor holds a Double, so the value is parsed to Long in the current culture.
             ' Only Deklarit.Exception is caught here, and any other exception reaches the caller.

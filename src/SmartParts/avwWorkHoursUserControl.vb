@@ -67,7 +67,7 @@ Partial Public Class avwWorkHoursUserControl
         Dim ProviderService As New Deklarit.Practices.CompositeUI.NetAdvantage.Services.UltraGridSelectedRowsProviderService(Of ValtatiaGeneric.avwWorkHoursDataSet)(Me.userControlDataGridavwWorkHours.DataGrid)
         m_Controller.WorkItem.Services.Add(GetType(Deklarit.Practices.CompositeUI.Services.ISelectedRowsProviderService), ProviderService)
     End Sub
-    Public WriteOnly Property WorkWithMode() As WorkWithMode
+    Public WriteOnly Property WorkWithMode() As WorkWithMode Implements Deklarit.Practices.CompositeUI.IFilteredView.WorkWithMode
         Set(ByVal Value As WorkWithMode)
             m_WorkWithMode = Value
             ' The title is rebuilt whenever the mode changes, so it always matches Select or Work
@@ -88,7 +88,7 @@ Partial Public Class avwWorkHoursUserControl
         End Set
     End Property
 
-    Public ReadOnly Property SelectedRow() As DataRow
+    Public ReadOnly Property SelectedRow() As DataRow Implements Deklarit.Practices.CompositeUI.IFilteredView.SelectedRow
         Get
             Return m_RowSelected
         End Get
@@ -171,7 +171,7 @@ Partial Public Class avwWorkHoursUserControl
         SelectHandler(sender, e)
     End Sub
 
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements Deklarit.Practices.CompositeUI.IFilteredView.FillData
         Try
             ' The editor is integer-typed, so its value text parses as a Long job ID.
             userControlDataGridavwWorkHours.ParameterlngJobID = Long.Parse(Me.textlngJobID.Value.ToString, CultureInfo.CurrentCulture)

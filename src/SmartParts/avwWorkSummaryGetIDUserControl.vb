@@ -86,7 +86,7 @@ Public Sub AddSelectedRowProviderService()
         End Set
     End Property
 
-      Public WriteOnly Property FillByRow() As DataRow
+      Public WriteOnly Property FillByRow() As DataRow Implements Deklarit.Practices.CompositeUI.IFilteredView.FillByRow
          Set(ByVal Value As DataRow)
             m_FillByRow = Value
             ' The title is recomputed here as well, so it reflects the current mode when FillByRow
@@ -95,7 +95,7 @@ Public Sub AddSelectedRowProviderService()
          End Set
       End Property
 
-      Public ReadOnly Property SelectedRow() As DataRow
+      Public ReadOnly Property SelectedRow() As DataRow Implements Deklarit.Practices.CompositeUI.IFilteredView.SelectedRow
          Get
             Return m_RowSelected
          End Get
@@ -190,7 +190,7 @@ Public Sub AddSelectedRowProviderService()
     End Sub
 
 
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements Deklarit.Practices.CompositeUI.IFilteredView.FillData
       Try
         ' Only Deklarit.Exception is reported as a message. Any other exception, such as a parse
         ' failure, propagates to the caller.

@@ -231,7 +231,7 @@ Namespace SmartParts
         ''' <summary>
         ''' Fill Data
         ''' </summary>
-        Public Overridable Sub FillData()
+        Public Overridable Sub FillData() Implements IFilteredView.FillData
             Try
                 ' Long.Parse takes only integral text in the current culture. The editor starts at
                 ' "0", so a fill with no user input passes job 0. Only Deklarit.Exception is

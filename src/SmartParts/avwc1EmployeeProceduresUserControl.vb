@@ -186,7 +186,7 @@ Namespace SmartParts
             Me.SelectHandler(sender, e)
         End Sub
 
-        Public Overridable Sub FillData()
+        Public Overridable Sub FillData() Implements IFilteredView.FillData
             Try
                 ' LoadDefault sets the editor to "0", so with no FillByRow value the filter is
                 ' lngID 0. Only Deklarit.Exception is caught and shown; parse and other errors

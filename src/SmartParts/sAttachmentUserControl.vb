@@ -72,7 +72,7 @@ Namespace SmartParts
             End Set
         End Property
 
-        Public ReadOnly Property SelectedRow() As DataRow
+        Public ReadOnly Property SelectedRow() As DataRow Implements IFilteredView.SelectedRow
             Get
                 Return m_RowSelected
             End Get
@@ -144,7 +144,7 @@ Namespace SmartParts
             SelectHandler(sender, e)
         End Sub
 
-        Public Overridable Sub FillData()
+        Public Overridable Sub FillData() Implements IFilteredView.FillData
             Try
                 ' Only Deklarit.Exception is caught and shown, so a value that Integer.Parse
                 ' rejects still throws to the caller. The editor starts at "0" after LoadDefault,

@@ -223,7 +223,7 @@ Public Property Controller() As Controllers.xCompaniesController
     ''' sCompaniesWorkWithWorkItem. Only Deklarit.Exception is caught and shown to the user. Any
     ''' other exception propagates.
     ''' </summary>
-    Overridable Sub FillData()
+    Overridable Sub FillData() Implements IFilteredView.FillData
         Try
             Me.userControlDataGridsCompanies.ParameterstrCode = Me.textstrCode.Text
             Me.userControlDataGridsCompanies.ParameterstrName = Me.textstrName.Text

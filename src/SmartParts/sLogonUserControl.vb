@@ -76,7 +76,7 @@ Namespace SmartParts
             Me.m_Controller.WorkItem.Services.Add(GetType(Deklarit.Practices.CompositeUI.Services.ISelectedRowsProviderService), provider)
         End Sub
 
-        Public WriteOnly Property WorkWithMode() As Deklarit.Practices.CompositeUI.WorkWithMode
+        Public WriteOnly Property WorkWithMode() As Deklarit.Practices.CompositeUI.WorkWithMode Implements IFilteredView.WorkWithMode
             Set(ByVal Value As Deklarit.Practices.CompositeUI.WorkWithMode)
                 ' The title depends on the mode, so it is refreshed whenever the mode is set.
                 m_WorkWithMode = Value
@@ -84,20 +84,20 @@ Namespace SmartParts
             End Set
         End Property
 
-        Public WriteOnly Property FillMethod() As String
+        Public WriteOnly Property FillMethod() As String Implements IFilteredView.FillMethod
             Set(ByVal Value As String)
                 m_FillByMethod = Value
             End Set
         End Property
 
-        Public WriteOnly Property FillByRow() As System.Data.DataRow
+        Public WriteOnly Property FillByRow() As System.Data.DataRow Implements IFilteredView.FillByRow
             Set(ByVal Value As System.Data.DataRow)
                 m_FillByRow = Value
                 SetSmartPartInfoInformation()
             End Set
         End Property
 
-        Public ReadOnly Property SelectedRow() As System.Data.DataRow
+        Public ReadOnly Property SelectedRow() As System.Data.DataRow Implements IFilteredView.SelectedRow
             Get
                 Return m_RowSelected
             End Get
@@ -195,7 +195,7 @@ Namespace SmartParts
             SelectHandler(sender, e)
         End Sub
 
-        Public Overridable Sub FillData()
+        Public Overridable Sub FillData() Implements IFilteredView.FillData
             Try
                 userControlDataGridsLogon.ParameterstrName = textstrName.Text
                 userControlDataGridsLogon.ParameterstrPassword = textstrPassword.Text

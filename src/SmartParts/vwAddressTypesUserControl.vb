@@ -220,7 +220,7 @@ Public Class vwAddressTypesUserControl
     ''' item must be the matching type or the cast throws. Only Deklarit.Exception is caught and
     ''' shown; other exceptions propagate.
     ''' </summary>
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements IFilteredView.FillData
         Try
 
             userControlDataGridvwAddressTypes.ParameterstrAddressType = Me.textstrAddressType.Text

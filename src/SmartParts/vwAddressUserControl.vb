@@ -77,7 +77,7 @@ Namespace SmartParts
             m_Controller.WorkItem.Services.Add(GetType(ISelectedRowsProviderService), selectedRowsProviderService)
         End Sub
 
-        Public WriteOnly Property WorkWithMode() As WorkWithMode
+        Public WriteOnly Property WorkWithMode() As WorkWithMode Implements Deklarit.Practices.CompositeUI.IFilteredView.WorkWithMode
             Set(ByVal Value As WorkWithMode)
                 m_WorkWithMode = Value
                 'Actualiza la barra de titulo y la descripcion del Smartpart
@@ -85,13 +85,13 @@ Namespace SmartParts
             End Set
         End Property
 
-        Public WriteOnly Property FillMethod() As String
+        Public WriteOnly Property FillMethod() As String Implements Deklarit.Practices.CompositeUI.IFilteredView.FillMethod
             Set(ByVal Value As String)
                 m_FillByMethod = Value
 
             End Set
         End Property
-        Public WriteOnly Property FillByRow() As DataRow
+        Public WriteOnly Property FillByRow() As DataRow Implements Deklarit.Practices.CompositeUI.IFilteredView.FillByRow
             Set(ByVal Value As DataRow)
                 m_FillByRow = Value
                 'Actualiza la barra de titulo y la descripcion del Smartpart
@@ -181,7 +181,7 @@ Namespace SmartParts
             SelectHandler(sender, e)
         End Sub
 
-        Public Overridable Sub FillData()
+        Public Overridable Sub FillData() Implements Deklarit.Practices.CompositeUI.IFilteredView.FillData
             Try
                 userControlDataGridvwAddress.ParameterintCompanyID = Int32.Parse(textintCompanyID.Value.ToString(), System.Globalization.CultureInfo.CurrentCulture)
                 userControlDataGridvwAddress.Fill()

@@ -116,7 +116,7 @@ Partial Public Class vwAttachmentTypeUserControl
   ''' <summary>
   ''' Property to set the mode in which the WorkWith will execute (Select mode, Guery mode)
   ''' </summary>
-  Public WriteOnly Property WorkWithMode() As WorkWithMode
+  Public WriteOnly Property WorkWithMode() As WorkWithMode Implements IFilteredView.WorkWithMode
     Set(ByVal Value As WorkWithMode)
       m_WorkWithMode = Value
       ' The title depends only on the mode. It is rebuilt on every set, so the last value assigned
@@ -128,7 +128,7 @@ Partial Public Class vwAttachmentTypeUserControl
   ''' <summary>
   ''' Propery to define the method used to fill the DataGrid
   ''' </summary>
-  Public WriteOnly Property FillMethod() As String
+  Public WriteOnly Property FillMethod() As String Implements IFilteredView.FillMethod
     Set(ByVal Value As String)
       m_FillByMethod = Value
     End Set
@@ -137,7 +137,7 @@ Partial Public Class vwAttachmentTypeUserControl
     ''' <summary>
     ''' Propery to set the row used as a reference to fill the DataGrid
     ''' </summary>
-    Public WriteOnly Property FillByRow() As DataRow
+    Public WriteOnly Property FillByRow() As DataRow Implements IFilteredView.FillByRow
         Set(ByVal Value As DataRow)
             m_FillByRow = Value
             SetSmartPartInfoInformation()
@@ -147,7 +147,7 @@ Partial Public Class vwAttachmentTypeUserControl
   ''' <summary>
   ''' Propery to get the selected row
   ''' </summary>
-  Public ReadOnly Property SelectedRow() As DataRow
+  Public ReadOnly Property SelectedRow() As DataRow Implements IFilteredView.SelectedRow
     Get
       Return m_RowSelected
     End Get
@@ -233,7 +233,7 @@ Partial Public Class vwAttachmentTypeUserControl
     ''' <summary>
     ''' Fill the data on the DataGrid
     ''' </summary>
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements IFilteredView.FillData
         Try
             ' Hidden editors still hold the values that LoadDefault set, so a fixed filter is
             ' passed on every refill. The active filter is always sent as True or False, never

@@ -161,7 +161,7 @@ Partial Public Class vwAttachmentUserControl
     Private Sub Select_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         SelectHandler(sender, e)
     End Sub
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements IFilteredView.FillData
         Try
             ' The filter value is read back from the editor, so LoadDefault must run before the
             ' first fill. Only a Deklarit.Exception is turned into a message box; parse errors and

@@ -295,7 +295,7 @@ Partial Public Class vwCompaniesUserControl
 #Region "Fill Funcionality"
 
     ' Datagrid Filler
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements IFilteredView.FillData
 
         Try
 

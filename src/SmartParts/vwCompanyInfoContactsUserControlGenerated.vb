@@ -198,7 +198,7 @@ Public Partial Class vwCompanyInfoContactsUserControl
         SelectHandler(sender, e)
     End Sub
 
-    Overridable Sub FillData()
+    Overridable Sub FillData() Implements Deklarit.Practices.CompositeUI.IFilteredView.FillData
         Try
 
             'Report parameters to Fill Command 

@@ -214,7 +214,7 @@ Namespace SmartParts
             SelectHandler(sender, e)
         End Sub
 
-        Overridable Sub FillData()
+        Overridable Sub FillData() Implements Deklarit.Practices.CompositeUI.IFilteredView.FillData
             Try
                 userControlDataGridvwCompanyTypes.ParameterstrCompanyType = textstrCompanyType.Text
                 userControlDataGridvwCompanyTypes.ParameterblnShow = checkblnShow.Checked

@@ -163,7 +163,7 @@ Namespace SmartParts
         ' If the SmartPart is fill with the result of a Parent SmartPart (Master -> Detail)
         ' the Parent is set in values the Controller's Data fields which are the parameters of the
         ' DataTableProvider. In this case we need to fill the grid with a Row from the other grid/Other Filter.
-        Public WriteOnly Property FillMethod() As String
+        Public WriteOnly Property FillMethod() As String Implements Deklarit.Practices.CompositeUI.IFilteredView.FillMethod
             Set(ByVal Value As String)
                 m_FillByMethod = Value
             End Set
@@ -178,7 +178,7 @@ Namespace SmartParts
             End Set
         End Property
 
-        Public ReadOnly Property SelectedRow() As DataRow
+        Public ReadOnly Property SelectedRow() As DataRow Implements Deklarit.Practices.CompositeUI.IFilteredView.SelectedRow
             Get
                 Return m_RowSelected
             End Get

@@ -109,14 +109,14 @@ Public Class vwCountriesUserControl
     '                   Work With Mode. Also set The SmartPartInfo correctly.
     ' Remarks:          Must be set Before Smart Part Is Shown
     '*******************************************************************************
-    Public WriteOnly Property WorkWithMode() As WorkWithMode
+    Public WriteOnly Property WorkWithMode() As WorkWithMode Implements Deklarit.Practices.CompositeUI.IFilteredView.WorkWithMode
         Set(ByVal Value As WorkWithMode)
             m_WorkWithMode = Value
             ' Rebuilds the title from the new mode.
             SetSmartPartInfoInformation()
         End Set
     End Property
-    Public WriteOnly Property FillMethod() As String
+    Public WriteOnly Property FillMethod() As String Implements Deklarit.Practices.CompositeUI.IFilteredView.FillMethod
         Set(ByVal Value As String)
             m_FillByMethod = Value
         End Set
@@ -128,7 +128,7 @@ Public Class vwCountriesUserControl
     ' Remarks:          Controller Calls this Property if Present with the curren  
     '                   Row in the Patents grid of the calling element.
     '*******************************************************************************
-    Public WriteOnly Property FillByRow() As DataRow
+    Public WriteOnly Property FillByRow() As DataRow Implements Deklarit.Practices.CompositeUI.IFilteredView.FillByRow
         Set(ByVal Value As DataRow)
             m_FillByRow = Value
             ' The rebuilt title depends only on the mode, not on the row passed in.
@@ -141,7 +141,7 @@ Public Class vwCountriesUserControl
     ' Remarks: This Is the Value Returned by the Dialog ShowDialog Method When The 
     '          User Presses OK button
     '*******************************************************************************
-    Public ReadOnly Property SelectedRow() As DataRow
+    Public ReadOnly Property SelectedRow() As DataRow Implements Deklarit.Practices.CompositeUI.IFilteredView.SelectedRow
         Get
             Return m_RowSelected
         End Get
@@ -266,7 +266,7 @@ Public Class vwCountriesUserControl
     ' AddSelectedRowProviderService
     ' Other way is to directly set the DataSet or DataTable 
     ' Property as we see in the code bellow. 
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements Deklarit.Practices.CompositeUI.IFilteredView.FillData
 
         Try
             ' Grid Load

@@ -92,14 +92,14 @@ Namespace SmartParts
     ''' <summary>
     ''' Setting the mode rebuilds the title, replacing the one composed in the constructor.
     ''' </summary>
-    Public WriteOnly Property WorkWithMode() As WorkWithMode
+    Public WriteOnly Property WorkWithMode() As WorkWithMode Implements IFilteredView.WorkWithMode
         Set(ByVal Value As WorkWithMode)
             m_WorkWithMode = Value
             SetSmartPartInfoInformation()
         End Set
     End Property
 
-    Public WriteOnly Property FillMethod() As String
+    Public WriteOnly Property FillMethod() As String Implements IFilteredView.FillMethod
         Set(ByVal Value As String)
             m_FillByMethod = Value
         End Set
@@ -109,7 +109,7 @@ Namespace SmartParts
     ''' A row with a non-null strKey fixes the filter, hides the key editor and makes the grid fill
     ''' when the control loads.
     ''' </summary>
-    Public WriteOnly Property FillByRow() As DataRow
+    Public WriteOnly Property FillByRow() As DataRow Implements IFilteredView.FillByRow
         Set(ByVal Value As DataRow)
             m_FillByRow = Value
             SetSmartPartInfoInformation()
@@ -119,7 +119,7 @@ Namespace SmartParts
 
 
 
-    Public ReadOnly Property SelectedRow() As DataRow
+    Public ReadOnly Property SelectedRow() As DataRow Implements IFilteredView.SelectedRow
 
         Get
 
@@ -217,7 +217,7 @@ Namespace SmartParts
     ''' vwDefaultsWorkWithWorkItem; a mismatch makes DirectCast throw. Only Deklarit.Exception is
     ''' caught and shown to the user; any other exception propagates.
     ''' </summary>
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements IFilteredView.FillData
         Try
             userControlDataGridvwDefaults.ParameterstrKey = Me.textstrKey.Text
             Me.userControlDataGridvwDefaults.Fill()

@@ -227,7 +227,7 @@ Namespace SmartParts
             SelectHandler(sender, e)
         End Sub
 
-        Public Overridable Sub FillData()
+        Public Overridable Sub FillData() Implements Deklarit.Practices.CompositeUI.IFilteredView.FillData
             Try
 
                 userControlDataGridvwDepartment.ParameterstrCode = textstrCode.Text

@@ -225,7 +225,7 @@ Partial Public Class vwLicensesUserControl
 
 #Region "Data access"
 
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements Deklarit.Practices.CompositeUI.IFilteredView.FillData
         Try
             userControlDataGridvwLicenses.ParameterstrKey = Me.textstrKey.Text
             userControlDataGridvwLicenses.ParameterstrValue = Me.textstrValue.Text

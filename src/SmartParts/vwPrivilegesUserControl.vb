@@ -212,7 +212,7 @@ Namespace SmartParts
         ''' <summary>
         ''' Fill the dataGrid with values from DB. 
         ''' </summary>
-        Public Overridable Sub FillData()
+        Public Overridable Sub FillData() Implements IFilteredView.FillData
             Try
                 ' The filter comes from the text box, which holds either the caller's value or
                 ' what the user typed, and is empty by default.

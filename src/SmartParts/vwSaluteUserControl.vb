@@ -175,7 +175,7 @@ Namespace SmartParts
             SelectHandler(sender, e)
         End Sub
 
-        Public Overridable Sub FillData()
+        Public Overridable Sub FillData() Implements IFilteredView.FillData
             Try
                 ' The text box value is pushed as the grid parameter before every fill, so an edit
                 ' to it narrows the next Refresh or FillAll.

@@ -84,7 +84,7 @@ Public Class vwStatesUserControl
         m_Controller.WorkItem.Services.Add(GetType(ISelectedRowsProviderService), SelectedRowProviderService)
     End Sub
 
-    WriteOnly Property WorkWithMode() As WorkWithMode
+    WriteOnly Property WorkWithMode() As WorkWithMode Implements IFilteredView.WorkWithMode
         Set(ByVal Value As WorkWithMode)
             m_WorkWithMode = Value
             ' The title and description depend on the mode, so they are rebuilt on every set.
@@ -92,14 +92,14 @@ Public Class vwStatesUserControl
         End Set
     End Property
 
-    WriteOnly Property FillMethod() As String
+    WriteOnly Property FillMethod() As String Implements IFilteredView.FillMethod
         Set(ByVal Value As String)
             m_FillByMethod = Value
         End Set
     End Property
 
 
-    WriteOnly Property FillByRow() As DataRow
+    WriteOnly Property FillByRow() As DataRow Implements IFilteredView.FillByRow
         Set(ByVal Value As DataRow)
             m_FillByRow = Value
             SetSmartPartInfoInformation()
@@ -202,7 +202,7 @@ Public Class vwStatesUserControl
         SelectHandler(sender, e)
     End Sub
 
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements IFilteredView.FillData
 
         Try
 

@@ -198,7 +198,7 @@ Namespace SmartParts
         ''' Only Deklarit.Exception is caught and shown to the user; any other exception propagates
         ''' to the caller.
         ''' </summary>
-        Public Overridable Sub FillData()
+        Public Overridable Sub FillData() Implements IFilteredView.FillData
             Try
 
                 Me.userControlDataGridvwStatus.ParameterstrStatus = Me.textstrStatus.Text

@@ -100,7 +100,7 @@ Namespace SmartParts
         ''' Set this before the control loads. Load reads it to choose the double-click handler, and
         ''' FillData reads it to choose the work item type.
         ''' </summary>
-        Public WriteOnly Property WorkWithMode() As WorkWithMode
+        Public WriteOnly Property WorkWithMode() As WorkWithMode Implements IFilteredView.WorkWithMode
             Set(ByVal Value As WorkWithMode)
                 m_WorkWithMode = Value
                 'Set Smartpart Info Focus details
@@ -108,7 +108,7 @@ Namespace SmartParts
             End Set
         End Property
 
-        Public WriteOnly Property FillMethod() As String
+        Public WriteOnly Property FillMethod() As String Implements IFilteredView.FillMethod
             Set(ByVal Value As String)
                 m_FillByMethod = Value
             End Set
@@ -225,7 +225,7 @@ Namespace SmartParts
         End Sub
 
 
-        Public Overridable Sub FillData()
+        Public Overridable Sub FillData() Implements IFilteredView.FillData
 
             Try
 

@@ -172,7 +172,7 @@ Partial Public Class vwUsersUserControl
     ''' active flag always takes part in the filter. Only Deklarit.Exception is caught and shown;
     ''' other exceptions reach the caller.
     ''' </summary>
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements Deklarit.Practices.CompositeUI.IFilteredView.FillData
         Try
             userControlDataGridvwUsers.ParameterstrName = textstrName.Text
             userControlDataGridvwUsers.ParameterstrDescription = textstrDescription.Text

@@ -200,7 +200,7 @@ Namespace SmartParts
 
 #Region "  Data Retrieval and Display Tasks"
 
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements Deklarit.Practices.CompositeUI.IFilteredView.FillData
         Try
 
             ' The editor holds a Double, but the parameter is parsed as a Long in the current

@@ -193,7 +193,7 @@ Namespace SmartParts
             SelectHandler(sender, e)
         End Sub
 
-        Public Overridable Sub FillData()
+        Public Overridable Sub FillData() Implements IFilteredView.FillData
 
             Try
                 ' The filter is read from the text box on every fill, so Refresh uses whatever the

@@ -103,7 +103,7 @@ Namespace SmartParts
 
         'Registering the usercontrol and the front end value
         <Deklarit.Practices.CompositeUI.BuilderStrategies.OnBuiltUp()> _
-        Public Sub RegisterUserControls()
+        Public Sub RegisterUserControls() Implements IBusinessComponentUserControl.RegisterUserControls
             'Nothing to Register in Me.WorkItem.Items, so no code need to be generated
         End Sub
 
@@ -136,7 +136,7 @@ Namespace SmartParts
         End Sub
 
         'Changes the binding context of the BindingSource to the DataSet from the Controller
-        Public Sub ChangeBinding()
+        Public Sub ChangeBinding() Implements IBusinessComponentUserControl.ChangeBinding
             ' The binding source and the local dataset field must both point at the controller's
             ' dataset. Delete and ResumeBindingPostUpdate read the field, not the binding source.
             Me.bindingSourcexAddressTypes.DataSource = Me.m_Controller.DataSet
@@ -234,7 +234,7 @@ Namespace SmartParts
         End Sub
 
         'Resume Binding for Insert
-        Public Sub ResumeBindingPostUpdate()
+        Public Sub ResumeBindingPostUpdate() Implements IBusinessComponentUserControl.ResumeBindingPostUpdate
 
             If Me.dsxAddressTypesDataSet1.xAddressTypes.Rows(0) Is Nothing Then
             Else

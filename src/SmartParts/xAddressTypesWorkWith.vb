@@ -152,7 +152,7 @@ Namespace SmartParts
         ''' Reloads the grid, then hands its DataSet to the work item so the work item holds the
         ''' same DataSet the grid shows.
         ''' </summary>
-        Public Overridable Sub FillData()
+        Public Overridable Sub FillData() Implements IFilteredView.FillData
             Try
                 Dim currentFillMethod As String = m_FillByMethod
                 Me.userControlDataGridxAddressTypes.FillMethod = "Fill"

@@ -113,7 +113,7 @@ Namespace SmartParts
         '' Declaration of the method that registers this smart part
         '' with the services that provides the Container
         '' This is a mandatory method
-        <OnBuiltUp()> Public Sub RegisterUserControls()
+        <OnBuiltUp()> Public Sub RegisterUserControls() Implements IBusinessComponentUserControl.RegisterUserControls
             '' In this SmartPart we do not need to register any control with the services
         End Sub
 
@@ -273,7 +273,7 @@ Namespace SmartParts
             End If
         End Sub
 
-        Public Sub ResumeBindingPostUpdate()
+        Public Sub ResumeBindingPostUpdate() Implements IBusinessComponentUserControl.ResumeBindingPostUpdate
             If Me.dsxAddressesDataSet1.xAddresses.Rows(0) IsNot Nothing Then
 
                 ' After the first successful insert, the form switches to Edit. Later saves then

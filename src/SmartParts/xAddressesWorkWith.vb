@@ -144,7 +144,7 @@ Partial Public Class xAddressesWorkWith
         SelectHandler(sender, e)
     End Sub
 
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements IFilteredView.FillData
         Try
             With userControlDataGridxAddresses
                 ' The match is exact and case-sensitive. An empty or unknown method name falls

@@ -71,7 +71,7 @@ Partial Public Class xAttachmentFormUserControl
     End Property
 
     <OnBuiltUp()> _
-    Public Sub RegisterUserControls()
+    Public Sub RegisterUserControls() Implements IBusinessComponentUserControl.RegisterUserControls
         ' Everything has been built up, so access dependencies here.
     End Sub
 
@@ -202,7 +202,7 @@ Partial Public Class xAttachmentFormUserControl
 
 #End Region
 
-    Public Sub ResumeBindingPostUpdate()
+    Public Sub ResumeBindingPostUpdate() Implements IBusinessComponentUserControl.ResumeBindingPostUpdate
         If Me.dsxAttachmentDataSet1.xAttachment.Rows(0) IsNot Nothing Then
 
             ' After an insert is saved, the form switches to Update mode so the next save updates

@@ -75,7 +75,7 @@ Namespace SmartParts
     ''' End Of Creation
     ''' ///////////////////////////////////////////////////////////////////////////////////////////////
     ''' 
-    <OnBuiltUp()> Public Sub RegisterUserControls()
+    <OnBuiltUp()> Public Sub RegisterUserControls() Implements IBusinessComponentUserControl.RegisterUserControls
 
     End Sub
 
@@ -100,7 +100,7 @@ Namespace SmartParts
     ''' Keeps dsxAttachmentTypeDataSet1 the same instance as the controller's dataset. Delete walks
     ''' this field, so it must follow every dataset swap.
     ''' </summary>
-    Public Sub ChangeBinding()
+    Public Sub ChangeBinding() Implements IBusinessComponentUserControl.ChangeBinding
         bindingSourcexAttachmentType.DataSource = m_Controller.DataSet
         dsxAttachmentTypeDataSet1 = m_Controller.DataSet
     End Sub
@@ -176,7 +176,7 @@ Namespace SmartParts
     End Sub
 
 
-    Public Sub ResumeBindingPostUpdate()
+    Public Sub ResumeBindingPostUpdate() Implements IBusinessComponentUserControl.ResumeBindingPostUpdate
         ' Runs after an update. It returns to insert mode only when the base methods report an
         ' insert.
         If dsxAttachmentTypeDataSet1.xAttachmentType.Rows(0) IsNot Nothing Then

@@ -167,7 +167,7 @@ Public Class xAttachmentWorkWith
     ''' <summary>
     ''' Only Deklarit.Exception is caught and shown. Other exceptions propagate to the caller.
     ''' </summary>
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements Deklarit.Practices.CompositeUI.IFilteredView.FillData
 
         Try
 

@@ -168,7 +168,7 @@ Partial Public Class xCompanyTypesWorkWith
         SelectHandler(sender, e)
     End Sub
 
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements Deklarit.Practices.CompositeUI.IFilteredView.FillData
         Dim fMethod As String
         Try
             fMethod = Me.m_FillByMethod

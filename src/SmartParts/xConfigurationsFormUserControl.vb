@@ -77,7 +77,7 @@ Namespace SmartParts
         End Property
 
         <OnBuiltUp()> _
-        Public Sub RegisterUserControls()
+        Public Sub RegisterUserControls() Implements IBusinessComponentUserControl.RegisterUserControls
         End Sub
 
         Private Sub xConfigurationsFormUserControl_Load(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -85,7 +85,7 @@ Namespace SmartParts
             errorProvider1.ContainerControl = Me
         End Sub
 
-        Public Sub Initialize(ByVal mode As DeklaritMode, ByVal foreignKeys As DataRow, ByVal isCopy As Boolean)
+        Public Sub Initialize(ByVal mode As DeklaritMode, ByVal foreignKeys As DataRow, ByVal isCopy As Boolean) Implements IBusinessComponentUserControl.Initialize
             ' This must run first. It swaps dsxConfigurationsDataSet1 for the controller's
             ' dataset, which GenericFormClass below captures. Without it the form would work on
             ' the designer's own dataset.

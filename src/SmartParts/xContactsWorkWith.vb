@@ -146,7 +146,7 @@ Public Class xContactsWorkWith
 
 #Region "Fill Data"
 
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements Deklarit.Practices.CompositeUI.IFilteredView.FillData
         Try
             ' The case strings must match the values passed through FillMethod exactly. Any other
             ' value, including the default empty string, falls back to an unfiltered "Fill".

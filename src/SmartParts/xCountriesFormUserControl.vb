@@ -77,7 +77,7 @@ Partial Public Class xCountriesFormUserControl
         End Set
     End Property
 
-    Public Property Mode() As Deklarit.Practices.CompositeUI.DeklaritMode
+    Public Property Mode() As Deklarit.Practices.CompositeUI.DeklaritMode Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.Mode
         Get
             Return Me.m_Mode
         End Get
@@ -92,7 +92,7 @@ Partial Public Class xCountriesFormUserControl
 
     ' Este atributo es para poder registar controles que se dibujan en 'Run-Time'
     <Deklarit.Practices.CompositeUI.BuilderStrategies.OnBuiltUp()> _
-    Public Sub RegisterUserControls()
+    Public Sub RegisterUserControls() Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.RegisterUserControls
 
 
     End Sub
@@ -107,7 +107,7 @@ Partial Public Class xCountriesFormUserControl
     End Sub
 
 
-    Public Sub Initialize(ByVal mode As Deklarit.Practices.CompositeUI.DeklaritMode, ByVal foreignKeys As DataRow, ByVal isCopy As Boolean)
+    Public Sub Initialize(ByVal mode As Deklarit.Practices.CompositeUI.DeklaritMode, ByVal foreignKeys As DataRow, ByVal isCopy As Boolean) Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.Initialize
 
         ' Must run first. It points the binding source and dsxCountriesDataSet1 at the
         ' controller's DataSet, which the registration and GenericFormClass below rely on. It
@@ -238,7 +238,7 @@ Partial Public Class xCountriesFormUserControl
 
 #Region "Post Update"
 
-    Public Sub ResumeBindingPostUpdate()
+    Public Sub ResumeBindingPostUpdate() Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.ResumeBindingPostUpdate
         If Me.dsxCountriesDataSet1.xCountries.Rows(0) Is Nothing = False Then
             If m_BaseMethods.IsInsert() Then
                 ' After the first successful insert the form switches to Update, so a later Save

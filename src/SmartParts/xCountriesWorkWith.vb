@@ -140,7 +140,7 @@ Namespace SmartParts
 
 #End Region
 
-        Public ReadOnly Property SelectedRow() As DataRow
+        Public ReadOnly Property SelectedRow() As DataRow Implements IFilteredView.SelectedRow
             Get
                 Return m_RowSelected
             End Get
@@ -197,7 +197,7 @@ Namespace SmartParts
         ''' Always resets the fill method to "Fill", so a refresh after filtering reloads the full
         ''' list.
         ''' </summary>
-        Public Overridable Sub FillData()
+        Public Overridable Sub FillData() Implements IFilteredView.FillData
             Try 'PreviousfillMethod is neccessary because after action Filter the FillMethod has the value FilterData
                 Dim PreviousfillMethod As String = m_FillByMethod
                 userControlDataGridxCountries.FillMethod = "Fill"

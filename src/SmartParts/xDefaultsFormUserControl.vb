@@ -68,7 +68,7 @@ Public Class xDefaultsFormUserControl
 
 
     <OnBuiltUp()> _
-Public Sub RegisterUserControls()
+Public Sub RegisterUserControls() Implements IBusinessComponentUserControl.RegisterUserControls
 
 
     End Sub
@@ -128,7 +128,7 @@ Public Sub RegisterUserControls()
         End If
     End Sub
 
-    Public Sub ChangeBinding()
+    Public Sub ChangeBinding() Implements IBusinessComponentUserControl.ChangeBinding
         Me.bindingSourcexDefaults.DataSource = Me.m_Controller.DataSet
         dsxDefaultsDataSet1 = Me.m_Controller.DataSet
     End Sub
@@ -193,7 +193,7 @@ Public Sub RegisterUserControls()
         End If
     End Sub
 
-    Public Sub ResumeBindingPostUpdate()
+    Public Sub ResumeBindingPostUpdate() Implements IBusinessComponentUserControl.ResumeBindingPostUpdate
 
         If Me.dsxDefaultsDataSet1.xDefaults.Rows(0) IsNot Nothing Then
             'Changes Mode in case of update

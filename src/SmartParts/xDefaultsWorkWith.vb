@@ -67,7 +67,7 @@ Namespace SmartParts
         ''' Must be set before Load, because Load chooses the double-click handler from this mode. A
         ''' later change only alters the title.
         ''' </summary>
-        Public WriteOnly Property WorkWithMode() As Deklarit.Practices.CompositeUI.WorkWithMode
+        Public WriteOnly Property WorkWithMode() As Deklarit.Practices.CompositeUI.WorkWithMode Implements Deklarit.Practices.CompositeUI.IFilteredView.WorkWithMode
             Set(ByVal Value As Deklarit.Practices.CompositeUI.WorkWithMode)
                 m_WorkWithMode = Value
                 SetSmartPartInfoInformation()
@@ -90,7 +90,7 @@ Namespace SmartParts
         ''' <summary>
         ''' Nothing until SelectHandler runs. Read it after the parent dialog returns OK.
         ''' </summary>
-        Public ReadOnly Property SelectedRow() As System.Data.DataRow
+        Public ReadOnly Property SelectedRow() As System.Data.DataRow Implements Deklarit.Practices.CompositeUI.IFilteredView.SelectedRow
             Get
                 SelectedRow = m_RowSelected
             End Get
@@ -141,7 +141,7 @@ Namespace SmartParts
         ''' xDefaultsWorkWithWorkItem, or an InvalidCastException follows. Only Deklarit.Exception
         ''' is caught and shown; anything else propagates.
         ''' </summary>
-        Public Overridable Sub FillData()
+        Public Overridable Sub FillData() Implements Deklarit.Practices.CompositeUI.IFilteredView.FillData
             Try
                 Dim currentFillMethod As String = m_FillByMethod
                 userControlDataGridxDefaults.FillMethod = "Fill"

@@ -93,7 +93,7 @@ Namespace SmartParts
 
 
         <BuilderStrategies.OnBuiltUp()> _
-        Public Sub RegisterUserControls()
+        Public Sub RegisterUserControls() Implements IBusinessComponentUserControl.RegisterUserControls
 
 
         End Sub
@@ -118,7 +118,7 @@ Namespace SmartParts
 
         End Sub
 
-        Public Sub ChangeBinding()
+        Public Sub ChangeBinding() Implements IBusinessComponentUserControl.ChangeBinding
 
             Me.bindingSourcexDepartment.DataSource = m_Controller.DataSet
             ' Delete and ResumeBindingPostUpdate read this field rather than the controller, so it

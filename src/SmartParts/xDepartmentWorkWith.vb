@@ -91,19 +91,19 @@ Partial Public Class xDepartmentWorkWith
     ''' Set this before Load. Load uses it to choose the double-click handler, and FillData uses it
     ''' to choose the work item type.
     ''' </summary>
-    WriteOnly Property WorkWithMode() As WorkWithMode
+    WriteOnly Property WorkWithMode() As WorkWithMode Implements IFilteredView.WorkWithMode
         Set(ByVal Value As WorkWithMode)
             m_WorkWithMode = Value
             SetSmartPartInfoInformation()
         End Set
     End Property
-    WriteOnly Property FillMethod() As String
+    WriteOnly Property FillMethod() As String Implements IFilteredView.FillMethod
         Set(ByVal Value As String)
             m_FillByMethod = Value
         End Set
     End Property
 
-    WriteOnly Property FillByRow() As DataRow
+    WriteOnly Property FillByRow() As DataRow Implements IFilteredView.FillByRow
         Set(ByVal Value As DataRow)
             m_FillByRow = Value
             SetSmartPartInfoInformation()
@@ -114,7 +114,7 @@ Partial Public Class xDepartmentWorkWith
     ''' Nothing until the Select command runs. It can still be Nothing after a Select if the grid
     ''' had no current row.
     ''' </summary>
-    ReadOnly Property SelectedRow() As DataRow
+    ReadOnly Property SelectedRow() As DataRow Implements IFilteredView.SelectedRow
         Get
             Return m_RowSelected
         End Get
@@ -161,7 +161,7 @@ Partial Public Class xDepartmentWorkWith
     ''' work item. The cast needs xDepartmentSelectionListWorkItem in Select mode and
     ''' xDepartmentWorkWithWorkItem otherwise, or it throws.
     ''' </summary>
-    Overridable Sub FillData()
+    Overridable Sub FillData() Implements IFilteredView.FillData
         Try
             Dim FillMethod As String = m_FillByMethod
             Me.userControlDataGridxDepartment.FillMethod = "Fill"

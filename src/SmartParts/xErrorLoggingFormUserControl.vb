@@ -81,7 +81,7 @@ Namespace SmartParts
 #Region " Event Handlers  "
         ' Called by form during OnBuiltup event, to insure self registration is complete before these calls.
         <OnBuiltUp()> _
-        Public Sub RegisterUserControls()
+        Public Sub RegisterUserControls() Implements IBusinessComponentUserControl.RegisterUserControls
 
 
         End Sub
@@ -115,7 +115,7 @@ Namespace SmartParts
         End Sub
 
 
-        Public Sub ChangeBinding()
+        Public Sub ChangeBinding() Implements IBusinessComponentUserControl.ChangeBinding
 
             Me.bindingSourcexErrorLogging.DataSource = m_Controller.DataSet
             ' Keeps this field on the same dataset as the binding source, since Delete and
@@ -201,7 +201,7 @@ Namespace SmartParts
 
 #Region " Rules Engine stuff"
 
-        Public Sub ResumeBindingPostUpdate()
+        Public Sub ResumeBindingPostUpdate() Implements IBusinessComponentUserControl.ResumeBindingPostUpdate
             If Me.dsxErrorLoggingDataSet1.xErrorLogging.Rows(0) Is Nothing Then
             ElseIf Me.m_BaseMethods.IsInsert Then
                 Me.m_Mode = DeklaritMode.Insert

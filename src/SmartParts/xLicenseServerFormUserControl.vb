@@ -153,7 +153,7 @@ Partial Public Class xLicenseServerFormUserControl
     ''' </summary>
     ''' <date>03/27/2009</date>
     <OnBuiltUp()> _
-    Public Sub RegisterUserControls()
+    Public Sub RegisterUserControls() Implements IBusinessComponentUserControl.RegisterUserControls
     End Sub
 
     ''' <summary>
@@ -191,7 +191,7 @@ Partial Public Class xLicenseServerFormUserControl
     ''' Method to change the DataSource for the BindingSources
     ''' </summary>
     ''' <date>03/27/2009</date>
-    Public Sub ChangeBinding()
+    Public Sub ChangeBinding() Implements IBusinessComponentUserControl.ChangeBinding
         ' Both the binding source and dsxLicenseServerDataSet1 must point at the controller's
         ' dataset. Delete and ResumeBindingPostUpdate read the field, so updating only one would
         ' act on a stale dataset.
@@ -296,7 +296,7 @@ Partial Public Class xLicenseServerFormUserControl
     ''' the BusinessEntity updated during the Save process.
     ''' </summary>
     ''' <date>03/27/2009</date>
-    Public Sub ResumeBindingPostUpdate()
+    Public Sub ResumeBindingPostUpdate() Implements IBusinessComponentUserControl.ResumeBindingPostUpdate
         If Me.dsxLicenseServerDataSet1.xLicenseServer.Rows(0) IsNot Nothing Then
             ' After an insert the mode becomes Create. It is copied to m_BaseMethods so its form
             ' styling matches this control.

@@ -127,7 +127,7 @@ Namespace SmartParts
     ''' item, whose type must match the mode or the cast fails. Only Deklarit exceptions are shown
     ''' as a message; any other propagates.
     ''' </summary>
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements IFilteredView.FillData
         Try
             Dim fillMethodSaved As String = m_FillByMethod
 

@@ -87,7 +87,7 @@ Partial Public Class xLicensesFormUserControl
         End Set
     End Property
 
-    Public Property Mode() As DeklaritMode
+    Public Property Mode() As DeklaritMode Implements IBusinessComponentUserControl.Mode
         Get
             Return Me.m_Mode
         End Get
@@ -97,7 +97,7 @@ Partial Public Class xLicensesFormUserControl
     End Property
 
     <OnBuiltUp( )> _
-    Public Sub RegisterUserControls( )
+    Public Sub RegisterUserControls( ) Implements IBusinessComponentUserControl.RegisterUserControls
     End Sub
 
     Private Sub xLicensesFormUserControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -118,7 +118,7 @@ Partial Public Class xLicensesFormUserControl
         End If
     End Sub
 
-    Public Sub ChangeBinding()
+    Public Sub ChangeBinding() Implements IBusinessComponentUserControl.ChangeBinding
         ' The binding source and dsxLicensesDataSet1 must be swapped together, because Delete and
         ' ResumeBindingPostUpdate read the field, not the binding source.
         Me.bindingSourcexLicenses.DataSource = m_Controller.DataSet
@@ -189,7 +189,7 @@ Partial Public Class xLicensesFormUserControl
     End Sub
 
 
-    Public Sub ResumeBindingPostUpdate()
+    Public Sub ResumeBindingPostUpdate() Implements IBusinessComponentUserControl.ResumeBindingPostUpdate
         If Me.dsxLicensesDataSet1.xLicenses.Rows.Item(0) IsNot Nothing Then
             ' After a successful insert, the mode switches to Update so that the next save changes
             ' the same record instead of inserting it again.

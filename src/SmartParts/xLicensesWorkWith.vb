@@ -75,7 +75,7 @@ Namespace SmartParts
         ''' <summary>
         ''' Receive WorkWithMode property value
         ''' </summary>
-        Public WriteOnly Property WorkWithMode() As WorkWithMode
+        Public WriteOnly Property WorkWithMode() As WorkWithMode Implements IFilteredView.WorkWithMode
             Set(ByVal Value As WorkWithMode)
                 m_WorkWithMode = Value
                 ' The title depends only on m_WorkWithMode, so the mode must be set before the
@@ -87,7 +87,7 @@ Namespace SmartParts
         ''' <summary>
         ''' Receive FillMethod property value
         ''' </summary>
-        Public WriteOnly Property FillMethod() As String
+        Public WriteOnly Property FillMethod() As String Implements IFilteredView.FillMethod
             Set(ByVal Value As String)
                 m_FillByMethod = Value
             End Set
@@ -96,7 +96,7 @@ Namespace SmartParts
         ''' <summary>
         ''' Receive FillByRow DataRow value
         ''' </summary>
-        Public WriteOnly Property FillByRow() As DataRow
+        Public WriteOnly Property FillByRow() As DataRow Implements IFilteredView.FillByRow
             Set(ByVal Value As DataRow)
                 m_FillByRow = Value
                 ' This only refreshes the caption. The row itself is used as the parent row when
@@ -108,7 +108,7 @@ Namespace SmartParts
         ''' <summary>
         ''' Return selected Row in WorkWith View
         ''' </summary>
-        Public ReadOnly Property SelectedRow() As System.Data.DataRow
+        Public ReadOnly Property SelectedRow() As System.Data.DataRow Implements IFilteredView.SelectedRow
             Get
                 Return Me.m_RowSelected
             End Get
@@ -165,7 +165,7 @@ Namespace SmartParts
         ''' <remarks>
         ''' Uses: NetAdvantage.Controllers.xLicensesWorkWithController class
         ''' </remarks>
-        Public Overridable Sub FillData()
+        Public Overridable Sub FillData() Implements IFilteredView.FillData
             Try
                 Dim currentFillMethod As String = Me.m_FillByMethod
 

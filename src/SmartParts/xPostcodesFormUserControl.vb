@@ -93,7 +93,7 @@ Partial Public Class xPostcodesFormUserControl
 
 #Region "User Controls Registration"
     <OnBuiltUp()> _
-    Public Sub RegisterUserControls()
+    Public Sub RegisterUserControls() Implements IBusinessComponentUserControl.RegisterUserControls
     End Sub
 #End Region
 
@@ -174,7 +174,7 @@ Partial Public Class xPostcodesFormUserControl
     ''' Otherwise Delete and the row lookups would work on a different dataset from the one Update
     ''' saves.
     ''' </summary>
-    Public Sub ChangeBinding()
+    Public Sub ChangeBinding() Implements IBusinessComponentUserControl.ChangeBinding
         Me.bindingSourcexPostcodes.DataSource = m_Controller.DataSet
         dsxPostcodesDataSet1 = m_Controller.DataSet
     End Sub

@@ -112,7 +112,7 @@ Partial Public Class xPostcodesWorkWith
     ''' <summary>
     ''' Set only by SelectHandler; Nothing until a selection is made.
     ''' </summary>
-    Public ReadOnly Property SelectedRow() As DataRow
+    Public ReadOnly Property SelectedRow() As DataRow Implements IFilteredView.SelectedRow
         Get
             Return (m_RowSelected)
         End Get
@@ -165,7 +165,7 @@ Partial Public Class xPostcodesWorkWith
 	''' Only Deklarit exceptions are shown as a message; any other exception propagates to the
 	''' caller.
 	''' </summary>
-	Public Overridable Sub FillData()
+	Public Overridable Sub FillData() Implements IFilteredView.FillData
 		Try
 			'el FillMethod seteado por el usuario puede ser modificado por el smartpart. Asi que lo guardo en la mtodo local.
 			Dim tmpFillMethod As String = m_FillByMethod

@@ -87,7 +87,7 @@ Partial Public Class xPrivilegesWorkWith
 	''' Must be set before Load. Load reads the mode once to pick the double-click handler, so a
 	''' later change only alters the title.
 	''' </summary>
-	Public WriteOnly Property WorkWithMode() As WorkWithMode
+	Public WriteOnly Property WorkWithMode() As WorkWithMode Implements IFilteredView.WorkWithMode
 			Set(ByVal Value As WorkWithMode)
 				Me.m_WorkWithMode = Value
 				SetSmartPartInfoInformation()
@@ -95,14 +95,14 @@ Partial Public Class xPrivilegesWorkWith
 		End Property
 
 
-    Public WriteOnly Property FillMethod() As String
+    Public WriteOnly Property FillMethod() As String Implements IFilteredView.FillMethod
       Set(ByVal Value As String)
         Me.m_FillByMethod = Value
       End Set
     End Property
 
 
-    Public WriteOnly Property FillByRow() As DataRow
+    Public WriteOnly Property FillByRow() As DataRow Implements IFilteredView.FillByRow
       Set(ByVal Value As DataRow)
         Me.m_FillByRow = Value
         SetSmartPartInfoInformation()
@@ -110,7 +110,7 @@ Partial Public Class xPrivilegesWorkWith
     End Property
 
 
-    Public ReadOnly Property SelectedRow() As DataRow
+    Public ReadOnly Property SelectedRow() As DataRow Implements IFilteredView.SelectedRow
         Get
             Return m_RowSelected
         End Get
@@ -166,7 +166,7 @@ Partial Public Class xPrivilegesWorkWith
     ''' xPrivilegesWorkWithWorkItem, or the cast throws. Only Deklarit exceptions are caught and
     ''' shown; others propagate.
     ''' </summary>
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements IFilteredView.FillData
       Try
         Dim fillByMethodTemp As String = Me.m_FillByMethod
         userControlDataGridxPrivileges.FillMethod = "Fill"

@@ -143,7 +143,7 @@ Public Sub RegisterUserControls() Implements IBusinessComponentUserControl.Regis
     ''' <summary>
     ''' This functions is usefull to change the BindingSource DataSource.
     ''' </summary>
-    Public Sub ChangeBinding()
+    Public Sub ChangeBinding() Implements IBusinessComponentUserControl.ChangeBinding
         Me.bindingSourcexSalutation.DataSource = Me.m_Controller.DataSet
         Me.dsxSalutationDataSet1 = m_Controller.DataSet
     End Sub
@@ -204,7 +204,7 @@ Public Sub Close(ByVal sender As Object, ByVal e As EventArgs)
     End Sub
 
 
-    Public Sub ResumeBindingPostUpdate()
+    Public Sub ResumeBindingPostUpdate() Implements IBusinessComponentUserControl.ResumeBindingPostUpdate
         ' Once an inserted row has been saved, the form switches to update mode and restyles. A
         ' later save then updates that record instead of inserting it a second time.
         If Me.dsxSalutationDataSet1.xSalutation.Rows(0) IsNot Nothing Then

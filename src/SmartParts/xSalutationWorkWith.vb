@@ -81,27 +81,27 @@ Partial Public Class xSalutationWorkWith
     ''' Set this before the control loads. Load reads the mode once to choose the double-click
     ''' handler, so a later change only updates the title.
     ''' </summary>
-    Public WriteOnly Property WorkWithMode() As Deklarit.Practices.CompositeUI.WorkWithMode
+    Public WriteOnly Property WorkWithMode() As Deklarit.Practices.CompositeUI.WorkWithMode Implements IFilteredView.WorkWithMode
         Set(ByVal Value As Deklarit.Practices.CompositeUI.WorkWithMode)
             m_WorkWithMode = Value
             SetSmartPartInfoInformation()
         End Set
     End Property
 
-    Public WriteOnly Property FillMethod() As String
+    Public WriteOnly Property FillMethod() As String Implements IFilteredView.FillMethod
         Set(ByVal Value As String)
             m_FillByMethod = Value
         End Set
     End Property
 
-    Public WriteOnly Property FillByRow() As DataRow
+    Public WriteOnly Property FillByRow() As DataRow Implements IFilteredView.FillByRow
         Set(ByVal Value As DataRow)
             m_FillByRow = Value
             SetSmartPartInfoInformation()
         End Set
     End Property
 
-    Public ReadOnly Property SelectedRow() As DataRow
+    Public ReadOnly Property SelectedRow() As DataRow Implements IFilteredView.SelectedRow
         Get
             Return m_RowSelected
         End Get
@@ -150,7 +150,7 @@ Partial Public Class xSalutationWorkWith
     ''' Selection mode, otherwise a work-with WorkItem. A mismatch raises an InvalidCastException,
     ''' which the Catch does not handle because it takes only Deklarit.Exception.
     ''' </summary>
-    Public Overridable Sub FillData()
+    Public Overridable Sub FillData() Implements IFilteredView.FillData
         Try
             Dim fillbyMEthodTemp As String = Me.m_FillByMethod
             Me.userControlDataGridxSalutation.FillMethod = "Fill"

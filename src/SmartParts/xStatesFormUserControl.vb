@@ -81,7 +81,7 @@ Partial Public Class xStatesFormUserControl
 
 #Region "User Control Registry"
     <Deklarit.Practices.CompositeUI.BuilderStrategies.OnBuiltUp()> _
-    Public Sub RegisterUserControls()
+    Public Sub RegisterUserControls() Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.RegisterUserControls
 
     End Sub
 
@@ -149,7 +149,7 @@ Partial Public Class xStatesFormUserControl
     ''' Both references must change together. The binding source feeds the controls, while the field
     ''' is what Delete and the validators read.
     ''' </summary>
-    Public Sub ChangeBinding()
+    Public Sub ChangeBinding() Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.ChangeBinding
         bindingSourcexStates.DataSource = m_Controller.DataSet
         Me.dsxStatesDataSet1 = m_Controller.DataSet
     End Sub
@@ -227,7 +227,7 @@ Partial Public Class xStatesFormUserControl
 #End Region
 
 #Region "Resume binding post update"
-    Public Sub ResumeBindingPostUpdate()
+    Public Sub ResumeBindingPostUpdate() Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.ResumeBindingPostUpdate
         If dsxStatesDataSet1.xStates.Rows.Item(0) IsNot Nothing Then
             If m_BaseMethods.IsInsert Then
                 ' After a successful insert the form switches to Update mode, so the next save

@@ -82,7 +82,7 @@ Public Class xStatusFormUserControl
 #Region "Event Handlers"
 
     <Deklarit.Practices.CompositeUI.BuilderStrategies.OnBuiltUp()> _
-    Public Sub RegisterUserControls()
+    Public Sub RegisterUserControls() Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.RegisterUserControls
         ' Code in smart part Designer 
 
     End Sub
@@ -222,7 +222,7 @@ Public Class xStatusFormUserControl
         End If
     End Sub
 
-    Public Sub ResumeBindingPostUpdate()
+    Public Sub ResumeBindingPostUpdate() Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.ResumeBindingPostUpdate
         ' After an insert has been saved, the mode changes to edit and the form is restyled to
         ' match.
         If Not dsxStatusDataSet1.xStatus.Rows(0) Is Nothing Then

@@ -31,7 +31,7 @@ Namespace SmartParts
         Private m_FillByMethod As String = ""
         Private m_FillByRow As DataRow
 
-        Public WriteOnly Property WorkWithMode() As WorkWithMode
+        Public WriteOnly Property WorkWithMode() As WorkWithMode Implements IFilteredView.WorkWithMode
             Set(ByVal Value As WorkWithMode)
                 m_WorkWithMode = Value
                 SetSmartPartInfoInformation()
@@ -128,7 +128,7 @@ Namespace SmartParts
             SelectHandler(sender, e)
         End Sub
 
-        Public Overridable Sub FillData()
+        Public Overridable Sub FillData() Implements IFilteredView.FillData
             Try
                 Dim prevFillMethod As String = m_FillByMethod
                 userControlDataGridxStatus.FillMethod = "Fill"

@@ -94,7 +94,7 @@ Namespace SmartParts
 #End Region
 
         <OnBuiltUp()> _
-        Public Sub RegisterUserControls()
+        Public Sub RegisterUserControls() Implements IBusinessComponentUserControl.RegisterUserControls
 
         End Sub
 
@@ -108,7 +108,7 @@ Namespace SmartParts
         ''' GenericFormClass see the controller's dataset rather than the one created by the
         ''' designer.
         ''' </summary>
-        Public Sub Initialize(ByVal mode As Deklarit.Practices.CompositeUI.DeklaritMode, ByVal foreignKeys As DataRow, ByVal isCopy As Boolean)
+        Public Sub Initialize(ByVal mode As Deklarit.Practices.CompositeUI.DeklaritMode, ByVal foreignKeys As DataRow, ByVal isCopy As Boolean) Implements IBusinessComponentUserControl.Initialize
             ChangeBinding()
             m_ForeignKeys = foreignKeys
             RegisterBindingSources()
@@ -157,7 +157,7 @@ Namespace SmartParts
             End If
         End Sub
 
-        Public Sub ChangeBinding()
+        Public Sub ChangeBinding() Implements IBusinessComponentUserControl.ChangeBinding
             Me.bindingSourcexSuburbs.DataSource = Me.m_Controller.DataSet
             Me.dsxSuburbsDataSet1 = Me.m_Controller.DataSet
         End Sub
@@ -234,7 +234,7 @@ Namespace SmartParts
 
         End Sub
 
-        Public Sub ResumeBindingPostUpdate()
+        Public Sub ResumeBindingPostUpdate() Implements IBusinessComponentUserControl.ResumeBindingPostUpdate
             If Me.dsxSuburbsDataSet1.xSuburbs.Rows(0) IsNot Nothing Then
                 If m_BaseMethods.IsInsert Then
                     Me.m_Mode = DeklaritMode.Insert

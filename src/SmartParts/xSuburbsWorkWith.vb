@@ -101,7 +101,7 @@ Namespace SmartParts
         ''' Must be set before Load. Load reads it once to choose which double-click handler to
         ''' attach, and later changes do not rewire that handler.
         ''' </summary>
-        Public WriteOnly Property WorkWithMode() As WorkWithMode
+        Public WriteOnly Property WorkWithMode() As WorkWithMode Implements IFilteredView.WorkWithMode
             Set(ByVal Value As WorkWithMode)
                 m_WorkWithMode = Value
                 SetSmartPartInfoInformation()
@@ -109,7 +109,7 @@ Namespace SmartParts
         End Property
 
         Private m_FillByMethod As String = ""
-        Public WriteOnly Property FillMethod() As String
+        Public WriteOnly Property FillMethod() As String Implements IFilteredView.FillMethod
             Set(ByVal Value As String)
                 m_FillByMethod = Value
             End Set
@@ -119,7 +119,7 @@ Namespace SmartParts
         ''' <summary>
         ''' Passed unchanged to Controller.Insert, and may be left Nothing.
         ''' </summary>
-        Public WriteOnly Property FillByRow() As DataRow
+        Public WriteOnly Property FillByRow() As DataRow Implements IFilteredView.FillByRow
             Set(ByVal Value As DataRow)
                 m_FillByRow = Value
                 SetSmartPartInfoInformation()
@@ -131,7 +131,7 @@ Namespace SmartParts
         ''' moment.
         ''' </summary>
         Private m_RowSelected As DataRow
-        Public ReadOnly Property SelectedRow() As DataRow
+        Public ReadOnly Property SelectedRow() As DataRow Implements IFilteredView.SelectedRow
             Get
                 Return m_RowSelected
             End Get
@@ -193,7 +193,7 @@ Namespace SmartParts
         ''' to the work item, whose type must match the mode or DirectCast throws. Only
         ''' Deklarit.Exception is caught and shown; any other exception reaches the caller.
         ''' </summary>
-        Public Overridable Sub FillData()
+        Public Overridable Sub FillData() Implements IFilteredView.FillData
             Try
                 Dim fillByMethod As String = m_FillByMethod
 

@@ -69,7 +69,7 @@ Partial Public Class xUsersFormUserControl
     '************** Program to WorkItem Integration **************
 
     <OnBuiltUp()> _
-    Public Sub RegisterUserControls()
+    Public Sub RegisterUserControls() Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.RegisterUserControls
     End Sub
 
     Private Sub xUsersFormUserControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -87,7 +87,7 @@ Partial Public Class xUsersFormUserControl
         End If
     End Sub
 
-    Public Sub ChangeBinding()
+    Public Sub ChangeBinding() Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.ChangeBinding
         Me.bindingSourcexUsers.DataSource = Me.m_Controller.DataSet
         Me.dsxUsersDataSet1 = m_Controller.DataSet
     End Sub
@@ -145,7 +145,7 @@ Partial Public Class xUsersFormUserControl
         End If
     End Sub
 
-    Public Sub ResumeBindingPostUpdate()
+    Public Sub ResumeBindingPostUpdate() Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.ResumeBindingPostUpdate
         Dim row As DataRow
         row = Me.dsxUsersDataSet1.xUsers.Rows(0)
         If Not row Is Nothing Then
