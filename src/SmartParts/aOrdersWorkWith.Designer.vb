@@ -15,7 +15,7 @@ Partial Public Class aOrdersWorkWith
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer = Nothing
 
-    Private WithEvents userControlDataGridaOrders As NetAdvantage.aOrdersUserDataGrid
+    Private WithEvents userControlDataGridaOrders As NetAdvantage.SmartParts.aOrdersUserDataGrid
 
 
     Private ultraGridPrintDocument1 As Infragistics.Win.UltraWinGrid.UltraGridPrintDocument
@@ -27,7 +27,7 @@ Partial Public Class aOrdersWorkWith
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container
         Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(aOrdersWorkWith))
-        Me.userControlDataGridaOrders = New NetAdvantage.aOrdersUserDataGrid
+        Me.userControlDataGridaOrders = New NetAdvantage.SmartParts.aOrdersUserDataGrid
         Me.ultraGridPrintDocument1 = New Infragistics.Win.UltraWinGrid.UltraGridPrintDocument(Me.components)
         Me.ultraPrintPreviewDialog1 = New Infragistics.Win.Printing.UltraPrintPreviewDialog(Me.components)
         Me.SuspendLayout()

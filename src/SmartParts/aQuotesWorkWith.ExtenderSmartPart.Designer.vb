@@ -4,7 +4,7 @@ Namespace SmartParts
         Inherits System.Windows.Forms.UserControl
 
         Private components As System.ComponentModel.IContainer = Nothing
-        Private WithEvents userControlDataGridaQuotes As NetAdvantage.aQuotesUserDataGrid
+        Private WithEvents userControlDataGridaQuotes As NetAdvantage.SmartParts.aQuotesUserDataGrid
         Private ultraGridPrintDocument1 As Infragistics.Win.UltraWinGrid.UltraGridPrintDocument
         Private ultraPrintPreviewDialog1 As Infragistics.Win.Printing.UltraPrintPreviewDialog
 
@@ -20,7 +20,7 @@ Namespace SmartParts
         <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
             Me.components = New System.ComponentModel.Container
             Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(aQuotesWorkWith))
-            Me.userControlDataGridaQuotes = New NetAdvantage.aQuotesUserDataGrid
+            Me.userControlDataGridaQuotes = New NetAdvantage.SmartParts.aQuotesUserDataGrid
             Me.ultraGridPrintDocument1 = New Infragistics.Win.UltraWinGrid.UltraGridPrintDocument(Me.components)
             Me.ultraPrintPreviewDialog1 = New Infragistics.Win.Printing.UltraPrintPreviewDialog(Me.components)
             Me.SuspendLayout()

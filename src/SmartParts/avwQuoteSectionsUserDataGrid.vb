@@ -3,7 +3,7 @@ Option Explicit On
 
 Imports NetAdvantage.Controls
 Namespace SmartParts
-Partial Class avwQuoteSectionsUserDataGrid
+Partial Public Class avwQuoteSectionsUserDataGrid
 
     Implements Microsoft.Practices.CompositeUI.SmartParts.ISmartPartInfo
 

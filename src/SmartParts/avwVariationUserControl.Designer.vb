@@ -20,7 +20,7 @@ Partial Class avwVariationUserControl
     Private layoutManagerformaVariations As System.Windows.Forms.TableLayoutPanel
     Protected WithEvents label1lngJobID As Infragistics.Win.Misc.UltraLabel
     Protected WithEvents textlngJobID As Infragistics.Win.UltraWinEditors.UltraNumericEditor
-    Protected WithEvents userControlDataGridavwVariation As ValtatiaGeneric.avwVariationUserDataGrid
+    Protected WithEvents userControlDataGridavwVariation As SmartParts.avwVariationUserDataGrid
 
 
     'Required by the Windows Form Designer
@@ -49,7 +49,7 @@ Partial Class avwVariationUserControl
         Me.layoutManagerformaVariations.RowStyles.Add(New System.Windows.Forms.RowStyle)
         Me.label1lngJobID = New Infragistics.Win.Misc.UltraLabel
         Me.textlngJobID = New Infragistics.Win.UltraWinEditors.UltraNumericEditor
-        Me.userControlDataGridavwVariation = New ValtatiaGeneric.avwVariationUserDataGrid
+        Me.userControlDataGridavwVariation = New SmartParts.avwVariationUserDataGrid
         Me.ultraGridPrintDocument1 = New Infragistics.Win.UltraWinGrid.UltraGridPrintDocument(Me.components)
         Me.ultraPrintPreviewDialog1 = New Infragistics.Win.Printing.UltraPrintPreviewDialog(Me.components)
         CType(Me.textlngJobID, System.ComponentModel.ISupportInitialize).BeginInit()
