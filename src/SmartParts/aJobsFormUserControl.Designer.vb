@@ -315,6 +315,7 @@ Partial Public Class aJobsFormUserControl
         Me.datePickerJobDate.Anchor = System.Windows.Forms.AnchorStyles.Left
         AddHandler datePickerJobDate.MouseEnter, AddressOf Me.mouseEnter_Text
         Me.datePickerJobDate.Enabled = True
+        Me.datePickerJobDate.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.bindingSourceaJobs, "JobDate"))
         Me.layoutManagerformaJobs.Controls.Add(Me.datePickerJobDate, 1, 3)
         Me.layoutManagerformaJobs.SetColumnSpan(Me.datePickerJobDate, 1)
         Me.layoutManagerformaJobs.SetRowSpan(Me.datePickerJobDate, 1)
@@ -751,6 +752,7 @@ Partial Public Class aJobsFormUserControl
         Me.checkJobRequestHydroTest.Anchor = System.Windows.Forms.AnchorStyles.Left
         AddHandler checkJobRequestHydroTest.MouseEnter, AddressOf Me.mouseEnter_Text
         Me.checkJobRequestHydroTest.Enabled = True
+        Me.checkJobRequestHydroTest.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.bindingSourceaJobs, "JobRequestHydroTest", True, System.Windows.Forms.DataSourceUpdateMode.OnValidation, False))
         Me.layoutManagerformaJobs.Controls.Add(Me.checkJobRequestHydroTest, 1, 13)
         Me.layoutManagerformaJobs.SetColumnSpan(Me.checkJobRequestHydroTest, 1)
         Me.layoutManagerformaJobs.SetRowSpan(Me.checkJobRequestHydroTest, 1)
@@ -825,6 +827,7 @@ Partial Public Class aJobsFormUserControl
         Me.checkJobRequestSurfaceTest.Anchor = System.Windows.Forms.AnchorStyles.Left
         AddHandler checkJobRequestSurfaceTest.MouseEnter, AddressOf Me.mouseEnter_Text
         Me.checkJobRequestSurfaceTest.Enabled = True
+        Me.checkJobRequestSurfaceTest.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.bindingSourceaJobs, "JobRequestSurfaceTest", True, System.Windows.Forms.DataSourceUpdateMode.OnValidation, False))
         Me.layoutManagerformaJobs.Controls.Add(Me.checkJobRequestSurfaceTest, 1, 15)
         Me.layoutManagerformaJobs.SetColumnSpan(Me.checkJobRequestSurfaceTest, 1)
         Me.layoutManagerformaJobs.SetRowSpan(Me.checkJobRequestSurfaceTest, 1)

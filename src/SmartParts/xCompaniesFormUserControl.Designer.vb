@@ -262,6 +262,7 @@ Partial Public Class xCompaniesFormUserControl
         Me.datePickerCompanyDate.Anchor = System.Windows.Forms.AnchorStyles.Left
         AddHandler datePickerCompanyDate.MouseEnter, AddressOf Me.mouseEnter_Text
         Me.datePickerCompanyDate.Enabled = True
+        Me.datePickerCompanyDate.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.bindingSourcexCompanies, "CompanyDate"))
         Me.layoutManagerformxCompanies.Controls.Add(Me.datePickerCompanyDate, 1, 3)
         Me.layoutManagerformxCompanies.SetColumnSpan(Me.datePickerCompanyDate, 1)
         Me.layoutManagerformxCompanies.SetRowSpan(Me.datePickerCompanyDate, 1)
@@ -298,6 +299,7 @@ Partial Public Class xCompaniesFormUserControl
         Me.checkCompanyIsActive.Anchor = System.Windows.Forms.AnchorStyles.Left
         AddHandler checkCompanyIsActive.MouseEnter, AddressOf Me.mouseEnter_Text
         Me.checkCompanyIsActive.Enabled = True
+        Me.checkCompanyIsActive.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.bindingSourcexCompanies, "CompanyIsActive", True, System.Windows.Forms.DataSourceUpdateMode.OnValidation, False))
         Me.layoutManagerformxCompanies.Controls.Add(Me.checkCompanyIsActive, 1, 4)
         Me.layoutManagerformxCompanies.SetColumnSpan(Me.checkCompanyIsActive, 1)
         Me.layoutManagerformxCompanies.SetRowSpan(Me.checkCompanyIsActive, 1)
