@@ -60,12 +60,6 @@ Namespace Deklarit.Practices.CompositeUI.WorkItems
             m_UICommandDefinitionContainer = New UICommandDefinitionContainer(workItem)
         End Sub
 
-        Public ReadOnly Property Name() As String
-            Get
-                Return m_Name
-            End Get
-        End Property
-
         Public ReadOnly Property Description() As String
             Get
                 Return m_Description
@@ -78,7 +72,7 @@ Namespace Deklarit.Practices.CompositeUI.WorkItems
             End Get
         End Property
 
-        ''' <summary>The path the form's commands hang under.</summary>
+        ''' <summary>The path the form's commands hang under (the form's name).</summary>
         Public ReadOnly Property Site() As String
             Get
                 Return m_Name
@@ -134,7 +128,7 @@ Namespace Deklarit.Practices.CompositeUI.WorkItems
             ShowInTaskbar = False
             MinimizeBox = False
             KeyPreview = True
-            Dim size As Size = If(content.PreferredSize.Width > content.Width, content.PreferredSize, content.Size)
+            Dim size As Size = If(content.AutoSize, content.PreferredSize, New Size(Math.Max(content.Width, 640), Math.Max(content.Height, 420)))
             ClientSize = New Size(Math.Max(size.Width, 400), Math.Max(size.Height, 150) + m_ToolStrip.PreferredSize.Height)
             content.Dock = DockStyle.Fill
             Controls.Add(content)
@@ -291,6 +285,7 @@ Namespace Deklarit.Practices.CompositeUI.WorkItems
             list.WorkWithMode = WorkWithMode.Select
             list.FillMethod = fillMethod
             list.FillByRow = row
+            If view.IsHandleCreated Then list.FillData()
             Dim commands As New UICommandDefinitionContainer(Me)
             If allowSelect Then commands.Add(New UICommandDefinition("Select", Deklarit.Resources.Resources.Select, Site, DeklaritCommands.View, Keys.Enter))
             commands.Add(m_UICommandDefinitionContainer.ToArray())
