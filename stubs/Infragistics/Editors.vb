@@ -92,6 +92,7 @@ Namespace Infragistics.Win.UltraWinEditors
 
     Public Class TextEditorControlBase
         Inherits TextBox
+        Implements System.ComponentModel.ISupportInitialize
 
         Private ReadOnly m_ButtonsRight As EditorButtonsCollection
         Private m_Nullable As Boolean
@@ -120,6 +121,13 @@ Namespace Infragistics.Win.UltraWinEditors
 
         Protected Friend Overridable Sub OnEditorButtonClick(ByVal e As EditorButtonEventArgs)
             RaiseEvent EditorButtonClick(Me, e)
+        End Sub
+
+        ''' <summary>The designer files bracket their settings with these; nothing waits on them.</summary>
+        Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
         End Sub
     End Class
 
