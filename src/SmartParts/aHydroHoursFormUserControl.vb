@@ -116,6 +116,28 @@ Public Class aHydroHoursFormUserControl
 
 #End Region
 
+    Public Sub Initialize(ByVal mode As Deklarit.Practices.CompositeUI.DeklaritMode, ByVal foreignKeys As DataRow, ByVal isCopy As Boolean) Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.Initialize
+        ChangeBinding()
+        m_ForeignKeys = foreignKeys
+        RegisterBindingSources()
+        m_Mode = mode
+        m_BaseMethods = New GenericFormClass(m_FrameworkDescription, m_FirstLevelName, "aHydroHours", m_Mode, dsaHydroHoursDataSet1, dsaHydroHoursDataSet1.aHydroHours.Columns, Me.Controls, m_DataGrids, m_AutoNumber)
+        m_BaseMethods.FormLoadStyle()
+        If m_BaseMethods.IsUpdate() OrElse m_BaseMethods.IsDelete() OrElse m_BaseMethods.IsSelect() OrElse isCopy Then
+            m_CurrentRow = dsaHydroHoursDataSet1.aHydroHours(0)
+        End If
+        If m_BaseMethods.IsInsert() AndAlso Not isCopy Then
+            m_CurrentRow = CType(CType(bindingSourceaHydroHours.AddNew(), DataRowView).Row, aHydroHoursDataSet.aHydroHoursRow)
+            ' The columns filled from the parent's keys are hidden: the link is not edited here.
+            For Each columnName As String In DataSetUtil.CopyForeignKeyValues(m_CurrentRow, foreignKeys)
+                m_BaseMethods.SetReadOnly(columnName, True)
+                m_BaseMethods.GetLabelControl(columnName).Visible = False
+                m_BaseMethods.GetControl(columnName).Visible = False
+            Next
+        End If
+        SetFocusInFirstField()
+    End Sub
+
     Private Sub SetFocusInFirstField()
         datePickerHydroHourDate.Focus()
     End Sub

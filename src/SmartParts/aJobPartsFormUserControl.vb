@@ -118,6 +118,28 @@ Namespace SmartParts
             Me.errorProvider1.ContainerControl = Me
         End Sub
 
+        Public Sub Initialize(ByVal mode As DeklaritMode, ByVal foreignKeys As DataRow, ByVal isCopy As Boolean) Implements IBusinessComponentUserControl.Initialize
+            ChangeBinding()
+            m_ForeignKeys = foreignKeys
+            RegisterBindingSources()
+            m_Mode = mode
+            m_BaseMethods = New GenericFormClass(m_FrameworkDescription, m_FirstLevelName, "aJobParts", m_Mode, dsaJobPartsDataSet1, dsaJobPartsDataSet1.aJobParts.Columns, Me.Controls, m_DataGrids, m_AutoNumber)
+            m_BaseMethods.FormLoadStyle()
+            If m_BaseMethods.IsUpdate() OrElse m_BaseMethods.IsDelete() OrElse m_BaseMethods.IsSelect() OrElse isCopy Then
+                m_CurrentRow = dsaJobPartsDataSet1.aJobParts(0)
+            End If
+            If m_BaseMethods.IsInsert() AndAlso Not isCopy Then
+                m_CurrentRow = CType(CType(bindingSourceaJobParts.AddNew(), DataRowView).Row, ValtatiaGeneric.aJobPartsDataSet.aJobPartsRow)
+                ' The columns filled from the parent's keys are hidden: the link is not edited here.
+                For Each columnName As String In DataSetUtil.CopyForeignKeyValues(m_CurrentRow, foreignKeys)
+                    m_BaseMethods.SetReadOnly(columnName, True)
+                    m_BaseMethods.GetLabelControl(columnName).Visible = False
+                    m_BaseMethods.GetControl(columnName).Visible = False
+                Next
+            End If
+            SetFocusInFirstField()
+        End Sub
+
         Private Sub SetFocusInFirstField()
             ' SaveAndNew calls this after rebinding, so entry starts again at Part ID.
             Me.textPartID.Focus()

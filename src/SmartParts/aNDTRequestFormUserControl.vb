@@ -148,6 +148,28 @@ Partial Public Class aNDTRequestFormUserControl
         errorProvider1.ContainerControl = Me
     End Sub
 
+    Public Sub Initialize(ByVal mode As DeklaritMode, ByVal foreignKeys As DataRow, ByVal isCopy As Boolean) Implements IBusinessComponentUserControl.Initialize
+        ChangeBinding()
+        m_ForeignKeys = foreignKeys
+        RegisterBindingSources()
+        m_Mode = mode
+        m_BaseMethods = New GenericFormClass(m_FrameworkDescription, m_FirstLevelName, "aNDTRequest", m_Mode, dsaNDTRequestDataSet1, dsaNDTRequestDataSet1.aNDTRequest.Columns, Me.Controls, m_DataGrids, m_AutoNumber)
+        m_BaseMethods.FormLoadStyle()
+        If m_BaseMethods.IsUpdate() OrElse m_BaseMethods.IsDelete() OrElse m_BaseMethods.IsSelect() OrElse isCopy Then
+            m_CurrentRow = dsaNDTRequestDataSet1.aNDTRequest(0)
+        End If
+        If m_BaseMethods.IsInsert() AndAlso Not isCopy Then
+            m_CurrentRow = CType(CType(bindingSourceaNDTRequest.AddNew(), DataRowView).Row, ValtatiaGeneric.aNDTRequestDataSet.aNDTRequestRow)
+            ' The columns filled from the parent's keys are hidden: the link is not edited here.
+            For Each columnName As String In DataSetUtil.CopyForeignKeyValues(m_CurrentRow, foreignKeys)
+                m_BaseMethods.SetReadOnly(columnName, True)
+                m_BaseMethods.GetLabelControl(columnName).Visible = False
+                m_BaseMethods.GetControl(columnName).Visible = False
+            Next
+        End If
+        SetFocusInFirstField()
+    End Sub
+
     Private Sub SetFocusInFirstField()
         ' The completion checkbox sits in the first layout row.
         Me.checkNDTRequestIsComplete.Focus()

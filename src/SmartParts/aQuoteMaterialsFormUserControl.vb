@@ -93,6 +93,28 @@ Public Class aQuoteMaterialsFormUserControl
         Me.errorProvider1.ContainerControl = Me
     End Sub
 
+    Public Sub Initialize(ByVal mode As DeklaritMode, ByVal foreignKeys As DataRow, ByVal isCopy As Boolean) Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.Initialize
+        ChangeBinding()
+        Me.m_ForeignKeys = foreignKeys
+        RegisterBindingSources()
+        Me.m_Mode = mode
+        Me.m_BaseMethods = New GenericFormClass(Me.m_FrameworkDescription, Me.m_FirstLevelName, "aQuoteMaterials", Me.m_Mode, Me.dsaQuoteMaterialsDataSet1, Me.dsaQuoteMaterialsDataSet1.aQuoteMaterials.Columns, Me.Controls, Me.m_DataGrids, Me.m_AutoNumber)
+        Me.m_BaseMethods.FormLoadStyle()
+        If Me.m_BaseMethods.IsUpdate() OrElse Me.m_BaseMethods.IsDelete() OrElse Me.m_BaseMethods.IsSelect() OrElse isCopy Then
+            Me.m_CurrentRow = Me.dsaQuoteMaterialsDataSet1.aQuoteMaterials(0)
+        End If
+        If Me.m_BaseMethods.IsInsert() AndAlso Not isCopy Then
+            Me.m_CurrentRow = CType(CType(Me.bindingSourceaQuoteMaterials.AddNew(), DataRowView).Row, ValtatiaGeneric.aQuoteMaterialsDataSet.aQuoteMaterialsRow)
+            ' The columns filled from the parent's keys are hidden: the link is not edited here.
+            For Each columnName As String In Deklarit.Practices.CompositeUI.DataSetUtil.CopyForeignKeyValues(Me.m_CurrentRow, foreignKeys)
+                Me.m_BaseMethods.SetReadOnly(columnName, True)
+                Me.m_BaseMethods.GetLabelControl(columnName).Visible = False
+                Me.m_BaseMethods.GetControl(columnName).Visible = False
+            Next
+        End If
+        SetFocusInFirstField()
+    End Sub
+
     Private Sub SetFocusInFirstField()
         Me.textPartID.Focus()
     End Sub

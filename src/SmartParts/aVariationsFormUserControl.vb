@@ -83,6 +83,28 @@ Partial Public Class aVariationsFormUserControl
             errorProvider1.ContainerControl = Me
         End Sub
 
+        Public Sub Initialize(ByVal mode As Deklarit.Practices.CompositeUI.DeklaritMode, ByVal foreignKeys As DataRow, ByVal isCopy As Boolean) Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.Initialize
+            ChangeBinding()
+            m_ForeignKeys = foreignKeys
+            RegisterBindingSources()
+            m_Mode = mode
+            m_BaseMethods = New GenericFormClass(m_FrameworkDescription, m_FirstLevelName, "aVariations", m_Mode, dsaVariationsDataSet1, dsaVariationsDataSet1.aVariations.Columns, Me.Controls, m_DataGrids, m_AutoNumber)
+            m_BaseMethods.FormLoadStyle()
+            If m_BaseMethods.IsUpdate() OrElse m_BaseMethods.IsDelete() OrElse m_BaseMethods.IsSelect() OrElse isCopy Then
+                m_CurrentRow = dsaVariationsDataSet1.aVariations(0)
+            End If
+            If m_BaseMethods.IsInsert() AndAlso Not isCopy Then
+                m_CurrentRow = CType(CType(bindingSourceaVariations.AddNew(), DataRowView).Row, aVariationsRow)
+                ' The columns filled from the parent's keys are hidden: the link is not edited here.
+                For Each columnName As String In DataSetUtil.CopyForeignKeyValues(m_CurrentRow, foreignKeys)
+                    m_BaseMethods.SetReadOnly(columnName, True)
+                    m_BaseMethods.GetLabelControl(columnName).Visible = False
+                    m_BaseMethods.GetControl(columnName).Visible = False
+                Next
+            End If
+            SetFocusInFirstField()
+        End Sub
+
         Private Sub SetFocusInFirstField()
             textVariationNumber.Focus()
         End Sub

@@ -118,5 +118,224 @@ Partial Public Class aWeldsFormUserControl
 
 #End Region
 
+    Public Sub New()
+        MyBase.New()
+        Me.m_FrameworkDescription = StringResources.aWeldsDescription
+        Me.m_DataGrids = New ArrayList
+        Me.m_FirstLevelName = "aWelds"
+        Me.m_AutoNumber = True
+        InitializeComponent()
+    End Sub
+
+    ''' <summary>
+    ''' ObjectBuilder creates a new controller and injects it here when the control is built.
+    ''' </summary>
+    <Microsoft.Practices.ObjectBuilder.CreateNew(), System.ComponentModel.Browsable(False)> _
+    Public Property aWeldsController() As NetAdvantage.Controllers.aWeldsController
+        Get
+            Return m_Controller
+        End Get
+        Set(ByVal Value As NetAdvantage.Controllers.aWeldsController)
+            m_Controller = Value
+        End Set
+    End Property
+
+    Public Property Mode() As DeklaritMode Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.Mode
+        Get
+            Return m_Mode
+        End Get
+        Set(ByVal Value As DeklaritMode)
+            m_Mode = Value
+        End Set
+    End Property
+
+    <Deklarit.Practices.CompositeUI.BuilderStrategies.OnBuiltUp()> _
+    Public Sub RegisterUserControls() Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.RegisterUserControls
+    End Sub
+
+    Private Sub aWeldsFormUserControl_Load(ByVal sender As Object, ByVal e As EventArgs)
+        Me.Text = StringResources.aWeldsDescription
+        Me.errorProvider1.ContainerControl = Me
+    End Sub
+
+    Public Sub Initialize(ByVal mode As DeklaritMode, ByVal foreignKeys As DataRow, ByVal isCopy As Boolean) Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.Initialize
+        ChangeBinding()
+        Me.m_ForeignKeys = foreignKeys
+        RegisterBindingSources()
+        Me.m_Mode = mode
+        Me.m_BaseMethods = New GenericFormClass(Me.m_FrameworkDescription, Me.m_FirstLevelName, "aWelds", Me.m_Mode, Me.dsaWeldsDataSet1, Me.dsaWeldsDataSet1.aWelds.Columns, Me.Controls, Me.m_DataGrids, Me.m_AutoNumber)
+        Me.m_BaseMethods.FormLoadStyle()
+        If Me.m_BaseMethods.IsUpdate() OrElse Me.m_BaseMethods.IsDelete() OrElse Me.m_BaseMethods.IsSelect() OrElse isCopy Then
+            Me.m_CurrentRow = Me.dsaWeldsDataSet1.aWelds(0)
+        End If
+        If Me.m_BaseMethods.IsInsert() AndAlso Not isCopy Then
+            Me.m_CurrentRow = CType(CType(Me.bindingSourceaWelds.AddNew(), DataRowView).Row, ValtatiaGeneric.aWeldsDataSet.aWeldsRow)
+            ' The columns filled from the parent's keys are hidden: the link is not edited here.
+            For Each columnName As String In DataSetUtil.CopyForeignKeyValues(Me.m_CurrentRow, foreignKeys)
+                Me.m_BaseMethods.SetReadOnly(columnName, True)
+                Me.m_BaseMethods.GetLabelControl(columnName).Visible = False
+                Me.m_BaseMethods.GetControl(columnName).Visible = False
+            Next
+        End If
+        SetFocusInFirstField()
+    End Sub
+
+    Private Sub SetFocusInFirstField()
+        Me.textWeldNumber.Focus()
+    End Sub
+
+    Private Sub RegisterBindingSources()
+        If Not m_Controller.WorkItem.Items.Contains("aWelds|aWelds") Then
+            m_Controller.WorkItem.Items.Add(Me.bindingSourceaWelds, "aWelds|aWelds")
+        End If
+    End Sub
+
+    Public Sub ChangeBinding() Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.ChangeBinding
+        ' Delete and ResumeBindingPostUpdate read dsaWeldsDataSet1: it follows the binding source.
+        Me.bindingSourceaWelds.DataSource = m_Controller.DataSet
+        Me.dsaWeldsDataSet1 = m_Controller.DataSet
+    End Sub
+
+    <LocalCommandHandler("Close")> _
+    Public Sub Close(ByVal sender As Object, ByVal e As EventArgs)
+        If InValidState() Then
+            Me.ParentForm.DialogResult = DialogResult.OK
+        End If
+    End Sub
+
+    <LocalCommandHandler("Save")> _
+    Public Sub Save(ByVal sender As Object, ByVal e As EventArgs)
+        If InValidState() Then
+            m_Controller.Update(Me)
+        End If
+    End Sub
+
+    <LocalCommandHandler("SaveAndClose")> _
+    Public Sub SaveAndClose(ByVal sender As Object, ByVal e As EventArgs)
+        If InValidState() AndAlso m_Controller.Update(Me) Then
+            Me.ParentForm.DialogResult = DialogResult.OK
+        End If
+    End Sub
+
+    <LocalCommandHandler("SaveAndNew")> _
+    Public Sub SaveAndNew(ByVal sender As Object, ByVal e As EventArgs)
+        If InValidState() AndAlso m_Controller.Update(Me) Then
+            ' The next record starts in a fresh data set and keeps the parent's foreign keys.
+            m_Controller.DataSet = New ValtatiaGeneric.aWeldsDataSet()
+            DataSetUtil.AddEmptyRow(m_Controller.DataSet)
+            ChangeBinding()
+            m_CurrentRow = m_Controller.DataSet.aWelds(0)
+            DataSetUtil.CopyForeignKeyValues(m_CurrentRow, m_ForeignKeys)
+            SetFocusInFirstField()
+        End If
+    End Sub
+
+    <LocalCommandHandler("DeleteInstance")> _
+    Public Sub Delete(ByVal sender As Object, ByVal e As EventArgs)
+        If InValidState() Then
+            For Each row As DataRow In Me.dsaWeldsDataSet1.aWelds.Rows
+                row.Delete()
+            Next
+            If m_Controller.Update(Me) Then
+                Me.ParentForm.DialogResult = DialogResult.OK
+            End If
+        End If
+    End Sub
+
+    Public Sub ResumeBindingPostUpdate() Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.ResumeBindingPostUpdate
+        ' A saved insert goes on as an update of the same record.
+        If Not Me.dsaWeldsDataSet1.aWelds.Rows(0) Is Nothing AndAlso m_BaseMethods.IsInsert() Then
+            m_Mode = DeklaritMode.Update
+            m_BaseMethods.Mode = m_Mode
+            m_BaseMethods.FormLoadStyle()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Commits the pending edit; True while the work item is active and the record has no errors
+    ''' (errors don't stop a delete).
+    ''' </summary>
+    Private Function InValidState() As Boolean
+        If m_Controller.WorkItem.Status = WorkItemStatus.Active AndAlso _
+           GenericFormClass.EndEditBindingSource(Me.bindingSourceaWelds, m_Controller.WorkItem, Me) Then
+            Return m_BaseMethods.IsDelete() OrElse Not Me.errorProviderValidator1.HasErrors
+        End If
+        Return False
+    End Function
+
+    <LocalCommandHandler("NewaNDTRequest")> _
+    Public Sub NewaNDTRequestHandler(ByVal sender As Object, ByVal e As EventArgs)
+        If InValidState() Then
+            m_Controller.NewaNDTRequest(m_CurrentRow)
+        End If
+    End Sub
+
+    <LocalCommandHandler("ViewaNDTRequest")> _
+    Public Sub ViewaNDTRequestHandler(ByVal sender As Object, ByVal e As EventArgs)
+        If InValidState() Then
+            m_Controller.ViewaNDTRequest(m_CurrentRow)
+        End If
+    End Sub
+
+    <LocalCommandHandler("NewaWeldEmployeeLink")> _
+    Public Sub NewaWeldEmployeeLinkHandler(ByVal sender As Object, ByVal e As EventArgs)
+        If InValidState() Then
+            m_Controller.NewaWeldEmployeeLink(m_CurrentRow)
+        End If
+    End Sub
+
+    <LocalCommandHandler("ViewaWeldEmployeeLink")> _
+    Public Sub ViewaWeldEmployeeLinkHandler(ByVal sender As Object, ByVal e As EventArgs)
+        If InValidState() Then
+            m_Controller.ViewaWeldEmployeeLink(m_CurrentRow)
+        End If
+    End Sub
+
+    <LocalCommandHandler("NewaWeldTests")> _
+    Public Sub NewaWeldTestsHandler(ByVal sender As Object, ByVal e As EventArgs)
+        If InValidState() Then
+            m_Controller.NewaWeldTests(m_CurrentRow)
+        End If
+    End Sub
+
+    <LocalCommandHandler("ViewaWeldTests")> _
+    Public Sub ViewaWeldTestsHandler(ByVal sender As Object, ByVal e As EventArgs)
+        If InValidState() Then
+            m_Controller.ViewaWeldTests(m_CurrentRow)
+        End If
+    End Sub
+
+    Private Sub SetNullItem_Click(ByVal sender As Object, ByVal e As EventArgs)
+        m_BaseMethods.SetNullItemClickBase(sender, m_CurrentRow)
+    End Sub
+
+    Private Sub contextMenu1_Popup(ByVal sender As Object, ByVal e As EventArgs)
+        m_BaseMethods.ContextMenu1PopupBase(contextMenu1, m_CurrentRow)
+    End Sub
+
+    Private Sub mouseEnter_Text(ByVal sender As Object, ByVal e As EventArgs)
+        m_BaseMethods.MouseEnterTextBase(toolTip1, m_CurrentRow, sender)
+    End Sub
+
+    Private Sub numericEditor_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        CType(sender, Infragistics.Win.UltraWinEditors.UltraNumericEditor).SelectAll()
+    End Sub
+
+    Private Sub CallPromptaSpoolsSpoolID(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinEditors.EditorButtonEventArgs)
+        UpdateValue("SpoolID", m_Controller.SelectaSpoolsSpoolID("", Nothing))
+    End Sub
+
+    Private Sub CallPromptaWeldTypesWeldTypeID(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinEditors.EditorButtonEventArgs)
+        UpdateValue("WeldTypeID", m_Controller.SelectaWeldTypesWeldTypeID("", Nothing))
+    End Sub
+
+    ''' <summary>Writes the chosen row's key into the record (Nothing: no choice, nothing changes).</summary>
+    Private Sub UpdateValue(ByVal columnName As String, ByVal result As DataRow)
+        If Not result Is Nothing Then
+            CType(Me.bindingSourceaWelds.Current, DataRowView).Row(columnName) = result(columnName)
+            Me.bindingSourceaWelds.ResetCurrentItem()
+        End If
+    End Sub
+
 End Class
 End Namespace

@@ -85,6 +85,28 @@ Namespace SmartParts
         Me.errorProvider1.ContainerControl = Me
     End Sub
 
+    Public Sub Initialize(ByVal mode As DeklaritMode, ByVal foreignKeys As DataRow, ByVal isCopy As Boolean) Implements IBusinessComponentUserControl.Initialize
+        ChangeBinding()
+        m_ForeignKeys = foreignKeys
+        RegisterBindingSources()
+        m_Mode = mode
+        m_BaseMethods = New GenericFormClass(m_FrameworkDescription, m_FirstLevelName, "xAttachmentType", m_Mode, dsxAttachmentTypeDataSet1, dsxAttachmentTypeDataSet1.xAttachmentType.Columns, Me.Controls, m_DataGrids, m_AutoNumber)
+        m_BaseMethods.FormLoadStyle()
+        If m_BaseMethods.IsUpdate() OrElse m_BaseMethods.IsDelete() OrElse m_BaseMethods.IsSelect() OrElse isCopy Then
+            m_CurrentRow = dsxAttachmentTypeDataSet1.xAttachmentType(0)
+        End If
+        If m_BaseMethods.IsInsert() AndAlso Not isCopy Then
+            m_CurrentRow = CType(CType(bindingSourcexAttachmentType.AddNew(), DataRowView).Row, xAttachmentTypeDataSet.xAttachmentTypeRow)
+            ' The columns filled from the parent's keys are hidden: the link is not edited here.
+            For Each columnName As String In Deklarit.Practices.CompositeUI.DataSetUtil.CopyForeignKeyValues(m_CurrentRow, foreignKeys)
+                m_BaseMethods.SetReadOnly(columnName, True)
+                m_BaseMethods.GetLabelControl(columnName).Visible = False
+                m_BaseMethods.GetControl(columnName).Visible = False
+            Next
+        End If
+        SetFocusInFirstField()
+    End Sub
+
     Private Sub SetFocusInFirstField()
         Me.textAttachmentTypeDescription.Focus()
     End Sub

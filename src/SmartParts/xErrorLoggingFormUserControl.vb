@@ -95,6 +95,28 @@ Namespace SmartParts
 
         End Sub
 
+        Public Sub Initialize(ByVal mode As DeklaritMode, ByVal foreignKeys As DataRow, ByVal isCopy As Boolean) Implements IBusinessComponentUserControl.Initialize
+            ChangeBinding()
+            Me.m_ForeignKeys = foreignKeys
+            RegisterBindingSources()
+            Me.m_Mode = mode
+            Me.m_BaseMethods = New GenericFormClass(Me.m_FrameworkDescription, Me.m_FirstLevelName, "xErrorLogging", Me.m_Mode, Me.dsxErrorLoggingDataSet1, Me.dsxErrorLoggingDataSet1.xErrorLogging.Columns, Me.Controls, Me.m_DataGrids, Me.m_AutoNumber)
+            Me.m_BaseMethods.FormLoadStyle()
+            If Me.m_BaseMethods.IsUpdate() OrElse Me.m_BaseMethods.IsDelete() OrElse Me.m_BaseMethods.IsSelect() OrElse isCopy Then
+                Me.m_CurrentRow = Me.dsxErrorLoggingDataSet1.xErrorLogging(0)
+            End If
+            If Me.m_BaseMethods.IsInsert() AndAlso Not isCopy Then
+                Me.m_CurrentRow = CType(CType(Me.bindingSourcexErrorLogging.AddNew(), DataRowView).Row, ValtatiaGeneric.xErrorLoggingDataSet.xErrorLoggingRow)
+                ' The columns filled from the parent's keys are hidden: the link is not edited here.
+                For Each columnName As String In DataSetUtil.CopyForeignKeyValues(Me.m_CurrentRow, foreignKeys)
+                    Me.m_BaseMethods.SetReadOnly(columnName, True)
+                    Me.m_BaseMethods.GetLabelControl(columnName).Visible = False
+                    Me.m_BaseMethods.GetControl(columnName).Visible = False
+                Next
+            End If
+            SetFocusInFirstField()
+        End Sub
+
         Private Sub SetFocusInFirstField()
             ' Move the focus from current field to the first field of your form.
             Me.textLogDescription.Focus()

@@ -106,6 +106,28 @@ Partial Public Class xLicensesFormUserControl
         Me.errorProvider1.ContainerControl = Me
     End Sub
 
+    Public Sub Initialize(ByVal mode As DeklaritMode, ByVal foreignKeys As DataRow, ByVal isCopy As Boolean) Implements IBusinessComponentUserControl.Initialize
+        ChangeBinding()
+        Me.m_ForeignKeys = foreignKeys
+        RegisterBindingSources()
+        Me.m_Mode = mode
+        Me.m_BaseMethods = New GenericFormClass(Me.m_FrameworkDescription, Me.m_FirstLevelName, "xLicenses", Me.m_Mode, dsxLicensesDataSet1, dsxLicensesDataSet1.xLicenses.Columns, Me.Controls, Me.m_DataGrids, Me.m_AutoNumber)
+        Me.m_BaseMethods.FormLoadStyle()
+        If Me.m_BaseMethods.IsUpdate() OrElse Me.m_BaseMethods.IsDelete() OrElse Me.m_BaseMethods.IsSelect() OrElse isCopy Then
+            Me.m_CurrentRow = dsxLicensesDataSet1.xLicenses(0)
+        End If
+        If Me.m_BaseMethods.IsInsert() AndAlso Not isCopy Then
+            Me.m_CurrentRow = CType(CType(Me.bindingSourcexLicenses.AddNew(), DataRowView).Row, ValtatiaGeneric.xLicensesDataSet.xLicensesRow)
+            ' The columns filled from the parent's keys are hidden: the link is not edited here.
+            For Each columnName As String In DataSetUtil.CopyForeignKeyValues(Me.m_CurrentRow, foreignKeys)
+                Me.m_BaseMethods.SetReadOnly(columnName, True)
+                Me.m_BaseMethods.GetLabelControl(columnName).Visible = False
+                Me.m_BaseMethods.GetControl(columnName).Visible = False
+            Next
+        End If
+        SetFocusInFirstField()
+    End Sub
+
     Private Sub SetFocusInFirstField()
         Me.textLicenseKey.Focus()
 
