@@ -189,7 +189,7 @@ Namespace SmartParts
             Me.textChargeTypeRate.Anchor = System.Windows.Forms.AnchorStyles.Left
             AddHandler textChargeTypeRate.MouseEnter, AddressOf mouseEnter_Text
             Me.textChargeTypeRate.ReadOnly = False
-            Me.textChargeTypeRate.PromptChar = ControlChars.Space
+            Me.textChargeTypeRate.PromptChar = " "c
             AddHandler textChargeTypeRate.Enter, AddressOf numericEditor_Enter
             Me.textChargeTypeRate.DataBindings.Add(New System.Windows.Forms.Binding("Value", bindingSourceaChargeType, "ChargeTypeRate"))
             Me.textChargeTypeRate.NumericType = Infragistics.Win.UltraWinEditors.NumericType.Double
@@ -232,7 +232,7 @@ Namespace SmartParts
             Me.textChargeTypeHyRate.Anchor = System.Windows.Forms.AnchorStyles.Left
             AddHandler textChargeTypeHyRate.MouseEnter, AddressOf mouseEnter_Text
             Me.textChargeTypeHyRate.ReadOnly = False
-            Me.textChargeTypeHyRate.PromptChar = ControlChars.Space
+            Me.textChargeTypeHyRate.PromptChar = " "c
             AddHandler textChargeTypeHyRate.Enter, AddressOf numericEditor_Enter
             Me.textChargeTypeHyRate.DataBindings.Add(New System.Windows.Forms.Binding("Value", bindingSourceaChargeType, "ChargeTypeHyRate"))
             Me.textChargeTypeHyRate.NumericType = Infragistics.Win.UltraWinEditors.NumericType.Double
@@ -315,7 +315,7 @@ Namespace SmartParts
             Me.textChargeTypeOrder.Anchor = System.Windows.Forms.AnchorStyles.Left
             AddHandler textChargeTypeOrder.MouseEnter, AddressOf mouseEnter_Text
             Me.textChargeTypeOrder.ReadOnly = False
-            Me.textChargeTypeOrder.PromptChar = ControlChars.Space
+            Me.textChargeTypeOrder.PromptChar = " "c
             AddHandler textChargeTypeOrder.Enter, AddressOf numericEditor_Enter
             Me.textChargeTypeOrder.DataBindings.Add(New System.Windows.Forms.Binding("Value", bindingSourceaChargeType, "ChargeTypeOrder"))
             Me.textChargeTypeOrder.NumericType = Infragistics.Win.UltraWinEditors.NumericType.Integer

@@ -74,7 +74,7 @@ Partial Class aQuoteTemplatesFormUserControl
         Me.errorProvider1 = New System.Windows.Forms.ErrorProvider
         Me.errorProviderValidator1 = New Deklarit.Win.ErrorProviderValidator(Me.components)
         Me.bindingSourceaQuoteTemplates = New System.Windows.Forms.BindingSource(Me.components)
-        CType(Me.bindingSourceaQuoteTemplates, ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.bindingSourceaQuoteTemplates, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.layoutManagerformaQuoteTemplates = New System.Windows.Forms.TableLayoutPanel
         Me.layoutManagerformaQuoteTemplates.SuspendLayout()
         Me.layoutManagerformaQuoteTemplates.AutoSize = True
@@ -149,7 +149,7 @@ Partial Class aQuoteTemplatesFormUserControl
         '
         Me.bindingSourceaQuoteTemplates.DataSource = Me.dsaQuoteTemplatesDataSet1
         Me.bindingSourceaQuoteTemplates.DataMember = "aQuoteTemplates"
-        CType(Me.bindingSourceaQuoteTemplates, ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.bindingSourceaQuoteTemplates, System.ComponentModel.ISupportInitialize).BeginInit()
         '
         'label1QuoteTemplateDescription
         '
@@ -693,7 +693,7 @@ Partial Class aQuoteTemplatesFormUserControl
         AddHandler Me.Load, AddressOf Me.aQuoteTemplatesFormUserControl_Load
         Me.layoutManagerformaQuoteTemplates.ResumeLayout(False)
         Me.layoutManagerformaQuoteTemplates.PerformLayout()
-        CType(Me.bindingSourceaQuoteTemplates, ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.bindingSourceaQuoteTemplates, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.textQuoteTemplateDescription, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.textQuoteTemplateOperation, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.textQuoteTemplateRate, System.ComponentModel.ISupportInitialize).EndInit()

@@ -32,7 +32,7 @@ Partial Public Class aWeldsFormUserControl
         Me.errorProviderValidator1 = New Deklarit.Win.ErrorProviderValidator(Me.components)
         Me.bindingSourceaWelds = New BindingSource(Me.components)
 
-        CType(Me.bindingSourceaWelds, ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.bindingSourceaWelds, System.ComponentModel.ISupportInitialize).BeginInit()
 
         '
         'layoutManagerformaWelds
@@ -93,7 +93,7 @@ Partial Public Class aWeldsFormUserControl
         Me.dsaWeldsDataSet1.Locale = New System.Globalization.CultureInfo("en-AU")
         Me.bindingSourceaWelds.DataSource = Me.dsaWeldsDataSet1
         Me.bindingSourceaWelds.DataMember = "aWelds"
-        CType(Me.bindingSourceaWelds, ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.bindingSourceaWelds, System.ComponentModel.ISupportInitialize).BeginInit()
         '
         'label1WeldNumber
         '
@@ -1633,7 +1633,7 @@ Partial Public Class aWeldsFormUserControl
         AddHandler Me.Load, AddressOf Me.aWeldsFormUserControl_Load
         Me.layoutManagerformaWelds.ResumeLayout(False)
         Me.layoutManagerformaWelds.PerformLayout()
-        CType(Me.bindingSourceaWelds, ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.bindingSourceaWelds, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.textWeldNumber, System.ComponentModel.ISupportInitialize).EndInit()
 
         CType(Me.textSpoolID, System.ComponentModel.ISupportInitialize).EndInit()

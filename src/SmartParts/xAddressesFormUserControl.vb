@@ -36,14 +36,14 @@ Namespace SmartParts
 #Region "Localization"
 
         Private Sub Localize()
-            label1AddressLine1.Text = ValtatiaGeneric.StringResources.xAddressesAddressLine1Description
-            label1AddressLine2.Text = ValtatiaGeneric.StringResources.xAddressesAddressLine2Description
-            label1AddressTypeID.Text = ValtatiaGeneric.StringResources.xAddressesAddressTypeIDDescription
-            label1SuburbID.Text = ValtatiaGeneric.StringResources.xAddressesSuburbIDDescription
-            label1StateID.Text = ValtatiaGeneric.StringResources.xAddressesStateIDDescription
-            label1PostcodeID.Text = ValtatiaGeneric.StringResources.xAddressesPostcodeIDDescription
-            label1CountryID.Text = ValtatiaGeneric.StringResources.xAddressesCountryIDDescription
-            label1CompanyID.Text = ValtatiaGeneric.StringResources.xAddressesCompanyIDDescription
+            label1AddressLine1.Text = StringResources.xAddressesAddressLine1Description
+            label1AddressLine2.Text = StringResources.xAddressesAddressLine2Description
+            label1AddressTypeID.Text = StringResources.xAddressesAddressTypeIDDescription
+            label1SuburbID.Text = StringResources.xAddressesSuburbIDDescription
+            label1StateID.Text = StringResources.xAddressesStateIDDescription
+            label1PostcodeID.Text = StringResources.xAddressesPostcodeIDDescription
+            label1CountryID.Text = StringResources.xAddressesCountryIDDescription
+            label1CompanyID.Text = StringResources.xAddressesCompanyIDDescription
         End Sub
 
         Private Sub SetSize()

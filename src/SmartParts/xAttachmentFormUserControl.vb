@@ -30,9 +30,9 @@ Partial Public Class xAttachmentFormUserControl
     End Sub
 
     Private Sub Localize()
-        Me.label1ForeignID.Text = NetAdvantage.SmartParts.StringResources.xAttachmentForeignIDDescription
-        Me.label1AttachmentFileName.Text = NetAdvantage.SmartParts.StringResources.xAttachmentAttachmentFileNameDescription
-        Me.label1AttachmentTypeID.Text = NetAdvantage.SmartParts.StringResources.xAttachmentAttachmentTypeIDDescription
+        Me.label1ForeignID.Text = StringResources.xAttachmentForeignIDDescription
+        Me.label1AttachmentFileName.Text = StringResources.xAttachmentAttachmentFileNameDescription
+        Me.label1AttachmentTypeID.Text = StringResources.xAttachmentAttachmentTypeIDDescription
     End Sub
 
 #End Region
