@@ -3,7 +3,7 @@ Option Explicit On
 
 Imports System.ComponentModel
 Imports ValtatiaGeneric
-Imports StringResources = ValtatiaGeneric.Resources
+Imports StringResources = NetAdvantage.StringResources
 Imports Microsoft.Practices.CompositeUI
 Imports Microsoft.Practices.CompositeUI.SmartParts
 Imports Microsoft.Practices.ObjectBuilder

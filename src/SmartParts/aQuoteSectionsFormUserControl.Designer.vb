@@ -1,7 +1,7 @@
 Imports Deklarit.Win
 Imports Infragistics.Win.UltraWinEditors
 Imports Infragistics.Win.Misc
-Imports StringResources
+Imports NetAdvantage.StringResources
 Imports DeKlarit
 Imports System.Drawing
 

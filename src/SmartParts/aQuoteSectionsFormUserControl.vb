@@ -13,7 +13,7 @@ Imports System.Data.SqlClient
 Imports DeklaritLibrary
 Imports Infragistics.Win.UltraWinEditors
 Imports Infragistics.Win.UltraWinMaskedEdit
-Imports StringResources
+Imports NetAdvantage.StringResources
 Imports ValtatiaGeneric
 
 Namespace SmartParts

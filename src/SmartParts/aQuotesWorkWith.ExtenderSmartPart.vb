@@ -25,7 +25,7 @@ Namespace SmartParts
             'This call is required by the Windows Form Designer.
             InitializeComponent()
 
-            Me.smartPartInfo1 = New Microsoft.Practices.CompositeUI.SmartParts.SmartPartInfo(String.Format(Deklarit.Resources.Resources.WorkWithTitle, ValtatiaGeneric.StringResources.aQuotesDescription), String.Format(Deklarit.Resources.Resources.WorkWithTitle, ValtatiaGeneric.StringResources.aQuotesDescription))
+            Me.smartPartInfo1 = New Microsoft.Practices.CompositeUI.SmartParts.SmartPartInfo(String.Format(Deklarit.Resources.Resources.WorkWithTitle, StringResources.aQuotesDescription), String.Format(Deklarit.Resources.Resources.WorkWithTitle, StringResources.aQuotesDescription))
             Me.infoProvider = New Microsoft.Practices.CompositeUI.SmartParts.SmartPartInfoProvider
             Me.infoProvider.Items.Add(Me.smartPartInfo1)
             ' This handler is attached once here, so the controller's current row tracks the grid

@@ -6,7 +6,7 @@ Imports Deklarit.Practices.CompositeUI.WorkItems
 Imports Deklarit.Practices.CompositeUI
 Imports Deklarit.Practices.CompositeUI.Constants
 
-Imports StringResources
+Imports NetAdvantage.StringResources
 Imports ValtatiaGeneric
 
 Namespace WorkItems

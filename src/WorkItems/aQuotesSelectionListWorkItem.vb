@@ -5,7 +5,7 @@ Imports System.Windows.Forms
 
 
 Imports ValtatiaGeneric
-Imports StringResources
+Imports NetAdvantage.StringResources
 Imports Deklarit.Practices.CompositeUI.WorkItems
 Imports Deklarit.Practices.CompositeUI.UIElements
 

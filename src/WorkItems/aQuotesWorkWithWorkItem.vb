@@ -6,7 +6,7 @@ Imports System.Windows.Forms
 
 
 Imports ValtatiaGeneric
-Imports StringResources
+Imports NetAdvantage.StringResources
 
 
 Namespace WorkItems
