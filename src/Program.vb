@@ -6,7 +6,7 @@ Imports Microsoft.Practices.CompositeUI.WinForms
 ''' workspace "main", the adapters MainWorkItem asks for as services), then MainWorkItem, which
 ''' fills the navigation and creates MainController to answer its commands.
 ''' </summary>
-Module Program
+Public Module Program
 
     <STAThread()> _
     Sub Main()
