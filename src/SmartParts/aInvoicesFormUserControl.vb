@@ -192,11 +192,11 @@ Public Sub Delete(ByVal sender As Object, ByVal e As EventArgs)
     End Sub
 
     ''' <summary>
-    ''' True only when the work item is inactive, pending edits commit to the binding source, and
+    ''' True only when the work item is active, pending edits commit to the binding source, and
     ''' validation allows the command.
     ''' </summary>
     Private Function InValidState() As Boolean
-        If Me.m_Controller.WorkItem.Status = WorkItemStatus.Inactive Then
+        If Me.m_Controller.WorkItem.Status = WorkItemStatus.Active Then
             If GenericFormClass.EndEditBindingSource(Me.bindingSourceaInvoices, Me.m_Controller.WorkItem, Me) Then
 
                 ' Delete mode skips the validator's errors, so a record with invalid fields can

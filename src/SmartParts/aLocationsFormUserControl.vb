@@ -254,7 +254,7 @@ Partial Public Class aLocationsFormUserControl
     ''' that a record with invalid entries can still be deleted.
     ''' </summary>
     Private Function InValidState() As Boolean
-        If CType(m_Controller, Microsoft.Practices.CompositeUI.Controller).WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Inactive Then
+        If CType(m_Controller, Microsoft.Practices.CompositeUI.Controller).WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Active Then
             If GenericFormClass.EndEditBindingSource(Me.bindingSourceaLocations, _
                         CType(m_Controller, Microsoft.Practices.CompositeUI.Controller).WorkItem, _
                         Me) Then

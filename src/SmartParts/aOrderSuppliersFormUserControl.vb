@@ -190,11 +190,11 @@ Namespace SmartParts
         End If
     End Sub
     ''' <summary>
-    ''' Returns True only when the work item is Inactive and pending edits were ended; then it
+    ''' Returns True only when the work item is active and pending edits were ended; then it
     ''' passes when deleting, or when the validator reports no errors.
     ''' </summary>
     Private Function InValidState() As Boolean
-        If Me.m_Controller.WorkItem.Status = WorkItemStatus.Inactive Then
+        If Me.m_Controller.WorkItem.Status = WorkItemStatus.Active Then
             If GenericFormClass.EndEditBindingSource(bindingSourceaOrderSuppliers, m_Controller.WorkItem, Me) Then
                 ' Reads as "deleting Or no errors", so validation errors never block a delete.
                 Return (Not m_BaseMethods.IsDelete() AndAlso errorProviderValidator1.HasErrors) = False

@@ -211,12 +211,12 @@ Partial Public Class aProcessesFormUserControl
     End Sub
 
     ''' <summary>
-    ''' Returns True only when the work item is Inactive, pending edits in the binding source
+    ''' Returns True only when the work item is active, pending edits in the binding source
     ''' commit, and the validator reports no errors. When deleting, validator errors are ignored, so
     ''' a record that fails validation can still be removed.
     ''' </summary>
     Private Function InValidState() As Boolean
-        If m_Controller.WorkItem.Status = WorkItemStatus.Inactive Then
+        If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
             If GenericFormClass.EndEditBindingSource(bindingSourceaProcesses, m_Controller.WorkItem, Me) Then
                 Return Not (Not Me.m_BaseMethods.IsDelete AndAlso Me.errorProviderValidator1.HasErrors)
             Else

@@ -268,10 +268,10 @@ Namespace SmartParts
 
     Private Function InValidState() As Boolean
 
-        ' Commands act only while the work item is Inactive and pending edits can be ended. In
+        ' Commands act only while the work item is active and pending edits can be ended. In
         ' delete mode validation errors are ignored, so a record with invalid fields can still be
         ' deleted.
-        If Me.m_Controller.WorkItem.Status = WorkItemStatus.Inactive Then
+        If Me.m_Controller.WorkItem.Status = WorkItemStatus.Active Then
             If GenericFormClass.EndEditBindingSource(Me.bindingSourceaQuoteSummary, _
                     Me.m_Controller.WorkItem, Me) Then
                 Return Me.m_baseMethods.IsDelete OrElse Not Me.errorProviderValidator1.HasErrors

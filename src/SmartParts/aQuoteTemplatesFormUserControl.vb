@@ -242,9 +242,9 @@ Partial Public Class aQuoteTemplatesFormUserControl
 #End Region
 
     Private Function InValidState() As Boolean
-        ' This returns True only when the work item is Inactive and pending edits commit. A delete
+        ' This returns True only when the work item is active and pending edits commit. A delete
         ' ignores validation errors, so a record with bad values can still be removed.
-        If m_Controller.WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Inactive Then
+        If m_Controller.WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Active Then
             If GenericFormClass.EndEditBindingSource(bindingSourceaQuoteTemplates, m_Controller.WorkItem, Me) Then
 
                 Return m_BaseMethods.IsDelete OrElse Not errorProviderValidator1.HasErrors

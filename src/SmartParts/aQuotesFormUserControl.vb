@@ -231,9 +231,9 @@ Namespace SmartParts
     End Sub
 
     Private Function InValidState() As Boolean
-        ' Every command does nothing unless the work item status is Inactive and the pending edit
+        ' Every command does nothing unless the work item status is active and the pending edit
         ' can be ended on the binding source.
-        If Me.m_Controller.WorkItem.Status = WorkItemStatus.Inactive Then
+        If Me.m_Controller.WorkItem.Status = WorkItemStatus.Active Then
             If GenericFormClass.EndEditBindingSource(bindingSourceaQuotes, Me.m_Controller.WorkItem, Me) Then
                 ' True is -1 and False is 0 in VB, so comparing with 0 negates the test. A delete
                 ' passes even with field errors, and any other command passes only when the

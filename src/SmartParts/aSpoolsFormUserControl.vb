@@ -223,8 +223,8 @@ Public Class aSpoolsFormUserControl
 
     Private Function InValidState() As Boolean
         ' Every command handler goes through this check, so none of them does anything unless the
-        ' WorkItem status is Inactive.
-        If m_Controller.WorkItem.Status = WorkItemStatus.Inactive Then
+        ' WorkItem status is active.
+        If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
             ' Pending edits are committed to the row first, so the validator and the later Update
             ' see what the user typed.
             If GenericFormClass.EndEditBindingSource(Me.bindingSourceaSpools, m_Controller.WorkItem, Me) Then

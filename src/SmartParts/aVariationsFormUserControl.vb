@@ -190,12 +190,12 @@ Partial Public Class aVariationsFormUserControl
         End Sub
 
         ''' <summary>
-        ''' True only when the work item is inactive, pending edits commit through the binding
+        ''' True only when the work item is active, pending edits commit through the binding
         ''' source, and the validator shows no errors. A delete skips the validator check, so a
         ''' record with invalid fields can still be removed.
         ''' </summary>
         Private Function InValidState() As Boolean
-            If m_Controller.WorkItem.Status = WorkItemStatus.Inactive Then
+            If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
                 If GenericFormClass.EndEditBindingSource(bindingSourceaVariations, m_Controller.WorkItem, Me) Then
                     Return Not (Not m_BaseMethods.IsDelete() AndAlso errorProviderValidator1.HasErrors)
                 End If

@@ -289,13 +289,13 @@ Namespace SmartParts
         End Sub
 
         ''' <summary>
-        ''' Returns True only when the work item is Inactive, pending edits commit, and the record
+        ''' Returns True only when the work item is active, pending edits commit, and the record
         ''' either has no validation errors or is being deleted. Every other path falls through to
         ''' the Function's default value, False, so no command runs.
         ''' </summary>
         Private Function InValidState() As Boolean
 
-            If Me.m_Controller.WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Inactive Then
+            If Me.m_Controller.WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Active Then
 
                 If GenericFormClass.EndEditBindingSource(Me.bindingSourcexAddresses, Me.m_Controller.WorkItem, Me) Then
                     ' In delete mode, validation errors are ignored, so a record with invalid

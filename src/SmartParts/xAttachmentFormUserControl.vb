@@ -218,9 +218,9 @@ Partial Public Class xAttachmentFormUserControl
 
 #Region "Private Methods"
     Private Function InValidState() As Boolean
-        ' Commands act only while the WorkItem is Inactive and the pending edit has been ended.
+        ' Commands act only while the WorkItem is active and the pending edit has been ended.
         ' Otherwise they do nothing.
-        If (m_Controller.WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Inactive) Then
+        If (m_Controller.WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Active) Then
             If GenericFormClass.EndEditBindingSource(Me.bindingSourcexAttachment, m_Controller.WorkItem, Me) Then
                 ' In delete mode validation errors are ignored, so an invalid record can still be
                 ' removed.

@@ -194,12 +194,12 @@ Public Class xCompanyTypesFormUserControl
     End Sub
 
     ''' <summary>
-    ''' True only when the work item is inactive, the pending edit on the binding source could be
+    ''' True only when the work item is active, the pending edit on the binding source could be
     ''' ended, and either the form is deleting or the validator reports no errors. A delete is
     ''' therefore not blocked by field errors.
     ''' </summary>
     Private Function InValidState() As Boolean
-        If m_Controller.WorkItem.Status = WorkItemStatus.Inactive Then
+        If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
             If GenericFormClass.EndEditBindingSource(bindingSourcexCompanyTypes, m_Controller.WorkItem, Me) Then
                 If m_BaseMethods.IsDelete OrElse _
                 Not errorProviderValidator1.HasErrors Then

@@ -336,9 +336,9 @@ Partial Public Class xLicenseServerFormUserControl
     ''' </summary>
     ''' <date>03/27/2009</date>
     Private Function InValidState() As Boolean
-        ' Commands go ahead only while the WorkItem status is Inactive. Any other status refuses
+        ' Commands go ahead only while the WorkItem status is active. Any other status refuses
         ' Close, Save, SaveAndClose, SaveAndNew and Delete.
-        If m_Controller.WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Inactive Then
+        If m_Controller.WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Active Then
             ' If ending the edit on the binding source fails, the command is refused before any
             ' validator errors are checked.
             If GenericFormClass.EndEditBindingSource(Me.bindingSourcexLicenseServer, Me.m_Controller.WorkItem, Me) Then
