@@ -269,12 +269,12 @@ Public Class aPartsFormUserControl
 #Region "--- VALID STATE ---"
 
     ''' <summary>
-    ''' Commands go ahead only while the work item status is Inactive. Pending edits are then
+    ''' Commands go ahead only while the work item is active. Pending edits are then
     ''' committed through the binding source. Validator errors are ignored in delete mode, so a
     ''' record with invalid fields can still be deleted.
     ''' </summary>
     Private Function InValidState() As Boolean
-        If m_Controller.WorkItem.Status <> WorkItemStatus.Inactive Then
+        If m_Controller.WorkItem.Status <> WorkItemStatus.Active Then
             Return False
         End If
 

@@ -35,6 +35,30 @@ Namespace Deklarit.Win.Helper
             m_Controls = controls
             m_DataGrids = dataGrids
             m_AutoNumber = autoNumber
+            BindUnboundEditors()
+        End Sub
+
+        ''' <summary>
+        ''' The editors of the record's columns that the designer left without a binding (check
+        ''' boxes, dates ...), found by their Tag, are bound to the binding source of the others, so
+        ''' that every field shows and saves its column.
+        ''' </summary>
+        Private Sub BindUnboundEditors()
+            Dim bound As Control = Find(m_Controls, Function(c) c.DataBindings.Count > 0 AndAlso TypeOf c.DataBindings(0).DataSource Is BindingSource)
+            If bound Is Nothing Then Return
+            Dim source As Object = bound.DataBindings(0).DataSource
+            For Each column As DataColumn In m_Columns
+                Dim name As String = column.ColumnName
+                Dim editor As Control = Find(m_Controls, Function(c) String.Equals(TryCast(c.Tag, String), name, StringComparison.OrdinalIgnoreCase))
+                If editor Is Nothing OrElse editor.DataBindings.Count > 0 Then Continue For
+                If TypeOf editor Is CheckBox Then
+                    editor.DataBindings.Add("Checked", source, name, True, DataSourceUpdateMode.OnPropertyChanged, False)
+                ElseIf editor.GetType().GetProperties().Any(Function(p) p.Name = "Value") Then
+                    editor.DataBindings.Add("Value", source, name, True, DataSourceUpdateMode.OnPropertyChanged)
+                Else
+                    editor.DataBindings.Add("Text", source, name, True, DataSourceUpdateMode.OnPropertyChanged)
+                End If
+            Next
         End Sub
 
         Public Property Mode() As DeklaritMode

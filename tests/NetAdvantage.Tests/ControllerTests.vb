@@ -13,7 +13,6 @@ Imports Xunit
 ''' The controllers as the screens use them, against the database of App.config: test types
 ''' (aTestTypes) and the tests (aTests) of each type.
 ''' </summary>
-<Collection("ControllerTests")>
 Public Class ControllerTests
     Implements IDisposable
 
@@ -160,9 +159,4 @@ Public Class ControllerTests
         Assert.Equal(magnetic, CLng(chosen("TestTypeID")))
     End Sub
 
-End Class
-
-''' <summary>The screens' dialogs run alone: Mono's windows take one UI thread at a time.</summary>
-<CollectionDefinition("ControllerTests", DisableParallelization:=True)>
-Public Class ControllerTestsCollection
 End Class
