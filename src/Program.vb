@@ -11,6 +11,9 @@ Public Module Program
     <STAThread()> _
     Sub Main()
         Application.EnableVisualStyles()
+        ' As on the .NET Framework, an error a command leaves unhandled is shown and the program goes
+        ' on unless the user quits (Mono's Application.Run would end the program).
+        AddHandler Application.ThreadException, Sub(sender, e) If New ThreadExceptionDialog(e.Exception).ShowDialog() = DialogResult.Abort Then Application.Exit()
         Application.Run(CreateShell(New WorkItem()))
     End Sub
 
