@@ -2,6 +2,8 @@ Imports System.Data
 Imports System.Linq
 Imports System.Windows.Forms
 Imports Deklarit.Practices.CompositeUI
+Imports Deklarit.Practices.CompositeUI.WorkItems
+Imports Microsoft.Practices.CompositeUI.EventBroker
 Imports Microsoft.Practices.CompositeUI.WinForms
 Imports ValtatiaGeneric
 Imports Xunit
@@ -29,6 +31,9 @@ Partial Public Class JobTests
     ''' <summary>Stores through the business layer a new record of component, linked to parent when given.</summary>
     Private Shared Function Store(ByVal component As String, Optional ByVal parent As DataRow = Nothing) As DataRow
         Dim row As DataRow = NewDataSet(component).Tables(component).NewRow()
+        For Each key As DataColumn In row.Table.PrimaryKey.Where(Function(c) Not c.AutoIncrement)
+            row(key) = Guid.NewGuid().ToString("N").Substring(0, 12)
+        Next
         If parent IsNot Nothing AndAlso row.Table.Columns.Contains(KeyOf(parent).ColumnName) Then row(KeyOf(parent).ColumnName) = parent(KeyOf(parent))
         row.Table.Rows.Add(row)
         CallByName(Adapter(component), "Update", CallType.Method, row.Table.DataSet)
@@ -113,7 +118,7 @@ Partial Public Class JobTests
             Activate(list, parent)
             WhenDialog(Sub(form)
                            WhenDialog(Sub(childForm)
-                                          record = CType(Descendants(Of Control)(childForm).First(Function(c) c.DataBindings.Count > 0).DataBindings(0).BindingManagerBase.Current, DataRowView).Row
+                                          record = RecordOf(childForm)
                                           If record.Table.Columns.Contains(key) Then
                                               Assert.Equal(parent(key), record(key))
                                               Assert.DoesNotContain(Descendants(Of Control)(childForm), Function(c) c.Visible AndAlso c.DataBindings.Cast(Of Binding)().Any(Function(b) b.BindingMemberInfo.BindingField = key))
@@ -136,6 +141,71 @@ Partial Public Class JobTests
         Finally
             If record IsNot Nothing AndAlso Not IsDBNull(record(KeyOf(record))) Then Remove(Stored(child, record(KeyOf(record))))
             Remove(parent)
+        End Try
+    End Sub
+
+    ''' <summary>Publishes topic://NetAdvantage/OpenBusinessComponent for the record of component with that key.</summary>
+    Private Sub Publish(ByVal component As String, ByVal mode As DeklaritMode, ByVal keyName As String, ByVal key As Object)
+        m_Root.EventTopics("topic://NetAdvantage/OpenBusinessComponent").Fire(Me, New OpenComponentEventArgs(component, mode, New Dictionary(Of String, Object) From {{keyName, key}}), Nothing, PublicationScope.Global)
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>The record a form dialog shows.</summary>
+    Private Shared Function RecordOf(ByVal dialog As CommandDialog) As DataRow
+        Return CType(Descendants(Of Control)(dialog).First(Function(c) c.DataBindings.Count > 0).DataBindings(0).BindingManagerBase.Current, DataRowView).Row
+    End Function
+
+    ''' <summary>Publishing OpenBusinessComponent in View mode shows that record in its form, read only.</summary>
+    <Theory(), MemberData(NameOf(BusinessComponents))>
+    Public Sub OpeningAComponentShowsTheRecord(ByVal component As String)
+        Dim stored As DataRow = Store(component)
+        Dim shown As DataRow = Nothing
+        Try
+            WhenDialog(Sub(form)
+                           shown = RecordOf(form)
+                           Assert.False(form.ToolStrip.CommandItems().Single(Function(i) i.Name = "Save").Enabled)
+                       End Sub)
+            Publish(component, DeklaritMode.View, KeyOf(stored).ColumnName, stored(KeyOf(stored)))
+            Assert.Equal(component, shown.Table.TableName)
+            Assert.Equal(stored(KeyOf(stored)), shown(KeyOf(shown)))
+        Finally
+            Remove(stored)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Publishing OpenBusinessComponent in Update mode opens the record to edit and save, in Delete
+    ''' mode to delete; an unknown component opens nothing.
+    ''' </summary>
+    <Fact()>
+    Public Sub OpeningAComponentUpdatesOrDeletesTheRecordAndAnUnknownOneNothing()
+        Dim key As Object = Store("aJobs")("JobID")
+        Try
+            WhenDialog(Sub(form)
+                           Type(form, 4321)
+                           Click(form, "SaveAndClose")
+                       End Sub)
+            Publish("aJobs", DeklaritMode.Update, "JobID", key)
+            Assert.Contains("4321", Stored("aJobs", key).ItemArray.Select(Function(v) v.ToString()))
+
+            WhenDialog(Sub(form) Click(form, "DeleteInstance"))
+            Publish("aJobs", DeklaritMode.Delete, "JobID", key)
+            Assert.Null(Stored("aJobs", key))
+
+            Dim opened As New List(Of String)
+            Using guard As New Timer With {.Interval = 50}
+                AddHandler guard.Tick, Sub()
+                                           For Each dialog As CommandDialog In Application.OpenForms.OfType(Of CommandDialog)().Where(Function(f) f.Visible).ToList()
+                                               opened.Add(dialog.Text)
+                                               dialog.DialogResult = DialogResult.Cancel
+                                           Next
+                                       End Sub
+                guard.Start()
+                Publish("aJob", DeklaritMode.View, "JobID", key)
+            End Using
+            Assert.Empty(opened)
+        Finally
+            If Stored("aJobs", key) IsNot Nothing Then Remove(Stored("aJobs", key))
         End Try
     End Sub
 
