@@ -26,6 +26,15 @@ Partial Public Class JobTests
         ' The view column each parameter filters, in the order of the parameters.
         Dim filtered() As String = CType(GetType(DataProviderBase).GetField("m_Filters", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(provider), String()).Select(Function(f) f.Split(" "c)(0)).ToArray()
         Dim inserted As New List(Of Action)
+        ' A message box (a failed fill) is noted in Messages, which Dispose fails on, and closed.
+        Dim boxes As New Timer With {.Interval = 50}
+        AddHandler boxes.Tick, Sub()
+                                   For Each box As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible AndAlso f.Modal).ToList()
+                                       Messages.Add(String.Join(" ", Descendants(Of Control)(box).Select(Function(c) c.Text)))
+                                       box.DialogResult = DialogResult.Cancel
+                                   Next
+                               End Sub
+        boxes.Start()
         Try
             Dim key As String = Nothing
             Dim rows As List(Of Dictionary(Of String, Object)) = InsertViewRows(entry, filtered, inserted, key)
@@ -61,6 +70,7 @@ Partial Public Class JobTests
                 Next
             Next
         Finally
+            boxes.Dispose()
             For Each delete As Action In inserted
                 delete()
             Next
