@@ -23,7 +23,7 @@ Partial Public Class JobTests
     Public Sub AProvidersParametersFilterItsRowsAndFillAllFillsThemAll(ByVal entry As String)
         Dim provider As Object = GetType(DataAdapterFactory).GetMethod("Get" & entry & "DataProvider").Invoke(Nothing, Nothing)
         Dim parameters() As String = provider.GetType().GetMethod("Fill").GetParameters().Skip(1).Select(Function(p) p.Name).ToArray()
-        ' The view column each parameter filters, in the order of the parameters.
+        ' The view column each parameter filters, as the provider declares them (in their order).
         Dim filtered() As String = CType(GetType(DataProviderBase).GetField("m_Filters", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(provider), String()).Select(Function(f) f.Split(" "c)(0)).ToArray()
         Dim inserted As New List(Of Action)
         ' A message box (a failed fill) is noted in Messages, which Dispose fails on, and closed.
@@ -41,8 +41,8 @@ Partial Public Class JobTests
             Dim screen As Control = Open(entry)
             Dim editors() As Control = parameters.Select(Function(p) Descendants(Of Control)(screen).Single(Function(c) c.Name = "text" & p OrElse c.Name = "check" & p)).ToArray()
             ' A row is told by its record's key; where the view shows none (a computed row), only counted.
-            Dim id As Func(Of Func(Of String, Object), String) = Function(row) If(key Is Nothing, "", row(key).ToString())
-            Dim shown As Func(Of List(Of String)) = Function() Grid(screen).DataView.Cast(Of DataRowView)().Select(Function(r) id(Function(c) r(c))).OrderBy(Function(k) k).ToList()
+            Dim id As Func(Of Object, String) = Function(row) If(key Is Nothing, "", row(key).ToString())
+            Dim shown As Func(Of List(Of String)) = Function() Grid(screen).DataView.Cast(Of Object)().Select(id).OrderBy(Function(k) k).ToList()
 
             ' With a page smaller than the rows, Refresh shows a page and FillAll every row.
             Dim pageSize As Integer = Grid(screen).PageSize
@@ -51,7 +51,7 @@ Partial Public Class JobTests
             Assert.Single(shown())
             Click(screen, "FillAll")
             Dim all As List(Of String) = shown()
-            Assert.Empty(rows.Select(Function(r) id(Function(c) r(c))).Except(all))
+            Assert.Empty(rows.Select(id).Except(all))
             Grid(screen).PageSize = pageSize
             Click(screen, "Refresh")
             Assert.Equal(Math.Min(pageSize, all.Count), shown().Count)
@@ -64,7 +64,7 @@ Partial Public Class JobTests
                 Next
                 Click(screen, "Refresh")
                 Dim matching = rows.Where(Function(r) typed.All(Function(j) r(filtered(j)).Equals(rows(0)(filtered(j)))))
-                Assert.Equal(matching.Select(Function(r) id(Function(c) r(c))).OrderBy(Function(k) k), shown())
+                Assert.Equal(matching.Select(id).OrderBy(Function(k) k), shown())
                 For Each j As Integer In typed
                     If TypeOf editors(j) Is CheckBox Then CType(editors(j), CheckBox).Checked = False Else editors(j).Text = ""
                 Next
