@@ -14,18 +14,14 @@ Partial Public Class JobTests
     Public Shared Iterator Function Relationships() As IEnumerable(Of Object())
         For Each entry As Object() In BusinessComponents()
             Dim list As Object = Activator.CreateInstance(GetType(NetAdvantage.MainWorkItem).Assembly.GetType("NetAdvantage.WorkItems." & CStr(entry(0)) & "WorkWithWorkItem", True))
-            For Each definition As UICommandDefinition In CType(CallByName(list, "UICommandDefinitionContainer", CallType.Get), UICommandDefinitionContainer)
+            For Each definition As UICommandDefinition In list.UICommandDefinitionContainer
                 If definition.Parent.EndsWith(".Relationships") Then Yield New Object() {entry(0), definition.Name}
             Next
         Next
     End Function
 
-    Private Shared Function NewDataSet(ByVal component As String) As DataSet
-        Return CType(Activator.CreateInstance(GetType(DataAdapterFactory).Assembly.GetType("ValtatiaGeneric." & component & "DataSet", True)), DataSet)
-    End Function
-
-    Private Shared Function Adapter(ByVal component As String) As Object
-        Return GetType(DataAdapterFactory).GetMethod("Get" & component & "DataAdapter").Invoke(Nothing, Nothing)
+    Private Shared Function Adapter(ByVal component As String) As BusinessComponentDataAdapter
+        Return CType(GetType(DataAdapterFactory).GetMethod("Get" & component & "DataAdapter").Invoke(Nothing, Nothing), BusinessComponentDataAdapter)
     End Function
 
     ''' <summary>Stores through the business layer a new record of component, linked to parent when given.</summary>
@@ -36,7 +32,7 @@ Partial Public Class JobTests
         Next
         If parent IsNot Nothing AndAlso row.Table.Columns.Contains(KeyOf(parent).ColumnName) Then row(KeyOf(parent).ColumnName) = parent(KeyOf(parent))
         row.Table.Rows.Add(row)
-        CallByName(Adapter(component), "Update", CallType.Method, row.Table.DataSet)
+        Adapter(component).Update(row.Table.DataSet)
         Return row
     End Function
 
@@ -51,7 +47,7 @@ Partial Public Class JobTests
     Private Shared Sub Remove(ByVal ParamArray rows As DataRow())
         For Each row As DataRow In rows
             row.Delete()
-            CallByName(Adapter(row.Table.TableName), "Update", CallType.Method, row.Table.DataSet)
+            Adapter(row.Table.TableName).Update(row.Table.DataSet)
         Next
     End Sub
 
@@ -110,6 +106,7 @@ Partial Public Class JobTests
     <Theory(), MemberData(NameOf(Relationships))>
     Public Sub AFormsNewAndViewOpenTheChildFormAndListOfTheRecord(ByVal component As String, ByVal child As String)
         Dim parent As DataRow = Store(component)
+        Dim other As DataRow = Store(child)
         Dim key As String = KeyOf(parent).ColumnName
         Dim record As DataRow = Nothing
         Dim viewed As Object() = Nothing
@@ -121,7 +118,9 @@ Partial Public Class JobTests
                                           record = RecordOf(childForm)
                                           If record.Table.Columns.Contains(key) Then
                                               Assert.Equal(parent(key), record(key))
-                                              Assert.DoesNotContain(Descendants(Of Control)(childForm), Function(c) c.Visible AndAlso c.DataBindings.Cast(Of Binding)().Any(Function(b) b.BindingMemberInfo.BindingField = key))
+                                              Dim link As List(Of Control) = Descendants(Of Control)(childForm).Where(Function(c) c.DataBindings.Cast(Of Binding)().Any(Function(b) b.BindingMemberInfo.BindingField = key)).ToList()
+                                              Assert.NotEmpty(link)
+                                              Assert.DoesNotContain(link, Function(c) c.Visible)
                                           End If
                                           Click(childForm, "SaveAndClose")
                                       End Sub)
@@ -135,12 +134,12 @@ Partial Public Class JobTests
             If record.Table.Columns.Contains(key) Then
                 Assert.Equal(New Object() {record(KeyOf(record))}, viewed)
             Else
-                ' as the relationship of the list: every record
+                ' aJobs' aQuotes and aQuoteMaterials: every record, as from the list
                 Assert.Equal(Keys(Open(child)), viewed)
             End If
         Finally
             If record IsNot Nothing AndAlso Not IsDBNull(record(KeyOf(record))) Then Remove(Stored(child, record(KeyOf(record))))
-            Remove(parent)
+            Remove(other, parent)
         End Try
     End Sub
 
@@ -188,10 +187,6 @@ Partial Public Class JobTests
             Publish("aJobs", DeklaritMode.Update, "JobID", key)
             Assert.Contains("4321", Stored("aJobs", key).ItemArray.Select(Function(v) v.ToString()))
 
-            WhenDialog(Sub(form) Click(form, "DeleteInstance"))
-            Publish("aJobs", DeklaritMode.Delete, "JobID", key)
-            Assert.Null(Stored("aJobs", key))
-
             Dim opened As New List(Of String)
             Using guard As New Timer With {.Interval = 50}
                 AddHandler guard.Tick, Sub()
@@ -204,6 +199,10 @@ Partial Public Class JobTests
                 Publish("aJob", DeklaritMode.View, "JobID", key)
             End Using
             Assert.Empty(opened)
+
+            WhenDialog(Sub(form) Click(form, "DeleteInstance"))
+            Publish("aJobs", DeklaritMode.Delete, "JobID", key)
+            Assert.Null(Stored("aJobs", key))
         Finally
             If Stored("aJobs", key) IsNot Nothing Then Remove(Stored("aJobs", key))
         End Try

@@ -25,6 +25,7 @@ Partial Public Class JobTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        m_Answers.ForEach(Sub(timer) timer.Dispose())
         m_Shell.Dispose()
         If m_Failure IsNot Nothing Then Throw New Exception("In a dialog: " & m_Failure.ToString())
         If Messages.Count > 0 Then Throw New Exception("Messages: " & String.Join(" | ", Messages))
@@ -63,6 +64,7 @@ Partial Public Class JobTests
     Private Sub WhenDialog(ByVal action As Action(Of CommandDialog))
         Dim started As Boolean = False
         Dim timer As New Timer With {.Interval = 50}
+        m_Answers.Add(timer)
         AddHandler timer.Tick,
             Sub()
                 For Each box As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible AndAlso f.Modal AndAlso Not TypeOf f Is CommandDialog).ToList()
@@ -84,6 +86,9 @@ Partial Public Class JobTests
             End Sub
         timer.Start()
     End Sub
+
+    ''' <summary>The answers still waiting for a dialog: a test that ends before its dialog opens drops them.</summary>
+    Private ReadOnly m_Answers As New List(Of Timer)
 
     ''' <summary>The texts of the message boxes shown while a dialog was answered.</summary>
     Private ReadOnly Messages As New List(Of String)
