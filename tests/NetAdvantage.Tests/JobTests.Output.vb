@@ -15,6 +15,7 @@ Partial Public Class JobTests
     ''' </summary>
     Private Sub WhenWindow(ByVal answer As Func(Of Form, Boolean))
         Dim timer As New Timer With {.Interval = 50}
+        m_Answers.Add(timer)
         Dim ticks As Integer = 0
         AddHandler timer.Tick,
             Sub()
