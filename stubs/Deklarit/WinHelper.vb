@@ -134,11 +134,11 @@ Namespace Deklarit.Win.Helper
             Next
         End Sub
 
-        ''' <summary>The tool tip of an editor shows its column's whole value.</summary>
+        ''' <summary>The tool tip of an editor shows its column's whole value (none once the row is deleted).</summary>
         Public Sub MouseEnterTextBase(ByVal toolTip As ToolTip, ByVal row As DataRow, ByVal sender As Object)
             Dim editor As Control = TryCast(sender, Control)
             Dim column As String = ColumnOf(editor)
-            If row Is Nothing OrElse column Is Nothing Then Return
+            If row Is Nothing OrElse column Is Nothing OrElse row.RowState = DataRowState.Deleted OrElse row.RowState = DataRowState.Detached Then Return
             toolTip.SetToolTip(editor, If(row.IsNull(column), "", row(column).ToString()))
         End Sub
 
