@@ -35,7 +35,10 @@ Namespace Deklarit.Win.Helper
             m_Controls = controls
             m_DataGrids = dataGrids
             m_AutoNumber = autoNumber
-            BindUnboundEditors()
+            Dim bound As Control = Find(m_Controls, Function(c) c.DataBindings.Count > 0 AndAlso TypeOf c.DataBindings(0).DataSource Is BindingSource)
+            If bound Is Nothing Then Return
+            BindUnboundEditors(CType(bound.DataBindings(0).DataSource, BindingSource))
+            ShowCurrentItemChanges(CType(bound.DataBindings(0).DataSource, BindingSource))
         End Sub
 
         ''' <summary>
@@ -43,10 +46,7 @@ Namespace Deklarit.Win.Helper
         ''' boxes, dates ...), found by their Tag, are bound to the binding source of the others, so
         ''' that every field shows and saves its column.
         ''' </summary>
-        Private Sub BindUnboundEditors()
-            Dim bound As Control = Find(m_Controls, Function(c) c.DataBindings.Count > 0 AndAlso TypeOf c.DataBindings(0).DataSource Is BindingSource)
-            If bound Is Nothing Then Return
-            Dim source As Object = bound.DataBindings(0).DataSource
+        Private Sub BindUnboundEditors(ByVal source As BindingSource)
             For Each column As DataColumn In m_Columns
                 Dim name As String = column.ColumnName
                 Dim editor As Control = Find(m_Controls, Function(c) String.Equals(TryCast(c.Tag, String), name, StringComparison.OrdinalIgnoreCase))
@@ -59,6 +59,28 @@ Namespace Deklarit.Win.Helper
                     editor.DataBindings.Add("Text", source, name, True, DataSourceUpdateMode.OnPropertyChanged)
                 End If
             Next
+        End Sub
+
+        ''' <summary>
+        ''' A value the form puts into the record itself (a record chosen in a selection list, then
+        ''' ResetCurrentItem) shows in the editors: Mono's binding source tells that its current item
+        ''' changed, but its bindings don't read it again. The editor being typed in keeps its text,
+        ''' and the changes the editors write back while they read are not read again.
+        ''' </summary>
+        Private Shared Sub ShowCurrentItemChanges(ByVal source As BindingSource)
+            Dim reading As Boolean = False
+            AddHandler source.ListChanged, _
+                Sub(sender As Object, e As ListChangedEventArgs)
+                    If reading OrElse e.ListChangedType <> ListChangedType.ItemChanged OrElse e.NewIndex <> source.Position Then Return
+                    reading = True
+                    Try
+                        For Each binding As Binding In source.CurrencyManager.Bindings
+                            If Not binding.Control.Focused Then binding.ReadValue()
+                        Next
+                    Finally
+                        reading = False
+                    End Try
+                End Sub
         End Sub
 
         Public Property Mode() As DeklaritMode

@@ -100,10 +100,15 @@ Partial Public Class JobTests
 
     ''' <summary>
     ''' Types value into the first editable field of a form that is no reference to another record
-    ''' (a text one when there is one), as a user does: the field has the focus.
+    ''' (a text one when there is one), as a user does: the field has the focus. A form of
+    ''' references only takes the record keyed value through its first field's button (Choose).
     ''' </summary>
-    Private Shared Sub Type(ByVal dialog As CommandDialog, ByVal value As Integer)
+    Private Sub Type(ByVal dialog As CommandDialog, ByVal value As Integer)
         Dim fields As List(Of TextBox) = Descendants(Of TextBox)(dialog).Where(Function(t) t.Visible AndAlso Not t.ReadOnly AndAlso t.Enabled AndAlso t.DataBindings.Count > 0 AndAlso Not t.DataBindings(0).BindingMemberInfo.BindingField.EndsWith("ID")).ToList()
+        If fields.Count = 0 Then
+            Choose(References(dialog).First(), value)
+            Return
+        End If
         Dim field As TextBox = fields.OrderBy(Function(t) If(t.DataBindings(0).PropertyName = "Text", 0, 1)).First()
         dialog.ActiveControl = field
         If field.DataBindings(0).PropertyName = "Text" Then
