@@ -1,6 +1,8 @@
 Imports System.Data
 Imports System.Linq
+Imports System.Reflection
 Imports System.Windows.Forms
+Imports Deklarit.Practices.CompositeUI
 Imports Deklarit.Practices.CompositeUI.WorkItems
 Imports Xunit
 
@@ -38,6 +40,23 @@ Partial Public Class JobTests
         button.PerformClick()
     End Sub
 
+    ''' <summary>
+    ''' Clicks a command of the dialog being answered, noting in Messages and closing the message
+    ''' boxes it shows: the timer of the answer under way ticks again only when the answer ends.
+    ''' </summary>
+    Private Sub ClickNotingMessages(ByVal dialog As CommandDialog, ByVal command As String)
+        Using watch As New Timer With {.Interval = 50}
+            AddHandler watch.Tick, Sub()
+                                       For Each box As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible AndAlso f.Modal AndAlso Not TypeOf f Is CommandDialog).ToList()
+                                           Messages.Add(String.Join(" ", Descendants(Of Control)(box).Select(Function(c) c.Text)))
+                                           box.DialogResult = DialogResult.Cancel
+                                       Next
+                                   End Sub
+            watch.Start()
+            Click(dialog, command)
+        End Using
+    End Sub
+
     Private Shared Function Execute(ByVal sql As String, ByVal table As String, ByVal column As String, ByVal key As Long) As Integer
         Using connection As Npgsql.NpgsqlConnection = ValtatiaGeneric.Database.OpenConnection(), command As Npgsql.NpgsqlCommand = connection.CreateCommand()
             command.CommandText = String.Format(sql, table, column)
@@ -47,5 +66,109 @@ Partial Public Class JobTests
     End Function
 
 #End Region
+
+    ''' <summary>The components whose forms prompt another component's record for a field (CallPrompt handlers).</summary>
+    Public Shared Iterator Function ComponentsWithReferences() As IEnumerable(Of Object())
+        For Each entry As Object() In BusinessComponents()
+            Dim form As System.Type = GetType(NetAdvantage.MainWorkItem).Assembly.GetType("NetAdvantage.SmartParts." & CStr(entry(0)) & "FormUserControl")
+            If form IsNot Nothing AndAlso form.GetMethods(BindingFlags.NonPublic Or BindingFlags.Instance).Any(Function(m) m.Name.StartsWith("CallPrompt")) Then Yield entry
+        Next
+    End Function
+
+    ''' <summary>
+    ''' Each reference field of a new record: its button opens the selection list of the other
+    ''' component, and the field then holds the key of the record picked there.
+    ''' </summary>
+    <Theory(), MemberData(NameOf(ComponentsWithReferences))>
+    Public Sub AReferenceFieldsButtonTakesTheRecordPickedInItsSelectionList(ByVal entry As String)
+        Dim key As Integer = New Random().Next(1000, 9990)
+        Dim fields As Integer = 0
+        WhenDialog(Sub(form)
+                       For Each field As TextBox In References(form)
+                           Choose(field, key)
+                           Assert.Equal(key, CInt(CallByName(field, "Value", CallType.Get)))
+                           fields += 1
+                       Next
+                   End Sub)
+        Click(Open(entry), "Insert")
+        Assert.NotEqual(0, fields)
+    End Sub
+
+    ''' <summary>
+    ''' A test's form opened from its type's list of tests: Save stores the record and keeps the
+    ''' form open, a second save updates it, SaveAndNew gives an empty record of the same type;
+    ''' Update opens the current record, View shows it with every editor locked and no Save.
+    ''' </summary>
+    <Fact()>
+    Public Sub TheFormSavesAsItsCommandsSayAndOpensTheCurrentRecord()
+        Dim testType As DataRow = Store("aTestTypes")
+        Dim value As Integer = New Random().Next(1000, 9990)
+        Try
+            Activate(Open("aTestTypes"), testType)
+            Click(Main, "aTests")
+            Dim tests As Control = Main
+            WhenDialog(Sub(form)
+                           Type(form, value)
+                           Click(form, "Save")
+                           Assert.True(form.Visible)
+                           Assert.Single(RowsWith(tests, value.ToString()))
+                           Type(form, value + 1)
+                           Click(form, "SaveAndNew")
+                           Assert.True(IsDBNull(RecordOf(form)("TestDescription")))
+                           Type(form, value + 2)
+                           Click(form, "SaveAndClose")
+                       End Sub)
+            Click(tests, "Insert")
+            Assert.Equal({(value + 1).ToString(), (value + 2).ToString()}, Grid(tests).DataView.Cast(Of DataRowView)().Select(Function(r) r("TestDescription")))
+
+            Grid(tests).Rows(RowsWith(tests, (value + 2).ToString())(0)).Activate()
+            Dim shown As DataRow = Nothing
+            WhenDialog(Sub(form)
+                           shown = RecordOf(form)
+                           Click(form, "Close")
+                       End Sub)
+            Click(tests, "Update")
+            Assert.Equal((value + 2).ToString(), shown("TestDescription"))
+
+            Dim editable As New List(Of TextBox)
+            WhenDialog(Sub(form)
+                           shown = RecordOf(form)
+                           editable.AddRange(Descendants(Of TextBox)(form).Where(Function(t) Not t.ReadOnly))
+                           Assert.False(form.ToolStrip.CommandItems().Single(Function(i) i.Name = "Save").Enabled)
+                       End Sub)
+            Publish("aTests", DeklaritMode.View, "TestID", Grid(tests).DataView(0)("TestID"))
+            Assert.Equal((value + 1).ToString(), shown("TestDescription"))
+            Assert.Empty(editable)
+        Finally
+            Execute("DELETE FROM ""{0}"" WHERE ""{1}"" = @key", "aTests", "TestTypeID", CLng(testType("TestTypeID")))
+            Remove(testType)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A save the database refuses (a test type that is no record typed into the type field)
+    ''' shows its message and leaves the form open; with a type chosen there the record saves.
+    ''' </summary>
+    <Fact()>
+    Public Sub ASaveTheDatabaseRefusesShowsItsMessageAndLeavesTheFormOpen()
+        Dim tests As Control = Open("aTests")
+        Dim value As Integer = New Random().Next(1000, 9990)
+        WhenDialog(Sub(form)
+                       Type(form, value)
+                       Dim typeField As TextBox = References(form).Single()
+                       form.ActiveControl = typeField
+                       typeField.Text = "-1"
+                       ClickNotingMessages(form, "SaveAndClose")
+                       Assert.True(form.Visible)
+                       Assert.Single(Messages)
+                       Messages.Clear()
+                       Choose(typeField, value)
+                       Click(form, "SaveAndClose")
+                   End Sub)
+        Click(tests, "Insert")
+        Dim saved As DataRowView = Grid(tests).DataView(Assert.Single(RowsWith(tests, value.ToString())))
+        Remove(Stored("aTests", saved("TestID")))
+        Assert.Equal(CLng(value), saved("TestTypeID"))
+    End Sub
 
 End Class
