@@ -170,4 +170,20 @@ Partial Public Class JobTests
         Next
     End Sub
 
+    ''' <summary>A list's tool bar command runs the handlers built for that list only.</summary>
+    <Fact()>
+    Public Sub AListsCommandActsOnThatListOnly()
+        Dim chargeTypes As Control = Open("aChargeType")
+        Dim testTypes As Control = Open("aTestTypes")
+        Dim stored As DataRow = Store("aChargeType")
+        Try
+            Click(testTypes, "FillAll")
+            Assert.DoesNotContain(stored("ChargeTypeID"), Keys(chargeTypes))
+            Click(chargeTypes, "FillAll")
+            Assert.Contains(stored("ChargeTypeID"), Keys(chargeTypes))
+        Finally
+            Remove(stored)
+        End Try
+    End Sub
+
 End Class

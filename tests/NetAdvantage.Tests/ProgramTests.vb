@@ -37,8 +37,9 @@ Public Class ProgramTests
     End Sub
 
     <Theory(), MemberData(NameOf(Entries))>
-    Public Sub EachEntryOpensItsScreenInMain(ByVal command As String)
+    Public Sub EachEntryOpensItsScreenInMainOnce(ByVal command As String)
         Dim main As TabWorkspace = CType(m_Root.Workspaces("main"), TabWorkspace)
+        m_Root.Commands(command).Execute()
         m_Root.Commands(command).Execute()
         Application.DoEvents()
         Assert.Equal(1, main.SmartParts.Count)
