@@ -174,9 +174,6 @@ Namespace Deklarit.Practices.CompositeUI
         Private ReadOnly m_Definitions As New List(Of UICommandDefinition)
         Private ReadOnly m_WorkItem As WorkItem
 
-        Public Sub New()
-        End Sub
-
         Public Sub New(ByVal workItem As WorkItem)
             m_WorkItem = workItem
         End Sub

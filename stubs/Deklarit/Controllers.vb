@@ -16,10 +16,6 @@ Namespace Deklarit.Practices.CompositeUI.Controllers
         ''' <summary>Writes the work item's data set to the database.</summary>
         Public MustOverride Sub DoUpdate()
 
-        Public Function Update(ByVal form As IBusinessComponentUserControl) As Boolean
-            Return Update(CObj(form))
-        End Function
-
         ''' <summary>
         ''' Ends the edit, saves through DoUpdate and publishes
         ''' topic://module/BusinessComponentUpdated/component; a database error is shown and gives False.
@@ -119,9 +115,7 @@ Namespace Deklarit.Practices.CompositeUI.Controllers
         ''' <summary>The row's primary key values (all its values when its table has no key).</summary>
         Private Shared Function KeysOf(ByVal row As DataRow) As IDictionary(Of String, Object)
             Dim keys As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase)
-            Dim columns As IEnumerable(Of DataColumn) = row.Table.PrimaryKey
-            If row.Table.PrimaryKey.Length = 0 Then columns = row.Table.Columns.Cast(Of DataColumn)()
-            For Each column As DataColumn In columns
+            For Each column As DataColumn In DataSetUtil.KeyColumns(row.Table)
                 keys(column.ColumnName) = row(column)
             Next
             Return keys

@@ -19,6 +19,12 @@ Namespace Deklarit.Practices.CompositeUI
             Return dataSet.Tables(0)
         End Function
 
+        ''' <summary>The table's primary key columns (all its columns when it has no key).</summary>
+        Friend Shared Function KeyColumns(ByVal table As DataTable) As IEnumerable(Of DataColumn)
+            If table.PrimaryKey.Length = 0 Then Return table.Columns.Cast(Of DataColumn)()
+            Return table.PrimaryKey
+        End Function
+
         ''' <summary>Adds a new row (with its default and auto-numbered values) to the root table.</summary>
         Public Shared Function AddEmptyRow(ByVal dataSet As DataSet) As DataRow
             Dim table As DataTable = GetRootTable(dataSet)
@@ -34,9 +40,7 @@ Namespace Deklarit.Practices.CompositeUI
         Public Shared Function CopyForeignKeyValues(ByVal row As DataRow, ByVal foreignKeys As DataRow) As List(Of String)
             Dim filled As New List(Of String)
             If row Is Nothing OrElse foreignKeys Is Nothing Then Return filled
-            Dim keys As IEnumerable(Of DataColumn) = foreignKeys.Table.PrimaryKey
-            If foreignKeys.Table.PrimaryKey.Length = 0 Then keys = foreignKeys.Table.Columns.Cast(Of DataColumn)()
-            For Each key As DataColumn In keys
+            For Each key As DataColumn In KeyColumns(foreignKeys.Table)
                 Dim column As DataColumn = row.Table.Columns(key.ColumnName)
                 If column Is Nothing OrElse column.AutoIncrement OrElse column.ReadOnly OrElse foreignKeys.IsNull(key) Then Continue For
                 row(column) = foreignKeys(key)

@@ -17,20 +17,14 @@ Namespace Deklarit.Win.Helper
     ''' </summary>
     Public Class GenericFormClass
 
-        Private ReadOnly m_Description As String
-        Private ReadOnly m_LevelName As String
         Private m_Mode As DeklaritMode
-        Private ReadOnly m_DataSet As DataSet
         Private ReadOnly m_Columns As DataColumnCollection
         Private ReadOnly m_Controls As Control.ControlCollection
         Private ReadOnly m_DataGrids As ArrayList
         Private ReadOnly m_AutoNumber As Boolean
 
         Public Sub New(ByVal description As String, ByVal firstLevelName As String, ByVal levelName As String, ByVal mode As DeklaritMode, ByVal dataSet As DataSet, ByVal columns As DataColumnCollection, ByVal controls As Control.ControlCollection, ByVal dataGrids As ArrayList, ByVal autoNumber As Boolean)
-            m_Description = description
-            m_LevelName = levelName
             m_Mode = mode
-            m_DataSet = dataSet
             m_Columns = columns
             m_Controls = controls
             m_DataGrids = dataGrids
