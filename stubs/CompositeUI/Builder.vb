@@ -57,9 +57,13 @@ Namespace Microsoft.Practices.CompositeUI
             Return item
         End Function
 
-        ''' <summary>Public instance methods, those of the base classes first, each class in declaration order.</summary>
+        ''' <summary>
+        ''' Public instance methods that carry an attribute, those of the base classes first, each class
+        ''' in declaration order.
+        ''' </summary>
         Private Function PublicMethods(ByVal type As Type) As List(Of MethodInfo)
             Dim methods As New List(Of MethodInfo)(type.GetMethods(BindingFlags.Public Or BindingFlags.Instance))
+            methods.RemoveAll(Function(m) Not m.IsDefined(GetType(Attribute), True))
             Dim depth As Func(Of Type, Integer) = Function(t) If(t.BaseType Is Nothing, 0, depth(t.BaseType) + 1)
             methods.Sort(Function(a, b)
                              Dim byClass As Integer = depth(a.DeclaringType).CompareTo(depth(b.DeclaringType))

@@ -24,20 +24,8 @@ Namespace Microsoft.Practices.CompositeUI.Commands
 
     Public Class Command
 
-        Private ReadOnly m_Name As String
-
         ''' <summary>Raised by Execute; the builder adds each [CommandHandler] method here.</summary>
         Public Event ExecuteAction As EventHandler
-
-        Public Sub New(ByVal name As String)
-            m_Name = name
-        End Sub
-
-        Public ReadOnly Property Name As String
-            Get
-                Return m_Name
-            End Get
-        End Property
 
         Public Sub Execute()
             RaiseEvent ExecuteAction(Me, EventArgs.Empty)
@@ -54,7 +42,7 @@ Namespace Microsoft.Practices.CompositeUI.Commands
             Get
                 Dim command As Command = Nothing
                 If Not m_Commands.TryGetValue(name, command) Then
-                    command = New Command(name)
+                    command = New Command()
                     m_Commands.Add(name, command)
                 End If
                 Return command

@@ -90,18 +90,7 @@ Namespace Microsoft.Practices.CompositeUI.EventBroker
 
     Public Class EventTopic
 
-        Private ReadOnly m_Name As String
         Private ReadOnly m_Subscribers As New List(Of Subscriber)
-
-        Public Sub New(ByVal name As String)
-            m_Name = name
-        End Sub
-
-        Public ReadOnly Property Name As String
-            Get
-                Return m_Name
-            End Get
-        End Property
 
         Public Sub AddSubscriber(ByVal subscriber As Subscriber)
             m_Subscribers.Add(subscriber)
@@ -129,7 +118,7 @@ Namespace Microsoft.Practices.CompositeUI.EventBroker
             Get
                 Dim found As EventTopic = Nothing
                 If Not m_Topics.TryGetValue(topic, found) Then
-                    found = New EventTopic(topic)
+                    found = New EventTopic()
                     m_Topics.Add(topic, found)
                 End If
                 Return found

@@ -66,55 +66,17 @@ Namespace Microsoft.Practices.CompositeUI.SmartParts
 
     End Class
 
-    Public Class WorkspaceEventArgs
-        Inherits EventArgs
-
-        Private ReadOnly m_SmartPart As Object
-
-        Public Sub New(ByVal smartPart As Object)
-            m_SmartPart = smartPart
-        End Sub
-
-        Public ReadOnly Property SmartPart As Object
-            Get
-                Return m_SmartPart
-            End Get
-        End Property
-
-    End Class
-
-    Public Class WorkspaceCancelEventArgs
-        Inherits CancelEventArgs
-
-        Private ReadOnly m_SmartPart As Object
-
-        Public Sub New(ByVal smartPart As Object)
-            m_SmartPart = smartPart
-        End Sub
-
-        Public ReadOnly Property SmartPart As Object
-            Get
-                Return m_SmartPart
-            End Get
-        End Property
-
-    End Class
-
 End Namespace
 
 Namespace Microsoft.Practices.CompositeUI
 
     ''' <summary>Where smart parts are shown.</summary>
     Public Interface IWorkspace
-        Event SmartPartActivated As EventHandler(Of SmartParts.WorkspaceEventArgs)
-        Event SmartPartClosing As EventHandler(Of SmartParts.WorkspaceCancelEventArgs)
         ReadOnly Property SmartParts As System.Collections.ObjectModel.ReadOnlyCollection(Of Object)
         ReadOnly Property ActiveSmartPart As Object
         Sub Show(ByVal smartPart As Object)
         Sub Show(ByVal smartPart As Object, ByVal smartPartInfo As SmartParts.ISmartPartInfo)
         Sub Activate(ByVal smartPart As Object)
-        Sub Hide(ByVal smartPart As Object)
-        Sub Close(ByVal smartPart As Object)
     End Interface
 
 End Namespace

@@ -13,9 +13,6 @@ Namespace Microsoft.Practices.CompositeUI.WinForms
 
         Private ReadOnly m_Pages As New Dictionary(Of Control, TabPage)
 
-        Public Event SmartPartActivated As EventHandler(Of WorkspaceEventArgs) Implements IWorkspace.SmartPartActivated
-        Public Event SmartPartClosing As EventHandler(Of WorkspaceCancelEventArgs) Implements IWorkspace.SmartPartClosing
-
         Public ReadOnly Property SmartParts As ReadOnlyCollection(Of Object) Implements IWorkspace.SmartParts
             Get
                 Return New List(Of Object)(m_Pages.Keys).AsReadOnly()
@@ -51,29 +48,8 @@ Namespace Microsoft.Practices.CompositeUI.WinForms
         Public Sub Activate(ByVal smartPart As Object) Implements IWorkspace.Activate
             Dim page As TabPage = Nothing
             If Not m_Pages.TryGetValue(CType(smartPart, Control), page) Then Return
-            If Not TabPages.Contains(page) Then TabPages.Add(page)
             SelectedTab = page
             page.Controls(0).Show()
-            RaiseEvent SmartPartActivated(Me, New WorkspaceEventArgs(smartPart))
-        End Sub
-
-        Public Overloads Sub Hide(ByVal smartPart As Object) Implements IWorkspace.Hide
-            Dim page As TabPage = Nothing
-            If m_Pages.TryGetValue(CType(smartPart, Control), page) Then TabPages.Remove(page)
-        End Sub
-
-        ''' <summary>Removes the page unless a SmartPartClosing handler cancels; the control is not disposed.</summary>
-        Public Sub Close(ByVal smartPart As Object) Implements IWorkspace.Close
-            Dim control As Control = CType(smartPart, Control)
-            Dim page As TabPage = Nothing
-            If Not m_Pages.TryGetValue(control, page) Then Return
-            Dim args As New WorkspaceCancelEventArgs(smartPart)
-            RaiseEvent SmartPartClosing(Me, args)
-            If args.Cancel Then Return
-            m_Pages.Remove(control)
-            page.Controls.Remove(control)
-            TabPages.Remove(page)
-            page.Dispose()
         End Sub
 
         Private Shared Function TitleOf(ByVal control As Control, ByVal info As ISmartPartInfo) As String

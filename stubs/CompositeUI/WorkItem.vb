@@ -29,15 +29,11 @@ Namespace Microsoft.Practices.CompositeUI
         ' What undoes the subscriptions and command handlers of each item built here.
         Friend ReadOnly TearDowns As New Dictionary(Of Object, List(Of Action))
 
-        Public Event Terminated As EventHandler
-
         Public Sub New()
             m_Items = New ItemCollection(Me)
             m_Services = New ServiceCollection(Me)
             m_Workspaces = New WorkspaceCollection(Me)
         End Sub
-
-        Public Property ID As String
 
         Public ReadOnly Property Parent As WorkItem
             Get
@@ -114,12 +110,6 @@ Namespace Microsoft.Practices.CompositeUI
 
         Public Sub Activate()
             m_Status = WorkItemStatus.Active
-            OnActivated()
-        End Sub
-
-        Public Sub Deactivate()
-            m_Status = WorkItemStatus.Inactive
-            OnDeactivated()
         End Sub
 
         Public Sub Terminate()
@@ -133,8 +123,6 @@ Namespace Microsoft.Practices.CompositeUI
             TearDowns.Clear()
             If m_Parent IsNot Nothing Then m_Parent.Items.Remove(Me)
             m_Status = WorkItemStatus.Terminated
-            OnTerminated()
-            RaiseEvent Terminated(Me, EventArgs.Empty)
         End Sub
 
         Friend Sub AttachTo(ByVal parent As WorkItem)
@@ -153,15 +141,6 @@ Namespace Microsoft.Practices.CompositeUI
         Protected Overridable Sub OnRunStarted()
         End Sub
 
-        Protected Overridable Sub OnActivated()
-        End Sub
-
-        Protected Overridable Sub OnDeactivated()
-        End Sub
-
-        Protected Overridable Sub OnTerminated()
-        End Sub
-
     End Class
 
     ''' <summary>The items of a work item by id; adding an item builds it in that work item.</summary>
@@ -175,14 +154,8 @@ Namespace Microsoft.Practices.CompositeUI
             m_Owner = owner
         End Sub
 
-        Public ReadOnly Property Count As Integer
-            Get
-                Return m_Items.Count
-            End Get
-        End Property
-
         Public Function Add(ByVal item As Object) As Object
-            Return Add(item, Guid.NewGuid().ToString())
+            Return Add(item, Nothing)
         End Function
 
         Public Function Add(ByVal item As Object, ByVal id As String) As Object
@@ -190,12 +163,9 @@ Namespace Microsoft.Practices.CompositeUI
             If m_Items.ContainsKey(id) Then Throw New ArgumentException("An item with id '" & id & "' is already in the work item.", "id")
             m_Items.Add(id, item)
             Dim child As WorkItem = TryCast(item, WorkItem)
-            If child IsNot Nothing Then
-                child.AttachTo(m_Owner)
-                If child.ID Is Nothing Then child.ID = id
-            End If
             ' A child work item is built in itself, so what it creates and subscribes is its own.
             If child IsNot Nothing Then
+                child.AttachTo(m_Owner)
                 child.BuildUp(child)
                 child.Initialize()
             Else
@@ -287,14 +257,6 @@ Namespace Microsoft.Practices.CompositeUI
                 workItem = workItem.Parent
             End While
             Return Nothing
-        End Function
-
-        Public Function [Get](Of T)() As T
-            Return CType([Get](GetType(T)), T)
-        End Function
-
-        Public Function Contains(ByVal serviceType As Type) As Boolean
-            Return [Get](serviceType) IsNot Nothing
         End Function
 
     End Class

@@ -147,15 +147,12 @@ Namespace Infragistics.Win
             Return CType(1 << (row * 4 + column), ContentAlignment)
         End Function
 
-        Friend Function CellAlignment() As DataGridViewContentAlignment
-            If m_TextHAlign = HAlign.Default AndAlso m_TextVAlign = VAlign.Default Then Return DataGridViewContentAlignment.NotSet
-            Return CType(TextAlign(Drawing.ContentAlignment.MiddleLeft), DataGridViewContentAlignment)
-        End Function
-
         Friend Sub ApplyTo(ByVal style As DataGridViewCellStyle)
             If Not m_ForeColor.IsEmpty Then style.ForeColor = m_ForeColor
             If Not m_BackColor.IsEmpty Then style.BackColor = m_BackColor
-            If CellAlignment() <> DataGridViewContentAlignment.NotSet Then style.Alignment = CellAlignment()
+            If m_TextHAlign <> HAlign.Default OrElse m_TextVAlign <> VAlign.Default Then
+                style.Alignment = CType(TextAlign(Drawing.ContentAlignment.MiddleLeft), DataGridViewContentAlignment)
+            End If
         End Sub
     End Class
 

@@ -94,7 +94,7 @@ Namespace Infragistics.Win.UltraWinGrid
             Get
                 Dim row As UltraGridRow = ActiveRow
                 If row Is Nothing OrElse CurrentCell Is Nothing Then Return Nothing
-                Return row.Cells(CurrentCell.ColumnIndex)
+                Return New UltraGridCell()
             End Get
         End Property
 
@@ -706,7 +706,6 @@ Namespace Infragistics.Win.UltraWinGrid
 
     ''' <summary>The grid's data rows (the add-new row left out).</summary>
     Public Class RowsCollection
-        Implements IEnumerable
 
         Private ReadOnly m_Grid As UltraGrid
 
@@ -730,14 +729,6 @@ Namespace Infragistics.Win.UltraWinGrid
                 Return CType(row.Tag, UltraGridRow)
             End Get
         End Property
-
-        Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
-            Dim list As New List(Of UltraGridRow)
-            For i As Integer = 0 To Count - 1
-                list.Add(Item(i))
-            Next
-            Return list.GetEnumerator()
-        End Function
     End Class
 
     Public Class UltraGridRow
@@ -756,19 +747,6 @@ Namespace Infragistics.Win.UltraWinGrid
             End Get
         End Property
 
-        ''' <summary>The bound item: a DataRowView when the grid shows a DataView.</summary>
-        Public ReadOnly Property ListObject() As Object
-            Get
-                Return m_Row.DataBoundItem
-            End Get
-        End Property
-
-        Public ReadOnly Property Cells() As CellsCollection
-            Get
-                Return New CellsCollection(Me, m_Row)
-            End Get
-        End Property
-
         ''' <summary>Makes this the grid's current row (its first shown cell the current cell).</summary>
         Public Sub Activate()
             Dim columns As List(Of DataGridViewColumn) = m_Grid.VisibleColumns()
@@ -777,60 +755,8 @@ Namespace Infragistics.Win.UltraWinGrid
         End Sub
     End Class
 
-    Public Class CellsCollection
-        Private ReadOnly m_Owner As UltraGridRow
-        Private ReadOnly m_Row As DataGridViewRow
-
-        Friend Sub New(ByVal owner As UltraGridRow, ByVal row As DataGridViewRow)
-            m_Owner = owner
-            m_Row = row
-        End Sub
-
-        Default Public ReadOnly Property Item(ByVal index As Integer) As UltraGridCell
-            Get
-                Return New UltraGridCell(m_Owner, m_Row.Cells(index))
-            End Get
-        End Property
-
-        Default Public ReadOnly Property Item(ByVal key As String) As UltraGridCell
-            Get
-                For Each cell As DataGridViewCell In m_Row.Cells
-                    If String.Equals(UltraGrid.KeyOf(cell.OwningColumn), key, StringComparison.OrdinalIgnoreCase) Then
-                        Return New UltraGridCell(m_Owner, cell)
-                    End If
-                Next
-                Throw New ArgumentException("No column " & key, "key")
-            End Get
-        End Property
-    End Class
-
+    ''' <summary>The grid's current cell; callers only ask whether there is one.</summary>
     Public Class UltraGridCell
-        Private ReadOnly m_Row As UltraGridRow
-        Private ReadOnly m_Cell As DataGridViewCell
-
-        Friend Sub New(ByVal row As UltraGridRow, ByVal cell As DataGridViewCell)
-            m_Row = row
-            m_Cell = cell
-        End Sub
-
-        Public ReadOnly Property Row() As UltraGridRow
-            Get
-                Return m_Row
-            End Get
-        End Property
-
-        Public ReadOnly Property Value() As Object
-            Get
-                Return m_Cell.Value
-            End Get
-        End Property
-
-        ''' <summary>The value as shown, formatted with the column's Format.</summary>
-        Public ReadOnly Property Text() As String
-            Get
-                Return Convert.ToString(m_Cell.FormattedValue)
-            End Get
-        End Property
     End Class
 
 End Namespace
