@@ -20,12 +20,6 @@ Public MustInherit Class DataAdapterBase
         m_Table = dataSet.Tables(tableName)
     End Sub
 
-    Public ReadOnly Property TableName() As String
-        Get
-            Return m_TableName
-        End Get
-    End Property
-
 #Region "SQL"
 
     Private Shared Function Quote(ByVal identifier As String) As String

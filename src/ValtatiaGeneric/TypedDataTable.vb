@@ -31,7 +31,6 @@ Public MustInherit Class TypedDataTable(Of TRow As DataRow)
         column.AutoIncrement = True
         column.AutoIncrementSeed = -1
         column.AutoIncrementStep = -1
-        column.AllowDBNull = False
         PrimaryKey = New DataColumn() {column}
         Return column
     End Function
@@ -58,10 +57,6 @@ Public MustInherit Class TypedDataTable(Of TRow As DataRow)
 
     Protected Overrides Function NewRowFromBuilder(ByVal builder As DataRowBuilder) As DataRow
         Return CType(Activator.CreateInstance(GetType(TRow), BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic, Nothing, New Object() {builder}, Nothing), TRow)
-    End Function
-
-    Protected Overrides Function CreateInstance() As DataTable
-        Return CType(Activator.CreateInstance(Me.GetType(), True), DataTable)
     End Function
 
 End Class

@@ -8,8 +8,4 @@ Public Class aChargeTypeDataAdapter
         MyBase.New(New aChargeTypeDataSet(), "aChargeType")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal chargeTypeID As Object)
-        FillRows(dataSet, 0, -1, "ChargeTypeID", chargeTypeID)
-    End Sub
-
 End Class

@@ -8,10 +8,6 @@ Public Class aClientSupplyDataAdapter
         MyBase.New(New aClientSupplyDataSet(), "aClientSupply")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal clientSupplyID As Object)
-        FillRows(dataSet, 0, -1, "ClientSupplyID", clientSupplyID)
-    End Sub
-
     Public Sub FillByJobID(ByVal dataSet As DataSet, ByVal jobID As Object)
         FillRows(dataSet, 0, -1, "JobID", jobID)
     End Sub

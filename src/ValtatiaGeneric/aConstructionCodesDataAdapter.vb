@@ -8,8 +8,4 @@ Public Class aConstructionCodesDataAdapter
         MyBase.New(New aConstructionCodesDataSet(), "aConstructionCodes")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal constructionCodeID As Object)
-        FillRows(dataSet, 0, -1, "ConstructionCodeID", constructionCodeID)
-    End Sub
-
 End Class

@@ -8,10 +8,6 @@ Public Class aContactUserLnkDataAdapter
         MyBase.New(New aContactUserLnkDataSet(), "aContactUserLnk")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal contactUserID As Object)
-        FillRows(dataSet, 0, -1, "ContactUserID", contactUserID)
-    End Sub
-
     Public Sub FillByContactID(ByVal dataSet As DataSet, ByVal contactID As Object)
         FillRows(dataSet, 0, -1, "ContactID", contactID)
     End Sub

@@ -8,10 +8,6 @@ Public Class aEmployeeProceduresDataAdapter
         MyBase.New(New aEmployeeProceduresDataSet(), "aEmployeeProcedures")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal employeeProcedureID As Object)
-        FillRows(dataSet, 0, -1, "EmployeeProcedureID", employeeProcedureID)
-    End Sub
-
     Public Sub FillByContactID(ByVal dataSet As DataSet, ByVal contactID As Object)
         FillRows(dataSet, 0, -1, "ContactID", contactID)
     End Sub

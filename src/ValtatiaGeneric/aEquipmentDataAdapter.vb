@@ -8,8 +8,4 @@ Public Class aEquipmentDataAdapter
         MyBase.New(New aEquipmentDataSet(), "aEquipment")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal equipmentID As Object)
-        FillRows(dataSet, 0, -1, "EquipmentID", equipmentID)
-    End Sub
-
 End Class

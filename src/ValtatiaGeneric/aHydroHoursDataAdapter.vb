@@ -8,10 +8,6 @@ Public Class aHydroHoursDataAdapter
         MyBase.New(New aHydroHoursDataSet(), "aHydroHours")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal hydroHourID As Object)
-        FillRows(dataSet, 0, -1, "HydroHourID", hydroHourID)
-    End Sub
-
     Public Sub FillByChargeTypeID(ByVal dataSet As DataSet, ByVal chargeTypeID As Object)
         FillRows(dataSet, 0, -1, "ChargeTypeID", chargeTypeID)
     End Sub

@@ -8,10 +8,6 @@ Public Class aHydroSummaryDataAdapter
         MyBase.New(New aHydroSummaryDataSet(), "aHydroSummary")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal hydroSummaryID As Object)
-        FillRows(dataSet, 0, -1, "HydroSummaryID", hydroSummaryID)
-    End Sub
-
     Public Sub FillByChargeTypeID(ByVal dataSet As DataSet, ByVal chargeTypeID As Object)
         FillRows(dataSet, 0, -1, "ChargeTypeID", chargeTypeID)
     End Sub

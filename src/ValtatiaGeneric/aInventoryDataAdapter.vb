@@ -8,10 +8,6 @@ Public Class aInventoryDataAdapter
         MyBase.New(New aInventoryDataSet(), "aInventory")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal inventoryID As Object)
-        FillRows(dataSet, 0, -1, "InventoryID", inventoryID)
-    End Sub
-
     Public Sub FillByLocationID(ByVal dataSet As DataSet, ByVal locationID As Object)
         FillRows(dataSet, 0, -1, "LocationID", locationID)
     End Sub

@@ -8,8 +8,4 @@ Public Class aInvoicesDataAdapter
         MyBase.New(New aInvoicesDataSet(), "aInvoices")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal invoiceID As Object)
-        FillRows(dataSet, 0, -1, "InvoiceID", invoiceID)
-    End Sub
-
 End Class

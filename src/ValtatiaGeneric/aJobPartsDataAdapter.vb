@@ -8,10 +8,6 @@ Public Class aJobPartsDataAdapter
         MyBase.New(New aJobPartsDataSet(), "aJobParts")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal jobPartID As Object)
-        FillRows(dataSet, 0, -1, "JobPartID", jobPartID)
-    End Sub
-
     Public Sub FillByJobID(ByVal dataSet As DataSet, ByVal jobID As Object)
         FillRows(dataSet, 0, -1, "JobID", jobID)
     End Sub

@@ -8,10 +8,6 @@ Public Class aJobSectionsDataAdapter
         MyBase.New(New aJobSectionsDataSet(), "aJobSections")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal jobSectionID As Object)
-        FillRows(dataSet, 0, -1, "JobSectionID", jobSectionID)
-    End Sub
-
     Public Sub FillByJobID(ByVal dataSet As DataSet, ByVal jobID As Object)
         FillRows(dataSet, 0, -1, "JobID", jobID)
     End Sub

@@ -8,10 +8,6 @@ Public Class aJobTestsDataAdapter
         MyBase.New(New aJobTestsDataSet(), "aJobTests")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal jobTestID As Object)
-        FillRows(dataSet, 0, -1, "JobTestID", jobTestID)
-    End Sub
-
     Public Sub FillByJobID(ByVal dataSet As DataSet, ByVal jobID As Object)
         FillRows(dataSet, 0, -1, "JobID", jobID)
     End Sub

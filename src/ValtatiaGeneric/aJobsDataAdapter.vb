@@ -8,10 +8,6 @@ Public Class aJobsDataAdapter
         MyBase.New(New aJobsDataSet(), "aJobs")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal jobID As Object)
-        FillRows(dataSet, 0, -1, "JobID", jobID)
-    End Sub
-
     Public Sub FillByCompanyID(ByVal dataSet As DataSet, ByVal companyID As Object)
         FillRows(dataSet, 0, -1, "CompanyID", companyID)
     End Sub

@@ -8,8 +8,4 @@ Public Class aLocationsDataAdapter
         MyBase.New(New aLocationsDataSet(), "aLocations")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal locationID As Object)
-        FillRows(dataSet, 0, -1, "LocationID", locationID)
-    End Sub
-
 End Class

@@ -8,8 +8,4 @@ Public Class aMaterialsDataAdapter
         MyBase.New(New aMaterialsDataSet(), "aMaterials")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal materialID As Object)
-        FillRows(dataSet, 0, -1, "MaterialID", materialID)
-    End Sub
-
 End Class

@@ -8,8 +8,4 @@ Public Class aMeasureUnitsDataAdapter
         MyBase.New(New aMeasureUnitsDataSet(), "aMeasureUnits")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal measureUnitID As Object)
-        FillRows(dataSet, 0, -1, "MeasureUnitID", measureUnitID)
-    End Sub
-
 End Class

@@ -8,10 +8,6 @@ Public Class aNDTRequestDataAdapter
         MyBase.New(New aNDTRequestDataSet(), "aNDTRequest")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal ndtRequestID As Object)
-        FillRows(dataSet, 0, -1, "NDTRequestID", ndtRequestID)
-    End Sub
-
     Public Sub FillByWeldID(ByVal dataSet As DataSet, ByVal weldID As Object)
         FillRows(dataSet, 0, -1, "WeldID", weldID)
     End Sub

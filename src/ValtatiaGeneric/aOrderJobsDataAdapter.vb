@@ -8,10 +8,6 @@ Public Class aOrderJobsDataAdapter
         MyBase.New(New aOrderJobsDataSet(), "aOrderJobs")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal orderJobsID As Object)
-        FillRows(dataSet, 0, -1, "OrderJobsID", orderJobsID)
-    End Sub
-
     Public Sub FillByJobID(ByVal dataSet As DataSet, ByVal jobID As Object)
         FillRows(dataSet, 0, -1, "JobID", jobID)
     End Sub

@@ -8,10 +8,6 @@ Public Class aOrderPartsDataAdapter
         MyBase.New(New aOrderPartsDataSet(), "aOrderParts")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal orderPartID As Object)
-        FillRows(dataSet, 0, -1, "OrderPartID", orderPartID)
-    End Sub
-
     Public Sub FillByOrderID(ByVal dataSet As DataSet, ByVal orderID As Object)
         FillRows(dataSet, 0, -1, "OrderID", orderID)
     End Sub

@@ -8,10 +8,6 @@ Public Class aOrderSuppliersDataAdapter
         MyBase.New(New aOrderSuppliersDataSet(), "aOrderSuppliers")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal orderSuppliersID As Object)
-        FillRows(dataSet, 0, -1, "OrderSuppliersID", orderSuppliersID)
-    End Sub
-
     Public Sub FillByOrderID(ByVal dataSet As DataSet, ByVal orderID As Object)
         FillRows(dataSet, 0, -1, "OrderID", orderID)
     End Sub

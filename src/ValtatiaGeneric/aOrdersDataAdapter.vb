@@ -8,8 +8,4 @@ Public Class aOrdersDataAdapter
         MyBase.New(New aOrdersDataSet(), "aOrders")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal orderID As Object)
-        FillRows(dataSet, 0, -1, "OrderID", orderID)
-    End Sub
-
 End Class

@@ -8,8 +8,4 @@ Public Class aPartCategoriesDataAdapter
         MyBase.New(New aPartCategoriesDataSet(), "aPartCategories")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal partCategoryID As Object)
-        FillRows(dataSet, 0, -1, "PartCategoryID", partCategoryID)
-    End Sub
-
 End Class

@@ -8,10 +8,6 @@ Public Class aPartsDataAdapter
         MyBase.New(New aPartsDataSet(), "aParts")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal partID As Object)
-        FillRows(dataSet, 0, -1, "PartID", partID)
-    End Sub
-
     Public Sub FillByMeasureUnitID(ByVal dataSet As DataSet, ByVal measureUnitID As Object)
         FillRows(dataSet, 0, -1, "MeasureUnitID", measureUnitID)
     End Sub

@@ -8,8 +8,4 @@ Public Class aPassesDataAdapter
         MyBase.New(New aPassesDataSet(), "aPasses")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal passID As Object)
-        FillRows(dataSet, 0, -1, "PassID", passID)
-    End Sub
-
 End Class

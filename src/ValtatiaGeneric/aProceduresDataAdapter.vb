@@ -8,8 +8,4 @@ Public Class aProceduresDataAdapter
         MyBase.New(New aProceduresDataSet(), "aProcedures")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal procedureID As Object)
-        FillRows(dataSet, 0, -1, "ProcedureID", procedureID)
-    End Sub
-
 End Class

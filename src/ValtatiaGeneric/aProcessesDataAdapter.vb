@@ -8,8 +8,4 @@ Public Class aProcessesDataAdapter
         MyBase.New(New aProcessesDataSet(), "aProcesses")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal processID As Object)
-        FillRows(dataSet, 0, -1, "ProcessID", processID)
-    End Sub
-
 End Class

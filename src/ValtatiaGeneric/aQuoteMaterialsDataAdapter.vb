@@ -8,10 +8,6 @@ Public Class aQuoteMaterialsDataAdapter
         MyBase.New(New aQuoteMaterialsDataSet(), "aQuoteMaterials")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal quoteMaterialID As Object)
-        FillRows(dataSet, 0, -1, "QuoteMaterialID", quoteMaterialID)
-    End Sub
-
     Public Sub FillByJobSectionID(ByVal dataSet As DataSet, ByVal jobSectionID As Object)
         FillRows(dataSet, 0, -1, "JobSectionID", jobSectionID)
     End Sub

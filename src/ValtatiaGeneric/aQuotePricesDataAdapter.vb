@@ -8,10 +8,6 @@ Public Class aQuotePricesDataAdapter
         MyBase.New(New aQuotePricesDataSet(), "aQuotePrices")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal quotePriceID As Object)
-        FillRows(dataSet, 0, -1, "QuotePriceID", quotePriceID)
-    End Sub
-
     Public Sub FillByJobID(ByVal dataSet As DataSet, ByVal jobID As Object)
         FillRows(dataSet, 0, -1, "JobID", jobID)
     End Sub

@@ -8,8 +8,4 @@ Public Class aQuoteSectionsDataAdapter
         MyBase.New(New aQuoteSectionsDataSet(), "aQuoteSections")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal quoteSectionID As Object)
-        FillRows(dataSet, 0, -1, "QuoteSectionID", quoteSectionID)
-    End Sub
-
 End Class

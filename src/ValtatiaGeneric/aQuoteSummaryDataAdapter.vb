@@ -8,10 +8,6 @@ Public Class aQuoteSummaryDataAdapter
         MyBase.New(New aQuoteSummaryDataSet(), "aQuoteSummary")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal quoteSummaryID As Object)
-        FillRows(dataSet, 0, -1, "QuoteSummaryID", quoteSummaryID)
-    End Sub
-
     Public Sub FillByJobID(ByVal dataSet As DataSet, ByVal jobID As Object)
         FillRows(dataSet, 0, -1, "JobID", jobID)
     End Sub

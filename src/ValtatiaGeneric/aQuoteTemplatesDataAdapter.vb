@@ -8,8 +8,4 @@ Public Class aQuoteTemplatesDataAdapter
         MyBase.New(New aQuoteTemplatesDataSet(), "aQuoteTemplates")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal quoteTemplateID As Object)
-        FillRows(dataSet, 0, -1, "QuoteTemplateID", quoteTemplateID)
-    End Sub
-
 End Class

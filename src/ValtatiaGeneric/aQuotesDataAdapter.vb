@@ -8,10 +8,6 @@ Public Class aQuotesDataAdapter
         MyBase.New(New aQuotesDataSet(), "aQuotes")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal quoteID As Object)
-        FillRows(dataSet, 0, -1, "QuoteID", quoteID)
-    End Sub
-
     Public Sub FillByJobSectionID(ByVal dataSet As DataSet, ByVal jobSectionID As Object)
         FillRows(dataSet, 0, -1, "JobSectionID", jobSectionID)
     End Sub

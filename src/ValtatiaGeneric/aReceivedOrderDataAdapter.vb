@@ -8,10 +8,6 @@ Public Class aReceivedOrderDataAdapter
         MyBase.New(New aReceivedOrderDataSet(), "aReceivedOrder")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal receivedOrderID As Object)
-        FillRows(dataSet, 0, -1, "ReceivedOrderID", receivedOrderID)
-    End Sub
-
     Public Sub FillByOrderID(ByVal dataSet As DataSet, ByVal orderID As Object)
         FillRows(dataSet, 0, -1, "OrderID", orderID)
     End Sub

@@ -8,10 +8,6 @@ Public Class aSpoolTestsDataAdapter
         MyBase.New(New aSpoolTestsDataSet(), "aSpoolTests")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal spoolTestID As Object)
-        FillRows(dataSet, 0, -1, "SpoolTestID", spoolTestID)
-    End Sub
-
     Public Sub FillBySpoolID(ByVal dataSet As DataSet, ByVal spoolID As Object)
         FillRows(dataSet, 0, -1, "SpoolID", spoolID)
     End Sub

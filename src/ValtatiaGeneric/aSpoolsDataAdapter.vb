@@ -8,10 +8,6 @@ Public Class aSpoolsDataAdapter
         MyBase.New(New aSpoolsDataSet(), "aSpools")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal spoolID As Object)
-        FillRows(dataSet, 0, -1, "SpoolID", spoolID)
-    End Sub
-
     Public Sub FillByJobID(ByVal dataSet As DataSet, ByVal jobID As Object)
         FillRows(dataSet, 0, -1, "JobID", jobID)
     End Sub

@@ -8,8 +8,4 @@ Public Class aTestTypesDataAdapter
         MyBase.New(New aTestTypesDataSet(), "aTestTypes")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal testTypeID As Object)
-        FillRows(dataSet, 0, -1, "TestTypeID", testTypeID)
-    End Sub
-
 End Class

@@ -8,10 +8,6 @@ Public Class aTestsDataAdapter
         MyBase.New(New aTestsDataSet(), "aTests")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal testID As Object)
-        FillRows(dataSet, 0, -1, "TestID", testID)
-    End Sub
-
     Public Sub FillByTestTypeID(ByVal dataSet As DataSet, ByVal testTypeID As Object)
         FillRows(dataSet, 0, -1, "TestTypeID", testTypeID)
     End Sub

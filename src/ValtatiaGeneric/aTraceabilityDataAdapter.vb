@@ -8,10 +8,6 @@ Public Class aTraceabilityDataAdapter
         MyBase.New(New aTraceabilityDataSet(), "aTraceability")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal traceabilityID As Object)
-        FillRows(dataSet, 0, -1, "TraceabilityID", traceabilityID)
-    End Sub
-
     Public Sub FillByJobID(ByVal dataSet As DataSet, ByVal jobID As Object)
         FillRows(dataSet, 0, -1, "JobID", jobID)
     End Sub

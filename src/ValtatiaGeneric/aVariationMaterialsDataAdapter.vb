@@ -8,10 +8,6 @@ Public Class aVariationMaterialsDataAdapter
         MyBase.New(New aVariationMaterialsDataSet(), "aVariationMaterials")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal variationMaterialID As Object)
-        FillRows(dataSet, 0, -1, "VariationMaterialID", variationMaterialID)
-    End Sub
-
     Public Sub FillByJobID(ByVal dataSet As DataSet, ByVal jobID As Object)
         FillRows(dataSet, 0, -1, "JobID", jobID)
     End Sub

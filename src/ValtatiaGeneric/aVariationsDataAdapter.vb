@@ -8,10 +8,6 @@ Public Class aVariationsDataAdapter
         MyBase.New(New aVariationsDataSet(), "aVariations")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal variationID As Object)
-        FillRows(dataSet, 0, -1, "VariationID", variationID)
-    End Sub
-
     Public Sub FillByChargeTypeID(ByVal dataSet As DataSet, ByVal chargeTypeID As Object)
         FillRows(dataSet, 0, -1, "ChargeTypeID", chargeTypeID)
     End Sub

@@ -8,10 +8,6 @@ Public Class aVariationsSummaryDataAdapter
         MyBase.New(New aVariationsSummaryDataSet(), "aVariationsSummary")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal variationSummaryID As Object)
-        FillRows(dataSet, 0, -1, "VariationSummaryID", variationSummaryID)
-    End Sub
-
     Public Sub FillByChargeTypeID(ByVal dataSet As DataSet, ByVal chargeTypeID As Object)
         FillRows(dataSet, 0, -1, "ChargeTypeID", chargeTypeID)
     End Sub

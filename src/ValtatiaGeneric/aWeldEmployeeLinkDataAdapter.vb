@@ -8,10 +8,6 @@ Public Class aWeldEmployeeLinkDataAdapter
         MyBase.New(New aWeldEmployeeLinkDataSet(), "aWeldEmployeeLink")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal weldEmployeeLinkID As Object)
-        FillRows(dataSet, 0, -1, "WeldEmployeeLinkID", weldEmployeeLinkID)
-    End Sub
-
     Public Sub FillByWeldID(ByVal dataSet As DataSet, ByVal weldID As Object)
         FillRows(dataSet, 0, -1, "WeldID", weldID)
     End Sub

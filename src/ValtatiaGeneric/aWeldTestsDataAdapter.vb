@@ -8,10 +8,6 @@ Public Class aWeldTestsDataAdapter
         MyBase.New(New aWeldTestsDataSet(), "aWeldTests")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal weldTestID As Object)
-        FillRows(dataSet, 0, -1, "WeldTestID", weldTestID)
-    End Sub
-
     Public Sub FillByWeldID(ByVal dataSet As DataSet, ByVal weldID As Object)
         FillRows(dataSet, 0, -1, "WeldID", weldID)
     End Sub

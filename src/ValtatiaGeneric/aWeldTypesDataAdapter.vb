@@ -8,8 +8,4 @@ Public Class aWeldTypesDataAdapter
         MyBase.New(New aWeldTypesDataSet(), "aWeldTypes")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal weldTypeID As Object)
-        FillRows(dataSet, 0, -1, "WeldTypeID", weldTypeID)
-    End Sub
-
 End Class

@@ -8,10 +8,6 @@ Public Class aWeldsDataAdapter
         MyBase.New(New aWeldsDataSet(), "aWelds")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal weldID As Object)
-        FillRows(dataSet, 0, -1, "WeldID", weldID)
-    End Sub
-
     Public Sub FillBySpoolID(ByVal dataSet As DataSet, ByVal spoolID As Object)
         FillRows(dataSet, 0, -1, "SpoolID", spoolID)
     End Sub

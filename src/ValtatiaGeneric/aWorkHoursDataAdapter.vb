@@ -8,10 +8,6 @@ Public Class aWorkHoursDataAdapter
         MyBase.New(New aWorkHoursDataSet(), "aWorkHours")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal workHourID As Object)
-        FillRows(dataSet, 0, -1, "WorkHourID", workHourID)
-    End Sub
-
     Public Sub FillByChargeTypeID(ByVal dataSet As DataSet, ByVal chargeTypeID As Object)
         FillRows(dataSet, 0, -1, "ChargeTypeID", chargeTypeID)
     End Sub

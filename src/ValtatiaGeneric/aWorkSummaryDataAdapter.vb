@@ -8,10 +8,6 @@ Public Class aWorkSummaryDataAdapter
         MyBase.New(New aWorkSummaryDataSet(), "aWorkSummary")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal workSummaryID As Object)
-        FillRows(dataSet, 0, -1, "WorkSummaryID", workSummaryID)
-    End Sub
-
     Public Sub FillByChargeTypeID(ByVal dataSet As DataSet, ByVal chargeTypeID As Object)
         FillRows(dataSet, 0, -1, "ChargeTypeID", chargeTypeID)
     End Sub

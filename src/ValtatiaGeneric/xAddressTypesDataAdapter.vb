@@ -8,8 +8,4 @@ Public Class xAddressTypesDataAdapter
         MyBase.New(New xAddressTypesDataSet(), "xAddressTypes")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal addressTypeID As Object)
-        FillRows(dataSet, 0, -1, "AddressTypeID", addressTypeID)
-    End Sub
-
 End Class

@@ -8,10 +8,6 @@ Public Class xAddressesDataAdapter
         MyBase.New(New xAddressesDataSet(), "xAddresses")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal addressID As Object)
-        FillRows(dataSet, 0, -1, "AddressID", addressID)
-    End Sub
-
     Public Sub FillByAddressTypeID(ByVal dataSet As DataSet, ByVal addressTypeID As Object)
         FillRows(dataSet, 0, -1, "AddressTypeID", addressTypeID)
     End Sub

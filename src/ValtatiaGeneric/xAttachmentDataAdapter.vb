@@ -8,10 +8,6 @@ Public Class xAttachmentDataAdapter
         MyBase.New(New xAttachmentDataSet(), "xAttachment")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal attachmentID As Object)
-        FillRows(dataSet, 0, -1, "AttachmentID", attachmentID)
-    End Sub
-
     Public Sub FillByAttachmentTypeID(ByVal dataSet As DataSet, ByVal attachmentTypeID As Object)
         FillRows(dataSet, 0, -1, "AttachmentTypeID", attachmentTypeID)
     End Sub

@@ -8,8 +8,4 @@ Public Class xAttachmentTypeDataAdapter
         MyBase.New(New xAttachmentTypeDataSet(), "xAttachmentType")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal attachmentTypeID As Object)
-        FillRows(dataSet, 0, -1, "AttachmentTypeID", attachmentTypeID)
-    End Sub
-
 End Class

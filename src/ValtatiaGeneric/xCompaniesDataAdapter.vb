@@ -8,10 +8,6 @@ Public Class xCompaniesDataAdapter
         MyBase.New(New xCompaniesDataSet(), "xCompanies")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal companyID As Object)
-        FillRows(dataSet, 0, -1, "CompanyID", companyID)
-    End Sub
-
     Public Sub FillByCompanyTypeID(ByVal dataSet As DataSet, ByVal companyTypeID As Object)
         FillRows(dataSet, 0, -1, "CompanyTypeID", companyTypeID)
     End Sub

@@ -8,8 +8,4 @@ Public Class xCompanyTypesDataAdapter
         MyBase.New(New xCompanyTypesDataSet(), "xCompanyTypes")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal companyTypeID As Object)
-        FillRows(dataSet, 0, -1, "CompanyTypeID", companyTypeID)
-    End Sub
-
 End Class

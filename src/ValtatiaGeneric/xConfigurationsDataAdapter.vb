@@ -8,8 +8,4 @@ Public Class xConfigurationsDataAdapter
         MyBase.New(New xConfigurationsDataSet(), "xConfigurations")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal configurationKey As Object)
-        FillRows(dataSet, 0, -1, "ConfigurationKey", configurationKey)
-    End Sub
-
 End Class

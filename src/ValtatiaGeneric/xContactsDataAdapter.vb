@@ -8,10 +8,6 @@ Public Class xContactsDataAdapter
         MyBase.New(New xContactsDataSet(), "xContacts")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal contactID As Object)
-        FillRows(dataSet, 0, -1, "ContactID", contactID)
-    End Sub
-
     Public Sub FillByCompanyID(ByVal dataSet As DataSet, ByVal companyID As Object)
         FillRows(dataSet, 0, -1, "CompanyID", companyID)
     End Sub

@@ -8,8 +8,4 @@ Public Class xCountriesDataAdapter
         MyBase.New(New xCountriesDataSet(), "xCountries")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal countryID As Object)
-        FillRows(dataSet, 0, -1, "CountryID", countryID)
-    End Sub
-
 End Class

@@ -8,8 +8,4 @@ Public Class xDefaultsDataAdapter
         MyBase.New(New xDefaultsDataSet(), "xDefaults")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal defaultID As Object)
-        FillRows(dataSet, 0, -1, "DefaultID", defaultID)
-    End Sub
-
 End Class

@@ -8,8 +8,4 @@ Public Class xDepartmentDataAdapter
         MyBase.New(New xDepartmentDataSet(), "xDepartment")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal departmentID As Object)
-        FillRows(dataSet, 0, -1, "DepartmentID", departmentID)
-    End Sub
-
 End Class

@@ -8,10 +8,6 @@ Public Class xErrorLoggingDataAdapter
         MyBase.New(New xErrorLoggingDataSet(), "xErrorLogging")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal logId As Object)
-        FillRows(dataSet, 0, -1, "LogId", logId)
-    End Sub
-
     Public Sub FillByUserID(ByVal dataSet As DataSet, ByVal userID As Object)
         FillRows(dataSet, 0, -1, "UserID", userID)
     End Sub

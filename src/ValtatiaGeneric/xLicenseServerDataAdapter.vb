@@ -8,8 +8,4 @@ Public Class xLicenseServerDataAdapter
         MyBase.New(New xLicenseServerDataSet(), "xLicenseServer")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal licenseServerKey As Object)
-        FillRows(dataSet, 0, -1, "LicenseServerKey", licenseServerKey)
-    End Sub
-
 End Class

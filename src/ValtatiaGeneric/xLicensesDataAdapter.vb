@@ -8,8 +8,4 @@ Public Class xLicensesDataAdapter
         MyBase.New(New xLicensesDataSet(), "xLicenses")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal licenseKey As Object)
-        FillRows(dataSet, 0, -1, "LicenseKey", licenseKey)
-    End Sub
-
 End Class

@@ -8,8 +8,4 @@ Public Class xPostcodesDataAdapter
         MyBase.New(New xPostcodesDataSet(), "xPostcodes")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal postcodeID As Object)
-        FillRows(dataSet, 0, -1, "PostcodeID", postcodeID)
-    End Sub
-
 End Class

@@ -8,8 +8,4 @@ Public Class xPrivilegesDataAdapter
         MyBase.New(New xPrivilegesDataSet(), "xPrivileges")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal privilegeID As Object)
-        FillRows(dataSet, 0, -1, "PrivilegeID", privilegeID)
-    End Sub
-
 End Class

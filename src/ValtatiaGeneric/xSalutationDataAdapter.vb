@@ -8,8 +8,4 @@ Public Class xSalutationDataAdapter
         MyBase.New(New xSalutationDataSet(), "xSalutation")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal salutationID As Object)
-        FillRows(dataSet, 0, -1, "SalutationID", salutationID)
-    End Sub
-
 End Class

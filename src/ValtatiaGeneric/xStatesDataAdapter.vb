@@ -8,8 +8,4 @@ Public Class xStatesDataAdapter
         MyBase.New(New xStatesDataSet(), "xStates")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal stateID As Object)
-        FillRows(dataSet, 0, -1, "StateID", stateID)
-    End Sub
-
 End Class

@@ -8,8 +8,4 @@ Public Class xStatusDataAdapter
         MyBase.New(New xStatusDataSet(), "xStatus")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal statusID As Object)
-        FillRows(dataSet, 0, -1, "StatusID", statusID)
-    End Sub
-
 End Class

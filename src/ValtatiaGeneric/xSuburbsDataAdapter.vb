@@ -8,8 +8,4 @@ Public Class xSuburbsDataAdapter
         MyBase.New(New xSuburbsDataSet(), "xSuburbs")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal suburbID As Object)
-        FillRows(dataSet, 0, -1, "SuburbID", suburbID)
-    End Sub
-
 End Class

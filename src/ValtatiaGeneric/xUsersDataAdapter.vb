@@ -8,10 +8,6 @@ Public Class xUsersDataAdapter
         MyBase.New(New xUsersDataSet(), "xUsers")
     End Sub
 
-    Public Overloads Sub Fill(ByVal dataSet As DataSet, ByVal userID As Object)
-        FillRows(dataSet, 0, -1, "UserID", userID)
-    End Sub
-
     Public Sub FillByPrivilegeID(ByVal dataSet As DataSet, ByVal privilegeID As Object)
         FillRows(dataSet, 0, -1, "PrivilegeID", privilegeID)
     End Sub

@@ -39,7 +39,7 @@ Partial Public Class JobTests
     ''' <summary>The stored record of component with that key (Nothing when there is none).</summary>
     Private Shared Function Stored(ByVal component As String, ByVal key As Object) As DataRow
         Dim data As DataSet = NewDataSet(component)
-        CallByName(Adapter(component), "Fill", CallType.Method, data, key)
+        Adapter(component).Fill(data, key)
         Return data.Tables(component).Rows.Cast(Of DataRow)().FirstOrDefault()
     End Function
 
