@@ -46,12 +46,7 @@ Partial Public Class JobTests
     ''' </summary>
     Private Sub ClickNotingMessages(ByVal dialog As CommandDialog, ByVal command As String)
         Using watch As New Timer With {.Interval = 50}
-            AddHandler watch.Tick, Sub()
-                                       For Each box As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible AndAlso f.Modal AndAlso Not TypeOf f Is CommandDialog).ToList()
-                                           Messages.Add(String.Join(" ", Descendants(Of Control)(box).Select(Function(c) c.Text)))
-                                           box.DialogResult = DialogResult.Cancel
-                                       Next
-                                   End Sub
+            AddHandler watch.Tick, Sub() CloseMessageBoxes()
             watch.Start()
             Click(dialog, command)
         End Using

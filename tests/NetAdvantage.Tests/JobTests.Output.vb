@@ -37,10 +37,8 @@ Partial Public Class JobTests
         timer.Start()
     End Sub
 
-    Public Shared Iterator Function Screens() As IEnumerable(Of Object())
-        For Each definition In New NetAdvantage.MainWorkItem().UICommandDefinitionContainer
-            If Not definition.IsFolder Then Yield New Object() {definition.Name.Split("."c)(1).Replace("Command", "")}
-        Next
+    Public Shared Function Screens() As IEnumerable(Of Object())
+        Return EntriesWhere(Function(d) Not d.IsFolder)
     End Function
 
     ''' <summary>

@@ -7,10 +7,8 @@ Imports Xunit
 
 Partial Public Class JobTests
 
-    Public Shared Iterator Function DataProviders() As IEnumerable(Of Object())
-        For Each definition In New NetAdvantage.MainWorkItem().UICommandDefinitionContainer
-            If definition.Parent.EndsWith(".DataProviders") Then Yield New Object() {definition.Name.Split("."c)(1).Replace("Command", "")}
-        Next
+    Public Shared Function DataProviders() As IEnumerable(Of Object())
+        Return EntriesWhere(Function(d) d.Parent.EndsWith(".DataProviders"))
     End Function
 
     ''' <summary>
@@ -163,12 +161,8 @@ Partial Public Class JobTests
             row(value.Key) = value.Value
         Next
         data.Tables(0).Rows.Add(row)
-        Dim adapter As BusinessComponentDataAdapter = CType(GetType(DataAdapterFactory).GetMethod("Get" & component & "DataAdapter").Invoke(Nothing, Nothing), BusinessComponentDataAdapter)
-        adapter.Update(data)
-        inserted.Insert(0, Sub()
-                               row.Delete()
-                               adapter.Update(data)
-                           End Sub)
+        Adapter(component).Update(data)
+        inserted.Insert(0, Sub() Remove(row))
         Return row(data.Tables(0).PrimaryKey(0))
     End Function
 

@@ -37,7 +37,7 @@ Partial Public Class JobTests
     Private Function Open(ByVal entry As String) As Control
         m_Root.Commands("ValtatiaGeneric." & entry & "Command").Execute()
         Application.DoEvents()
-        Return CType(CType(m_Root.Workspaces("main"), TabWorkspace).ActiveSmartPart, Control)
+        Return Main
     End Function
 
     Private Shared Function Descendants(Of T As Control)(ByVal parent As Control) As IEnumerable(Of T)
@@ -67,10 +67,7 @@ Partial Public Class JobTests
         m_Answers.Add(timer)
         AddHandler timer.Tick,
             Sub()
-                For Each box As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible AndAlso f.Modal AndAlso Not TypeOf f Is CommandDialog).ToList()
-                    Messages.Add(String.Join(" ", Descendants(Of Control)(box).Select(Function(c) c.Text)))
-                    box.DialogResult = DialogResult.Cancel
-                Next
+                CloseMessageBoxes()
                 If started Then Return
                 Dim dialog As CommandDialog = Application.OpenForms.OfType(Of CommandDialog)().LastOrDefault(Function(f) f.Visible)
                 If dialog Is Nothing Then Return
@@ -92,6 +89,14 @@ Partial Public Class JobTests
 
     ''' <summary>The texts of the message boxes shown while a dialog was answered.</summary>
     Private ReadOnly Messages As New List(Of String)
+
+    ''' <summary>Notes in Messages, and closes, the modal windows open that are no command dialog.</summary>
+    Private Sub CloseMessageBoxes()
+        For Each box As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible AndAlso f.Modal AndAlso Not TypeOf f Is CommandDialog).ToList()
+            Messages.Add(String.Join(" ", Descendants(Of Control)(box).Select(Function(c) c.Text)))
+            box.DialogResult = DialogResult.Cancel
+        Next
+    End Sub
 
     Private Shared Function Grid(ByVal screen As Control) As DeklaritDataGrid
         Return Descendants(Of DeklaritDataGrid)(screen).First()
@@ -125,10 +130,15 @@ Partial Public Class JobTests
 
 #End Region
 
-    Public Shared Iterator Function BusinessComponents() As IEnumerable(Of Object())
-        For Each definition In New NetAdvantage.MainWorkItem().UICommandDefinitionContainer
-            If definition.Parent.EndsWith(".BusinessComponents") Then Yield New Object() {definition.Name.Split("."c)(1).Replace("Command", "")}
+    ''' <summary>The navigation entries that include takes, by their component or provider name.</summary>
+    Private Shared Iterator Function EntriesWhere(ByVal include As Func(Of UICommandDefinition, Boolean)) As IEnumerable(Of Object())
+        For Each definition As UICommandDefinition In New NetAdvantage.MainWorkItem().UICommandDefinitionContainer
+            If include(definition) Then Yield New Object() {definition.Name.Split("."c)(1).Replace("Command", "")}
         Next
+    End Function
+
+    Public Shared Function BusinessComponents() As IEnumerable(Of Object())
+        Return EntriesWhere(Function(d) d.Parent.EndsWith(".BusinessComponents"))
     End Function
 
     ''' <summary>
