@@ -1,6 +1,7 @@
 ' Stands in for the Infragistics controls: the UltraGrid of Infragistics.Win.UltraWinGrid, here a
 ' DataGridView that shows the DataView it is bound to with the captions, hidden columns, order,
-' widths and formats of the layout's first band.
+' widths and formats of the layout's first band. With AllowRowFiltering a right click on a column
+' header offers the column's values to narrow the rows to.
 Imports System.ComponentModel
 Imports System.Drawing
 Imports System.Windows.Forms
@@ -210,8 +211,42 @@ Namespace Infragistics.Win.UltraWinGrid
                     If Not String.IsNullOrEmpty(layout.Format) Then column.DefaultCellStyle.Format = layout.Format
                     If layout.CellAppearance IsNot Nothing Then layout.CellAppearance.ApplyTo(column.DefaultCellStyle)
                 End If
+                If settings.AllowRowFiltering = DefaultableBoolean.True AndAlso column.HeaderCell.ContextMenuStrip Is Nothing Then column.HeaderCell.ContextMenuStrip = FilterMenu(column)
             Next
         End Sub
+
+        ''' <summary>
+        ''' The header menu of a column: "(All)", then each value the column shows, which narrows the
+        ''' shown rows to those holding it through the bound view's RowFilter (so row positions stay
+        ''' those of the view, as with sorting). The filter belongs to the view, as the sort does: a
+        ''' refill binds a new view and shows all its rows.
+        ''' </summary>
+        Private Function FilterMenu(ByVal column As DataGridViewColumn) As ContextMenuStrip
+            Dim menu As New ContextMenuStrip
+            AddHandler menu.Opening,
+                Sub(sender, e)
+                    Dim view As DataView = CType(DataSource, DataView)
+                    Dim name As String = "[" & KeyOf(column).Replace("\", "\\").Replace("]", "\]") & "]"
+                    menu.Items.Clear()
+                    menu.Items.Add("(All)", Nothing, Sub() view.RowFilter = "")
+                    For Each first As Integer In Enumerable.Range(0, m_Rows.Count).GroupBy(Function(i) BaseRows(i).Cells(column.Index).Value).Select(Function(g) g.First())
+                        Dim value As Object = BaseRows(first).Cells(column.Index).Value
+                        Dim condition As String = If(IsDBNull(value), name & " IS NULL", name & " = " & FilterLiteral(value))
+                        If view.RowFilter <> "" Then condition = "(" & view.RowFilter & ") AND " & condition
+                        menu.Items.Add(If(CellText(first, column) = "", "(Empty)", CellText(first, column)), Nothing, Sub() view.RowFilter = condition)
+                    Next
+                    ' WinForms cancels the opening of a menu that had no items when Show was called.
+                    e.Cancel = False
+                End Sub
+            Return menu
+        End Function
+
+        ''' <summary>A value as a literal of the DataView expression syntax.</summary>
+        Private Shared Function FilterLiteral(ByVal value As Object) As String
+            If TypeOf value Is String Then Return "'" & CStr(value).Replace("'", "''") & "'"
+            If TypeOf value Is Date Then Return "#" & CDate(value).ToString("yyyy-MM-dd HH:mm:ss.fffffff", Globalization.CultureInfo.InvariantCulture) & "#"
+            Return Convert.ToString(value, Globalization.CultureInfo.InvariantCulture)
+        End Function
 
         ''' <summary>Raises AfterRowActivate when the current row is another one than last time.</summary>
         Friend Sub SyncActiveRow()
@@ -242,6 +277,19 @@ Namespace Infragistics.Win.UltraWinGrid
         Protected Overrides Sub OnCurrentCellChanged(ByVal e As EventArgs)
             MyBase.OnCurrentCellChanged(e)
             SyncActiveRow()
+        End Sub
+
+        ''' <summary>
+        ''' A right click on a column header shows the header's menu (Mono's grid shows none) instead
+        ''' of sorting as Mono's grid does on any button.
+        ''' </summary>
+        Protected Overrides Sub OnColumnHeaderMouseClick(ByVal e As DataGridViewCellMouseEventArgs)
+            Dim menu As ContextMenuStrip = Columns(e.ColumnIndex).HeaderCell.ContextMenuStrip
+            If e.Button = MouseButtons.Right AndAlso menu IsNot Nothing Then
+                menu.Show(Me, PointToClient(MousePosition))
+            Else
+                MyBase.OnColumnHeaderMouseClick(e)
+            End If
         End Sub
 
         Protected Overrides Sub OnCellDoubleClick(ByVal e As DataGridViewCellEventArgs)
@@ -404,6 +452,7 @@ Namespace Infragistics.Win.UltraWinGrid
             End Get
             Set(ByVal value As DefaultableBoolean)
                 m_AllowRowFiltering = value
+                m_Layout.Apply()
             End Set
         End Property
 

@@ -196,4 +196,32 @@ Partial Public Class JobTests
         End Try
     End Sub
 
+    ''' <summary>A list's column header menu narrows the rows to a value of the column; (All) shows them all again.</summary>
+    <Fact()>
+    Public Sub AListsHeaderMenuFiltersItsRowsByAValueOfTheColumn()
+        Dim picked As String = Guid.NewGuid().ToString("N")
+        Dim chargeTypes As New ValtatiaGeneric.aChargeTypeDataSet()
+        For Each group As String In {picked, picked, "other"}
+            chargeTypes.Tables(0).Rows.Add()("ChargeTypeGroup") = group
+        Next
+        Adapter("aChargeType").Update(chargeTypes)
+        Try
+            Dim list As Control = Open("aChargeType")
+            Dim all As Object() = Keys(list)
+            Dim filter As Action(Of String) =
+                Sub(item)
+                    Dim menu As ContextMenuStrip = Grid(list).Columns("ChargeTypeGroup").HeaderCell.ContextMenuStrip
+                    menu.Show(Grid(list), 0, 0)
+                    menu.Items.Cast(Of ToolStripItem)().First(Function(i) i.Text = item).PerformClick()
+                End Sub
+            filter(picked)
+            Assert.Equal(2, Keys(list).Length)
+            Assert.Equal(2, RowsWith(list, picked).Count)
+            filter("(All)")
+            Assert.Equal(all, Keys(list))
+        Finally
+            Remove(chargeTypes.Tables(0).Select())
+        End Try
+    End Sub
+
 End Class
