@@ -199,6 +199,10 @@ Public Class aHydroSummaryFormUserControl
                 ' Foreign keys are copied again so the new row belongs to the same parent; the
                 ' hidden, read-only fields set up in Initialize stay as they are.
                 DataSetUtil.CopyForeignKeyValues(m_CurrentRow, m_ForeignKeys)
+                ' The new record is an insert, editable again (a saved insert goes to View in ResumeBindingPostUpdate).
+                Me.m_Mode = DeklaritMode.Insert
+                Me.m_BaseMethods.Mode = Me.m_Mode
+                Me.m_BaseMethods.FormLoadStyle()
 
                 Me.SetFocusInFirstField()
 

@@ -168,6 +168,10 @@ Partial Public Class aOrderJobsFormUserControl
                 ChangeBinding()
                 m_CurrentRow = m_Controller.DataSet.aOrderJobs(0)
                 DataSetUtil.CopyForeignKeyValues(m_CurrentRow, m_ForeignKeys)
+                ' The new record is an insert, editable again (a saved insert goes to View in ResumeBindingPostUpdate).
+                m_Mode = DeklaritMode.Insert
+                m_BaseMethods.Mode = m_Mode
+                m_BaseMethods.FormLoadStyle()
                 Me.SetFocusInFirstField()
             End If
         End If

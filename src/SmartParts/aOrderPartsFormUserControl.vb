@@ -160,6 +160,10 @@ Partial Public Class aOrderPartsFormUserControl
                 ' Foreign key values from the linked parent are copied so the new line stays
                 ' attached to the same parent.
                 DataSetUtil.CopyForeignKeyValues(m_CurrentRow, m_ForeignKeys)
+                ' The new record is an insert, editable again (a saved insert goes to View in ResumeBindingPostUpdate).
+                m_Mode = DeklaritMode.Insert
+                m_BaseMethods.Mode = m_Mode
+                m_BaseMethods.FormLoadStyle()
                 'Moves the focus to the first control on the form
                 SetFocusInFirstField()
             End If

@@ -226,6 +226,10 @@ Namespace SmartParts
                     ' Parent key values are copied into the fresh row, so a new entry stays in the
                     ' same parent context as the one just saved.
                     Deklarit.Practices.CompositeUI.DataSetUtil.CopyForeignKeyValues(Me.m_CurrentRow, Me.m_ForeignKeys)
+                    ' The new record is an insert, editable again (a saved insert goes to View in ResumeBindingPostUpdate).
+                    Me.m_Mode = DeklaritMode.Insert
+                    Me.m_BaseMethods.Mode = Me.m_Mode
+                    Me.m_BaseMethods.FormLoadStyle()
 
                     'Set focus
                     Me.SetFocusInFirstField()

@@ -187,6 +187,10 @@ Namespace SmartParts
                     ' taking row 0.
                     m_CurrentRow = m_Controller.DataSet.xConfigurations(0)
                     DataSetUtil.CopyForeignKeyValues(m_CurrentRow, m_ForeignKeys)
+                    ' The new record is an insert, so its key can be typed (Update mode keeps it read-only).
+                    m_Mode = DeklaritMode.Insert
+                    m_BaseMethods.Mode = m_Mode
+                    m_BaseMethods.FormLoadStyle()
                     SetFocusInFirstField()
 
                 End If

@@ -285,6 +285,10 @@ Partial Public Class xLicenseServerFormUserControl
                 ' Foreign key values held in m_ForeignKeys carry over from the saved record into
                 ' the new one.
                 DataSetUtil.CopyForeignKeyValues(m_CurrentRow, m_ForeignKeys)
+                ' The new record is an insert, so its key can be typed (Update mode keeps it read-only).
+                Me.m_Mode = DeklaritMode.Insert
+                Me.m_BaseMethods.Mode = Me.m_Mode
+                Me.m_BaseMethods.FormLoadStyle()
                 SetFocusInFirstField()
             End If
         End If

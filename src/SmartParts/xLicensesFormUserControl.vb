@@ -188,6 +188,10 @@ Partial Public Class xLicensesFormUserControl
                 ' Carries the saved foreign key values into the new row, so save-and-new stays
                 ' under the same parent.
                 DataSetUtil.CopyForeignKeyValues(m_CurrentRow, m_ForeignKeys)
+                ' The new record is an insert, so its key can be typed (Update mode keeps it read-only).
+                m_Mode = DeklaritMode.Insert
+                m_BaseMethods.Mode = m_Mode
+                m_BaseMethods.FormLoadStyle()
 
                 SetFocusInFirstField()
             End If

@@ -85,24 +85,32 @@ Namespace Deklarit.Practices.CompositeUI.Controllers
         End Sub
 
         Public Sub Update(ByVal row As DataRow)
-            Open(DeklaritMode.Update, KeysOf(row), row, False)
+            Open(DeklaritMode.Update, KeysOf(row), FillByRow(), False)
         End Sub
 
         Public Sub Delete(ByVal row As DataRow)
-            Open(DeklaritMode.Delete, KeysOf(row), row, False)
+            Open(DeklaritMode.Delete, KeysOf(row), FillByRow(), False)
         End Sub
 
         Public Sub View(ByVal row As DataRow)
-            Open(DeklaritMode.View, KeysOf(row), row, False)
+            Open(DeklaritMode.View, KeysOf(row), FillByRow(), False)
         End Sub
 
         Public Sub Copy(ByVal row As DataRow)
-            Open(DeklaritMode.Insert, KeysOf(row), row, True)
+            Open(DeklaritMode.Insert, KeysOf(row), FillByRow(), True)
         End Sub
 
         Public Sub Show(ByVal mode As DeklaritMode, ByVal primaryKey As IDictionary(Of String, Object))
             Open(mode, primaryKey, Nothing, False)
         End Sub
+
+        ''' <summary>
+        ''' The row the list was filled by (Nothing for a list of all records): the foreign keys a
+        ''' record opened from it takes, as Insert takes them.
+        ''' </summary>
+        Private Function FillByRow() As DataRow
+            Return CType(State("FillByRow"), DataRow)
+        End Function
 
         Private Sub Open(ByVal mode As DeklaritMode, ByVal keys As IDictionary(Of String, Object), ByVal row As DataRow, ByVal isCopy As Boolean)
             Dim formWorkItem As TWorkItem = WorkItem.Items.AddNew(Of TWorkItem)()

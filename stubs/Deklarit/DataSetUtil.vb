@@ -25,10 +25,14 @@ Namespace Deklarit.Practices.CompositeUI
             Return table.PrimaryKey
         End Function
 
-        ''' <summary>Adds a new row (with its default and auto-numbered values) to the root table.</summary>
+        ''' <summary>
+        ''' Adds a new row (with its default and auto-numbered values) to the root table; the data set
+        ''' then enforces no constraints, so a key the user types may stay empty until it is typed.
+        ''' </summary>
         Public Shared Function AddEmptyRow(ByVal dataSet As DataSet) As DataRow
             Dim table As DataTable = GetRootTable(dataSet)
             Dim row As DataRow = table.NewRow()
+            dataSet.EnforceConstraints = False
             table.Rows.Add(row)
             Return row
         End Function

@@ -213,6 +213,7 @@ Namespace Deklarit.Practices.CompositeUI.WorkItems
                 list.FillMethod = fillMethod
                 list.FillByRow = row
             End If
+            State("FillByRow") = row
             Activate()
             workspace.Show(View)
             If shown AndAlso list IsNot Nothing Then list.FillData()
@@ -285,6 +286,7 @@ Namespace Deklarit.Practices.CompositeUI.WorkItems
             list.WorkWithMode = WorkWithMode.Select
             list.FillMethod = fillMethod
             list.FillByRow = row
+            State("FillByRow") = row
             If view.IsHandleCreated Then list.FillData()
             Dim commands As New UICommandDefinitionContainer(Me)
             If allowSelect Then commands.Add(New UICommandDefinition("Select", Deklarit.Resources.Resources.Select, Site, DeklaritCommands.View, Keys.Enter))

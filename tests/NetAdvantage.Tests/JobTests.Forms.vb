@@ -92,7 +92,8 @@ Partial Public Class JobTests
     ''' <summary>
     ''' A test's form opened from its type's list of tests: Save stores the record and keeps the
     ''' form open, a second save updates it, SaveAndNew gives an empty record of the same type;
-    ''' Update opens the current record, View shows it with every editor locked and no Save.
+    ''' Update opens the current record, whose SaveAndNew gives a record of that type too; View
+    ''' shows it with every editor locked and no Save.
     ''' </summary>
     <Fact()>
     Public Sub TheFormSavesAsItsCommandsSayAndOpensTheCurrentRecord()
@@ -120,10 +121,13 @@ Partial Public Class JobTests
             Dim shown As DataRow = Nothing
             WhenDialog(Sub(form)
                            shown = RecordOf(form)
-                           Click(form, "Close")
+                           Click(form, "SaveAndNew")
+                           Type(form, value + 3)
+                           Click(form, "SaveAndClose")
                        End Sub)
             Click(tests, "Update")
             Assert.Equal((value + 2).ToString(), shown("TestDescription"))
+            Assert.Single(RowsWith(tests, (value + 3).ToString()))
 
             Dim editable As New List(Of TextBox)
             WhenDialog(Sub(form)
@@ -138,6 +142,29 @@ Partial Public Class JobTests
             Execute("DELETE FROM ""{0}"" WHERE ""{1}"" = @key", "aTests", "TestTypeID", CLng(testType("TestTypeID")))
             Remove(testType)
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' SaveAndNew after an insert gives a record as editable as the insert's, and it saves: for a
+    ''' key the user types, and for a form that shows a saved insert read only.
+    ''' </summary>
+    <Theory(), InlineData("xConfigurations"), InlineData("aOrderJobs")>
+    Public Sub SaveAndNewGivesARecordAsEditableAsInsert(ByVal entry As String)
+        Dim list As Control = Open(entry)
+        Dim value As Integer = New Random().Next(1000, 9990)
+        WhenDialog(Sub(form)
+                       Dim editable As Func(Of List(Of TextBox)) = Function() Descendants(Of TextBox)(form).Where(Function(t) Not t.ReadOnly).ToList()
+                       Dim inserting As List(Of TextBox) = editable()
+                       Type(form, value)
+                       Click(form, "SaveAndNew")
+                       Assert.Equal(inserting, editable())
+                       Type(form, value + 1)
+                       Click(form, "SaveAndClose")
+                   End Sub)
+        Click(list, "Insert")
+        For Each saved As String In {value.ToString(), (value + 1).ToString()}
+            Remove(Stored(entry, Keys(list)(Assert.Single(RowsWith(list, saved)))))
+        Next
     End Sub
 
     ''' <summary>
