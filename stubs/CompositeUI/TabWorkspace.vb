@@ -52,6 +52,19 @@ Namespace Microsoft.Practices.CompositeUI.WinForms
             page.Controls(0).Show()
         End Sub
 
+        ''' <summary>
+        ''' A key the shown page's controls leave unhandled runs the command with that shortcut on
+        ''' the page's command tool bar (its RunShortcut), as a command dialog does.
+        ''' </summary>
+        Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
+            If SelectedTab IsNot Nothing Then
+                For Each bar As Object In SelectedTab.Controls(0).Controls
+                    If TypeOf bar Is ToolStrip AndAlso bar.RunShortcut(keyData) Then Return True
+                Next
+            End If
+            Return MyBase.ProcessCmdKey(msg, keyData)
+        End Function
+
         Private Shared Function TitleOf(ByVal control As Control, ByVal info As ISmartPartInfo) As String
             If info Is Nothing AndAlso TypeOf control Is ISmartPartInfoProvider Then
                 info = CType(control, ISmartPartInfoProvider).GetSmartPartInfo(GetType(SmartPartInfo))

@@ -196,4 +196,17 @@ Partial Public Class JobTests
         End Try
     End Sub
 
+    ''' <summary>A key pressed on the grid of the list shown in main runs the list's command with that shortcut.</summary>
+    <Fact()>
+    Public Sub AShortcutKeyOnTheShownListRunsItsCommand()
+        Dim chargeTypes As Control = Open("aChargeType")
+        Dim stored As DataRow = Store("aChargeType")
+        Try
+            Grid(chargeTypes).PreProcessMessage(Message.Create(Grid(chargeTypes).Handle, &H100, New IntPtr(Windows.Forms.Keys.F6), IntPtr.Zero))
+            Assert.Contains(stored("ChargeTypeID"), Keys(chargeTypes))
+        Finally
+            Remove(stored)
+        End Try
+    End Sub
+
 End Class
