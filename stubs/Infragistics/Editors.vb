@@ -337,23 +337,37 @@ Namespace Infragistics.Win.UltraWinEditors
         End Property
 
         Private Sub ShowFormat()
+            ' Custom always: a new Format makes Mono's picker a new window, and its binding then puts the
+            ' record's value back; a new CustomFormat shows once the picker is invalidated.
+            Format = DateTimePickerFormat.Custom
             If m_Empty Then
-                Format = DateTimePickerFormat.Custom
                 CustomFormat = " "
             ElseIf m_MaskInput.Length > 0 Then
                 Dim split As Integer = m_MaskInput.IndexOf(" "c)
                 If split < 0 Then split = m_MaskInput.Length
-                Format = DateTimePickerFormat.Custom
                 CustomFormat = m_MaskInput.Substring(0, split).Replace("mm", "MM") & m_MaskInput.Substring(split)
             Else
-                Format = DateTimePickerFormat.Short
+                CustomFormat = CultureInfo.CurrentCulture.DateTimeFormat.ShortDatePattern
             End If
+            Invalidate()
         End Sub
 
-        ''' <summary>Picking a date fills an empty editor.</summary>
-        Protected Overrides Sub OnCloseUp(ByVal e As EventArgs)
-            If m_Empty Then DateTime = MyBase.Value
-            MyBase.OnCloseUp(e)
+        ''' <summary>
+        ''' Opening the drop-down (the focus goes to it) fills an empty editor with the date the
+        ''' drop-down shows and picks from: Mono's picker raises no DropDown or CloseUp.
+        ''' </summary>
+        Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
+            MyBase.OnMouseDown(e)
+            If m_Empty AndAlso Not Focused Then DateTime = MyBase.Value.Date
+        End Sub
+
+        ''' <summary>A digit typed into an empty editor fills it first, its first part selected (the right arrow) to take the digit.</summary>
+        Protected Overrides Sub OnKeyPress(ByVal e As KeyPressEventArgs)
+            If m_Empty AndAlso Char.IsDigit(e.KeyChar) Then
+                DateTime = MyBase.Value.Date
+                MyBase.OnKeyDown(New KeyEventArgs(Keys.Right))
+            End If
+            MyBase.OnKeyPress(e)
         End Sub
     End Class
 

@@ -8,7 +8,7 @@ Imports Xunit
 
 ''' <summary>
 ''' The record form's jobs: a reference field's button, the modes the list opens it in, its save
-''' commands and a save the database refuses.
+''' commands, a save the database refuses and a date typed into an empty field.
 ''' </summary>
 Partial Public Class JobTests
 
@@ -164,6 +164,31 @@ Partial Public Class JobTests
         Dim saved As DataRowView = Grid(tests).DataView(Assert.Single(RowsWith(tests, value.ToString())))
         Remove(Stored("aTests", saved("TestID")))
         Assert.Equal(CLng(value), saved("TestTypeID"))
+    End Sub
+
+    ''' <summary>
+    ''' The empty date field of a new job takes the date a user types into it, part by part, and
+    ''' the job saves with that date.
+    ''' </summary>
+    <Fact()>
+    Public Sub AnEmptyDateFieldTakesTheDateTypedIntoIt()
+        Dim jobs As Control = Open("aJobs")
+        Dim value As Integer = New Random().Next(1000, 9990)
+        Dim typed As New Date(2019, 5, 3)
+        WhenDialog(Sub(form)
+                       Type(form, value)
+                       Dim field As DateTimePicker = Descendants(Of DateTimePicker)(form).Single()
+                       form.ActiveControl = field
+                       ' The keys as the field's window gets them: a digit's character, the right arrow for a separator.
+                       For Each key As Char In typed.ToString("d")
+                           field.WindowTarget.OnMessage(If(Char.IsDigit(key), Message.Create(field.Handle, &H102, New IntPtr(AscW(key)), IntPtr.Zero), Message.Create(field.Handle, &H100, New IntPtr(Windows.Forms.Keys.Right), IntPtr.Zero)))
+                       Next
+                       Click(form, "SaveAndClose")
+                   End Sub)
+        Click(jobs, "Insert")
+        Dim saved As DataRowView = Grid(jobs).DataView(Assert.Single(RowsWith(jobs, value.ToString())))
+        Remove(Stored("aJobs", saved("JobID")))
+        Assert.Equal(Of Object)(typed, saved("JobDate"))
     End Sub
 
 End Class
