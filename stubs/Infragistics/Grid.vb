@@ -229,11 +229,11 @@ Namespace Infragistics.Win.UltraWinGrid
                     Dim name As String = "[" & KeyOf(column).Replace("\", "\\").Replace("]", "\]") & "]"
                     menu.Items.Clear()
                     menu.Items.Add("(All)", Nothing, Sub() view.RowFilter = "")
-                    For Each first As Integer In Enumerable.Range(0, m_Rows.Count).GroupBy(Function(i) BaseRows(i).Cells(column.Index).Value).Select(Function(g) g.First())
-                        Dim value As Object = BaseRows(first).Cells(column.Index).Value
-                        Dim condition As String = If(IsDBNull(value), name & " IS NULL", name & " = " & FilterLiteral(value))
+                    For Each value As IGrouping(Of Object, Integer) In Enumerable.Range(0, m_Rows.Count).GroupBy(Function(i) BaseRows(i).Cells(column.Index).Value)
+                        Dim text As String = CellText(value.First(), column)
+                        Dim condition As String = If(IsDBNull(value.Key), name & " IS NULL", name & " = " & FilterLiteral(value.Key))
                         If view.RowFilter <> "" Then condition = "(" & view.RowFilter & ") AND " & condition
-                        menu.Items.Add(If(CellText(first, column) = "", "(Empty)", CellText(first, column)), Nothing, Sub() view.RowFilter = condition)
+                        menu.Items.Add(If(text = "", "(Empty)", text), Nothing, Sub() view.RowFilter = condition)
                     Next
                     ' WinForms cancels the opening of a menu that had no items when Show was called.
                     e.Cancel = False
