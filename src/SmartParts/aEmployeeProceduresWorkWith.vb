@@ -355,7 +355,7 @@ Partial Public Class aEmployeeProceduresWorkWith
 
         If Me.m_Controller.WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Active Then
 
-            Dim saveFileDialog As New SaveFileDialog()
+            Using saveFileDialog As New SaveFileDialog()
 
             saveFileDialog.DefaultExt = "xls"
             saveFileDialog.Filter = "Excel file (*.xls)|*.xls"
@@ -368,6 +368,7 @@ Partial Public Class aEmployeeProceduresWorkWith
                 ' Opens the exported file with whatever application is associated with .xls.
                 Process.Start(saveFileDialog.FileName)
             End If
+            End Using
         End If
 
     End Sub
