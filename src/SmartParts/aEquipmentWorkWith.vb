@@ -133,9 +133,9 @@ Global.System.Diagnostics.CodeAnalysis.SuppressMessageAttribute("Microsoft.Globa
 
     Private Sub aEquipmentWorkWith_Load(ByVal sender As Object, ByVal e As System.EventArgs)
         If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            ' Control.DoubleClick fires for any double-click on the grid, so SelectHandler may
-            ' store Nothing as the selected row while still returning OK.
-            AddHandler CType(userControlDataGridaEquipment.DataGrid, Control).DoubleClick, AddressOf Me.Select_Click
+            ' DoubleClickRow fires only for a double-click on a row, so SelectHandler stores the
+            ' row the user double-clicked.
+            AddHandler userControlDataGridaEquipment.DataGrid.DoubleClickRow, AddressOf Me.Select_Click
         Else
             AddHandler userControlDataGridaEquipment.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow
         End If
