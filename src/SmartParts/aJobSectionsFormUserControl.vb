@@ -202,6 +202,9 @@ Partial Public Class aJobSectionsFormUserControl
                 ChangeBinding()
                 m_CurrentRow = m_Controller.DataSet.aJobSections(0)
                 DataSetUtil.CopyForeignKeyValues(m_CurrentRow, m_ForeignKeys)
+                m_Mode = DeKlaritMode.Insert
+                Me.m_BaseMethods.Mode = Me.m_Mode
+                Me.m_BaseMethods.FormLoadStyle()
                 SetFocusInFirstField()
             End If
         End If
