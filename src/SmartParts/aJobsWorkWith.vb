@@ -426,7 +426,7 @@ Namespace SmartParts
         Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
             If Me.m_Controller.WorkItem.Status = WorkItemStatus.Active Then
 
-                Dim saveFileDialog1 As New SaveFileDialog
+                Using saveFileDialog1 As New SaveFileDialog
 
                 saveFileDialog1.DefaultExt = "xls"
                 saveFileDialog1.Filter = "Excel file (*.xls)|*.xls"
@@ -442,6 +442,7 @@ Namespace SmartParts
                     '
                     Process.Start(saveFileDialog1.FileName)
                 End If
+                End Using
             End If
 
         End Sub
