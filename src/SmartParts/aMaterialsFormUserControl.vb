@@ -176,6 +176,9 @@ Namespace SmartParts
                     m_Controller.DataSet = New ValtatiaGeneric.aMaterialsDataSet
                     DataSetUtil.AddEmptyRow(m_Controller.DataSet)
                     Me.ChangeBinding()
+                    Me.m_Mode = DeklaritMode.Insert
+                    Me.m_BaseMethods.Mode = Me.m_Mode
+                    Me.m_BaseMethods.FormLoadStyle()
                     m_CurrentRow = m_Controller.DataSet.aMaterials(0)
                     ' The parent's key values are copied again so the new record is linked to the
                     ' same parent.
