@@ -321,7 +321,7 @@ Partial Public Class aMaterialsWorkWith
     <Deklarit.Practices.CompositeUI.LocalCommandHandler("ExportExcel")> _
     Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
         If Me.m_Controller.WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Active Then
-            Dim sd As New SaveFileDialog()
+            Using sd As New SaveFileDialog()
             sd.DefaultExt = "xls"
             sd.Filter = "Excel file (*.xls)|*.xls"
             ' On Cancel nothing is written.
@@ -333,6 +333,7 @@ Partial Public Class aMaterialsWorkWith
                 ' Opens the new file with the program the shell associates with .xls.
                 System.Diagnostics.Process.Start(sd.FileName)
             End If
+            End Using
         End If
 
     End Sub
