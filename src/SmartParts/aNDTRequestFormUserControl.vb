@@ -241,6 +241,9 @@ Partial Public Class aNDTRequestFormUserControl
                 ChangeBinding()
                 m_CurrentRow = m_Controller.DataSet.aNDTRequest(0)
                 DataSetUtil.CopyForeignKeyValues(m_CurrentRow, m_ForeignKeys)
+                m_Mode = DeklaritMode.Insert
+                m_BaseMethods.Mode = m_Mode
+                m_BaseMethods.FormLoadStyle()
                 SetFocusInFirstField()
             End If
 
@@ -270,7 +273,7 @@ Partial Public Class aNDTRequestFormUserControl
         ' Mode changes only when the base methods report an insert. Otherwise the current mode
         ' stays.
         If m_BaseMethods.IsInsert() Then
-            m_Mode = DeklaritMode.Insert
+            m_Mode = DeklaritMode.Update
             m_BaseMethods.Mode = m_Mode
             m_BaseMethods.FormLoadStyle()
         End If
