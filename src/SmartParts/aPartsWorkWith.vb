@@ -331,15 +331,17 @@ Public Class aPartsWorkWith
 
     <LocalCommandHandler("ExportExcel")> Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
         If m_Controller.WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Active Then
-            Dim excelFile As New SaveFileDialog
+            Using excelFile As New SaveFileDialog
             excelFile.DefaultExt = "xls"
             excelFile.Filter = "Excel file (*.xls)|*.xls"
             If excelFile.ShowDialog = DialogResult.OK Then
-                Dim excelExport As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+                Using excelExport As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
                 excelExport.Export(userControlDataGridaParts.DataGrid, excelFile.FileName)
+                End Using
                 ' This opens the exported file with whatever program is associated with .xls.
                 Process.Start(excelFile.FileName)
             End If
+            End Using
         End If
     End Sub
 
