@@ -175,6 +175,9 @@ Public Class aQuoteMaterialsFormUserControl
                 ' Foreign key values held in m_ForeignKeys are carried into the blank row so it
                 ' stays linked to the same parent.
                 Deklarit.Practices.CompositeUI.DataSetUtil.CopyForeignKeyValues(Me.m_CurrentRow, Me.m_ForeignKeys)
+                Me.m_Mode = Deklarit.Practices.CompositeUI.DeklaritMode.Insert
+                Me.m_BaseMethods.Mode = Me.m_Mode
+                Me.m_BaseMethods.FormLoadStyle()
                 Me.SetFocusInFirstField()
             End If
         End If
@@ -200,10 +203,10 @@ Public Class aQuoteMaterialsFormUserControl
     'Called after calling Update method of Controller
     Public Sub ResumeBindingPostUpdate() Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.ResumeBindingPostUpdate
         If Not (Me.dsaQuoteMaterialsDataSet1.aQuoteMaterials.Rows(0) Is Nothing) Then
-            ' After a successful update the form is put back into insert mode and restyled when
+            ' After a successful update the form is switched to update mode and restyled when
             ' the base methods report an insert.
             If (Me.m_BaseMethods.IsInsert()) Then
-                Me.m_Mode = Deklarit.Practices.CompositeUI.DeklaritMode.Insert
+                Me.m_Mode = Deklarit.Practices.CompositeUI.DeklaritMode.Update
                 Me.m_BaseMethods.Mode = Me.m_Mode
                 Me.m_BaseMethods.FormLoadStyle()
             End If
