@@ -342,7 +342,7 @@ Namespace SmartParts
     <LocalCommandHandler("ExportExcel")> _
     Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
       If m_Controller.WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Active Then
-        Dim dlg As New SaveFileDialog
+        Using dlg As New SaveFileDialog
 
         dlg.DefaultExt = "xls"
         dlg.Filter = "Excel file (*.xls)|*.xls"
@@ -354,6 +354,7 @@ Namespace SmartParts
           ' Opens the exported file in whatever application is registered for .xls.
           Process.Start(dlg.FileName)
         End If
+        End Using
       End If
 
     End Sub
