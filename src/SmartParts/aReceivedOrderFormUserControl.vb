@@ -179,6 +179,9 @@ Partial Public Class aReceivedOrderFormUserControl
                 Me.ChangeBinding()
                 m_CurrentRow = m_Controller.DataSet.aReceivedOrder(0)
                 DataSetUtil.CopyForeignKeyValues(m_CurrentRow, m_ForeignKeys)
+                m_Mode = DeklaritMode.Insert
+                m_BaseMethods.Mode = m_Mode
+                m_BaseMethods.FormLoadStyle()
                 SetFocusInFirstField()
             End If
         End If
@@ -204,9 +207,9 @@ Partial Public Class aReceivedOrderFormUserControl
     Public Sub ResumeBindingPostUpdate() Implements IBusinessComponentUserControl.ResumeBindingPostUpdate
 
         If Me.dsaReceivedOrderDataSet1.aReceivedOrder.Rows(0) IsNot Nothing Then
-            ' The mode switches to Insert only when the base methods report an insert.
+            ' The mode switches to Update only when the base methods report an insert.
             If m_BaseMethods.IsInsert Then
-                m_Mode = DeklaritMode.Insert
+                m_Mode = DeklaritMode.Update
                 m_BaseMethods.Mode = m_Mode
                 m_BaseMethods.FormLoadStyle()
             End If
