@@ -387,16 +387,18 @@ Namespace SmartParts
         <LocalCommandHandler("ExportExcel")> _
         Public Sub ExportExcelHandler(ByVal sender As System.Object, ByVal e As EventArgs)
             If Me.m_Controller.WorkItem.Status = WorkItemStatus.Active Then
-                Dim sveFileDialog As New System.Windows.Forms.SaveFileDialog
+                Using sveFileDialog As New System.Windows.Forms.SaveFileDialog
                 sveFileDialog.DefaultExt = "xls"
                 sveFileDialog.Filter = "Excel file (*.xls)|*.xls"
                 If sveFileDialog.ShowDialog() = DialogResult.OK Then
-                    Dim UltraGridExcelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+                    Using UltraGridExcelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
                     UltraGridExcelExporter.Export(Me.userControlDataGridaSpoolTests.DataGrid, sveFileDialog.FileName)
+                    End Using
                     ' The exported file is opened with whatever program the system associates with
                     ' .xls.
                     System.Diagnostics.Process.Start(sveFileDialog.FileName)
                 End If
+                End Using
             End If
         End Sub
 
