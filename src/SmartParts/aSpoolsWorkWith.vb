@@ -364,7 +364,7 @@ Namespace SmartParts
         Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
             'SI el estado de item de trabajo es ACTIVO
             If m_Controller.WorkItem.Status <> Microsoft.Practices.CompositeUI.WorkItemStatus.Active Then Return
-            Dim sfd As SaveFileDialog = New SaveFileDialog()
+            Using sfd As SaveFileDialog = New SaveFileDialog()
 
             sfd.DefaultExt = "xls"
             sfd.Filter = "Excel file (*.xls)|*.xls"
@@ -378,6 +378,7 @@ Namespace SmartParts
                 System.Diagnostics.Process.Start(sfd.FileName)
 
             End If
+            End Using
         End Sub
 
         <LocalCommandHandler("Print")> _
