@@ -249,7 +249,7 @@ Public Class aTestTypesWorkWith
         ' Does nothing unless the work item is active, and does nothing if the save dialog is
         ' cancelled.
         If m_Controller.WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Active Then
-            Dim saveFile As New SaveFileDialog
+            Using saveFile As New SaveFileDialog
             saveFile.DefaultExt = "xls"
             saveFile.Filter = "Excel file (*.xls)|*.xls"
             If saveFile.ShowDialog() = DialogResult.OK Then
@@ -258,6 +258,7 @@ Public Class aTestTypesWorkWith
                 ' Opens the exported file with whatever application is associated with .xls.
                 Process.Start(saveFile.FileName)
             End If
+            End Using
         End If
     End Sub
 
