@@ -341,7 +341,7 @@ Namespace SmartParts
         <LocalCommandHandler("ExportExcel")> _
         Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
             If m_Controller.WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Active Then
-                Dim dialog As New SaveFileDialog
+                Using dialog As New SaveFileDialog
                 dialog.DefaultExt = "xls"
                 dialog.Filter = "Excel file (*.xls)|*.xls"
                 If dialog.ShowDialog() = DialogResult.OK Then
@@ -350,6 +350,7 @@ Namespace SmartParts
                     ' Opens the exported file with the application associated with .xls.
                     System.Diagnostics.Process.Start(dialog.FileName)
                 End If
+                End Using
             End If
         End Sub
 
