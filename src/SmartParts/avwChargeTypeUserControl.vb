@@ -284,7 +284,7 @@ Partial Public Class avwChargeTypeUserControl
     <Deklarit.Practices.CompositeUI.LocalCommandHandlerAttribute("ExportExcel")> _
     Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
         If m_Controller.WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Active Then
-            Dim dataSaved As New SaveFileDialog
+            Using dataSaved As New SaveFileDialog
             dataSaved.DefaultExt = "xls"
             dataSaved.Filter = "Excel file (*.xls)|*.xls"
             If dataSaved.ShowDialog = DialogResult.OK Then
@@ -294,6 +294,7 @@ Partial Public Class avwChargeTypeUserControl
                 ' extension.
                 Process.Start(dataSaved.FileName)
             End If
+            End Using
         End If
     End Sub
 
