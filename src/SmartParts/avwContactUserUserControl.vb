@@ -346,7 +346,7 @@ Namespace SmartParts
 
             If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
 
-                Dim sfd As New SaveFileDialog
+                Using sfd As New SaveFileDialog
 
                 ' Default extension is .xls.
                 sfd.DefaultExt = "xls"
@@ -362,6 +362,7 @@ Namespace SmartParts
                     Process.Start(sfd.FileName)
 
                 End If
+                End Using
             End If
         End Sub
 
