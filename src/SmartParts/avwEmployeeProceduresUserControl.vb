@@ -260,7 +260,7 @@ Partial Public Class avwEmployeeProceduresUserControl
     <LocalCommandHandler("ExportExcel")> _
     Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
         If (Me.m_Controller.WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Active) Then
-            Dim dlg As New SaveFileDialog
+            Using dlg As New SaveFileDialog
             dlg.DefaultExt = "xls"
             dlg.Filter = "Excel file (*.xls)|*.xls"
             If dlg.ShowDialog = DialogResult.OK Then
@@ -269,6 +269,7 @@ Partial Public Class avwEmployeeProceduresUserControl
                 ' The exported file is opened with the application associated with .xls.
                 System.Diagnostics.Process.Start(dlg.FileName)
             End If
+            End Using
         End If
     End Sub
 
