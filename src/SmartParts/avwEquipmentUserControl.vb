@@ -353,7 +353,7 @@ Namespace SmartParts
         Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
 
             If Me.m_Controller.WorkItem.Status = WorkItemStatus.Active Then
-                Dim saveFileDialog As New SaveFileDialog()
+                Using saveFileDialog As New SaveFileDialog()
 
                 saveFileDialog.DefaultExt = "xls"
                 saveFileDialog.Filter = "Excel file (*.xls)|*.xls"
@@ -365,6 +365,7 @@ Namespace SmartParts
                     ' .xls.
                     System.Diagnostics.Process.Start(saveFileDialog.FileName)
                 End If
+                End Using
             End If
         End Sub
         ''' <summary>
