@@ -309,7 +309,7 @@ Namespace SmartParts
         <LocalCommandHandler("ExportExcel")> _
         Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
             If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
-                Dim FD As New SaveFileDialog
+                Using FD As New SaveFileDialog
                 Dim excelex As Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
                 FD.DefaultExt = "xls"
                 FD.Filter = "Excel file (*.xls)|*.xls"
@@ -320,6 +320,7 @@ Namespace SmartParts
                     ' .xls.
                     Process.Start(FD.FileName)
                 End If
+                End Using
             End If
         End Sub
 
