@@ -361,7 +361,7 @@ Namespace SmartParts
         <LocalCommandHandler("ExportExcel")> _
          Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
             If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
-                Dim saveFileDialog1 As New SaveFileDialog()
+                Using saveFileDialog1 As New SaveFileDialog()
                 saveFileDialog1.DefaultExt = "xls"
                 saveFileDialog1.Filter = "Excel file (*.xls)|*.xls"
 
@@ -371,6 +371,7 @@ Namespace SmartParts
                     ' Opens the exported file with the program associated with .xls files.
                     System.Diagnostics.Process.Start(saveFileDialog1.FileName)
                 End If
+                End Using
             End If
         End Sub
 
