@@ -144,10 +144,10 @@ Namespace SmartParts
         End Sub
 
         Private Sub avwOrderGetIDUserControl_Load(ByVal sender As Object, ByVal e As System.EventArgs)
-            ' DoubleClick is the control-level event, not a row event. SelectHandler takes
-            ' whatever row is current at that moment.
+            ' DoubleClickRow is a row event, so only a double-click on a row reaches
+            ' SelectHandler, which takes the row current at that moment.
             If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-                AddHandler userControlDataGridavwOrderGetID.DataGrid.DoubleClick, AddressOf Select_Click
+                AddHandler userControlDataGridavwOrderGetID.DataGrid.DoubleClickRow, AddressOf Select_Click
             Else
                 AddHandler userControlDataGridavwOrderGetID.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
             End If
