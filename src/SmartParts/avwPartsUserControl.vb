@@ -284,7 +284,7 @@ Namespace SmartParts
         Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
             ' WorkItem must be active 
             If Me.m_Controller.WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Active Then
-                Dim objDialog As New SaveFileDialog
+                Using objDialog As New SaveFileDialog
                 objDialog.DefaultExt = "xls"
                 objDialog.Filter = "Excel file (*.xls)|*.xls"
                 If objDialog.ShowDialog() = DialogResult.OK Then
@@ -294,6 +294,7 @@ Namespace SmartParts
                     ' .xls.
                     System.Diagnostics.Process.Start(objDialog.FileName)
                 End If
+                End Using
             End If
         End Sub
 
