@@ -130,7 +130,7 @@ Namespace SmartParts
             Me.textlngGroup.Size = New System.Drawing.Size(96, 22)
             Me.textlngGroup.PromptChar = " "c
             AddHandler Me.textlngGroup.Enter, AddressOf numericEditor_Enter
-            Me.textlngGroup.NumericType = Infragistics.Win.UltraWinEditors.NumericType.Integer
+            Me.textlngGroup.NumericType = Infragistics.Win.UltraWinEditors.NumericType.Double
             Me.textlngGroup.MaxValue = System.Decimal.MaxValue
             Me.textlngGroup.MinValue = System.Decimal.MinValue
             Me.textlngGroup.MaskInput = "{LOC}-nnnnnnnnn.nn"
