@@ -260,7 +260,7 @@ Public Class avwQuoteMaterialsUserControl
     Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
         If Me.m_Controller.WorkItem.Status = WorkItemStatus.Active Then
 
-            Dim flShowDialog As New SaveFileDialog
+            Using flShowDialog As New SaveFileDialog
             flShowDialog.DefaultExt = "xls"
             flShowDialog.Filter = "Excel file (*.xls)|*.xls"
 
@@ -271,6 +271,7 @@ Public Class avwQuoteMaterialsUserControl
                 ' This opens the exported file in the application associated with .xls.
                 System.Diagnostics.Process.Start(flShowDialog.FileName)
             End If
+            End Using
         End If
     End Sub
     <LocalCommandHandler("Print")> _
