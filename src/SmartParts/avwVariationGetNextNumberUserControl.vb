@@ -290,7 +290,7 @@ Namespace SmartParts
         <LocalCommandHandler("ExportExcel")> _
         Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
             If Me.m_Controller.WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Active Then
-                Dim objSaveFileDialog As New SaveFileDialog()
+                Using objSaveFileDialog As New SaveFileDialog()
                 objSaveFileDialog.DefaultExt = "xls"
                 objSaveFileDialog.Filter = "Excel file (*.xls)|*.xls"
                 If objSaveFileDialog.ShowDialog() = DialogResult.OK Then
@@ -299,6 +299,7 @@ Namespace SmartParts
                     ' The exported file is opened with the program the shell associates with .xls.
                     Process.Start(objSaveFileDialog.FileName())
                 End If
+                End Using
             End If
         End Sub
 
