@@ -478,7 +478,7 @@ Public Partial Class avwVariationSummaryDGUserControl
 
         If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
 
-            Dim saveFileDialog1 As New System.Windows.Forms.SaveFileDialog()
+            Using saveFileDialog1 As New System.Windows.Forms.SaveFileDialog()
 
             saveFileDialog1.DefaultExt = "xls"
             saveFileDialog1.Filter = "Excel file (*.xls)|*.xls"
@@ -495,6 +495,7 @@ Public Partial Class avwVariationSummaryDGUserControl
 
             End If
 
+            End Using
         End If
 
     End Sub
