@@ -318,7 +318,7 @@ Namespace SmartParts
     <LocalCommandHandler("ExportExcel")> _
     Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
         If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
-            Dim oSave As New SaveFileDialog
+            Using oSave As New SaveFileDialog
             oSave.DefaultExt = "xls"
             oSave.Filter = "Excel file (*.xls)|*.xls"
 
@@ -328,6 +328,7 @@ Namespace SmartParts
                 ' Opens the exported file with whatever program is associated with .xls.
                 System.Diagnostics.Process.Start(oSave.FileName)
             End If
+            End Using
         End If
     End Sub
 
