@@ -135,7 +135,7 @@ Namespace SmartParts
 
             userControlDataGridavwc1EmployeeProcedures.DataGrid.DisplayLayout.Override.AllowDelete = Infragistics.Win.DefaultableBoolean.False
             userControlDataGridavwc1EmployeeProcedures.DataGrid.DisplayLayout.Override.AllowUpdate = Infragistics.Win.DefaultableBoolean.False
-            userControlDataGridavwc1EmployeeProcedures.DataGrid.DisplayLayout.Override.AllowAddNew = AllowAddNew.Yes
+            userControlDataGridavwc1EmployeeProcedures.DataGrid.DisplayLayout.Override.AllowAddNew = AllowAddNew.No
             userControlDataGridavwc1EmployeeProcedures.DataGrid.DisplayLayout.Override.AllowRowFiltering = Infragistics.Win.DefaultableBoolean.True
             userControlDataGridavwc1EmployeeProcedures.DataGrid.DisplayLayout.ViewStyleBand = ViewStyleBand.OutlookGroupBy
             userControlDataGridavwc1EmployeeProcedures.DataGrid.DisplayLayout.Override.HeaderClickAction = HeaderClickAction.SortSingle
