@@ -291,7 +291,7 @@ Public Class avwcEmployeeProceduresUserControl
 	Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
         If Me.m_Controller.WorkItem.Status = WorkItemStatus.Active Then
             ' note: make sure you imported the reference to the ExcelExport dll.
-            Dim saveFileDialog As New SaveFileDialog()
+            Using saveFileDialog As New SaveFileDialog()
             saveFileDialog.DefaultExt = "xls"
             saveFileDialog.Filter = "Excel file (*.xls)|*.xls"
             If saveFileDialog.ShowDialog() = DialogResult.OK Then
@@ -304,6 +304,7 @@ Public Class avwcEmployeeProceduresUserControl
                 ' launch the spreadsheet
                 System.Diagnostics.Process.Start(saveFileDialog.FileName)
             End If
+            End Using
         End If
 	End Sub
 
