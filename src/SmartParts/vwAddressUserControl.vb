@@ -273,7 +273,7 @@ Namespace SmartParts
         <LocalCommandHandler("ExportExcel")> _
             Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
             If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
-                Dim SaveFile As New Windows.Forms.SaveFileDialog()
+                Using SaveFile As New Windows.Forms.SaveFileDialog()
                 SaveFile.DefaultExt = "xls"
                 SaveFile.Filter = "Excel file (*.xls)|*.xls"
 
@@ -283,6 +283,7 @@ Namespace SmartParts
                     ' Opens the exported file with whatever program Windows associates with .xls.
                     System.Diagnostics.Process.Start(SaveFile.FileName)
                 End If
+                End Using
             End If
         End Sub
         <LocalCommandHandler("Print")> _
