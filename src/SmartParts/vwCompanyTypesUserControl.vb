@@ -149,7 +149,7 @@ Namespace SmartParts
             End If
             userControlDataGridvwCompanyTypes.DataGrid.DisplayLayout.Override.AllowDelete = DefaultableBoolean.False
             userControlDataGridvwCompanyTypes.DataGrid.DisplayLayout.Override.AllowUpdate = DefaultableBoolean.False
-            userControlDataGridvwCompanyTypes.DataGrid.DisplayLayout.Override.AllowAddNew = Infragistics.Win.UltraWinGrid.AllowAddNew.Yes
+            userControlDataGridvwCompanyTypes.DataGrid.DisplayLayout.Override.AllowAddNew = Infragistics.Win.UltraWinGrid.AllowAddNew.No
             userControlDataGridvwCompanyTypes.DataGrid.DisplayLayout.Override.AllowRowFiltering = DefaultableBoolean.True
             userControlDataGridvwCompanyTypes.DataGrid.DisplayLayout.ViewStyleBand = Infragistics.Win.UltraWinGrid.ViewStyleBand.OutlookGroupBy
             userControlDataGridvwCompanyTypes.DataGrid.DisplayLayout.Override.HeaderClickAction = Infragistics.Win.UltraWinGrid.HeaderClickAction.SortMulti
