@@ -431,7 +431,7 @@ Public Class vwCountriesUserControl
     <LocalCommandHandler("ExportExcel")> _
     Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
         If Me.m_Controller.WorkItem.Status = WorkItemStatus.Active Then
-            Dim fileDialog As SaveFileDialog = New SaveFileDialog()
+            Using fileDialog As SaveFileDialog = New SaveFileDialog()
             fileDialog.DefaultExt = "xls"
             fileDialog.Filter = "Excel file (*.xls)|*.xls"
             If fileDialog.ShowDialog() = DialogResult.OK Then
@@ -443,6 +443,7 @@ Public Class vwCountriesUserControl
                 ' Opens the saved file with the application the shell associates with .xls.
                 System.Diagnostics.Process.Start(fileDialog.FileName)
             End If
+            End Using
         End If
     End Sub
 
