@@ -401,17 +401,19 @@ Partial Public Class xAddressesWorkWith
     <LocalCommandHandler("ExportExcel")> _
     Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
         If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
-            Dim dialog As New SaveFileDialog()
+            Using dialog As New SaveFileDialog()
             dialog.DefaultExt = "xls"
             dialog.Filter = "Excel file (*.xls)|*.xls"
 
             If dialog.ShowDialog() = DialogResult.OK Then
-                Dim exporter As New UltraGridExcelExporter()
+                Using exporter As New UltraGridExcelExporter()
                 exporter.Export(userControlDataGridxAddresses.DataGrid, dialog.FileName)
+                End Using
                 ' Opens the exported file with whatever program is associated with .xls.
                 ' Exceptions from the export or the launch propagate to the caller.
                 System.Diagnostics.Process.Start(dialog.FileName)
             End If
+            End Using
         End If
 
     End Sub
