@@ -296,7 +296,7 @@ Namespace SmartParts
         <LocalCommandHandler("ExportExcel")> _
         Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
             If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
-                Dim saveFileDialog As SaveFileDialog = New SaveFileDialog
+                Using saveFileDialog As SaveFileDialog = New SaveFileDialog
                 saveFileDialog.DefaultExt = "xls"
                 saveFileDialog.Filter = "Excel file (*.xls)|*.xls"
 
@@ -306,6 +306,7 @@ Namespace SmartParts
                     ' Opens the exported file with the program registered for .xls.
                     Process.Start(saveFileDialog.FileName)
                 End If
+                End Using
             End If
         End Sub
 
