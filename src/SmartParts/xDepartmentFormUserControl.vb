@@ -199,6 +199,10 @@ Namespace SmartParts
                     'SaveAndNew was called from a Detail part
                     DataSetUtil.CopyForeignKeyValues(m_CurrentRow, m_ForeignKeys)
 
+                    m_Mode = DeklaritMode.Insert
+                    m_BaseMethods.Mode = m_Mode
+                    m_BaseMethods.FormLoadStyle()
+
                     SetFocusInFirstField()
                 End If
             End If
