@@ -285,7 +285,7 @@ Partial Public Class xPostcodesWorkWith
     <LocalCommandHandler("ExportExcel")> _
     Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
         If m_Controller.WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Active Then
-            Dim saveFileDialogXLS As New SaveFileDialog()
+            Using saveFileDialogXLS As New SaveFileDialog()
             saveFileDialogXLS.DefaultExt = "xls"
             saveFileDialogXLS.Filter = "Excel file (*.xls)|*.xls"
             ' Nothing is written if the dialog is cancelled; after export the file is opened with
@@ -295,6 +295,7 @@ Partial Public Class xPostcodesWorkWith
                 Exporter.Export(userControlDataGridxPostcodes.DataGrid, saveFileDialogXLS.FileName)
                 System.Diagnostics.Process.Start(saveFileDialogXLS.FileName)
             End If
+            End Using
         End If
     End Sub
 
