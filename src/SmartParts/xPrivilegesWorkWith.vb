@@ -288,10 +288,10 @@ Partial Public Class xPrivilegesWorkWith
 
     <LocalCommandHandler("ExportExcel")> _
     Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
-      Dim EE As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+      Using EE As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
       If Me.Controller.WorkItem.Status = WorkItemStatus.Active Then
 
-        Dim SFD As New System.Windows.Forms.SaveFileDialog
+        Using SFD As New System.Windows.Forms.SaveFileDialog
         SFD.DefaultExt = "xls"
         SFD.Filter = "Excel file (*.xls)|*.xls"
 
@@ -301,7 +301,9 @@ Partial Public Class xPrivilegesWorkWith
           ' cancelled dialog exports nothing.
           System.Diagnostics.Process.Start(SFD.FileName)
         End If
+        End Using
       End If
+      End Using
     End Sub
 
 
