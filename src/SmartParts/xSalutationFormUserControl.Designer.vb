@@ -33,7 +33,7 @@ Partial Class xSalutationFormUserControl
         Me.contextMenu1 = New System.Windows.Forms.ContextMenu
         Me.SetNullItem = New System.Windows.Forms.MenuItem
         Me.toolTip1 = New ToolTip(Me.components)
-        Me.errorProvider1 = New ErrorProvider()
+        Me.errorProvider1 = New ErrorProvider(Me.components)
         Me.errorProviderValidator1 = New Deklarit.Win.ErrorProviderValidator(Me.components)
         Me.bindingSourcexSalutation = New System.Windows.Forms.BindingSource(Me.components)
         CType(Me.bindingSourcexSalutation, System.ComponentModel.ISupportInitialize).BeginInit()
