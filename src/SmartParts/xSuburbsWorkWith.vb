@@ -330,7 +330,7 @@ Namespace SmartParts
         Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
             If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
 
-                Dim fd As SaveFileDialog = New SaveFileDialog
+                Using fd As SaveFileDialog = New SaveFileDialog
                 fd.DefaultExt = "xls"
                 fd.Filter = "Excel file (*.xls)|*.xls"
                 ' Cancelling the dialog exports nothing. After export, the file opens in whatever
@@ -340,6 +340,7 @@ Namespace SmartParts
                     exporter.Export(Me.userControlDataGridxSuburbs.DataGrid, fd.FileName)
                     Process.Start(fd.FileName)
                 End If
+                End Using
 
             End If
         End Sub
