@@ -159,6 +159,7 @@ Partial Public Class xUsersFormUserControl
         Me.textUserPassword.Anchor = System.Windows.Forms.AnchorStyles.Left
         AddHandler Me.textUserPassword.MouseEnter, AddressOf Me.mouseEnter_Text
         Me.textUserPassword.ReadOnly = False
+        Me.textUserPassword.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
         Me.textUserPassword.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bindingSourcexUsers, "UserPassword"))
         Me.textUserPassword.MaxLength = 50
         Me.layoutManagerformxUsers.Controls.Add(Me.textUserPassword, 1, 1)
