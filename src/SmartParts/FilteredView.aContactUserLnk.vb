@@ -291,16 +291,18 @@ Namespace SmartParts
         Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
             If Me.m_Controller.WorkItem.Status = WorkItemStatus.Active Then
 
-                Dim SaveFileDialog As New SaveFileDialog
+                Using SaveFileDialog As New SaveFileDialog
                 SaveFileDialog.DefaultExt = "xls"
                 SaveFileDialog.Filter = "Excel file (*.xls)|*.xls"
 
                 If SaveFileDialog.ShowDialog() = DialogResult.OK Then
-                    Dim ultraExcelExporter1 As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
+                    Using ultraExcelExporter1 As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
                     ultraExcelExporter1.Export(Me.userControlDataGridaContactUserLnk.DataGrid, SaveFileDialog.FileName)
+                    End Using
                     ' Opens the exported file with whatever program is associated with .xls.
                     Process.Start(SaveFileDialog.FileName)
                 End If
+                End Using
             End If
         End Sub
 

@@ -333,16 +333,18 @@ Namespace SmartParts
             If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
                 ' Process.Start opens the exported file with whatever program Windows associates
                 ' with .xls.
-                Dim openFileDialog As New SaveFileDialog()
+                Using openFileDialog As New SaveFileDialog()
 
                 openFileDialog.DefaultExt = "xls"
                 openFileDialog.Filter = "Excel file (*.xls)|*.xls"
                 If openFileDialog.ShowDialog() = DialogResult.OK Then
 
-                    Dim myExporter As Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter = New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+                    Using myExporter As Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter = New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
                     myExporter.Export(userControlDataGridaQuoteSections.DataGrid, openFileDialog.FileName)
+                    End Using
                     System.Diagnostics.Process.Start(openFileDialog.FileName)
                 End If
+                End Using
             End If
         End Sub
         'Print Handler

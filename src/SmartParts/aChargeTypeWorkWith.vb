@@ -283,15 +283,17 @@ Namespace SmartParts
         Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
 
             If Me.Controller.WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Active Then
-                Dim dialogo = New SaveFileDialog
+                Using dialogo = New SaveFileDialog
                 dialogo.DefaultExt = "xls"
                 dialogo.Filter = "Excel file (*.xls)|*.xls"
                 If dialogo.ShowDialog() = DialogResult.OK Then
-                    Dim objExcel = New UltraGridExcelExporter
+                    Using objExcel = New UltraGridExcelExporter
                     objExcel.Export(Me.userControlDataGridaChargeType.DataGrid, dialogo.FileName)
+                    End Using
                     ' Opens the saved file with the program associated with .xls.
                     System.Diagnostics.Process.Start(dialogo.FileName)
                 End If
+                End Using
             End If
         End Sub
 

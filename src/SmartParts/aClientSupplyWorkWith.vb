@@ -264,15 +264,17 @@ Public Class aClientSupplyWorkWith
   <Deklarit.Practices.CompositeUI.LocalCommandHandler("ExportExcel")> _
   Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
     If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
-      Dim saveFileDialog As New SaveFileDialog
+      Using saveFileDialog As New SaveFileDialog
       saveFileDialog.DefaultExt = "xls"
       saveFileDialog.Filter = "Excel file (*.xls)|*.xls"
       If saveFileDialog.ShowDialog = DialogResult.OK Then
-        Dim excelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+        Using excelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
         excelExporter.Export(userControlDataGridaClientSupply.DataGrid, saveFileDialog.FileName)
+        End Using
         ' Opens the saved file with the application Windows associates with .xls.
         Process.Start(saveFileDialog.FileName)
       End If
+      End Using
     End If
   End Sub
 

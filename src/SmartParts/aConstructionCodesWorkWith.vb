@@ -326,7 +326,7 @@ Namespace SmartParts
     Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
         If m_Controller.WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Active Then
             'Instantiate a new instance of SaveFileDialog.
-            Dim saveFileDialog As New SaveFileDialog
+            Using saveFileDialog As New SaveFileDialog
 
             'We only use xls extensions.
             saveFileDialog.DefaultExt = "xls"
@@ -334,14 +334,16 @@ Namespace SmartParts
 
             'Export only when the user confirms the dialog
             If saveFileDialog.ShowDialog() = DialogResult.OK Then
-                Dim uge As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+                Using uge As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
                 ' Exports the grid to the chosen path, then opens the file with the program the
                 ' system associates with .xls.
                 uge.Export(Me.userControlDataGridaConstructionCodes.DataGrid, saveFileDialog.FileName)
+                End Using
                 'This code to try to open the excel spreadhseet
                 'We don't test for exceptions here!
                 System.Diagnostics.Process.Start(saveFileDialog.FileName)
             End If
+            End Using
         End If
     End Sub
 

@@ -283,16 +283,18 @@ Global.System.Diagnostics.CodeAnalysis.SuppressMessageAttribute("Microsoft.Globa
     <LocalCommandHandler("ExportExcel")> _
         Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
         If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
-            Dim dlg As New SaveFileDialog
+            Using dlg As New SaveFileDialog
             dlg.DefaultExt = "xls"
             dlg.Filter = "Excel file (*.xls)|*.xls"
             ' Cancel exports nothing. After export, Process.Start opens the file with the program
             ' Windows associates with .xls.
             If dlg.ShowDialog() = DialogResult.OK Then
-                Dim report As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+                Using report As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
                 report.Export(Me.userControlDataGridaEquipment.DataGrid, dlg.FileName)
+                End Using
                 System.Diagnostics.Process.Start(dlg.FileName)
             End If
+            End Using
         End If
     End Sub
 

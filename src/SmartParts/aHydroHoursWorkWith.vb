@@ -353,16 +353,18 @@ Public Sub View(ByVal sender As Object, ByVal e As System.EventArgs)
     <LocalCommandHandler("ExportExcel")> _
 Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
         If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
-            Dim fileDialog As New SaveFileDialog
+            Using fileDialog As New SaveFileDialog
             fileDialog.DefaultExt = "xls"
             fileDialog.Filter = "Excel file (*.xls)|*.xls"
 
             If fileDialog.ShowDialog() = DialogResult.OK Then
-                Dim exporter As New UltraGridExcelExporter()
+                Using exporter As New UltraGridExcelExporter()
                 exporter.Export(Me.userControlDataGridaHydroHours.DataGrid, fileDialog.FileName)
+                End Using
                 ' Opens the saved file with the application associated with its extension.
                 System.Diagnostics.Process.Start(fileDialog.FileName)
             End If
+            End Using
         End If
     End Sub
 

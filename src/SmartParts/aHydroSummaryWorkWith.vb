@@ -329,18 +329,20 @@ Partial Public Class aHydroSummaryWorkWith
     <LocalCommandHandler("ExportExcel")> _
     Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
         If Not (m_Controller.WorkItem.Status = WorkItemStatus.Active) Then Exit Sub
-        Dim SaveFileDialog1 As New SaveFileDialog
+        Using SaveFileDialog1 As New SaveFileDialog
         SaveFileDialog1.DefaultExt = "xls"
         SaveFileDialog1.Filter = "Excel file (*.xls)|*.xls"
 
         ' Process.Start opens the saved file with whatever program is registered for .xls.
         If SaveFileDialog1.ShowDialog = DialogResult.OK Then
-            Dim ultraGridExcelExporter1 As New UltraGridExcelExporter
+            Using ultraGridExcelExporter1 As New UltraGridExcelExporter
             ultraGridExcelExporter1.Export(userControlDataGridaHydroSummary.DataGrid, SaveFileDialog1.FileName)
+            End Using
 
             ' after exporting, launch the app to show the user the results
             System.Diagnostics.Process.Start(SaveFileDialog1.FileName)
         End If
+        End Using
     End Sub
 
     <LocalCommandHandler("Print")> _

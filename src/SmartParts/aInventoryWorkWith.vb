@@ -299,15 +299,17 @@ Partial Public Class aInventoryWorkWith : Inherits System.Windows.Forms.UserCont
 
 
         If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
-            Dim dialog As SaveFileDialog = New SaveFileDialog
+            Using dialog As SaveFileDialog = New SaveFileDialog
             dialog.DefaultExt = "xls"
             dialog.Filter = "Excel file (*.xls)|*.xls"
             If dialog.ShowDialog = Windows.Forms.DialogResult.OK Then
-                Dim exporter As UltraWinGrid.ExcelExport.UltraGridExcelExporter = New UltraWinGrid.ExcelExport.UltraGridExcelExporter
+                Using exporter As UltraWinGrid.ExcelExport.UltraGridExcelExporter = New UltraWinGrid.ExcelExport.UltraGridExcelExporter
                 exporter.Export(userControlDataGridaInventory.DataGrid, dialog.FileName)
+                End Using
                 ' Opens the exported file with whatever program is associated with .xls.
                 System.Diagnostics.Process.Start(dialog.FileName)
             End If
+            End Using
 
         End If
 

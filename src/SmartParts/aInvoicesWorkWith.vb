@@ -342,17 +342,19 @@ Namespace SmartParts
         <LocalCommandHandler("ExportExcel")> _
         Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
             If Controller.WorkItem.Status = WorkItemStatus.Active Then
-                Dim SaveFile As SaveFileDialog = New SaveFileDialog
+                Using SaveFile As SaveFileDialog = New SaveFileDialog
                 ' DefaultExt adds ".xls" when the user types a name with no extension.
                 SaveFile.DefaultExt = "xls"
                 SaveFile.Filter = "Excel file (*.xls)|*.xls"
                 If SaveFile.ShowDialog() = DialogResult.OK Then
-                    Dim exporter As Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter = New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+                    Using exporter As Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter = New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
                     exporter.Export(userControlDataGridaInvoices.DataGrid, SaveFile.FileName)
+                    End Using
                     ' Opens the exported file with the program the shell associates with .xls
                     ' files.
                     System.Diagnostics.Process.Start(SaveFile.FileName)
                 End If
+                End Using
             End If
         End Sub
 

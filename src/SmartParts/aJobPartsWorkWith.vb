@@ -393,20 +393,22 @@ Namespace SmartParts
         Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
 
             If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
-                Dim strFileName As SaveFileDialog = New SaveFileDialog
+                Using strFileName As SaveFileDialog = New SaveFileDialog
                 ' The file is always written with the .xls extension and filter.
                 strFileName.DefaultExt = "xls"
                 strFileName.Filter = "Excel file (*.xls)|*.xls"
 
                 If strFileName.ShowDialog = System.Windows.Forms.DialogResult.OK Then
 
-                    Dim exporter As Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter = New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+                    Using exporter As Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter = New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
                     exporter.Export(Me.userControlDataGridaJobParts.DataGrid, strFileName.FileName)
+                    End Using
                     ' After the export, the file is opened with the application Windows associates
                     ' with it.
                     Process.Start(strFileName.FileName)
 
                 End If
+                End Using
             End If
 
         End Sub

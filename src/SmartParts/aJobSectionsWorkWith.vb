@@ -346,19 +346,21 @@ Public Class aJobSectionsWorkWith
     Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
         If m_Controller.WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Active Then
 
-            Dim myFileDialog As New SaveFileDialog()
+            Using myFileDialog As New SaveFileDialog()
             myFileDialog.DefaultExt = "xls"
             myFileDialog.Filter = "Excel file (*.xls)|*.xls"
 
             If (myFileDialog.ShowDialog() = DialogResult.OK) Then
-                Dim x As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+                Using x As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
                 x.Export(userControlDataGridaJobSections.DataGrid, myFileDialog.FileName)
+                End Using
 
                 ' This opens the exported file in the application that Windows associates with
                 ' .xls.
                 Process.Start(myFileDialog.FileName)
 
             End If
+            End Using
         End If
     End Sub
 #End Region

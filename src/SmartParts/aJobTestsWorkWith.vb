@@ -384,15 +384,17 @@ Partial Public Class aJobTestsWorkWith
 
         If Me.m_Controller.WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Active Then
 
-            Dim objDialogoSave As New SaveFileDialog()
+            Using objDialogoSave As New SaveFileDialog()
             objDialogoSave.DefaultExt = "xls"
             objDialogoSave.Filter = "Excel file (*.xls)|*.xls"
             If objDialogoSave.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
-                Dim objExportador As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
+                Using objExportador As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
                 objExportador.Export(Me.userControlDataGridaJobTests.DataGrid, objDialogoSave.FileName)
+                End Using
                 System.Diagnostics.Process.Start(objDialogoSave.FileName)
 
             End If
+            End Using
 
         End If
 

@@ -328,7 +328,7 @@ Namespace SmartParts
                 Return
             End If
 
-            Dim saveDlg As New SaveFileDialog
+            Using saveDlg As New SaveFileDialog
 
             saveDlg.DefaultExt = "xls"
             saveDlg.Filter = "Excel file (*.xls)|*.xls"
@@ -336,12 +336,14 @@ Namespace SmartParts
             ' with the program associated with .xls.
             If saveDlg.ShowDialog() = DialogResult.OK Then
 
-                Dim exporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
+                Using exporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
                 exporter.Export(Me.userControlDataGridaLocations.DataGrid, saveDlg.FileName)
+                End Using
 
                 Process.Start(saveDlg.FileName)
 
             End If
+            End Using
 
         End Sub
 

@@ -267,7 +267,7 @@ Public Class aMeasureUnitsWorkWith
 
         If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
 
-            Dim objSaveFile As New Windows.Forms.SaveFileDialog
+            Using objSaveFile As New Windows.Forms.SaveFileDialog
 
             objSaveFile.DefaultExt = "xls"
             objSaveFile.Filter = "Excel file (*.xls)|*.xls"
@@ -275,14 +275,16 @@ Public Class aMeasureUnitsWorkWith
             ' Nothing is exported when the dialog is cancelled.
             If (objSaveFile.ShowDialog() = Windows.Forms.DialogResult.OK) Then
 
-                Dim ultraGridExcelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
+                Using ultraGridExcelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
 
                 ultraGridExcelExporter.Export(Me.userControlDataGridaMeasureUnits.DataGrid, objSaveFile.FileName)
+                End Using
 
                 ' Opens the saved file with the application the shell associates with .xls.
                 System.Diagnostics.Process.Start(objSaveFile.FileName)
 
             End If
+            End Using
 
         End If
 

@@ -339,17 +339,19 @@ Public Class aNDTRequestWorkWith
     Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
 
         If m_Controller.WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Active Then
-            Dim Excel As New System.Windows.Forms.SaveFileDialog
+            Using Excel As New System.Windows.Forms.SaveFileDialog
             Excel.DefaultExt = "xls"
             Excel.Filter = "Excel file (*.xls)|*.xls"
 
             If Excel.ShowDialog = System.Windows.Forms.DialogResult.OK Then
-                Dim excelLibExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
+                Using excelLibExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
                 excelLibExporter.Export(userControlDataGridaNDTRequest.DataGrid, Excel.FileName)
+                End Using
                 ' Opens the exported file with whatever program the shell associates with .xls
                 ' files.
                 System.Diagnostics.Process.Start(Excel.FileName)
             End If
+            End Using
 
         End If
 

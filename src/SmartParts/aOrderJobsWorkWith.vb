@@ -398,17 +398,19 @@ Namespace SmartParts
         <Deklarit.Practices.CompositeUI.LocalCommandHandler("ExportExcel")> _
         Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
             If Me.m_Controller.WorkItem.Status = WorkItemStatus.Active Then
-                Dim fileSchemaDialog As New SaveFileDialog()
+                Using fileSchemaDialog As New SaveFileDialog()
                 fileSchemaDialog.DefaultExt = "xls"
                 fileSchemaDialog.Filter = "Excel file (*.xls)|*.xls"
 
                 If fileSchemaDialog.ShowDialog() = DialogResult.OK Then
-                    Dim excelExporter As New UltraGridExcelExporter()
+                    Using excelExporter As New UltraGridExcelExporter()
                     excelExporter.Export(CType(userControlDataGridaOrderJobs.DataGrid, UltraGrid), fileSchemaDialog.FileName)
+                    End Using
                     ' This opens the exported file with whatever program the system has associated
                     ' with .xls files.
                     Process.Start(fileSchemaDialog.FileName)
                 End If
+                End Using
             End If
         End Sub
         <Deklarit.Practices.CompositeUI.LocalCommandHandler("Print")> _

@@ -306,15 +306,17 @@ Public Class aOrderPartsWorkWith
     Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
         ' implementazione export Excel
         If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
-            Dim OFD As New System.Windows.Forms.SaveFileDialog
+            Using OFD As New System.Windows.Forms.SaveFileDialog
             OFD.DefaultExt = "xls"
             OFD.Filter = "Excel file (*.xls)|*.xls"
             If OFD.ShowDialog = DialogResult.OK Then
-                Dim uge As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+                Using uge As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
                 uge.Export(userControlDataGridaOrderParts.DataGrid, OFD.FileName)
+                End Using
                 ' Opens the exported file with the program associated with .xls.
                 System.Diagnostics.Process.Start(OFD.FileName)
             End If
+            End Using
         End If
     End Sub
 

@@ -313,7 +313,7 @@ Public Class aOrderSuppliersWorkWith
     <LocalCommandHandler("ExportExcel")> _
     Public Sub ExportExcelHandler(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If Me.m_Controller.WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Active Then
-            Dim saveDialog As New SaveFileDialog()
+            Using saveDialog As New SaveFileDialog()
 
             saveDialog.DefaultExt = "xls"
             saveDialog.Filter = "Excel file (*.xls)|*.xls"
@@ -321,10 +321,12 @@ Public Class aOrderSuppliersWorkWith
             ' Cancelling the dialog exports nothing. After a save, the file is opened with
             ' whatever program the shell has associated with .xls.
             If (saveDialog.ShowDialog() = DialogResult.OK) Then
-                Dim excelExp As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
+                Using excelExp As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
                 excelExp.Export(userControlDataGridaOrderSuppliers.DataGrid, saveDialog.FileName)
+                End Using
                 System.Diagnostics.Process.Start(saveDialog.FileName)
             End If
+            End Using
         End If
     End Sub
 

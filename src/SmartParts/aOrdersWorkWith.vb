@@ -241,16 +241,18 @@ Namespace SmartParts
         <LocalCommandHandler("ExportExcel")> _
         Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
             If m_Controller.WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Active Then
-                Dim saveFileDialog1 As New SaveFileDialog()
+                Using saveFileDialog1 As New SaveFileDialog()
                 saveFileDialog1.DefaultExt = "xls"
                 saveFileDialog1.Filter = "Excel file (*.xls)|*.xls"
                 If saveFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
-                    Dim exel As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
+                    Using exel As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
                     exel.Export(userControlDataGridaOrders.DataGrid, saveFileDialog1.FileName)
+                    End Using
                     ' Opens the exported file with whatever program is associated with its
                     ' extension.
                     System.Diagnostics.Process.Start(saveFileDialog1.FileName)
                 End If
+                End Using
             End If
         End Sub
 

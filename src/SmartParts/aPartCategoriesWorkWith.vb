@@ -255,15 +255,17 @@ Namespace SmartParts
 
    <LocalCommandHandler("ExportExcel")> Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
       If Not m_Controller.WorkItem.Status = WorkItemStatus.Active Then Return
-      Dim win As New Windows.Forms.SaveFileDialog
+      Using win As New Windows.Forms.SaveFileDialog
       win.DefaultExt = "xls"
       win.Filter = "Excel file (*.xls)|*.xls"
       If win.ShowDialog = Windows.Forms.DialogResult.OK Then
-        Dim exporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
+        Using exporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
         exporter.Export(Me.userControlDataGridaPartCategories.DataGrid, win.FileName)
+        End Using
         ' Opens the exported file with the application associated with .xls.
         Process.Start(win.FileName)
       End If
+      End Using
 
    End Sub
    <LocalCommandHandler("Print")> Public Sub PrintHandler(ByVal sender As Object, ByVal e As EventArgs)

@@ -274,19 +274,21 @@ Partial Public Class aPassesWorkWith
     Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
         If Me.m_Controller.WorkItem.Status = WorkItemStatus.Active Then
 
-            Dim saveDlg As New SaveFileDialog
+            Using saveDlg As New SaveFileDialog
             saveDlg.DefaultExt = "xls"
             saveDlg.Filter = "Excel file (*.xls)|*.xls"
 
             If saveDlg.ShowDialog() = DialogResult.OK Then
 
-                Dim exporter As New UltraGridExcelExporter
+                Using exporter As New UltraGridExcelExporter
                 exporter.Export(userControlDataGridaPasses.DataGrid, saveDlg.FileName)
+                End Using
 
                 ' Opens the exported file with the program Windows associates with .xls.
                 System.Diagnostics.Process.Start(saveDlg.FileName)
 
             End If
+            End Using
         End If
     End Sub
 

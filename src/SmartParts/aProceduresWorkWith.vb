@@ -285,16 +285,18 @@ Namespace SmartParts
 Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
         If m_Controller.WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Active Then
             'myExportExcelDeclaration
-            Dim ofd As New SaveFileDialog
+            Using ofd As New SaveFileDialog
             ' The file is written as .xls and then opened through the shell with whatever program
             ' is associated with that extension.
             ofd.DefaultExt = "xls"
             ofd.Filter = "Excel file (*.xls)|*.xls"
             If ofd.ShowDialog = System.Windows.Forms.DialogResult.OK Then
-                Dim excelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+                Using excelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
                 excelExporter.Export(Me.userControlDataGridaProcedures.DataGrid, ofd.FileName)
+                End Using
                 System.Diagnostics.Process.Start(ofd.FileName)
             End If
+            End Using
             'myExportExcelDeclarationEnd
         End If
     End Sub

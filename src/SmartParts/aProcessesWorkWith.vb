@@ -356,21 +356,23 @@ Partial Public Class aProcessesWorkWith
     Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
 
         If Not Me.m_Controller.WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Active Then Exit Sub
-        Dim saveFileDialog1 As New System.Windows.Forms.SaveFileDialog
+        Using saveFileDialog1 As New System.Windows.Forms.SaveFileDialog
 
         'Filtros del control 
         saveFileDialog1.DefaultExt = "xls"
         saveFileDialog1.Filter = "Excel file (*.xls)|*.xls"
 
         If saveFileDialog1.ShowDialog() = DialogResult.OK Then
-            Dim ultraGridExcelExporter As New Infragistics.Win.UltraWinGrid. _
+            Using ultraGridExcelExporter As New Infragistics.Win.UltraWinGrid. _
                                               ExcelExport.UltraGridExcelExporter
             ultraGridExcelExporter.Export(Me.userControlDataGridaProcesses. _
                 DataGrid, saveFileDialog1.FileName)
+            End Using
             ' Opens the exported file in whatever application is associated with .xls files.
             System.Diagnostics.Process.Start(saveFileDialog1.FileName)
 
         End If
+        End Using
 
     End Sub
 

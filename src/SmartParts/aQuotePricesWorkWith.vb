@@ -333,18 +333,20 @@ Namespace SmartParts
         Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
             If m_Controller.WorkItem.Status <> Microsoft.Practices.CompositeUI.WorkItemStatus.Active Then Exit Sub
 
-            Dim saveFileDlg As New System.Windows.Forms.SaveFileDialog
+            Using saveFileDlg As New System.Windows.Forms.SaveFileDialog
 
             saveFileDlg.DefaultExt = "xls"
             saveFileDlg.Filter = "Excel file (*.xls)|*.xls"
 
             If saveFileDlg.ShowDialog() = DialogResult.OK Then
-                Dim exporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
+                Using exporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
                 exporter.Export(Me.userControlDataGridaQuotePrices.DataGrid, saveFileDlg.FileName)
+                End Using
 
                 ' Opens the exported file with whatever program the shell associates with .xls.
                 Diagnostics.Process.Start(saveFileDlg.FileName)
             End If
+            End Using
 
         End Sub
 

@@ -281,15 +281,17 @@ Public Class aQuoteSummaryWorkWith
     <Deklarit.Practices.CompositeUI.LocalCommandHandler("ExportExcel")> _
 Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
         If m_Controller.WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Active Then
-            Dim SaveFileDialog1 As New SaveFileDialog
+            Using SaveFileDialog1 As New SaveFileDialog
             SaveFileDialog1.DefaultExt = "xls"
             SaveFileDialog1.Filter = "Excel file (*.xls)|*.xls"
             If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                Dim ultraGridExcelExporter1 As New UltraGridExcelExporter()
+                Using ultraGridExcelExporter1 As New UltraGridExcelExporter()
                 ultraGridExcelExporter1.Export(userControlDataGridaQuoteSummary.DataGrid, SaveFileDialog1.FileName)
+                End Using
                 ' Opens the exported file with whatever program the shell associates with .xls.
                 System.Diagnostics.Process.Start(SaveFileDialog1.FileName)
             End If
+            End Using
         End If
     End Sub
 

@@ -318,16 +318,18 @@ Namespace SmartParts
         <LocalCommandHandler("ExportExcel")> _
         Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
             If Me.m_Controller.WorkItem.Status = WorkItemStatus.Active Then
-                Dim Ss As New SaveFileDialog
+                Using Ss As New SaveFileDialog
                 Ss.DefaultExt = "xls"
                 Ss.Filter = "Excel file (*.xls)|*.xls"
                 If Ss.ShowDialog = DialogResult.OK Then
-                    Dim x As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+                    Using x As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
                     x.Export(userControlDataGridaQuoteTemplates.DataGrid, Ss.FileName)
+                    End Using
                     ' The exported file is opened with whatever application is associated with
                     ' .xls.
                     System.Diagnostics.Process.Start(Ss.FileName)
                 End If
+                End Using
             End If
         End Sub
 

@@ -345,16 +345,18 @@ Namespace SmartParts
         <LocalCommandHandler("ExportExcel")> _
         Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
             If Me.m_Controller.WorkItem.Status = WorkItemStatus.Active Then
-                Dim dialogo As New SaveFileDialog()
+                Using dialogo As New SaveFileDialog()
                 dialogo.DefaultExt = "xls"
                 dialogo.Filter = "Excel file (*.xls)|*.xls"
                 If dialogo.ShowDialog() = DialogResult.OK Then
-                    Dim exporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+                    Using exporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
                     ' After export the saved file is opened with the application associated with
                     ' its extension.
                     exporter.Export(Me.userControlDataGridaQuotes.DataGrid, dialogo.FileName)
+                    End Using
                     Process.Start(dialogo.FileName)
                 End If
+                End Using
             End If
         End Sub
 

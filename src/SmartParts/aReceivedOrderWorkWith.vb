@@ -316,15 +316,17 @@ Public Partial Class aReceivedOrderWorkWith
   <LocalCommandHandler("ExportExcel")> _
   Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
     If m_Controller.WorkItem.Status = WorkItemStatus.Active Then  'Only if the output form is active (FOV0001)
-      Dim dlg As New SaveFileDialog
+      Using dlg As New SaveFileDialog
       dlg.DefaultExt = "xls"
       dlg.Filter = "Excel file (*.xls)|*.xls"
       If dlg.ShowDialog = DialogResult.OK Then
-        Dim excelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+        Using excelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
         excelExporter.Export(Me.userControlDataGridaReceivedOrder.DataGrid, dlg.FileName)
+        End Using
         ' Opens the exported file with the program the shell associates with .xls.
         System.Diagnostics.Process.Start(dlg.FileName)
       End If
+      End Using
     End If
   End Sub
 

@@ -319,15 +319,17 @@ Public Class aTestsWorkWith
     <LocalCommandHandler("ExportExcel")> _
     Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
         If Me.m_Controller.WorkItem.Status = WorkItemStatus.Active Then
-            Dim sfd As New SaveFileDialog
+            Using sfd As New SaveFileDialog
             sfd.DefaultExt = "xls"
             sfd.Filter = "Excel file (*.xls)|*.xls"
             If sfd.ShowDialog = DialogResult.OK Then
-                Dim ultraGridExcelExporter1 As New UltraGridExcelExporter
+                Using ultraGridExcelExporter1 As New UltraGridExcelExporter
                 ultraGridExcelExporter1.Export(Me.userControlDataGridaTests.DataGrid, sfd.FileName)
+                End Using
                 ' Opens the exported file in whatever application is registered for .xls files.
                 System.Diagnostics.Process.Start(sfd.FileName)
             End If
+            End Using
         End If
     End Sub
 

@@ -346,20 +346,22 @@ Namespace SmartParts
     < LocalCommandHandler("ExportExcel") > _
               Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
         If Me.m_Controller.WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Active Then
-            Dim dialog As SaveFileDialog = New SaveFileDialog
+            Using dialog As SaveFileDialog = New SaveFileDialog
 
 
             dialog.DefaultExt = "xls"
             dialog.Filter = "Excel file (*.xls)|*.xls"
 
             If dialog.ShowDialog = DialogResult.OK Then
-                Dim exporter As Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter = New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+                Using exporter As Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter = New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
                 exporter.Export(Me.userControlDataGridaTraceability.DataGrid, dialog.FileName)
+                End Using
 
                 ' The exported file is opened with whatever program the shell associates with
                 ' .xls.
                 Process.Start(dialog.FileName)
             End If
+            End Using
         End If
     End Sub
 

@@ -315,15 +315,17 @@ Namespace SmartParts
 		<LocalCommandHandler("ExportExcel")> _
 		Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
 			If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
-				Dim fd As New SaveFileDialog
+				Using fd As New SaveFileDialog
 				fd.DefaultExt = "xls"
 				fd.Filter = "Excel file (*.xls)|*.xls"
 				If fd.ShowDialog = DialogResult.OK Then
-					Dim eexcel As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+					Using eexcel As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
 					eexcel.Export(userControlDataGridaVariationMaterials.DataGrid, fd.FileName)
+					End Using
 					' Opens the exported file with whatever program is associated with .xls.
 					System.Diagnostics.Process.Start(fd.FileName)
 				End If
+				End Using
 			End If
 		End Sub
 

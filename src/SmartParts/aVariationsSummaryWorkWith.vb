@@ -280,16 +280,18 @@ Partial Public Class aVariationsSummaryWorkWith
 
     <LocalCommandHandler("ExportExcel")> Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
         If m_Controller.WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Active Then
-            Dim dialog As New System.Windows.Forms.SaveFileDialog
+            Using dialog As New System.Windows.Forms.SaveFileDialog
             dialog.DefaultExt = "xls"
             dialog.Filter = "Excel file (*.xls)|*.xls"
 
             If dialog.ShowDialog() = DialogResult.OK Then
-                Dim exporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+                Using exporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
                 exporter.Export(userControlDataGridaVariationsSummary.DataGrid, dialog.FileName)
+                End Using
                 ' Opens the exported file with whatever application is associated with .xls.
                 System.Diagnostics.Process.Start(dialog.FileName)
             End If
+            End Using
         End If
     End Sub
 

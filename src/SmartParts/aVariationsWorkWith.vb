@@ -371,16 +371,18 @@ Namespace SmartParts
     <LocalCommandHandler("ExportExcel")> _
      Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
         If Me.m_Controller.WorkItem.Status = WorkItemStatus.Active Then
-            Dim ObjSaveFile As New SaveFileDialog
+            Using ObjSaveFile As New SaveFileDialog
             ObjSaveFile.DefaultExt = "xls"
             ObjSaveFile.Filter = "Excel file (*.xls)|*.xls"
 
             If ObjSaveFile.ShowDialog() = DialogResult.OK Then
-                Dim excelExporter As Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter = New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
+                Using excelExporter As Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter = New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
                 excelExporter.Export(Me.userControlDataGridaVariations.DataGrid, ObjSaveFile.FileName)
+                End Using
                 ' Opens the exported file with whatever program is associated with .xls.
                 Process.Start(ObjSaveFile.FileName)
             End If
+            End Using
         End If
     End Sub
 

@@ -320,7 +320,7 @@ Namespace SmartParts
         Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
             If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
 
-                Dim fDialog As New SaveFileDialog()
+                Using fDialog As New SaveFileDialog()
 
                 With fDialog
                     .DefaultExt = "xls"
@@ -329,12 +329,14 @@ Namespace SmartParts
 
                 If fDialog.ShowDialog() = DialogResult.OK Then
 
-                    Dim excelExporter As New UltraGridExcelExporter()
+                    Using excelExporter As New UltraGridExcelExporter()
                     excelExporter.Export(userControlDataGridaWeldEmployeeLink.DataGrid, fDialog.FileName)
+                    End Using
 
                     ' This opens the exported file in the application associated with .xls.
                     System.Diagnostics.Process.Start(fDialog.FileName)
                 End If
+                End Using
             End If
         End Sub
 

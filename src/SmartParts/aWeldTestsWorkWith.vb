@@ -370,17 +370,19 @@ Public Class aWeldTestsWorkWith
   Public Sub ExportExcelHandler(ByVal sender As System.Object, ByVal e As System.EventArgs)
     If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
       ' Create a sample SaveFileDialog and auto-set some properties
-      Dim SaveFileDialog1 As New System.Windows.Forms.SaveFileDialog
+      Using SaveFileDialog1 As New System.Windows.Forms.SaveFileDialog
       SaveFileDialog1.DefaultExt = "xls"
       SaveFileDialog1.Filter = "Excel file (*.xls)|*.xls"
 
       ' If the user clicks OK then export the grid
       If SaveFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
-        Dim ExcelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+        Using ExcelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
         ExcelExporter.Export(userControlDataGridaWeldTests.DataGrid, SaveFileDialog1.FileName)
+        End Using
         ' Opens the exported file with the application registered for .xls.
         System.Diagnostics.Process.Start(SaveFileDialog1.FileName)
       End If
+      End Using
     End If
   End Sub
 #End Region

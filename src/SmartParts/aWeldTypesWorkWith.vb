@@ -242,15 +242,17 @@ Public Class aWeldTypesWorkWith
 
   <CompositeUIAttributes.LocalCommandHandlerAttribute("ExportExcel")> Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
     If m_Controller.WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Active Then
-      Dim saveFileDialog As New SaveFileDialog
+      Using saveFileDialog As New SaveFileDialog
       saveFileDialog.DefaultExt = "xls"
       saveFileDialog.Filter = "Excel file (*.xls)|*.xls"
       If (saveFileDialog.ShowDialog() = DialogResult.OK) Then
-        Dim exporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+        Using exporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
         exporter.Export(userControlDataGridaWeldTypes.DataGrid, saveFileDialog.FileName)
+        End Using
         ' Opens the saved file with whatever program is registered for .xls.
         Process.Start(saveFileDialog.FileName)
       End If
+      End Using
     End If
 
   End Sub

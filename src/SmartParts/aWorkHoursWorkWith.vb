@@ -369,16 +369,18 @@ Namespace SmartParts
         Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
             If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
 
-                Dim oFD As New SaveFileDialog
+                Using oFD As New SaveFileDialog
                 oFD.DefaultExt = "xls"
                 oFD.Filter = "Excel file (*.xls)|*.xls"
                 If oFD.ShowDialog() = DialogResult.OK Then
-                    Dim export As New UltraGridExcelExporter()
+                    Using export As New UltraGridExcelExporter()
                     export.Export(userControlDataGridaWorkHours.DataGrid, oFD.FileName)
+                    End Using
                     ' Opens the exported file with whatever program the system associates with
                     ' .xls.
                     System.Diagnostics.Process.Start(oFD.FileName)
                 End If
+                End Using
 
             End If
 

@@ -290,16 +290,17 @@ Public Class aWorkSummaryWorkWith
     <LocalCommandHandler("ExportExcel")> _
     Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
         If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
-            Dim saveFileDialog As New SaveFileDialog()
-            Dim exporter As Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+            Using saveFileDialog As New SaveFileDialog()
             saveFileDialog.DefaultExt = "xls"
             saveFileDialog.Filter = "Excel file (*.xls)|*.xls"
             If (saveFileDialog.ShowDialog() = Windows.Forms.DialogResult.OK) Then
-                exporter = New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
+                Using exporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
                 exporter.Export(Me.userControlDataGridaWorkSummary.DataGrid, saveFileDialog.FileName)
+                End Using
                 ' Opens the exported file with whatever program the system associates with .xls.
                 System.Diagnostics.Process.Start(saveFileDialog.FileName)
             End If
+            End Using
         End If
     End Sub
     <LocalCommandHandler("Print")> _

@@ -284,7 +284,7 @@ Public Class avwConstructionCodesUserControl
     <LocalCommandHandler("ExportExcel")> _
     Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
         If Me.m_Controller.WorkItem.Status = WorkItemStatus.Active Then
-            Dim s As New SaveFileDialog
+            Using s As New SaveFileDialog
             ' Depending on the kind of file a user wants to 
             ' export the grid into you can set the name and 
             ' extension of the file like 
@@ -302,11 +302,13 @@ Public Class avwConstructionCodesUserControl
             If s.ShowDialog = System.Windows.Forms.DialogResult.OK Then
                 ' To Create an excel file. 
 
-                Dim ex As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+                Using ex As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
                 ex.Export(Me.userControlDataGridavwConstructionCodes.DataGrid, s.FileName)
+                End Using
                 ' Opens the exported file with the program associated with its extension.
                 System.Diagnostics.Process.Start(s.FileName)
             End If
+            End Using
         End If
     End Sub
 

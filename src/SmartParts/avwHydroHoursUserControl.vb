@@ -380,16 +380,18 @@ Namespace SmartParts
         <LocalCommandHandler("ExportExcel")> _
         Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
             If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
-                Dim dlg As New SaveFileDialog
+                Using dlg As New SaveFileDialog
                 dlg.DefaultExt = "xls"
                 dlg.Filter = "Excel file (*.xls)|*.xls"
                 ' Nothing is exported when the user cancels the dialog.
                 If dlg.ShowDialog = Windows.Forms.DialogResult.OK Then
-                    Dim exportExcel As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+                    Using exportExcel As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
                     exportExcel.Export(userControlDataGridavwHydroHours.DataGrid, dlg.FileName)
+                    End Using
                     ' Opens the exported file with whatever program is associated with .xls.
                     Process.Start(dlg.FileName)
                 End If
+                End Using
             End If
         End Sub
 #End Region

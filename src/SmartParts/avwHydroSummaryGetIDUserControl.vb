@@ -284,16 +284,18 @@ Public Class avwHydroSummaryGetIDUserControl
 
     <LocalCommandHandler("ExportExcel")> Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
         If m_Controller.WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Active Then
-            Dim fileDialog As SaveFileDialog = New SaveFileDialog
+            Using fileDialog As SaveFileDialog = New SaveFileDialog
             fileDialog.DefaultExt = "xls"
             fileDialog.Filter = "Excel file (*.xls)|*.xls"
 
             If fileDialog.ShowDialog() = DialogResult.OK Then
-                Dim excelExp As UltraGridExcelExporter = New UltraGridExcelExporter
+                Using excelExp As UltraGridExcelExporter = New UltraGridExcelExporter
                 excelExp.Export(Me.userControlDataGridavwHydroSummaryGetID.DataGrid, fileDialog.FileName)
+                End Using
                 ' Opens the saved file with the program registered for .xls.
                 System.Diagnostics.Process.Start(fileDialog.FileName)
             End If
+            End Using
         End If
     End Sub
 

@@ -288,15 +288,17 @@ Namespace SmartParts
         <Deklarit.Practices.CompositeUI.LocalCommandHandlerAttribute("ExportExcel")> _
         Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
             If m_Controller.WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Active Then
-                Dim sfd As New System.Windows.Forms.SaveFileDialog
+                Using sfd As New System.Windows.Forms.SaveFileDialog
                 sfd.DefaultExt = "xls"
                 sfd.Filter = "Excel file (*.xls)|*.xls"
                 If sfd.ShowDialog() = DialogResult.OK Then
-                    Dim ultraGridExcelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+                    Using ultraGridExcelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
                     ultraGridExcelExporter.Export(CType(userControlDataGridavwHydroSummary.DataGrid, Infragistics.Win.UltraWinGrid.UltraGrid), sfd.FileName)
+                    End Using
                     ' Opens the exported file with whatever program is registered for .xls.
                     Process.Start(sfd.FileName)
                 End If
+                End Using
             End If
         End Sub
 

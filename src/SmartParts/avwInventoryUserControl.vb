@@ -313,14 +313,16 @@ Namespace SmartParts
         <Deklarit.Practices.CompositeUI.LocalCommandHandler("ExportExcel")> _
         Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
             If Me.m_Controller.WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Active Then
-                Dim dlg As New System.Windows.Forms.SaveFileDialog
+                Using dlg As New System.Windows.Forms.SaveFileDialog
                 dlg.DefaultExt = "xls"
                 dlg.Filter = "Excel file (*.xls)|*.xls"
                 If dlg.ShowDialog() = DialogResult.OK Then
-                    Dim exp As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+                    Using exp As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
                     exp.Export(Me.userControlDataGridavwInventory.DataGrid, dlg.FileName)
+                    End Using
                     System.Diagnostics.Process.Start(dlg.FileName)
                 End If
+                End Using
             End If
         End Sub
 

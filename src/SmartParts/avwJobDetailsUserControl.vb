@@ -295,16 +295,18 @@ Partial Public Class avwJobDetailsUserControl
     <LocalCommandHandler("ExportExcel")> _
     Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
         If Me.m_Controller.WorkItem.Status = WorkItemStatus.Active Then
-            Dim saveFile As New System.Windows.Forms.SaveFileDialog
+            Using saveFile As New System.Windows.Forms.SaveFileDialog
             saveFile.DefaultExt = "xls"
             saveFile.Filter = "Excel file (*.xls)|*.xls"
             If saveFile.ShowDialog = DialogResult.OK Then
-                Dim excelExporter As New UltraGridExcelExporter
+                Using excelExporter As New UltraGridExcelExporter
                 excelExporter.Export(Me.userControlDataGridavwJobDetails.DataGrid, saveFile.FileName)
+                End Using
                 ' Opens the exported file with whatever application the system associates with
                 ' .xls.
                 System.Diagnostics.Process.Start(saveFile.FileName)
             End If
+            End Using
         End If
 
     End Sub

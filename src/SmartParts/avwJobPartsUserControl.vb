@@ -370,17 +370,19 @@ Partial Public Class avwJobPartsUserControl
     <LocalCommandHandler("ExportExcel")> _
     Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
         If m_Controller.WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Active Then
-            Dim SaveFileDialog1 As New SaveFileDialog
+            Using SaveFileDialog1 As New SaveFileDialog
             SaveFileDialog1.DefaultExt = "xls"
             SaveFileDialog1.Filter = "Excel file (*.xls)|*.xls"
             ' Nothing is written if the user cancels. Process.Start opens the saved file with the
             ' application registered for .xls.
             If SaveFileDialog1.ShowDialog = DialogResult.OK Then
-                Dim gridExcelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+                Using gridExcelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
                 gridExcelExporter.Export(userControlDataGridavwJobParts.DataGrid, SaveFileDialog1.FileName)
+                End Using
                 'lanza el cliente de excel
                 System.Diagnostics.Process.Start(SaveFileDialog1.FileName)
             End If
+            End Using
         End If
     End Sub
 

@@ -293,16 +293,18 @@ Namespace SmartParts
         <Deklarit.Practices.CompositeUI.LocalCommandHandler("ExportExcel")> _
         Public Sub ExportExcelHandler(sender As Object, e As EventArgs)
             If Me.m_Controller.WorkItem.Status = WorkItemStatus.Active Then
-                Dim saveFileDialog As New System.Windows.Forms.SaveFileDialog
+                Using saveFileDialog As New System.Windows.Forms.SaveFileDialog
                 saveFileDialog.DefaultExt = "xls"
                 saveFileDialog.Filter = "Excel file (*.xls)|*.xls"
                 If saveFileDialog.ShowDialog = DialogResult.OK Then
-                    Dim exporter As New Global.Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+                    Using exporter As New Global.Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
                     exporter.Export(Me.userControlDataGridavwJobSections.DataGrid, saveFileDialog.FileName)
+                    End Using
                     ' This opens the exported file with whatever program the shell associates with
                     ' .xls.
                     System.Diagnostics.Process.Start(saveFileDialog.FileName)
                 End If
+                End Using
             End If
         End Sub
 

@@ -277,16 +277,18 @@ Namespace SmartParts
         <LocalCommandHandler("ExportExcel")> _
                 Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
             If Me.Controller.WorkItem.Status = WorkItemStatus.Active Then
-                Dim xlsSaveFileDialog As New System.Windows.Forms.SaveFileDialog
+                Using xlsSaveFileDialog As New System.Windows.Forms.SaveFileDialog
                 xlsSaveFileDialog.DefaultExt = "xls"
                 xlsSaveFileDialog.Filter = "Excel file (*.xls)|*.xls"
 
                 If xlsSaveFileDialog.ShowDialog = DialogResult.OK Then
-                    Dim ultraGridExcelExporter As UltraGridExcelExporter = New UltraGridExcelExporter()
+                    Using ultraGridExcelExporter As UltraGridExcelExporter = New UltraGridExcelExporter()
                     ultraGridExcelExporter.Export(Me.userControlDataGridavwLocations.DataGrid, xlsSaveFileDialog.FileName)
+                    End Using
                     ' The exported file is opened with the application associated with .xls.
                     System.Diagnostics.Process.Start(xlsSaveFileDialog.FileName)
                 End If
+                End Using
             End If
         End Sub
 

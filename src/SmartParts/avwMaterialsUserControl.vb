@@ -390,17 +390,19 @@ Partial Public Class avwMaterialsUserControl
     Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
         If m_Controller.WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Active Then
 
-            Dim dlg As New SaveFileDialog()
+            Using dlg As New SaveFileDialog()
             dlg.DefaultExt = "xls"
             dlg.Filter = "Excel file (*.xls)|*.xls"
             ' After a successful export, the file is opened with the application associated with
             ' .xls.
             If dlg.ShowDialog = DialogResult.OK Then
-                Dim ex As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
+                Using ex As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
                 ex.Export(userControlDataGridavwMaterials.DataGrid, dlg.FileName)
+                End Using
                 System.Diagnostics.Process.Start(dlg.FileName)
 
             End If
+            End Using
         End If
     End Sub
 

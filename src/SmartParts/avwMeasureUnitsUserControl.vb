@@ -268,15 +268,17 @@ Public Class avwMeasureUnitsUserControl
     <LocalCommandHandler("ExportExcel")> _
     Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
         If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
-            Dim saveFileDialog As New SaveFileDialog
+            Using saveFileDialog As New SaveFileDialog
             saveFileDialog.DefaultExt = "xls"
             saveFileDialog.Filter = "Excel file (*.xls)|*.xls"
             If saveFileDialog.ShowDialog() = DialogResult.OK Then
-                Dim excelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+                Using excelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
                 excelExporter.Export(userControlDataGridavwMeasureUnits.DataGrid, saveFileDialog.FileName)
+                End Using
                 ' Opens the exported file with whatever application is associated with .xls.
                 Process.Start(saveFileDialog.FileName)
             End If
+            End Using
         End If
     End Sub
 

@@ -342,16 +342,18 @@ Namespace SmartParts
         <Deklarit.Practices.CompositeUI.LocalCommandHandler("ExportExcel")> _
         Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
             If m_Controller.WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Active Then
-                Dim sf As New SaveFileDialog()
+                Using sf As New SaveFileDialog()
                 sf.DefaultExt = "xls"
                 sf.Filter = "Excel file (*.xls)|*.xls"
                 ' Nothing is exported if the dialog is cancelled. After exporting, the file is
                 ' opened with whatever program the shell associates with it.
                 If (sf.ShowDialog = DialogResult.OK) Then
-                    Dim exporter As New UltraGridExcelExporter()
+                    Using exporter As New UltraGridExcelExporter()
                     exporter.Export(userControlDataGridavwOrderGetID.DataGrid, sf.FileName)
+                    End Using
                     System.Diagnostics.Process.Start(sf.FileName)
                 End If
+                End Using
             End If
         End Sub
 

@@ -287,17 +287,19 @@ Public Class avwOrderJobsUserControl
     <Deklarit.Practices.CompositeUI.LocalCommandHandler("ExportExcel")> _
     Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
         If Me.m_Controller.WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Active Then
-            Dim fileDialog As New SaveFileDialog()
+            Using fileDialog As New SaveFileDialog()
             fileDialog.DefaultExt = "xls"
             fileDialog.Filter = "Excel file (*.xls)|*.xls"
 
             If fileDialog.ShowDialog() = DialogResult.OK Then
-                Dim excelExport As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
+                Using excelExport As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
                 excelExport.Export(Me.userControlDataGridavwOrderJobs.DataGrid, fileDialog.FileName)
+                End Using
                 ' The exported file is opened with whatever application the system associates with
                 ' .xls.
                 System.Diagnostics.Process.Start(fileDialog.FileName)
             End If
+            End Using
         End If
     End Sub
 

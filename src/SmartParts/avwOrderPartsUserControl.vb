@@ -330,16 +330,18 @@ Namespace SmartParts
             <LocalCommandHandler("ExportExcel")> _
             Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
                 If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
-                    Dim aFileDialog As New SaveFileDialog()
+                    Using aFileDialog As New SaveFileDialog()
                     aFileDialog.DefaultExt = "xls"
                     aFileDialog.Filter = "Excel file (*.xls)|*.xls"
                     If aFileDialog.ShowDialog() = DialogResult.OK Then
-                        Dim gridExcelExporter As Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter = New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
+                        Using gridExcelExporter As Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter = New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
                         gridExcelExporter.Export(Me.userControlDataGridavwOrderParts.DataGrid, aFileDialog.FileName)
+                        End Using
                         ' This opens the exported file with whatever program the shell associates
                         ' with .xls.
                         System.Diagnostics.Process.Start(aFileDialog.FileName)
                     End If
+                    End Using
                     End If
             End Sub
 

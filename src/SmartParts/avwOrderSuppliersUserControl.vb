@@ -332,16 +332,18 @@ Public Class avwOrderSuppliersUserControl
     <LocalCommandHandler("ExportExcel")> _
     Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
         If Me.m_Controller.WorkItem.Status = WorkItemStatus.Active Then
-            Dim sfd As New SaveFileDialog()
+            Using sfd As New SaveFileDialog()
             sfd.DefaultExt = "xls"
             sfd.Filter = "Excel file (*.xls)|*.xls"
 
             If (sfd.ShowDialog() = Windows.Forms.DialogResult.OK) Then
-                Dim exp As New UltraGridExcelExporter()
+                Using exp As New UltraGridExcelExporter()
                 exp.Export(Me.userControlDataGridavwOrderSuppliers.DataGrid, sfd.FileName)
+                End Using
                 ' Opens the exported file with whatever program the shell associates with .xls.
                 System.Diagnostics.Process.Start(sfd.FileName)
             End If
+            End Using
         End If
     End Sub
 

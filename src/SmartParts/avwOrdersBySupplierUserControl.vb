@@ -403,19 +403,21 @@ Namespace SmartParts
 
         If Me.Controller.WorkItem.Status = WorkItemStatus.Active Then
 
-            Dim excel As New SaveFileDialog
+            Using excel As New SaveFileDialog
             excel.DefaultExt = "xls"
             excel.Filter = "Excel file (*.xls)|*.xls"
 
             If excel.ShowDialog() = DialogResult.OK Then
 
-                Dim ue As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+                Using ue As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
 
                 ue.Export(userControlDataGridavwOrdersBySupplier.DataGrid, excel.FileName)
+                End Using
 
                 ' Opens the exported file with whatever application is associated with .xls.
                 System.Diagnostics.Process.Start(excel.FileName)
             End If
+            End Using
 
         End If
 

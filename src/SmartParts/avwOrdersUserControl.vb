@@ -344,15 +344,17 @@ Partial Public Class avwOrdersUserControl
   <LocalCommandHandler("ExportExcel")> _
  Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
     If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
-      Dim dlg As New SaveFileDialog()
+      Using dlg As New SaveFileDialog()
       dlg.DefaultExt = "xls"
       dlg.Filter = "Excel file (*.xls)|*.xls"
       If (dlg.ShowDialog() = DialogResult.OK) Then
-        Dim ultraExcelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
+        Using ultraExcelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
         ultraExcelExporter.Export(userControlDataGridavwOrders.DataGrid, dlg.FileName)
+        End Using
         ' The exported file is opened with the application associated with .xls files.
         Diagnostics.Process.Start(dlg.FileName)
       End If
+      End Using
     End If
   End Sub
 

@@ -313,15 +313,17 @@ Public Class avwPartCategoriesUserControl
     Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
 
         If m_Controller.WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Active Then
-            Dim excelOptions As New System.Windows.Forms.SaveFileDialog
+            Using excelOptions As New System.Windows.Forms.SaveFileDialog
             excelOptions.DefaultExt = "xls"
             excelOptions.Filter = "Excel file (*.xls)|*.xls"
             If excelOptions.ShowDialog() = DialogResult.OK Then
-                Dim gridExcelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+                Using gridExcelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
                 gridExcelExporter.Export(userControlDataGridavwPartCategories.DataGrid, excelOptions.FileName)
+                End Using
                 ' Opens the exported file with whatever program is registered for .xls files.
                 System.Diagnostics.Process.Start(excelOptions.FileName)
             End If
+            End Using
 
 
         End If

@@ -280,15 +280,17 @@ Namespace SmartParts
         <LocalCommandHandler("ExportExcel")> _
     Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
             If Controller.WorkItem.Status = WorkItemStatus.Active Then
-                Dim saveFileDialog As New SaveFileDialog
+                Using saveFileDialog As New SaveFileDialog
                 saveFileDialog.DefaultExt = "xls"
                 saveFileDialog.Filter = "Excel file (*.xls)|*.xls"
                 If saveFileDialog.ShowDialog = DialogResult.OK Then
-                    Dim gridExcelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+                    Using gridExcelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
                     gridExcelExporter.Export(Me.userControlDataGridavwPartCategoryCheck.DataGrid, saveFileDialog.FileName)
+                    End Using
                     ' This opens the exported file in the application associated with .xls.
                     System.Diagnostics.Process.Start(saveFileDialog.FileName)
                 End If
+                End Using
             End If
 
         End Sub

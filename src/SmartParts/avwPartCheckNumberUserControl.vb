@@ -278,17 +278,19 @@ Partial Public Class avwPartCheckNumberUserControl
         If Me.m_Controller.WorkItem.Status <> WorkItemStatus.Active Then
             Exit Sub
         End If
-        Dim dialog As New SaveFileDialog
+        Using dialog As New SaveFileDialog
         dialog.DefaultExt = "xls"
         dialog.Filter = "Excel file (*.xls)|*.xls"
         Dim resultExplorer As DialogResult
         resultExplorer = dialog.ShowDialog
         If resultExplorer = DialogResult.OK Then
-            Dim UltraExporterExcels As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+            Using UltraExporterExcels As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
             UltraExporterExcels.Export(Me.userControlDataGridavwPartCheckNumber.DataGrid, dialog.FileName)
+            End Using
             ' The exported file is opened with whatever program the system associates with .xls.
             Process.Start(dialog.FileName)
         End If
+        End Using
     End Sub
 
 

@@ -293,18 +293,18 @@ Public Class avwPassesUserControl
     Public Sub ExportExcelHandler(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If Me.m_Controller.WorkItem.Status = WorkItemStatus.Active Then
 
-            Dim saveFileDialog1 As SaveFileDialog
-            Dim ultraGridExcelExporter1 As UltraGridExcelExporter
-            saveFileDialog1 = New System.Windows.Forms.SaveFileDialog()
+            Using saveFileDialog1 As New System.Windows.Forms.SaveFileDialog()
             saveFileDialog1.DefaultExt = "xls"
             saveFileDialog1.Filter = "Excel file (*.xls)|*.xls"
 
             If saveFileDialog1.ShowDialog() = DialogResult.OK Then
-                ultraGridExcelExporter1 = New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
+                Using ultraGridExcelExporter1 As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
                 ultraGridExcelExporter1.Export(Me.userControlDataGridavwPasses.DataGrid, saveFileDialog1.FileName)
+                End Using
                 ' Opens the exported file with whatever application Windows associates with .xls.
                 System.Diagnostics.Process.Start(saveFileDialog1.FileName)
             End If
+            End Using
         End If
     End Sub
 #End Region

@@ -301,17 +301,19 @@ Public Class avwProcessesUserControl
     Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
         If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
 
-            Dim sf As New SaveFileDialog
+            Using sf As New SaveFileDialog
             sf.DefaultExt = "xls"
             sf.Filter = "Excel file (*.xls)|*.xls"
 
             If sf.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                Dim excelExporter As Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter = New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+                Using excelExporter As Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter = New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
                 excelExporter.Export(userControlDataGridavwProcesses.DataGrid, sf.FileName)
+                End Using
 
                 ' Opens the exported file with whatever program is associated with .xls.
                 Process.Start(sf.FileName)
             End If
+            End Using
         End If
     End Sub
 

@@ -245,16 +245,18 @@ Namespace SmartParts
         <LocalCommandHandler("ExportExcel")> _
         Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
             If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
-                Dim dialogBox As SaveFileDialog = New SaveFileDialog
+                Using dialogBox As SaveFileDialog = New SaveFileDialog
                 dialogBox.DefaultExt = "xls"
                 dialogBox.Filter = "Excel file (*.xls)|*.xls"
                 If dialogBox.ShowDialog = System.Windows.Forms.DialogResult.OK Then
-                    Dim gridExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+                    Using gridExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
                     gridExporter.Export(Me.userControlDataGridavwQuoteCategories.DataGrid, dialogBox.FileName)
+                    End Using
                     ' The exported file is opened with whatever application Windows associates
                     ' with .xls.
                     System.Diagnostics.Process.Start(dialogBox.FileName)
                 End If
+                End Using
 
             End If
         End Sub

@@ -302,15 +302,17 @@ Partial Public Class avwQuoteCheckUserControl
        Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
 
         If Me.m_Controller.WorkItem.Status = WorkItemStatus.Active Then
-            Dim dlg As New SaveFileDialog()
+            Using dlg As New SaveFileDialog()
             dlg.DefaultExt = "xls"
             dlg.Filter = "Excel file (*.xls)|*.xls"
             If dlg.ShowDialog() = DialogResult.OK Then
-                Dim exporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
+                Using exporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
                 exporter.Export(Me.userControlDataGridavwQuoteCheck.DataGrid, dlg.FileName)
+                End Using
                 ' The exported file is opened with the program associated with its extension.
                 Diagnostics.Process.Start(dlg.FileName)
             End If
+            End Using
         End If
     End Sub
 

@@ -286,14 +286,16 @@ Partial Public Class avwQuoteMaterialCheckUserControl
     <LocalCommandHandler("ExportExcel")> _
     Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
         If Me.m_Controller.WorkItem.Status = WorkItemStatus.Active Then
-            Dim saveFile As SaveFileDialog = New SaveFileDialog()
+            Using saveFile As SaveFileDialog = New SaveFileDialog()
             saveFile.DefaultExt = "xls"
             saveFile.Filter = "Excel file (*.xls)|*.xls"
             If saveFile.ShowDialog() = DialogResult.OK Then
-                Dim excelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
+                Using excelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
                 excelExporter.Export(Me.userControlDataGridavwQuoteMaterialCheck.DataGrid, saveFile.FileName)
+                End Using
                 System.Diagnostics.Process.Start(saveFile.FileName)
             End If
+            End Using
         End If
     End Sub
 

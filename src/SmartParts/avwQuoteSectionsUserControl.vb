@@ -302,16 +302,18 @@ Partial Public Class avwQuoteSectionsUserControl
     <Deklarit.Practices.CompositeUI.LocalCommandHandler("ExportExcel")> _
     Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
         If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
-            Dim saveFileDialog1 As New SaveFileDialog
+            Using saveFileDialog1 As New SaveFileDialog
             saveFileDialog1.DefaultExt = "xls"
             saveFileDialog1.Filter = "Excel file (*.xls)|*.xls"
             If saveFileDialog1.ShowDialog = DialogResult.OK Then
-                Dim excelExport As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
+                Using excelExport As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
                 excelExport.Export(userControlDataGridavwQuoteSections.DataGrid, saveFileDialog1.FileName)
+                End Using
                 ' This opens the exported file with whatever application the system associates
                 ' with .xls.
                 Process.Start(saveFileDialog1.FileName)
             End If
+            End Using
 
         End If
     End Sub

@@ -311,16 +311,18 @@ Partial Public Class avwQuoteSummaryUserControl
   <LocalCommandHandler("ExportExcel")> _
   Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
     If Me.Controller.WorkItem.Status = WorkItemStatus.Active Then
-      Dim saveFile As New SaveFileDialog
+      Using saveFile As New SaveFileDialog
       saveFile.DefaultExt = "xls"
       saveFile.Filter = "Excel file (*.xls)|*.xls"
 
       If saveFile.ShowDialog() = DialogResult.OK Then
-        Dim exp As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
+        Using exp As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
         exp.Export(Me.userControlDataGridavwQuoteSummary.DataGrid, saveFile.FileName)
+        End Using
         ' The exported file is opened with whatever program the shell associates with .xls.
         Process.Start(saveFile.FileName)
       End If
+      End Using
     End If
   End Sub
 

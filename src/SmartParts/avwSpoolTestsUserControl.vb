@@ -285,15 +285,17 @@ Partial Public Class avwSpoolTestsUserControl
     <LocalCommandHandlerAttribute("ExportExcel")> _
             Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
         If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
-            Dim fs As New SaveFileDialog
+            Using fs As New SaveFileDialog
             fs.DefaultExt = "xls"
             fs.Filter = "Excel file (*.xls)|*.xls"
             If fs.ShowDialog = DialogResult.OK Then
-                Dim exp As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+                Using exp As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
                 exp.Export(Me.userControlDataGridavwSpoolTests.DataGrid, fs.FileName)
+                End Using
                 ' Opens the exported file with whatever program is associated with .xls.
                 System.Diagnostics.Process.Start(fs.FileName)
             End If
+            End Using
         End If
     End Sub
 

@@ -419,17 +419,19 @@ Namespace SmartParts
             '  Shouldn't Execute?, if no Form (WorkItem) is Active                
             '  Actually, the CommandHandler should be  not be visible
             If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
-                Dim saveFileDlg As New SaveFileDialog
+                Using saveFileDlg As New SaveFileDialog
                 saveFileDlg.DefaultExt = "xls"
                 saveFileDlg.Filter = "Excel file (*.xls)|*.xls"
                 ' Cancelling the dialog skips both the export and opening the file.
                 If saveFileDlg.ShowDialog() = DialogResult.OK Then
-                    Dim grdExcelE As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+                    Using grdExcelE As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
                     ' Exports the grid's rows as they are shown in the grid.
                     grdExcelE.Export(Me.userControlDataGridavwSpools.DataGrid, saveFileDlg.FileName)
+                    End Using
                     'open the file in Excel
                     System.Diagnostics.Process.Start(saveFileDlg.FileName)
                 End If
+                End Using
             End If
         End Sub
 

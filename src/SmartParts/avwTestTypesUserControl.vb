@@ -267,15 +267,17 @@ Partial Public Class avwTestTypesUserControl
     <LocalCommandHandler("ExportExcel")> _
     Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
         If m_Controller.WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Active Then
-            Dim fd As New SaveFileDialog()
+            Using fd As New SaveFileDialog()
             fd.DefaultExt = "xls"
             fd.Filter = "Excel file (*.xls)|*.xls"
             If fd.ShowDialog() = DialogResult.OK Then
-                Dim xlsExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
+                Using xlsExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
                 xlsExporter.Export(userControlDataGridavwTestTypes.DataGrid, fd.FileName)
+                End Using
                 ' This opens the exported file in the program associated with .xls.
                 Process.Start(fd.FileName)
             End If
+            End Using
         End If
     End Sub
 	<LocalCommandHandler("Print")> _

@@ -281,17 +281,18 @@ Public Class avwTestsUserControl
     <LocalCommandHandler("ExportExcel")> _
     Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
         If Me.m_Controller.WorkItem.Status = WorkItemStatus.Active Then
-            Dim xlsFile As SaveFileDialog
-            xlsFile = New SaveFileDialog
+            Using xlsFile As New SaveFileDialog
             xlsFile.DefaultExt = "xls"
             xlsFile.Filter = "Excel file (*.xls)|*.xls"
 
             If xlsFile.ShowDialog() = DialogResult.OK Then
-                Dim exporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+                Using exporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
                 exporter.Export(userControlDataGridavwTests.DataGrid, xlsFile.FileName)
+                End Using
                 ' The exported file is opened with whatever program is registered for .xls.
                 System.Diagnostics.Process.Start(xlsFile.FileName)
             End If
+            End Using
         End If
     End Sub
 

@@ -257,16 +257,18 @@ Public Class avwTraceabilityUserControl
     <DeKlarit.Practices.CompositeUI.LocalCommandHandlerAttribute("ExportExcel")> _
     Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
         If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
-            Dim sfd As New SaveFileDialog()
+            Using sfd As New SaveFileDialog()
             sfd.DefaultExt = "xls"
             sfd.Filter = "Excel file (*.xls)|*.xls"
 
             If (sfd.ShowDialog() = DialogResult.OK) Then
-                Dim uge As Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter = New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
+                Using uge As Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter = New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
                 uge.Export(Me.userControlDataGridavwTraceability.DataGrid, sfd.FileName)
+                End Using
                 ' This opens the exported file with whatever application is registered for .xls.
                 System.Diagnostics.Process.Start(sfd.FileName)
             End If
+            End Using
         End If
     End Sub
 

@@ -294,17 +294,17 @@ Namespace SmartParts
   Public Sub ExportExcelHandler(ByVal sender As Object, _
   ByVal e As System.EventArgs)
     If Me.m_Controller.WorkItem.Status = WorkItemStatus.Active Then
-      Dim oFileDialog As SaveFileDialog
-      oFileDialog = New SaveFileDialog
+      Using oFileDialog As New SaveFileDialog
       oFileDialog.DefaultExt = "xls"
       oFileDialog.Filter = "Excel file (*.xls)|*.xls"
       If oFileDialog.ShowDialog() = DialogResult.OK Then
-        Dim excelExporter As Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
-        excelExporter = New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+        Using excelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
         excelExporter.Export(userControlDataGridavwVariationMaterialCalcAmount.DataGrid, oFileDialog.FileName)
+        End Using
         ' The saved file is opened with the program Windows associates with .xls.
         System.Diagnostics.Process.Start(oFileDialog.FileName)
       End If
+      End Using
     End If
   End Sub
   <LocalCommandHandler("Print")> _

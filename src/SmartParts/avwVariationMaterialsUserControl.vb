@@ -287,16 +287,18 @@ Namespace SmartParts
         <LocalCommandHandler("ExportExcel")> _
         Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
             If m_Controller.WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Active Then
-                Dim myDialog As New SaveFileDialog
+                Using myDialog As New SaveFileDialog
                 myDialog.DefaultExt = "xls"
                 myDialog.Filter = "Excel file (*.xls)|*.xls"
                 If myDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
-                    Dim myGridExcelExporter As New UltraGridExcelExporter
+                    Using myGridExcelExporter As New UltraGridExcelExporter
                     myGridExcelExporter.Export(userControlDataGridavwVariationMaterials.DataGrid, myDialog.FileName)
+                    End Using
                     ' The exported file is opened with whatever program the shell has associated
                     ' with .xls.
                     System.Diagnostics.Process.Start(myDialog.FileName)
                 End If
+                End Using
             End If
         End Sub
 

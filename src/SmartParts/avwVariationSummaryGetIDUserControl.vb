@@ -359,16 +359,18 @@ Public Partial Class avwVariationSummaryGetIDUserControl
 
   <Deklarit.Practices.CompositeUI.LocalCommandHandler("ExportExcel")> Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
     If m_Controller.WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Active Then
-      Dim sdExcel As New SaveFileDialog
+      Using sdExcel As New SaveFileDialog
       sdExcel.DefaultExt = "xls"
       sdExcel.Filter = "Excel file (*.xls)|*.xls"
       ' The grid is exported only after the user confirms a file name. The file is then opened
       ' with whatever program the system associates with .xls.
       If sdExcel.ShowDialog = DialogResult.OK Then
-        Dim ultraExcelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+        Using ultraExcelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
         ultraExcelExporter.Export(userControlDataGridavwVariationSummaryGetID.DataGrid, sdExcel.FileName)
+        End Using
         System.Diagnostics.Process.Start(sdExcel.FileName)
       End If
+      End Using
     End If
   End Sub
 

@@ -314,16 +314,18 @@ Namespace SmartParts
         <LocalCommandHandler("ExportExcel")> _
         Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
             If Me.m_Controller.WorkItem.Status = WorkItemStatus.Active Then
-                Dim SaveDialog As New System.Windows.Forms.SaveFileDialog
+                Using SaveDialog As New System.Windows.Forms.SaveFileDialog
                 SaveDialog.DefaultExt = "xls"
                 SaveDialog.Filter = "Excel file (*.xls)|*.xls"
                 ' After the export the saved file is opened with whatever program is linked to
                 ' .xls files.
                 If SaveDialog.ShowDialog() = DialogResult.OK Then
-                    Dim excelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+                    Using excelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
                     excelExporter.Export(Me.userControlDataGridavwVariationSummary.DataGrid, SaveDialog.FileName)
+                    End Using
                     System.Diagnostics.Process.Start(SaveDialog.FileName)
                 End If
+                End Using
             End If
         End Sub
 

@@ -280,16 +280,18 @@ Public Class avwVariationUserControl
     <LocalCommandHandler("ExportExcel")> _
     Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
         If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
-            Dim saveFile As New SaveFileDialog
+            Using saveFile As New SaveFileDialog
             saveFile.DefaultExt = "xls"
             saveFile.Filter = "Excel file (*.xls)|*.xls"
 
             If saveFile.ShowDialog = DialogResult.OK Then
-                Dim Excelexport As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
+                Using Excelexport As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
                 Excelexport.Export(Me.userControlDataGridavwVariation.DataGrid, saveFile.FileName)
+                End Using
                 ' This opens the exported file with whatever program is associated with .xls.
                 System.Diagnostics.Process.Start(saveFile.FileName)
             End If
+            End Using
         End If
     End Sub
     <LocalCommandHandler("Print")> _

@@ -329,8 +329,7 @@ Public Class avwWeldEmployeeLinkUserControl
     <LocalCommandHandler("ExportExcel")> _
     Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
         If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
-            Dim sfdExportFile As New SaveFileDialog()
-            Dim ugexcelGrid As Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+            Using sfdExportFile As New SaveFileDialog()
 
 
             sfdExportFile.DefaultExt = "xls"
@@ -338,11 +337,13 @@ Public Class avwWeldEmployeeLinkUserControl
 
 
             If sfdExportFile.ShowDialog() = DialogResult.OK Then
-                ugexcelGrid = New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+                Using ugexcelGrid As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
                 ugexcelGrid.Export(Me.userControlDataGridavwWeldEmployeeLink.DataGrid, sfdExportFile.FileName)
+                End Using
                 ' Opens the exported file in the program registered for .xls files.
                 System.Diagnostics.Process.Start(sfdExportFile.FileName)
             End If
+            End Using
 
 
         End If

@@ -449,18 +449,20 @@ Namespace SmartParts
           Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
             If Controller.WorkItem.Status = WorkItemStatus.Active Then
 
-                Dim SaveFileDialog As New SaveFileDialog()
+                Using SaveFileDialog As New SaveFileDialog()
 
                 ' The export is always written as an .xls file.
                 SaveFileDialog.DefaultExt = "xls"
                 SaveFileDialog.Filter = "Excel file (*.xls)|*.xls"
                 If SaveFileDialog.ShowDialog() = DialogResult.OK Then
-                    Dim ue As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
+                    Using ue As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
                     ue.Export(userControlDataGridavwWeldID.DataGrid, SaveFileDialog.FileName)
+                    End Using
                     ' The exported file is opened with whatever program the system associates with
                     ' .xls.
                     Process.Start(SaveFileDialog.FileName)
                 End If
+                End Using
 
             End If
         End Sub

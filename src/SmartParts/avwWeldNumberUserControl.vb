@@ -373,17 +373,19 @@ Partial Public Class avwWeldNumberUserControl
     Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
 
         If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
-            Dim d As New SaveFileDialog
+            Using d As New SaveFileDialog
             d.DefaultExt = "xls"
             d.Filter = "Excel file (*.xls)|*.xls"
 
             If d.ShowDialog = DialogResult.OK Then
 
-                Dim e2 As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+                Using e2 As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
                 e2.Export(Me.userControlDataGridavwWeldNumber.DataGrid, d.FileName)
+                End Using
                 ' Opens the exported file with whatever program the system associates with .xls.
                 System.Diagnostics.Process.Start(d.FileName)
             End If
+            End Using
 
         End If
     End Sub

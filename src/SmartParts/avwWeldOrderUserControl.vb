@@ -357,16 +357,18 @@ Partial Public Class avwWeldOrderUserControl
     <Deklarit.Practices.CompositeUI.LocalCommandHandler("ExportExcel")> _
        Public Sub ExportExcelHandler(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If Me.m_Controller.WorkItem.Status = WorkItemStatus.Active Then
-            Dim saveFileDialog As New SaveFileDialog
+            Using saveFileDialog As New SaveFileDialog
             saveFileDialog.DefaultExt = "xls"
             saveFileDialog.Filter = "Excel file (*.xls)|*.xls"
             If saveFileDialog.ShowDialog() = DialogResult.OK Then
-                Dim export As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+                Using export As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
                 export.Export(Me.userControlDataGridavwWeldOrder.DataGrid, saveFileDialog.FileName)
+                End Using
                 ' After the export, the file is opened with whatever program is associated with
                 ' .xls.
                 System.Diagnostics.Process.Start(saveFileDialog.FileName)
             End If
+            End Using
 
         End If
 

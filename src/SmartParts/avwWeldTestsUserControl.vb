@@ -338,15 +338,17 @@ Partial Public Class avwWeldTestsUserControl
     <LocalCommandHandler("ExportExcel")> _
     Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
         If Me.Controller.WorkItem.Status = WorkItemStatus.Active Then
-            Dim sf As New SaveFileDialog
+            Using sf As New SaveFileDialog
             sf.DefaultExt = "xls"
             sf.Filter = "Excel file (*.xls)|*.xls"
             If (sf.ShowDialog = DialogResult.OK) Then
-                Dim excelExporter As New UltraGridExcelExporter()
+                Using excelExporter As New UltraGridExcelExporter()
                 excelExporter.Export(Me.userControlDataGridavwWeldTests.DataGrid, sf.FileName)
+                End Using
                 ' Opens the exported file with the program Windows associates with .xls.
                 System.Diagnostics.Process.Start(sf.FileName)
             End If
+            End Using
         End If
     End Sub
 

@@ -299,16 +299,18 @@ Public Class avwWeldTypeUserControl
     Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
         'Export to excel
         If Me.m_Controller.WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Active Then
-            Dim oSaveDialog As New SaveFileDialog
+            Using oSaveDialog As New SaveFileDialog
             oSaveDialog.DefaultExt = "xls"
             oSaveDialog.Filter = "Excel file (*.xls)|*.xls"
             If oSaveDialog.ShowDialog = DialogResult.OK Then
-                Dim exporterProvider As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+                Using exporterProvider As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
                 exporterProvider.Export(Me.userControlDataGridavwWeldType.DataGrid, oSaveDialog.FileName)
+                End Using
 
                 ' Process.Start opens the exported file with the program associated with .xls.
                 System.Diagnostics.Process.Start(oSaveDialog.FileName)
             End If
+            End Using
 
         End If
 

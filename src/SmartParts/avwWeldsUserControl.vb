@@ -295,16 +295,18 @@ Public Property Controller() As Controllers.aWeldsController
     <Deklarit.Practices.CompositeUI.LocalCommandHandler("ExportExcel")> _
     Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
         If m_Controller.WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Active Then
-            Dim saveFileDialog As New SaveFileDialog()
+            Using saveFileDialog As New SaveFileDialog()
             saveFileDialog.DefaultExt = "xls"
             saveFileDialog.Filter = "Excel file (*.xls)|*.xls"
             ' The export happens only if the user confirms a file name. The file is then opened
             ' with the program Windows associates with .xls.
             If saveFileDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
-                Dim excelExport As Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter = New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
+                Using excelExport As Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter = New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
                 excelExport.Export(Me.userControlDataGridavwWelds.DataGrid, saveFileDialog.FileName)
+                End Using
                 Process.Start(saveFileDialog.FileName)
             End If
+            End Using
         End If
     End Sub
 

@@ -263,16 +263,18 @@ Partial Public Class avwWorkHoursUserControl
     <Deklarit.Practices.CompositeUI.LocalCommandHandlerAttribute("ExportExcel")> _
         Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
         If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
-            Dim dialog As New SaveFileDialog()
+            Using dialog As New SaveFileDialog()
             dialog.DefaultExt = "xls"
             dialog.Filter = "Excel file (*.xls)|*.xls"
             If dialog.ShowDialog() = DialogResult.OK Then
-                Dim excelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+                Using excelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
                 excelExporter.Export(Me.userControlDataGridavwWorkHours.DataGrid, dialog.FileName)
+                End Using
                 ' The exported file is opened with whatever program the system associates with
                 ' .xls.
                 System.Diagnostics.Process.Start(dialog.FileName)
             End If
+            End Using
 
         End If
     End Sub

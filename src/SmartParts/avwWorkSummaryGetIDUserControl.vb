@@ -283,15 +283,17 @@ Public Sub AddSelectedRowProviderService()
     <LocalCommandHandler("ExportExcel")> _
      Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
       If m_Controller.WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Active Then
-         Dim dlg As New SaveFileDialog
+         Using dlg As New SaveFileDialog
          dlg.DefaultExt = "xls"
          dlg.Filter = "Excel file (*.xls)|*.xls"
          If dlg.ShowDialog() = DialogResult.OK Then
-            Dim exporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+            Using exporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
             exporter.Export(userControlDataGridavwWorkSummaryGetID.DataGrid, dlg.FileName)
+            End Using
             ' This opens the exported file with whatever program is associated with .xls.
             System.Diagnostics.Process.Start(dlg.FileName)
          End If
+         End Using
       End If
     End Sub
 

@@ -363,17 +363,19 @@ Namespace SmartParts
         <LocalCommandHandler("ExportExcel")> _
         Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
             If Me.m_Controller.WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Active Then
-                Dim fDialog As SaveFileDialog = New SaveFileDialog()
+                Using fDialog As SaveFileDialog = New SaveFileDialog()
                 ' DefaultExt is appended when the user types a file name without an extension.
                 fDialog.DefaultExt = "xls"
                 fDialog.Filter = "Excel file (*.xls)|*.xls"
 
                 If fDialog.ShowDialog() = DialogResult.OK Then
-                    Dim exporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+                    Using exporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
                     exporter.Export(Me.userControlDataGridavwWorkSummary.DataGrid, fDialog.FileName)
+                    End Using
                     ' This opens the exported file with the program Windows associates with .xls.
                     System.Diagnostics.Process.Start(fDialog.FileName)
                 End If
+                End Using
             End If
         End Sub
 

@@ -284,15 +284,17 @@ Namespace SmartParts
         <LocalCommandHandler("ExportExcel")> _
         Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
             If (Me.Controller.WorkItem.Status = WorkItemStatus.Active) Then
-                Dim dialogBox As New SaveFileDialog
+                Using dialogBox As New SaveFileDialog
                 dialogBox.DefaultExt = "xls"
                 dialogBox.Filter = "Excel file (*.xls)|*.xls"
                 If (dialogBox.ShowDialog = DialogResult.OK) Then
-                    Dim ultraGridExcel As New UltraGridExcelExporter
+                    Using ultraGridExcel As New UltraGridExcelExporter
                     ultraGridExcel.Export(userControlDataGridavwc1EmployeeProcedures.DataGrid, dialogBox.FileName)
+                    End Using
                     ' This opens the exported file with the program associated with .xls.
                     System.Diagnostics.Process.Start(dialogBox.FileName)
                 End If
+                End Using
             End If
         End Sub
 

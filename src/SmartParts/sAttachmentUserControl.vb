@@ -231,20 +231,22 @@ Namespace SmartParts
         <LocalCommandHandler("ExportExcel")> _
         Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
             If Controller.WorkItem.Status = WorkItemStatus.Active Then
-                Dim filediag As New SaveFileDialog()
+                Using filediag As New SaveFileDialog()
                 filediag.DefaultExt = "xls"
                 filediag.Filter = "Excel file (*.xls)|*.xls"
 
                 ' The grid is exported only when the user confirms a file name. The saved file is
                 ' then opened with whatever program the system links to .xls.
                 If filediag.ShowDialog() = DialogResult.OK Then
-                    Dim excelExport As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
+                    Using excelExport As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
                     excelExport.Export(userControlDataGridsAttachment.DataGrid, filediag.FileName)
+                    End Using
 
                     ' This launches the excel application and shows the 
                     ' spreadsheet that was saved to disk in the previous step. 
                     Process.Start(filediag.FileName)
                 End If
+                End Using
             End If
         End Sub
 

@@ -320,17 +320,19 @@ Public Sub RefreshHandler(ByVal sender As Object, ByVal e As System.EventArgs)
     <LocalCommandHandler("ExportExcel")> _
     Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
         If (Me.m_Controller.WorkItem.Status = WorkItemStatus.Active) Then
-            Dim dialog As New SaveFileDialog
+            Using dialog As New SaveFileDialog
             dialog.DefaultExt = "xls"
             dialog.Filter = "Excel file (*.xls)|*.xls"
             If (dialog.ShowDialog = DialogResult.OK) Then
 
-                Dim objexcelexpoter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+                Using objexcelexpoter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
                 objexcelexpoter.Export(Me.userControlDataGridsCompanies.DataGrid, dialog.FileName)
+                End Using
                 ' Opens the exported file with whatever program the system associates with .xls.
                 System.Diagnostics.Process.Start(dialog.FileName)
 
             End If
+            End Using
         End If
     End Sub
 

@@ -307,22 +307,24 @@ Namespace SmartParts
         Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
             If m_Controller.WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Active Then
                 ' if it is active
-                Dim sv As New SaveFileDialog
+                Using sv As New SaveFileDialog
                 sv.DefaultExt = "xls"
                 sv.Filter = "Excel file (*.xls)|*.xls"
 
 
                 If sv.ShowDialog() = DialogResult.OK Then
 
-                    Dim ultraGridExcelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
+                    Using ultraGridExcelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
 
                     ultraGridExcelExporter.Export(userControlDataGridsLogon.DataGrid, sv.FileName)
+                    End Using
 
 
                     ' This opens the exported file in whatever application is associated with
                     ' .xls.
                     System.Diagnostics.Process.Start(sv.FileName)
                 End If
+                End Using
             End If
         End Sub
 

@@ -335,15 +335,17 @@ Partial Public Class vwAttachmentTypeUserControl
     <LocalCommandHandler("ExportExcel")> _
     Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
         If Me.m_Controller.WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Active Then
-            Dim fd As New SaveFileDialog()
+            Using fd As New SaveFileDialog()
             fd.DefaultExt = "xls"
             fd.Filter = "Excel file (*.xls)|*.xls"
             If fd.ShowDialog() = DialogResult.OK Then
-                Dim exporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
+                Using exporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
                 exporter.Export(Me.userControlDataGridvwAttachmentType.DataGrid, fd.FileName)
+                End Using
                 ' The exported file is opened with whatever application is associated with .xls.
                 Process.Start(fd.FileName)
             End If
+            End Using
         End If
     End Sub
 

@@ -249,15 +249,17 @@ Partial Public Class vwAttachmentUserControl
     <LocalCommandHandlerAttribute("ExportExcel")> _
     Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
         If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
-            Dim fd As New SaveFileDialog
+            Using fd As New SaveFileDialog
             fd.DefaultExt = "xls"
             fd.Filter = "Excel file (*.xls)|*.xls"
             If fd.ShowDialog = DialogResult.OK Then
-                Dim exporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+                Using exporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
                 exporter.Export(userControlDataGridvwAttachment.DataGrid, fd.FileName)
+                End Using
                 ' Opens the exported file with the application associated with .xls.
                 Process.Start(fd.FileName)
             End If
+            End Using
         End If
     End Sub
 

@@ -441,16 +441,18 @@ Partial Public Class vwCompaniesUserControl
 
         If m_Controller.WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Active Then
 
-            Dim sfd As SaveFileDialog = New SaveFileDialog
+            Using sfd As SaveFileDialog = New SaveFileDialog
             sfd.DefaultExt = "xls"
             sfd.Filter = "Excel file (*.xls)|*.xls"
             ' The exported file is opened with the program Windows associates with .xls, and only
             ' after the user confirms the save dialog.
             If sfd.ShowDialog = System.Windows.Forms.DialogResult.OK Then
-                Dim excelExporter As New UltraGridExcelExporter
+                Using excelExporter As New UltraGridExcelExporter
                 excelExporter.Export(Me.userControlDataGridvwCompanies.DataGrid, sfd.FileName)
+                End Using
                 System.Diagnostics.Process.Start(sfd.FileName)
             End If
+            End Using
 
         End If
 

@@ -311,16 +311,18 @@ Public Partial Class vwCompanyInfoContactsUserControl
 
     <LocalCommandHandler("ExportExcel")> Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
         If m_Controller.WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Active Then
-            Dim saveDialog As New SaveFileDialog()
+            Using saveDialog As New SaveFileDialog()
             saveDialog.DefaultExt = "xls"
             saveDialog.Filter = "Excel file (*.xls)|*.xls"
             If saveDialog.ShowDialog() = DialogResult.OK Then
-                Dim ultraGridExcelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
+                Using ultraGridExcelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
                 ultraGridExcelExporter.Export(Me.userControlDataGridvwCompanyInfoContacts.DataGrid, saveDialog.FileName)
+                End Using
                 ' Opens the exported file with whatever application the shell associates with
                 ' .xls.
                 System.Diagnostics.Process.Start(saveDialog.FileName)
             End If
+            End Using
         End If
     End Sub
 

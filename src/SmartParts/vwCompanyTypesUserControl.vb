@@ -341,15 +341,17 @@ Namespace SmartParts
         <LocalCommandHandler("ExportExcel")> _
         Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
             If Me.m_Controller.WorkItem.Status = WorkItemStatus.Active Then
-                Dim SaveFileDialog As New SaveFileDialog
+                Using SaveFileDialog As New SaveFileDialog
                 SaveFileDialog.DefaultExt = "xls"
                 SaveFileDialog.Filter = "Excel file (*.xls)|*.xls"
                 If SaveFileDialog.ShowDialog = DialogResult.OK Then
-                    Dim gridExcelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+                    Using gridExcelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
                     gridExcelExporter.Export(userControlDataGridvwCompanyTypes.DataGrid, SaveFileDialog.FileName)
+                    End Using
                     ' Opens the saved file with whatever application is associated with .xls.
                     System.Diagnostics.Process.Start(SaveFileDialog.FileName)
                 End If
+                End Using
             End If
 
 

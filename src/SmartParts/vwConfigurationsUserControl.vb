@@ -231,16 +231,18 @@ Partial Public Class vwConfigurationsUserControl
     <LocalCommandHandler("ExportExcel")> _
     Public Sub ExportExcelHandler(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
-            Dim dataSaved As New SaveFileDialog
+            Using dataSaved As New SaveFileDialog
             dataSaved.DefaultExt = "xls"
             dataSaved.Filter = "Excel file (*.xls)|*.xls"
             If dataSaved.ShowDialog = DialogResult.OK Then
-                Dim excelExport As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+                Using excelExport As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
                 excelExport.Export(userControlDataGridvwConfigurations.DataGrid, dataSaved.FileName)
+                End Using
                 ' The exported file is opened with whatever application is associated with its
                 ' extension.
                 Process.Start(dataSaved.FileName)
             End If
+            End Using
         End If
     End Sub
 

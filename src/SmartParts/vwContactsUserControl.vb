@@ -419,15 +419,17 @@ Namespace SmartParts
         Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
             If Me.m_Controller.WorkItem.Status = WorkItemStatus.Active Then
                 ' The user can cancel the dialog, and then nothing is exported.
-                Dim dialog As SaveFileDialog = New SaveFileDialog()
+                Using dialog As SaveFileDialog = New SaveFileDialog()
                 dialog.DefaultExt = "xls"
                 dialog.Filter = "Excel file (*.xls)|*.xls"
                 If dialog.ShowDialog = DialogResult.OK Then
-                    Dim excelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+                    Using excelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
                     excelExporter.Export(Me.userControlDataGridvwContacts.DataGrid, dialog.FileName)
+                    End Using
                     ' Opens the exported file with whatever application is associated with .xls.
                     Process.Start(dialog.FileName)
                 End If
+                End Using
             End If
         End Sub
 

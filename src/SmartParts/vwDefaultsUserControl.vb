@@ -319,16 +319,18 @@ Namespace SmartParts
     <LocalCommandHandler("ExportExcel")> _
     Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
         If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
-            Dim fileD As New SaveFileDialog
+            Using fileD As New SaveFileDialog
             fileD.DefaultExt = "xls"
             fileD.Filter = "Excel file (*.xls)|*.xls"
 
             If fileD.ShowDialog() = DialogResult.OK Then
-                Dim objEx As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+                Using objEx As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
                 objEx.Export(userControlDataGridvwDefaults.DataGrid, fileD.FileName)
+                End Using
                 ' Opens the exported file with whatever program the system associates with .xls.
                 Process.Start(fileD.FileName)
             End If
+            End Using
         End If
     End Sub
 

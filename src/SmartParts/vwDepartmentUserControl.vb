@@ -358,16 +358,18 @@ Namespace SmartParts
         <LocalCommandHandler("ExportExcel")> _
         Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
             If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
-                Dim fileDialog As SaveFileDialog = New SaveFileDialog
+                Using fileDialog As SaveFileDialog = New SaveFileDialog
                 ' Exports in the .xls format; Process.Start then opens the file with the program
                 ' associated with that extension.
                 fileDialog.DefaultExt = "xls"
                 fileDialog.Filter = "Excel file (*.xls)|*.xls"
                 If fileDialog.ShowDialog = DialogResult.OK Then
-                    Dim UltraGridExcelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+                    Using UltraGridExcelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
                     UltraGridExcelExporter.Export(userControlDataGridvwDepartment.DataGrid, fileDialog.FileName)
+                    End Using
                     Process.Start(fileDialog.FileName)
                 End If
+                End Using
             End If
         End Sub
 #End Region

@@ -257,17 +257,19 @@ Namespace SmartParts
            Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
             ' Export is ignored unless the WorkItem is active.
             If Me.m_Controller.WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Active Then
-                Dim dlg As New SaveFileDialog()
+                Using dlg As New SaveFileDialog()
                 dlg.DefaultExt = "xls"
                 dlg.Filter = "Excel file (*.xls)|*.xls"
                 If (dlg.ShowDialog() = System.Windows.Forms.DialogResult.OK) Then
-                    Dim _ultraGridExcelExporter1 As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
+                    Using _ultraGridExcelExporter1 As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
                     ' save the Spreadsheet...
                     _ultraGridExcelExporter1.Export(Me.userControlDataGridvwPostcodes.DataGrid, dlg.FileName)
+                    End Using
                     ' The exported file is opened with whatever program Windows associates with
                     ' .xls.
                     Process.Start(dlg.FileName)
                 End If
+                End Using
             End If
         End Sub
 

@@ -329,18 +329,20 @@ Namespace SmartParts
         <LocalCommandHandler("ExportExcel")> _
         Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
             If m_Controller.WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Active Then
-                Dim excelFilter As New SaveFileDialog
+                Using excelFilter As New SaveFileDialog
                 ' The exporter writes to whatever name the user picks; the filter and default
                 ' extension steer it toward .xls.
                 excelFilter.DefaultExt = "xls"
                 excelFilter.Filter = "Excel file (*.xls)|*.xls"
                 If excelFilter.ShowDialog() = DialogResult.OK Then
-                    Dim ultraExcelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+                    Using ultraExcelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
                     ultraExcelExporter.Export(CType(userControlDataGridvwPrivileges.DataGrid, UltraGrid), excelFilter.FileName)
+                    End Using
                     ' Opens the exported file with the program the system associates with its
                     ' extension.
                     Process.Start(excelFilter.FileName)
                 End If
+                End Using
             End If
         End Sub
 #End Region

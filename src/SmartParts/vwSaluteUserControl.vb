@@ -271,16 +271,18 @@ Namespace SmartParts
 
         <LocalCommandHandler("ExportExcel")> Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
             If m_Controller.WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Active Then
-                Dim objSave As New SaveFileDialog()
+                Using objSave As New SaveFileDialog()
                 objSave.DefaultExt = "xls"
                 objSave.Filter = "Excel file (*.xls)|*.xls"
                 If objSave.ShowDialog() = DialogResult.OK Then
-                    Dim objExcel As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
+                    Using objExcel As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
                     objExcel.Export(Me.userControlDataGridvwSalute.DataGrid, objSave.FileName)
+                    End Using
                     ' The exported file is opened with whatever application the system associates
                     ' with .xls.
                     System.Diagnostics.Process.Start(objSave.FileName)
                 End If
+                End Using
             End If
         End Sub
 

@@ -310,15 +310,17 @@ Public Class vwStatesUserControl
     Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
 
         If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
-            Dim FileDialog As New SaveFileDialog()
+            Using FileDialog As New SaveFileDialog()
             FileDialog.DefaultExt = "xls"
             FileDialog.Filter = "Excel file (*.xls)|*.xls"
             If FileDialog.ShowDialog() = DialogResult.OK Then
-                Dim objExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
+                Using objExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
                 objExporter.Export(Me.userControlDataGridvwStates.DataGrid, FileDialog.FileName)
+                End Using
                 ' Opens the exported file in whatever program is associated with .xls.
                 System.Diagnostics.Process.Start(FileDialog.FileName)
             End If
+            End Using
         End If
     End Sub
 

@@ -301,19 +301,21 @@ Namespace SmartParts
         <LocalCommandHandler("ExportExcel")> _
         Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
             If (m_Controller.WorkItem.Status = WorkItemStatus.Active) Then
-                Dim FileDialog As New SaveFileDialog
+                Using FileDialog As New SaveFileDialog
                 FileDialog.DefaultExt = "xls"
                 FileDialog.Filter = "Excel file (*.xls)|*.xls"
                 ' If the dialog is cancelled, nothing is exported.
                 If (FileDialog.ShowDialog() = DialogResult.OK) Then
 
-                    Dim e1 As New UltraGridExcelExporter
+                    Using e1 As New UltraGridExcelExporter
                     e1.Export(Me.userControlDataGridvwStatus.DataGrid, FileDialog.FileName)
+                    End Using
 
                     ' Opens the exported file with whatever program the system associates with
                     ' .xls.
                     System.Diagnostics.Process.Start(FileDialog.FileName)
                 End If
+                End Using
             End If
         End Sub
 

@@ -330,7 +330,7 @@ Namespace SmartParts
                 Exit Sub
             End If
 
-            Dim oSaveDlg As New SaveFileDialog()
+            Using oSaveDlg As New SaveFileDialog()
 
             oSaveDlg.DefaultExt = "xls"
             oSaveDlg.Filter = "Excel file (*.xls)|*.xls"
@@ -339,10 +339,12 @@ Namespace SmartParts
                 Exit Sub
             End If
 
-            Dim _exporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+            Using _exporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
             _exporter.Export(Me.userControlDataGridvwSuburbs.DataGrid, oSaveDlg.FileName)
+            End Using
             ' The saved file is opened with whatever application the shell associates with it.
             System.Diagnostics.Process.Start(oSaveDlg.FileName)
+            End Using
         End Sub
 
         <LocalCommandHandler("Print")> _

@@ -259,16 +259,18 @@ Partial Public Class vwUsersUserControl
     End Sub
     <Deklarit.Practices.CompositeUI.LocalCommandHandler("ExportExcel")> Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
         If m_Controller.WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Active Then
-            Dim ofd As New SaveFileDialog
+            Using ofd As New SaveFileDialog
             ofd.DefaultExt = "xls"
             ofd.Filter = "Excel file (*.xls)|*.xls"
             If (ofd.ShowDialog = DialogResult.OK) Then
-                Dim ue As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+                Using ue As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
                 ue.Export(Me.userControlDataGridvwUsers.DataGrid, ofd.FileName)
+                End Using
                 ' The saved file is opened with whatever application the system associates with
                 ' .xls.
                 Process.Start(ofd.FileName)
             End If
+            End Using
         End If
     End Sub
     <Deklarit.Practices.CompositeUI.LocalCommandHandler("Print")> Public Sub PrintHandler(ByVal sender As Object, ByVal e As System.EventArgs)

@@ -284,18 +284,20 @@ Namespace SmartParts
         <Deklarit.Practices.CompositeUI.LocalCommandHandler("ExportExcel")> _
         Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
             If Me.m_Controller.WorkItem.Status = WorkItemStatus.Active Then
-                Dim saveFileDialog1 As System.Windows.Forms.SaveFileDialog = New System.Windows.Forms.SaveFileDialog
+                Using saveFileDialog1 As System.Windows.Forms.SaveFileDialog = New System.Windows.Forms.SaveFileDialog
                 ' DefaultExt is added when the user types a file name without an extension.
                 saveFileDialog1.DefaultExt = "xls"
                 saveFileDialog1.Filter = "Excel file (*.xls)|*.xls"
                 If saveFileDialog1.ShowDialog = System.Windows.Forms.DialogResult.OK Then
-                    Dim exporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+                    Using exporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
                     exporter.Export(Me.userControlDataGridvwcSuburbs.DataGrid, saveFileDialog1.FileName)
+                    End Using
 
                     ' Opens the exported file with whatever program the shell associates with
                     ' .xls.
                     System.Diagnostics.Process.Start(saveFileDialog1.FileName)
                 End If
+                End Using
             End If
         End Sub
 

@@ -288,16 +288,18 @@ Namespace SmartParts
         <LocalCommandHandler("ExportExcel")> _
         Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
             If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
-                Dim fileDialog As New SaveFileDialog()
+                Using fileDialog As New SaveFileDialog()
                 fileDialog.DefaultExt = "xls"
                 fileDialog.Filter = "Excel file (*.xls)|*.xls"
                 If fileDialog.ShowDialog() = DialogResult.OK Then
-                    Dim exporter As Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter = New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
+                    Using exporter As Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter = New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
                     exporter.Export(Me.userControlDataGridxAddressTypes.DataGrid, fileDialog.FileName)
+                    End Using
                     ' Opens the written file with whatever program the system associates with
                     ' .xls.
                     Process.Start(fileDialog.FileName)
                 End If
+                End Using
             End If
 
 

@@ -339,15 +339,17 @@ Public Class xAttachmentWorkWith
     <LocalCommandHandler("ExportExcel")> _
     Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
         If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
-            Dim SFD As New SaveFileDialog
+            Using SFD As New SaveFileDialog
             SFD.DefaultExt = "xls"
             SFD.Filter = "Excel file (*.xls)|*.xls"
             If SFD.ShowDialog = DialogResult.OK Then
-                Dim myExcelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+                Using myExcelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
                 myExcelExporter.Export(userControlDataGridxAttachment.DataGrid, SFD.FileName)
+                End Using
                 ' Opens the exported file with whatever program is associated with .xls.
                 System.Diagnostics.Process.Start(SFD.FileName)
             End If
+            End Using
         End If
     End Sub
 

@@ -323,16 +323,18 @@ Namespace SmartParts
                 Exit Sub
             End If
 
-            Dim saveFileDialog1 As New SaveFileDialog()
+            Using saveFileDialog1 As New SaveFileDialog()
             saveFileDialog1.DefaultExt = "xls"
             saveFileDialog1.Filter = "Excel file (*.xls)|*.xls"
             If saveFileDialog1.ShowDialog() = DialogResult.OK Then
-                Dim ultraGridExcelExporter1 As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
+                Using ultraGridExcelExporter1 As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
                 ultraGridExcelExporter1.Export(userControlDataGridxCompanies.DataGrid, saveFileDialog1.FileName)
+                End Using
 
                 ' Opens the exported file with whatever application is associated with .xls.
                 System.Diagnostics.Process.Start(saveFileDialog1.FileName)
             End If
+            End Using
         End Sub
 
         <LocalCommandHandler("Print")> _

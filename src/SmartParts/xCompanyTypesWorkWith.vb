@@ -373,20 +373,21 @@ Partial Public Class xCompanyTypesWorkWith
     <Deklarit.Practices.CompositeUI.LocalCommandHandler("ExportExcel")> _
     Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
         If Me.m_Controller.WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Active Then
-            Dim fileDlg As System.Windows.Forms.SaveFileDialog
             Dim fileToSave As String
-            fileDlg = New SaveFileDialog()
+            Using fileDlg As New SaveFileDialog()
             fileDlg.DefaultExt = "xls"
             fileDlg.Filter = "Excel file (*.xls)|*.xls"
 
             If fileDlg.ShowDialog() = DialogResult.OK Then
-                Dim obj As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+                Using obj As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
                 fileToSave = fileDlg.FileName
                 obj.Export(Me.userControlDataGridxCompanyTypes.DataGrid, fileToSave)
+                End Using
                 'Suministra el archivo al programa asociado
                 System.Diagnostics.Process.Start(fileToSave)
 
             End If
+            End Using
         End If
     End Sub
 

@@ -223,15 +223,17 @@ Partial Public Class xConfigurationsWorkWith
     <LocalCommandHandler("ExportExcel")> _
     Public Sub ExportExcelHandler(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If Controller.WorkItem.Status = WorkItemStatus.Active Then
-            Dim dialog As New SaveFileDialog
+            Using dialog As New SaveFileDialog
             dialog.DefaultExt = "xls"
             dialog.Filter = "Excel file (*.xls)|*.xls"
             If dialog.ShowDialog() = DialogResult.OK Then
-                Dim excelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+                Using excelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
                 excelExporter.Export(userControlDataGridxConfigurations.DataGrid, dialog.FileName)
+                End Using
                 ' The exported file is opened with its associated application right after export.
                 Process.Start(dialog.FileName)
             End If
+            End Using
         End If
     End Sub
 

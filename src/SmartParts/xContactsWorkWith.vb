@@ -329,15 +329,17 @@ Public Class xContactsWorkWith
     <Deklarit.Practices.CompositeUI.LocalCommandHandlerAttribute("ExportExcel")> _
     Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
         If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
-            Dim filedialog As New SaveFileDialog
+            Using filedialog As New SaveFileDialog
             filedialog.DefaultExt = "xls"
             filedialog.Filter = "Excel file (*.xls)|*.xls"
             If (filedialog.ShowDialog() = DialogResult.OK) Then
-                Dim UltraGridExcelExporter1 As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
+                Using UltraGridExcelExporter1 As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
                 UltraGridExcelExporter1.Export(userControlDataGridxContacts.DataGrid, filedialog.FileName)
+                End Using
                 ' Opens the exported file with whatever application is associated with .xls files.
                 System.Diagnostics.Process.Start(filedialog.FileName)
             End If
+            End Using
         End If
     End Sub
 

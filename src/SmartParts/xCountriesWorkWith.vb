@@ -326,17 +326,19 @@ Namespace SmartParts
         <LocalCommandHandler("ExportExcel")> _
         Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
             If Me.Controller.WorkItem.Status = WorkItemStatus.Active Then
-                Dim SaveDialog As SaveFileDialog = New SaveFileDialog
+                Using SaveDialog As SaveFileDialog = New SaveFileDialog
                 SaveDialog.DefaultExt = "xls"
                 SaveDialog.Filter = "Excel file (*.xls)|*.xls"
 
                 ' Cancelling the dialog exports nothing. After export the file is opened with its
                 ' associated program.
                 If SaveDialog.ShowDialog() = DialogResult.OK Then
-                    Dim excelExporter As New UltraGridExcelExporter
+                    Using excelExporter As New UltraGridExcelExporter
                     excelExporter.Export(userControlDataGridxCountries.DataGrid, SaveDialog.FileName)
+                    End Using
                     System.Diagnostics.Process.Start(SaveDialog.FileName)
                 End If
+                End Using
             End If
         End Sub
 

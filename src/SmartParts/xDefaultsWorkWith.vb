@@ -274,14 +274,16 @@ Namespace SmartParts
         <Deklarit.Practices.CompositeUI.LocalCommandHandler("ExportExcel")> _
             Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
             If Controller.WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Active Then
-                Dim fileDialog As New SaveFileDialog
+                Using fileDialog As New SaveFileDialog
                 fileDialog.DefaultExt = "xls"
                 fileDialog.Filter = "Excel file (*.xls)|*.xls"
                 If fileDialog.ShowDialog = DialogResult.OK Then
-                    Dim excelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+                    Using excelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
                     excelExporter.Export(Me.userControlDataGridxDefaults.DataGrid, fileDialog.FileName)
+                    End Using
                     System.Diagnostics.Process.Start(fileDialog.FileName)
                 End If
+                End Using
             End If
         End Sub
         <Deklarit.Practices.CompositeUI.LocalCommandHandler("Print")> _

@@ -291,17 +291,19 @@ Partial Public Class xDepartmentWorkWith
     <LocalCommandHandler("ExportExcel")> _
     Sub ExportExcelHandler(ByVal sender As Object, ByVal e As System.EventArgs)
         If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
-            Dim ExcelFile As New SaveFileDialog
+            Using ExcelFile As New SaveFileDialog
             ExcelFile.DefaultExt = "xls"
             ExcelFile.Filter = "Excel file (*.xls)|*.xls"
 
             ' Cancelling the dialog exports nothing. After a save, the file is opened with the
             ' program the system associates with .xls.
             If ExcelFile.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                Dim exporter As New UltraGridExcelExporter()
+                Using exporter As New UltraGridExcelExporter()
                 exporter.Export(Me.userControlDataGridxDepartment.DataGrid, ExcelFile.FileName)
+                End Using
                 Process.Start(ExcelFile.FileName)
             End If
+            End Using
         End If
     End Sub
 

@@ -278,18 +278,20 @@ Partial Public Class xSalutationWorkWith
     <LocalCommandHandler("ExportExcel")> _
     Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
         If m_Controller.WorkItem.Status <> WorkItemStatus.Active Then Return
-        Dim proxyFile As New SaveFileDialog()
+        Using proxyFile As New SaveFileDialog()
         proxyFile.DefaultExt = "xls"
         proxyFile.Filter = "Excel file (*.xls)|*.xls"
         If proxyFile.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             ' Write the contents of the grid to an excel file.
-            Dim exporter As UltraGridExcelExporter = New UltraGridExcelExporter()
+            Using exporter As UltraGridExcelExporter = New UltraGridExcelExporter()
 
             ' After a successful export, the saved file is opened with whatever program the system
             ' links to the chosen extension.
             exporter.Export(Me.userControlDataGridxSalutation.DataGrid, proxyFile.FileName)
+            End Using
             System.Diagnostics.Process.Start(proxyFile.FileName)
         End If
+        End Using
     End Sub
 
     <LocalCommandHandler("Print")> _

@@ -263,17 +263,19 @@ Public Sub RefreshGrid(ByVal sender As Object, ByVal args As ComponentEventArgs)
     Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
         If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
 
-            Dim saveFileDialog As New SaveFileDialog
+            Using saveFileDialog As New SaveFileDialog
             saveFileDialog.DefaultExt = "xls"
             saveFileDialog.Filter = "Excel file (*.xls)|*.xls"
 
             If saveFileDialog.ShowDialog() = DialogResult.OK Then
-                Dim infragisticsExcelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+                Using infragisticsExcelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
                 infragisticsExcelExporter.Export(userControlDataGridxStates.DataGrid, saveFileDialog.FileName)
+                End Using
                 ' The exported file is opened with whatever program the shell associates with
                 ' .xls.
                 Process.Start(saveFileDialog.FileName)
             End If
+            End Using
         End If
     End Sub
 

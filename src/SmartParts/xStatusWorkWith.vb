@@ -252,16 +252,18 @@ Namespace SmartParts
         <LocalCommandHandler("ExportExcel")> _
         Public Sub ExportExcelHandler(ByVal sender As System.Object, ByVal e As System.EventArgs)
             If m_Controller.WorkItem.Status = Microsoft.Practices.CompositeUI.WorkItemStatus.Active Then
-                Dim SFD As New System.Windows.Forms.SaveFileDialog
+                Using SFD As New System.Windows.Forms.SaveFileDialog
                 SFD.DefaultExt = "xls"
                 SFD.Filter = "Excel file (*.xls)|*.xls"
 
                 If SFD.ShowDialog() = DialogResult.OK Then
-                    Dim excelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
+                    Using excelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
                     excelExporter.Export(userControlDataGridxStatus.DataGrid, SFD.FileName)
+                    End Using
                     ' Opens the exported file with whatever program is associated with .xls.
                     System.Diagnostics.Process.Start(SFD.FileName)
                 End If
+                End Using
             End If
         End Sub
 
