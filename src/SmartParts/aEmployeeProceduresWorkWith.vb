@@ -362,8 +362,9 @@ Partial Public Class aEmployeeProceduresWorkWith
 
             If saveFileDialog.ShowDialog() = DialogResult.OK Then
 
-                Dim exporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+                Using exporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
                 exporter.Export(Me.userControlDataGridaEmployeeProcedures.DataGrid, saveFileDialog.FileName)
+                End Using
 
                 ' Opens the exported file with whatever application is associated with .xls.
                 Process.Start(saveFileDialog.FileName)

@@ -435,8 +435,9 @@ Namespace SmartParts
 
                     ' Export the grid to the chosen file.
                     '
-                    Dim excelExporter As New UltraGridExcelExporter()
+                    Using excelExporter As New UltraGridExcelExporter()
                     excelExporter.Export(userControlDataGridaJobs.DataGrid, saveFileDialog1.FileName)
+                    End Using
 
                     ' Start Excel and load the export file.
                     '

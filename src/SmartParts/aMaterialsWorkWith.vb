@@ -328,8 +328,9 @@ Partial Public Class aMaterialsWorkWith
             If (sd.ShowDialog() = DialogResult.OK) Then
 
                 'Call to NetAdvantage. Creates the Excel
-                Dim exporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
+                Using exporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
                 exporter.Export(Me.userControlDataGridaMaterials.DataGrid, sd.FileName)
+                End Using
                 ' Opens the new file with the program the shell associates with .xls.
                 System.Diagnostics.Process.Start(sd.FileName)
             End If

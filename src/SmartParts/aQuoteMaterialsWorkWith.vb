@@ -348,8 +348,9 @@ Namespace SmartParts
         dlg.Filter = "Excel file (*.xls)|*.xls"
 
         If dlg.ShowDialog = DialogResult.OK Then
-          Dim exporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+          Using exporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
           exporter.Export(userControlDataGridaQuoteMaterials.DataGrid, dlg.FileName)
+          End Using
 
           ' Opens the exported file in whatever application is registered for .xls.
           Process.Start(dlg.FileName)

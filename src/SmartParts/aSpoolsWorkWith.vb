@@ -370,9 +370,10 @@ Namespace SmartParts
             sfd.Filter = "Excel file (*.xls)|*.xls"
             If sfd.ShowDialog = DialogResult.OK Then
 
-                Dim excelExporter As Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter = New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+                Using excelExporter As Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter = New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
 
                 excelExporter.Export(userControlDataGridaSpools.DataGrid, sfd.FileName)
+                End Using
                 ' The exported file is opened with whatever application the shell associates with
                 ' .xls.
                 System.Diagnostics.Process.Start(sfd.FileName)

@@ -253,8 +253,9 @@ Public Class aTestTypesWorkWith
             saveFile.DefaultExt = "xls"
             saveFile.Filter = "Excel file (*.xls)|*.xls"
             If saveFile.ShowDialog() = DialogResult.OK Then
-                Dim excelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+                Using excelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
                 excelExporter.Export(Me.userControlDataGridaTestTypes.DataGrid, saveFile.FileName)
+                End Using
                 ' Opens the exported file with whatever application is associated with .xls.
                 Process.Start(saveFile.FileName)
             End If

@@ -345,8 +345,9 @@ Namespace SmartParts
                 dialog.DefaultExt = "xls"
                 dialog.Filter = "Excel file (*.xls)|*.xls"
                 If dialog.ShowDialog() = DialogResult.OK Then
-                    Dim exporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
+                    Using exporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
                     exporter.Export(userControlDataGridaWelds.DataGrid, dialog.FileName)
+                    End Using
                     ' Opens the exported file with the application associated with .xls.
                     System.Diagnostics.Process.Start(dialog.FileName)
                 End If

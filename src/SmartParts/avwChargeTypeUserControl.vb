@@ -288,8 +288,9 @@ Partial Public Class avwChargeTypeUserControl
             dataSaved.DefaultExt = "xls"
             dataSaved.Filter = "Excel file (*.xls)|*.xls"
             If dataSaved.ShowDialog = DialogResult.OK Then
-                Dim excelExport As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+                Using excelExport As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
                 excelExport.Export(Me.userControlDataGridavwChargeType.DataGrid, dataSaved.FileName)
+                End Using
                 ' The exported file is opened with whatever application is associated with its
                 ' extension.
                 Process.Start(dataSaved.FileName)

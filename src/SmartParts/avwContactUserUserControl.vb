@@ -355,8 +355,9 @@ Namespace SmartParts
                 sfd.Filter = "Excel file (*.xls)|*.xls"
                 If (sfd.ShowDialog() = DialogResult.OK) Then
 
-                    Dim ultra As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
+                    Using ultra As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
                     ultra.Export(userControlDataGridavwContactUser.DataGrid, sfd.FileName)
+                    End Using
                     ' The exported file is opened with whatever application is associated with
                     ' .xls files.
                     Process.Start(sfd.FileName)

@@ -264,8 +264,9 @@ Partial Public Class avwEmployeeProceduresUserControl
             dlg.DefaultExt = "xls"
             dlg.Filter = "Excel file (*.xls)|*.xls"
             If dlg.ShowDialog = DialogResult.OK Then
-                Dim oExcelExport As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+                Using oExcelExport As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
                 oExcelExport.Export(Me.userControlDataGridavwEmployeeProcedures.DataGrid, dlg.FileName)
+                End Using
                 ' The exported file is opened with the application associated with .xls.
                 System.Diagnostics.Process.Start(dlg.FileName)
             End If

@@ -359,8 +359,9 @@ Namespace SmartParts
                 saveFileDialog.Filter = "Excel file (*.xls)|*.xls"
 
                 If saveFileDialog.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
-                    Dim ultraGridExcelExporter1 As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
+                    Using ultraGridExcelExporter1 As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
                     ultraGridExcelExporter1.Export(Me.userControlDataGridavwEquipment.DataGrid, saveFileDialog.FileName)
+                    End Using
                     ' The exported file is opened with whatever program the system associates with
                     ' .xls.
                     System.Diagnostics.Process.Start(saveFileDialog.FileName)

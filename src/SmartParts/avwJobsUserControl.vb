@@ -310,12 +310,12 @@ Namespace SmartParts
         Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
             If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
                 Using FD As New SaveFileDialog
-                Dim excelex As Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
                 FD.DefaultExt = "xls"
                 FD.Filter = "Excel file (*.xls)|*.xls"
                 If FD.ShowDialog = DialogResult.OK Then
-                    excelex = New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+                    Using excelex As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
                     excelex.Export(userControlDataGridavwJobs.DataGrid, FD.FileName)
+                    End Using
                     ' This opens the exported file with whatever application is associated with
                     ' .xls.
                     Process.Start(FD.FileName)

@@ -366,8 +366,9 @@ Namespace SmartParts
                 saveFileDialog1.Filter = "Excel file (*.xls)|*.xls"
 
                 If saveFileDialog1.ShowDialog() = DialogResult.OK Then
-                    Dim excel As New UltraGridExcelExporter()
+                    Using excel As New UltraGridExcelExporter()
                     excel.Export(userControlDataGridavwNDTRequest.DataGrid, saveFileDialog1.FileName)
+                    End Using
                     ' Opens the exported file with the program associated with .xls files.
                     System.Diagnostics.Process.Start(saveFileDialog1.FileName)
                 End If

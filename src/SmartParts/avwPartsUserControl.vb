@@ -288,8 +288,9 @@ Namespace SmartParts
                 objDialog.DefaultExt = "xls"
                 objDialog.Filter = "Excel file (*.xls)|*.xls"
                 If objDialog.ShowDialog() = DialogResult.OK Then
-                    Dim excelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
+                    Using excelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
                     excelExporter.Export(Me.userControlDataGridavwParts.DataGrid, objDialog.FileName)
+                    End Using
                     ' Opens the exported file with whatever program the system associates with
                     ' .xls.
                     System.Diagnostics.Process.Start(objDialog.FileName)

@@ -265,9 +265,10 @@ Public Class avwQuoteMaterialsUserControl
             flShowDialog.Filter = "Excel file (*.xls)|*.xls"
 
             If flShowDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
-                Dim excelE As New UltraGridExcelExporter
+                Using excelE As New UltraGridExcelExporter
 
                 excelE.Export(userControlDataGridavwQuoteMaterials.DataGrid, flShowDialog.FileName)
+                End Using
                 ' This opens the exported file in the application associated with .xls.
                 System.Diagnostics.Process.Start(flShowDialog.FileName)
             End If

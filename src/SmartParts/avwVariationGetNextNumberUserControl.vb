@@ -294,8 +294,9 @@ Namespace SmartParts
                 objSaveFileDialog.DefaultExt = "xls"
                 objSaveFileDialog.Filter = "Excel file (*.xls)|*.xls"
                 If objSaveFileDialog.ShowDialog() = DialogResult.OK Then
-                    Dim excelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
+                    Using excelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
                     excelExporter.Export(Me.userControlDataGridavwVariationGetNextNumber.DataGrid, objSaveFileDialog.FileName)
+                    End Using
                     ' The exported file is opened with the program the shell associates with .xls.
                     Process.Start(objSaveFileDialog.FileName())
                 End If

@@ -486,9 +486,10 @@ Public Partial Class avwVariationSummaryDGUserControl
 
             If saveFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
 
-                Dim excelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
+                Using excelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
 
                 excelExporter.Export(userControlDataGridavwVariationSummaryDG.DataGrid, saveFileDialog1.FileName)
+                End Using
 
                 ' Load it in the associated application.
                 System.Diagnostics.Process.Start(saveFileDialog1.FileName)

@@ -323,8 +323,9 @@ Namespace SmartParts
             oSave.Filter = "Excel file (*.xls)|*.xls"
 
             If oSave.ShowDialog() = DialogResult.OK Then
-                Dim obj As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
+                Using obj As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
                 obj.Export(Me.userControlDataGridavwWeldsAll.DataGrid, oSave.FileName)
+                End Using
                 ' Opens the exported file with whatever program is associated with .xls.
                 System.Diagnostics.Process.Start(oSave.FileName)
             End If

@@ -296,11 +296,12 @@ Public Class avwcEmployeeProceduresUserControl
             saveFileDialog.Filter = "Excel file (*.xls)|*.xls"
             If saveFileDialog.ShowDialog() = DialogResult.OK Then
                 ' create the exporter
-                Dim exporter As New UltraGridExcelExporter()
+                Using exporter As New UltraGridExcelExporter()
                 ' call the Export method, passing in a grid as opposed to a worksheet. When you pass in a grid
                 ' there is no need to call the Save method of the workbook that is created by the export. The 
                 ' method will save it to the path you specify.
                 exporter.Export(Me.userControlDataGridavwcEmployeeProcedures.DataGrid, saveFileDialog.FileName)
+                End Using
                 ' launch the spreadsheet
                 System.Diagnostics.Process.Start(saveFileDialog.FileName)
             End If

@@ -278,8 +278,9 @@ Namespace SmartParts
                 SaveFile.Filter = "Excel file (*.xls)|*.xls"
 
                 If SaveFile.ShowDialog = Windows.Forms.DialogResult.OK Then
-                    Dim ultraGridExcelExporter As New UltraGridExcelExporter()
+                    Using ultraGridExcelExporter As New UltraGridExcelExporter()
                     ultraGridExcelExporter.Export(userControlDataGridvwAddress.DataGrid, SaveFile.FileName)
+                    End Using
                     ' Opens the exported file with whatever program Windows associates with .xls.
                     System.Diagnostics.Process.Start(SaveFile.FileName)
                 End If

@@ -437,9 +437,10 @@ Public Class vwCountriesUserControl
             If fileDialog.ShowDialog() = DialogResult.OK Then
                 ' Exports the grid as displayed, so grouping, sorting and filtering carry into the
                 ' file.
-                Dim excelExporter As UltraGridExcelExporter = New UltraGridExcelExporter()
+                Using excelExporter As UltraGridExcelExporter = New UltraGridExcelExporter()
                 excelExporter.Export(Me.userControlDataGridvwCountries.DataGrid, _
                     fileDialog.FileName)
+                End Using
                 ' Opens the saved file with the application the shell associates with .xls.
                 System.Diagnostics.Process.Start(fileDialog.FileName)
             End If

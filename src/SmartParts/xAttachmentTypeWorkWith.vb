@@ -301,8 +301,9 @@ Namespace SmartParts
                 saveFileDialog.Filter = "Excel file (*.xls)|*.xls"
 
                 If saveFileDialog.ShowDialog = DialogResult.OK Then
-                    Dim Exporter As Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter = New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+                    Using Exporter As Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter = New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
                     Exporter.Export(Me.userControlDataGridxAttachmentType.DataGrid, saveFileDialog.FileName)
+                    End Using
                     ' Opens the exported file with the program registered for .xls.
                     Process.Start(saveFileDialog.FileName)
                 End If

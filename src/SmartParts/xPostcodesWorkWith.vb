@@ -291,8 +291,9 @@ Partial Public Class xPostcodesWorkWith
             ' Nothing is written if the dialog is cancelled; after export the file is opened with
             ' its associated program.
             If saveFileDialogXLS.ShowDialog() = DialogResult.OK Then
-                Dim Exporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
+                Using Exporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
                 Exporter.Export(userControlDataGridxPostcodes.DataGrid, saveFileDialogXLS.FileName)
+                End Using
                 System.Diagnostics.Process.Start(saveFileDialogXLS.FileName)
             End If
             End Using

@@ -336,8 +336,9 @@ Namespace SmartParts
                 ' Cancelling the dialog exports nothing. After export, the file opens in whatever
                 ' program is associated with .xls.
                 If fd.ShowDialog() = DialogResult.OK Then
-                    Dim exporter As Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter = New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+                    Using exporter As Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter = New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
                     exporter.Export(Me.userControlDataGridxSuburbs.DataGrid, fd.FileName)
+                    End Using
                     Process.Start(fd.FileName)
                 End If
                 End Using
