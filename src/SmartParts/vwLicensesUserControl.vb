@@ -328,16 +328,18 @@ Partial Public Class vwLicensesUserControl
     <LocalCommandHandler("ExportExcel")> _
     Public Sub ExportExcelHandler(ByVal sender As Object, ByVal e As EventArgs)
         If m_Controller.WorkItem.Status = WorkItemStatus.Active Then
-            Dim filedlg As SaveFileDialog = New SaveFileDialog()
+            Using filedlg As SaveFileDialog = New SaveFileDialog()
             filedlg.DefaultExt = ("xls")
             filedlg.Filter = "Excel file (*.xls)|*.xls"
 
             If (filedlg.ShowDialog() = DialogResult.OK) Then
-                Dim excelExporter As Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter = New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
+                Using excelExporter As Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter = New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
                 excelExporter.Export(userControlDataGridvwLicenses.DataGrid, filedlg.FileName)
+                End Using
                 ' Opens the saved file with whatever program the shell associates with .xls.
                 System.Diagnostics.Process.Start(filedlg.FileName)
             End If
+            End Using
         End If
     End Sub ' ExportExcelHandler
 

@@ -264,21 +264,23 @@ Namespace SmartParts
 
         If Me.m_Controller.WorkItem.Status = WorkItemStatus.Active Then
 
-            Dim excelSaveDialog As New SaveFileDialog
+            Using excelSaveDialog As New SaveFileDialog
             excelSaveDialog.DefaultExt = "xls"
             excelSaveDialog.Filter = "Excel file (*.xls)|*.xls"
 
             If excelSaveDialog.ShowDialog = DialogResult.OK Then
 
-                Dim excelExporter As New UltraGridExcelExporter
+                Using excelExporter As New UltraGridExcelExporter
 
                 excelExporter.Export(Me.userControlDataGridxLicenseServer.DataGrid, excelSaveDialog.FileName)
+                End Using
 
                 ' Opens the saved file with the application the system associates with .xls.
                 ' Cancelling the dialog exports nothing.
                 Process.Start(excelSaveDialog.FileName)
 
             End If
+            End Using
 
         End If
 

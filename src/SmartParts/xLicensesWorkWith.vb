@@ -335,19 +335,21 @@ Namespace SmartParts
             If Me.Controller.WorkItem.Status = WorkItemStatus.Active Then
                 ' A new dialog and a new exporter are created on each export. Process.Start then
                 ' opens the saved file with the application associated with .xls.
-                Dim saveFileDialog1 As New SaveFileDialog()
+                Using saveFileDialog1 As New SaveFileDialog()
                 saveFileDialog1.DefaultExt = "xls"
                 saveFileDialog1.Filter = "Excel file (*.xls)|*.xls"
 
                 If saveFileDialog1.ShowDialog() = DialogResult.OK Then
 
-                    Dim ultraGridExcelExporter1 As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
+                    Using ultraGridExcelExporter1 As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter()
                     ' Export the Grid to Excel
                     '
                     ultraGridExcelExporter1.Export(Me.userControlDataGridxLicenses.DataGrid, saveFileDialog1.FileName)
+                    End Using
                     ' Opens the exported file straight away in its associated application.
                     System.Diagnostics.Process.Start(saveFileDialog1.FileName)
                 End If
+                End Using
             End If
 
         End Sub
