@@ -98,12 +98,12 @@ Namespace SmartParts
         End Sub
         ''' <summary>
         ''' The double-click action is chosen once, here, so WorkWithMode must be set before the
-        ''' control loads. In Select mode, a double-click anywhere on the grid selects the current
+        ''' control loads. In Select mode, a double-click on a row selects the current
         ''' row; otherwise only a row double-click opens it for update.
         ''' </summary>
         Private Sub aContactUserLnkWorkWith_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
             If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-                AddHandler CType(Me.userControlDataGridaContactUserLnk.DataGrid, Control).DoubleClick, AddressOf Select_Click
+                AddHandler Me.userControlDataGridaContactUserLnk.DataGrid.DoubleClickRow, AddressOf Select_Click
             Else
                 AddHandler Me.userControlDataGridaContactUserLnk.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow
             End If

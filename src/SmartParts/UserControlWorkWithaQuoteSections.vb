@@ -152,13 +152,13 @@ Namespace SmartParts
 
         ''' <summary>
         ''' WorkWithMode must be set before Load because the double-click wiring is chosen only
-        ''' once, here. In Select mode a double-click anywhere on the grid picks the row. Otherwise
+        ''' once, here. In Select mode a double-click on a row picks the row. Otherwise
         ''' double-clicking a row opens it for update.
         ''' </summary>
         Private Sub aQuoteSectionsWorkWith_Load(ByVal sender As Object, ByVal e As EventArgs)
 
             If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-                AddHandler userControlDataGridaQuoteSections.DataGrid.DoubleClick, AddressOf Me.Select_Click
+                AddHandler userControlDataGridaQuoteSections.DataGrid.DoubleClickRow, AddressOf Me.Select_Click
             Else
                 AddHandler userControlDataGridaQuoteSections.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow
             End If

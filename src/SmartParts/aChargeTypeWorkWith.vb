@@ -124,8 +124,8 @@ Namespace SmartParts
 
         Private Sub aChargeTypeWorkWith_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
             If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-                ' In Select mode any double-click on the grid selects, not only one on a row.
-                AddHandler Me.userControlDataGridaChargeType.DataGrid.DoubleClick, AddressOf Me.Select_Click
+                ' In Select mode only a double-click on a row selects.
+                AddHandler Me.userControlDataGridaChargeType.DataGrid.DoubleClickRow, AddressOf Me.Select_Click
             Else
                 AddHandler Me.userControlDataGridaChargeType.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow
             End If

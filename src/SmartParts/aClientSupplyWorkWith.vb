@@ -104,10 +104,10 @@ Public Class aClientSupplyWorkWith
 
   Private Sub aClientSupplyWorkWith_Load(ByVal sender As Object, ByVal e As System.EventArgs)
     ' The double-click handler is chosen once at Load, so WorkWithMode must be set before the
-    ' control loads. In Select mode a double-click anywhere on the grid selects; otherwise it
+    ' control loads. In Select mode a double-click on a row selects; otherwise it
     ' needs a row and opens it for update.
     If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-      AddHandler userControlDataGridaClientSupply.DataGrid.DoubleClick, AddressOf Select_Click
+      AddHandler userControlDataGridaClientSupply.DataGrid.DoubleClickRow, AddressOf Select_Click
     Else
       AddHandler userControlDataGridaClientSupply.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
     End If

@@ -134,10 +134,10 @@ Namespace SmartParts
 
     Private Sub aConstructionCodesWorkWith_Load(ByVal sender As Object, ByVal e As System.EventArgs)
 
-        ' In Select mode a double-click anywhere on the grid picks the current row. In any other
+        ' In Select mode a double-click on a row picks the current row. In any other
         ' mode, double-clicking a row opens it for editing.
         If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            AddHandler Me.userControlDataGridaConstructionCodes.DataGrid.DoubleClick, AddressOf Select_Click
+            AddHandler Me.userControlDataGridaConstructionCodes.DataGrid.DoubleClickRow, AddressOf Select_Click
         Else
             AddHandler Me.userControlDataGridaConstructionCodes.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
         End If

@@ -130,12 +130,12 @@ Partial Public Class aEmployeeProceduresWorkWith
 
 
     ''' <summary>
-    ''' Select mode treats any double-click on the grid as a choice; other modes open the
+    ''' Select mode treats a double-click on a row as a choice; other modes open the
     ''' double-clicked row for update.
     ''' </summary>
     Private Sub aEmployeeProceduresWorkWith_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            AddHandler userControlDataGridaEmployeeProcedures.DataGrid.DoubleClick, AddressOf Select_Click
+            AddHandler userControlDataGridaEmployeeProcedures.DataGrid.DoubleClickRow, AddressOf Select_Click
         Else
             AddHandler userControlDataGridaEmployeeProcedures.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
         End If

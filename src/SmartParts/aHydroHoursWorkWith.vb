@@ -151,7 +151,7 @@ Partial Public Class aHydroHoursWorkWith
             ' Handlers are wired once, on Load, from the mode set at that time. WorkWithMode must
             ' therefore be assigned before the control loads. In picker mode a double-click
             ' selects the row; otherwise it opens the row for update.
-            AddHandler DirectCast(userControlDataGridaHydroHours.DataGrid, Control).DoubleClick, AddressOf Select_Click
+            AddHandler userControlDataGridaHydroHours.DataGrid.DoubleClickRow, AddressOf Select_Click
         Else
             AddHandler userControlDataGridaHydroHours.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
         End If

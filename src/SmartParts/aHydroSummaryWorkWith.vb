@@ -132,13 +132,13 @@ Partial Public Class aHydroSummaryWorkWith
 
     ''' <summary>
     ''' Handlers are chosen once, at Load, so WorkWithMode must be set before the control loads. In
-    ''' Select mode any double-click on the grid picks the current row; otherwise a row double-click
+    ''' Select mode a double-click on a row picks the current row; otherwise a row double-click
     ''' opens it for update.
     ''' </summary>
     Private Sub aHydroSummaryWorkWith_Load(ByVal sender As Object, ByVal e As System.EventArgs)
         'load fills the grid and sets the constrains for the grid
         If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            AddHandler userControlDataGridaHydroSummary.DataGrid.DoubleClick, AddressOf Me.Select_Click
+            AddHandler userControlDataGridaHydroSummary.DataGrid.DoubleClickRow, AddressOf Me.Select_Click
         Else
             AddHandler Me.userControlDataGridaHydroSummary.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow
         End If

@@ -116,10 +116,10 @@ Partial Public Class aInventoryWorkWith : Inherits System.Windows.Forms.UserCont
 
     Private Sub aInventoryWorkWith_Load(ByVal sender As Object, ByVal e As System.EventArgs)
         ' WorkWithMode must be set before Load, since the double-click handler is chosen once
-        ' here. In SelectFrom mode a double-click anywhere on the grid selects. Otherwise a row
+        ' here. In SelectFrom mode a double-click on a row selects. Otherwise a row
         ' double-click opens the record for update.
         If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            AddHandler userControlDataGridaInventory.DataGrid.DoubleClick, New EventHandler(AddressOf Select_Click)
+            AddHandler userControlDataGridaInventory.DataGrid.DoubleClickRow, AddressOf Select_Click
         Else
             AddHandler userControlDataGridaInventory.DataGrid.DoubleClickRow, New DoubleClickRowEventHandler(AddressOf DataGrid_DoubleClickRow)
         End If

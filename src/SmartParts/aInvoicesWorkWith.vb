@@ -128,7 +128,7 @@ Namespace SmartParts
 
 
         ''' <summary>
-        ''' Runs once. In select mode a double-click anywhere on the grid selects; otherwise only a
+        ''' Runs once. In select mode a double-click on a row selects; otherwise only a
         ''' row double-click opens the edit action. Changing WorkWithMode after Load does not swap
         ''' these handlers.
         ''' </summary>
@@ -136,7 +136,7 @@ Namespace SmartParts
 
             'On Double Click behaviour depending on the Work With Mode
             If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-                AddHandler userControlDataGridaInvoices.DataGrid.DoubleClick, New EventHandler(AddressOf Select_Click)
+                AddHandler userControlDataGridaInvoices.DataGrid.DoubleClickRow, AddressOf Select_Click
             Else
                 AddHandler userControlDataGridaInvoices.DataGrid.DoubleClickRow, New DoubleClickRowEventHandler(AddressOf DataGrid_DoubleClickRow)
             End If

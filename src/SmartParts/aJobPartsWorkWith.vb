@@ -140,7 +140,7 @@ Namespace SmartParts
             ' Tratamiento de eventos del grid
             If (m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select) Then
                 ' Si es en modo select
-                AddHandler Me.userControlDataGridaJobParts.DataGrid.DoubleClick, AddressOf Me.Select_Click
+                AddHandler Me.userControlDataGridaJobParts.DataGrid.DoubleClickRow, AddressOf Me.Select_Click
             Else
                 ' O si es en modo Workwith, añadimos los métodos del tratamiento del grid
                 ' Es el método que realiza el Doble Click

@@ -140,11 +140,11 @@ Public Class aJobSectionsWorkWith
 
     Private Sub aJobSectionsWorkWith_Load(ByVal sender As Object, ByVal e As System.EventArgs)
 
-        ' In select mode a double-click anywhere on the grid picks the current row. Otherwise a
+        ' In select mode a double-click on a row picks the current row. Otherwise a
         ' row double-click runs the update action. Changing the mode after Load does not swap
         ' these handlers.
         If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            AddHandler userControlDataGridaJobSections.DataGrid.DoubleClick, AddressOf Me.Select_Click
+            AddHandler userControlDataGridaJobSections.DataGrid.DoubleClickRow, AddressOf Me.Select_Click
         Else
             ' Handle the double click in row mode to exec the default action
             AddHandler userControlDataGridaJobSections.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow

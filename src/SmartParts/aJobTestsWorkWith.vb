@@ -128,7 +128,7 @@ Partial Public Class aJobTestsWorkWith
 
         If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
 
-            AddHandler Me.userControlDataGridaJobTests.DataGrid.DoubleClick, AddressOf [Select_Click]
+            AddHandler Me.userControlDataGridaJobTests.DataGrid.DoubleClickRow, AddressOf [Select_Click]
         Else
             AddHandler Me.userControlDataGridaJobTests.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
         End If

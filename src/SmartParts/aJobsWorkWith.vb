@@ -163,10 +163,9 @@ Namespace SmartParts
             ' WorkWithMode after the control has loaded changes the title but not what a
             ' double-click does.
             If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-                ' In DropDown mode the control-wide DoubleClick event is used rather than
-                ' DoubleClickRow. Selection takes whatever row is current, not necessarily the row
-                ' that was clicked.
-                AddHandler userControlDataGridaJobs.DataGrid.DoubleClick, AddressOf Select_Click
+                ' In DropDown mode DoubleClickRow is used, so selection takes the row that was
+                ' double-clicked.
+                AddHandler userControlDataGridaJobs.DataGrid.DoubleClickRow, AddressOf Select_Click
 
             Else
 

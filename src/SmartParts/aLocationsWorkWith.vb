@@ -132,10 +132,10 @@ Namespace SmartParts
 
         Private Sub aLocationsWorkWith_Load(ByVal sender As Object, ByVal e As System.EventArgs)
 
-            ' In Selection mode a double-click anywhere on the grid picks the current row.
+            ' In Selection mode a double-click on a row picks the current row.
             ' Otherwise only a row double-click opens it for update.
             If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-                AddHandler Me.userControlDataGridaLocations.DataGrid.DoubleClick, AddressOf Me.Select_Click
+                AddHandler Me.userControlDataGridaLocations.DataGrid.DoubleClickRow, AddressOf Me.Select_Click
             Else
                 AddHandler Me.userControlDataGridaLocations.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow
             End If

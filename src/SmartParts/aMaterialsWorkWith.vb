@@ -140,9 +140,9 @@ Partial Public Class aMaterialsWorkWith
 
         'Handles the different type of Commands according to the WorkWithMode (WorkWith or SelectFromList )
         If (m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select) Then
-            ' In SelectFromList a double-click anywhere on the grid selects the current row and
+            ' In SelectFromList a double-click on a row selects the current row and
             ' closes the dialog.
-            AddHandler Me.userControlDataGridaMaterials.DataGrid.DoubleClick, AddressOf Select_Click
+            AddHandler Me.userControlDataGridaMaterials.DataGrid.DoubleClickRow, AddressOf Select_Click
         Else
             AddHandler Me.userControlDataGridaMaterials.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
         End If

@@ -112,10 +112,10 @@ Public Class aMeasureUnitsWorkWith
     Private Sub aMeasureUnitsWorkWith_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         ' The mode is read only here, so it must be set before Load; changing it later does not
-        ' swap the double-click handler. In select mode a double-click anywhere on the grid
+        ' swap the double-click handler. In select mode a double-click on a row
         ' selects.
         If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            AddHandler userControlDataGridaMeasureUnits.DataGrid.DoubleClick, AddressOf Me.Select_Click
+            AddHandler userControlDataGridaMeasureUnits.DataGrid.DoubleClickRow, AddressOf Me.Select_Click
         Else
 
             AddHandler userControlDataGridaMeasureUnits.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow

@@ -118,10 +118,10 @@ Public Class aNDTRequestWorkWith
 
     Private Sub aNDTRequestWorkWith_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' These handlers are attached only once, on Load. WorkWithMode must therefore be set
-        ' before the control loads. In selection mode, a double-click anywhere on the grid
+        ' before the control loads. In selection mode, a double-click on a row
         ' selects. Otherwise, a double-click on a row opens it for update.
         If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            AddHandler CType(userControlDataGridaNDTRequest.DataGrid, System.Windows.Forms.Control).DoubleClick, AddressOf Select_Click
+            AddHandler userControlDataGridaNDTRequest.DataGrid.DoubleClickRow, AddressOf Select_Click
         Else
             AddHandler userControlDataGridaNDTRequest.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow
         End If

@@ -165,11 +165,11 @@ Namespace SmartParts
 
         Private Sub aOrderJobsWorkWith_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
             ' The mode is read only once, here, so WorkWithMode must be set before the control
-            ' loads. In Select mode any double click on the grid control selects. Otherwise only a
+            ' loads. In Select mode a double click on a row selects. Otherwise only a
             ' double click on a row opens the record for editing.
             If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
 
-                AddHandler CType(Me.userControlDataGridaOrderJobs.DataGrid, System.Windows.Forms.Control).DoubleClick, AddressOf Select_Click
+                AddHandler Me.userControlDataGridaOrderJobs.DataGrid.DoubleClickRow, AddressOf Select_Click
             Else
                 AddHandler Me.userControlDataGridaOrderJobs.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
             End If

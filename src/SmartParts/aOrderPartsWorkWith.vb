@@ -87,11 +87,11 @@ Public Class aOrderPartsWorkWith
     End Sub
 
     Private Sub aOrderPartsWorkWith_Load(ByVal sender As Object, ByVal e As System.EventArgs)
-         ' The wiring depends on the mode. In Select mode any double click on the grid picks the
+         ' The wiring depends on the mode. In Select mode a double click on a row picks the
          ' current row; otherwise a row double click opens it for update. It runs at Load, so
          ' WorkWithMode must be set before the control loads.
          If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            AddHandler userControlDataGridaOrderParts.DataGrid.DoubleClick, New EventHandler(AddressOf Select_Click)
+            AddHandler userControlDataGridaOrderParts.DataGrid.DoubleClickRow, AddressOf Select_Click
         Else
             AddHandler userControlDataGridaOrderParts.DataGrid.DoubleClickRow, New Infragistics.Win.UltraWinGrid.DoubleClickRowEventHandler(AddressOf DataGrid_DoubleClickRow)
         End If

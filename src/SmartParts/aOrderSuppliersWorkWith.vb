@@ -131,9 +131,9 @@ Public Class aOrderSuppliersWorkWith
     ''' </summary>
     Private Sub aOrderSuppliersWorkWith_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            ' In Select mode, a double-click anywhere on the grid selects the current row and
-            ' closes the host form, not just a double-click on a row.
-            AddHandler userControlDataGridaOrderSuppliers.DataGrid.DoubleClick, New System.EventHandler(AddressOf Me.Select_Click)
+            ' In Select mode, a double-click on a row selects the current row and
+            ' closes the host form.
+            AddHandler userControlDataGridaOrderSuppliers.DataGrid.DoubleClickRow, AddressOf Me.Select_Click
         Else
             AddHandler userControlDataGridaOrderSuppliers.DataGrid.DoubleClickRow, New Infragistics.Win.UltraWinGrid.DoubleClickRowEventHandler(AddressOf DataGrid_DoubleClickRow)
         End If

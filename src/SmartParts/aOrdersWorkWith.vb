@@ -93,7 +93,7 @@ Namespace SmartParts
             ' Handlers are wired once at Load, so WorkWithMode must be set before the control
             ' loads; changing it afterwards does not rewire the double click.
             If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-                AddHandler userControlDataGridaOrders.DataGrid.DoubleClick, AddressOf Select_Click
+                AddHandler userControlDataGridaOrders.DataGrid.DoubleClickRow, AddressOf Select_Click
             Else
                 AddHandler userControlDataGridaOrders.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
             End If

@@ -113,10 +113,10 @@ Namespace SmartParts
 
   Private Sub aPartCategoriesWorkWith_Load(ByVal sender As Object, ByVal e As EventArgs)
       If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-         ' In Select mode a double-click anywhere on the grid selects the current row and closes
+         ' In Select mode a double-click on a row selects the current row and closes
          ' the dialog. In any other mode only a row double-click opens the row for update.
          ' WorkWithMode must be set before Load, because the choice is made here.
-         AddHandler Me.userControlDataGridaPartCategories.DataGrid.DoubleClick, AddressOf Me.Select_Click
+         AddHandler Me.userControlDataGridaPartCategories.DataGrid.DoubleClickRow, AddressOf Me.Select_Click
       Else
          AddHandler Me.userControlDataGridaPartCategories.DataGrid.DoubleClickRow, New Infragistics.Win.UltraWinGrid.DoubleClickRowEventHandler(AddressOf Me.DataGrid_DoubleClickRow)
       End If

@@ -127,7 +127,7 @@ Public Class aPartsWorkWith
     Private Sub aPartsWorkWith_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
         'We associate depending on the workwithmode the doubleclick, with the default actio of the form
         If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            AddHandler userControlDataGridaParts.DataGrid.DoubleClick, AddressOf Select_Click
+            AddHandler userControlDataGridaParts.DataGrid.DoubleClickRow, AddressOf Select_Click
         Else
             AddHandler userControlDataGridaParts.Datagrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
         End If

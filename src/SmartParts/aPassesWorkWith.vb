@@ -109,7 +109,7 @@ Partial Public Class aPassesWorkWith
         ' Handlers are attached on Load, so WorkWithMode must be set before the view loads. In
         ' Select mode a double-click picks the row; otherwise it opens the record for update.
         If (m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select) Then
-            AddHandler Me.userControlDataGridaPasses.DataGrid.DoubleClick, AddressOf Me.Select_Click
+            AddHandler Me.userControlDataGridaPasses.DataGrid.DoubleClickRow, AddressOf Me.Select_Click
         Else
             AddHandler userControlDataGridaPasses.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
         End If

@@ -113,10 +113,10 @@ Namespace SmartParts
     'myLoadDeclaration
     Private Sub aProceduresWorkWith_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
-        ' In selection-list mode a double-click anywhere on the grid confirms the choice.
+        ' In selection-list mode a double-click on a row confirms the choice.
         ' Otherwise only a row double-click opens the row for update.
         If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            AddHandler userControlDataGridaProcedures.DataGrid.DoubleClick, AddressOf Select_Click
+            AddHandler userControlDataGridaProcedures.DataGrid.DoubleClickRow, AddressOf Select_Click
         Else
             AddHandler userControlDataGridaProcedures.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
         End If

@@ -159,12 +159,12 @@ Partial Public Class aProcessesWorkWith
     Private Sub aProcessesWorkWith_Load(ByVal sender As _
             System.Object, ByVal e As System.EventArgs)
 
-        ' In a selection list, a double-click anywhere on the grid selects. Otherwise only a
+        ' In a selection list, a double-click on a row selects. Otherwise only a
         ' double-click on a row opens it for update.
         If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             'If the grid is being used as a selection grid
-            'Doubleclick the grid makes the select method
-            AddHandler Me.userControlDataGridaProcesses.DataGrid.DoubleClick, AddressOf Select_Click
+            'Doubleclick a row makes the select method
+            AddHandler Me.userControlDataGridaProcesses.DataGrid.DoubleClickRow, AddressOf Select_Click
         Else
             'Allow doubleclick row to be used
             AddHandler userControlDataGridaProcesses.DataGrid. _

@@ -131,7 +131,7 @@ Namespace SmartParts
       ' In select mode a double-click picks the row and closes the dialog; otherwise it opens the
       ' row for update.
       If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-        AddHandler userControlDataGridaQuoteMaterials.DataGrid.DoubleClick, AddressOf Me.Select_Click
+        AddHandler userControlDataGridaQuoteMaterials.DataGrid.DoubleClickRow, AddressOf Me.Select_Click
       Else
         AddHandler userControlDataGridaQuoteMaterials.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
       End If

@@ -127,14 +127,14 @@ Namespace SmartParts
         End Sub
 
         ''' <summary>
-        ''' In Select mode a double-click anywhere on the grid selects a row; otherwise a
+        ''' In Select mode a double-click on a row selects a row; otherwise a
         ''' double-click on a row opens it for update. The grid is made read-only, so every change
         ''' goes through the controller commands.
         ''' </summary>
         Private Sub aQuotePricesWorkWith_Load(ByVal sender As Object, ByVal e As System.EventArgs)
 
             If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-                AddHandler userControlDataGridaQuotePrices.DataGrid.DoubleClick, AddressOf Me.Select_Click
+                AddHandler userControlDataGridaQuotePrices.DataGrid.DoubleClickRow, AddressOf Me.Select_Click
             Else
                 AddHandler userControlDataGridaQuotePrices.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
             End If

@@ -102,10 +102,10 @@ Public Class aQuoteSummaryWorkWith
 
     Private Sub aQuoteSummaryWorkWith_Load(ByVal sender As Object, ByVal e As System.EventArgs)
         ' The double-click handler is attached in Load, so WorkWithMode must be set before the
-        ' control loads. In Selection mode a double-click anywhere on the grid selects; in other
+        ' control loads. In Selection mode a double-click on a row selects; in other
         ' modes it opens the current row for update.
         If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            AddHandler CType(userControlDataGridaQuoteSummary.DataGrid, Control).DoubleClick, AddressOf Select_Click
+            AddHandler userControlDataGridaQuoteSummary.DataGrid.DoubleClickRow, AddressOf Select_Click
         Else
             AddHandler userControlDataGridaQuoteSummary.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
         End If

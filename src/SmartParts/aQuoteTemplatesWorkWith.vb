@@ -146,10 +146,10 @@ Namespace SmartParts
 
             ' Set the event "DoubleClicking a row"
             If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then 'Select
-                ' In Select mode any double-click on the grid control selects, not only a
-                ' double-click on a row, so the mode must be set before Load runs because the
+                ' In Select mode only a double-click on a row selects, so the mode must be set
+                ' before Load runs because the
                 ' choice of handler is made only here.
-                AddHandler CType(userControlDataGridaQuoteTemplates.DataGrid, System.Windows.Forms.Control).DoubleClick, AddressOf Select_Click
+                AddHandler userControlDataGridaQuoteTemplates.DataGrid.DoubleClickRow, AddressOf Select_Click
             Else
                 AddHandler userControlDataGridaQuoteTemplates.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
             End If

@@ -151,7 +151,7 @@ Namespace SmartParts
             ' loads. In Select mode a double-click picks the row; otherwise it opens the row for
             ' update.
             If Me.m_WorkWithMode = Global.Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-                AddHandler userControlDataGridaQuotes.DataGrid.DoubleClick, AddressOf Select_Click
+                AddHandler userControlDataGridaQuotes.DataGrid.DoubleClickRow, AddressOf Select_Click
             Else
                 AddHandler userControlDataGridaQuotes.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
             End If

@@ -135,10 +135,10 @@ Public Partial Class aReceivedOrderWorkWith
 
     Private Sub aReceivedOrderWorkWith_Load(ByVal sender As Object, ByVal e As EventArgs)
       ' Handlers are attached once at Load, so WorkWithMode must be set before the control loads.
-      ' In Select mode any double-click on the grid selects; otherwise only a row double-click
+      ' In Select mode a double-click on a row selects; otherwise only a row double-click
       ' opens it.
       If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-        AddHandler DirectCast(Me.userControlDataGridaReceivedOrder.DataGrid, Control).DoubleClick, AddressOf Select_Click
+        AddHandler Me.userControlDataGridaReceivedOrder.DataGrid.DoubleClickRow, AddressOf Select_Click
       Else
         AddHandler Me.userControlDataGridaReceivedOrder.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
       End If

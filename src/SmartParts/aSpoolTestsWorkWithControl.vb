@@ -137,11 +137,11 @@ Namespace SmartParts
 #Region " Form Region Event Handlers "
         Private Sub aSpoolTestsWorkWith_Load(ByVal sender As Object, ByVal e As System.EventArgs)
 
-            ' In Select mode, a double-click anywhere on the grid selects and closes. In other
+            ' In Select mode, a double-click on a row selects and closes. In other
             ' modes, only a double-click on a row opens the update. Changing the mode after Load
             ' does not switch the handler.
             If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-                AddHandler CType(Me.userControlDataGridaSpoolTests.DataGrid, System.Windows.Forms.Control).DoubleClick, AddressOf Me.Select_Click
+                AddHandler Me.userControlDataGridaSpoolTests.DataGrid.DoubleClickRow, AddressOf Me.Select_Click
             Else
                 AddHandler CType(Me.userControlDataGridaSpoolTests.DataGrid, Infragistics.Win.UltraWinGrid.UltraGrid).DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow
             End If

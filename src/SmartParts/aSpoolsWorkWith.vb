@@ -147,7 +147,7 @@ Namespace SmartParts
             ' is recomputed.
             If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 'Asigna el doble click como selección
-                AddHandler userControlDataGridaSpools.DataGrid.DoubleClick, AddressOf Select_Click
+                AddHandler userControlDataGridaSpools.DataGrid.DoubleClickRow, AddressOf Select_Click
             Else
                 'Asigna la acción por defecto
                 AddHandler userControlDataGridaSpools.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow

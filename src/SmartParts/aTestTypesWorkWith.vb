@@ -114,13 +114,13 @@ Public Class aTestTypesWorkWith
 
 #Region " WorkWith methods implementation "
     ''' <summary>
-    ''' In Select mode any double-click on the grid selects, otherwise a double-click on a row opens
+    ''' In Select mode a double-click on a row selects, otherwise a double-click on a row opens
     ''' the update. In-grid delete and update stay off in every mode so changes go through the
     ''' controller.
     ''' </summary>
     Private Sub aTestTypesWorkWith_Load(ByVal sender As Object, ByVal e As System.EventArgs)
         If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            AddHandler userControlDataGridaTestTypes.DataGrid.DoubleClick, AddressOf Select_Click
+            AddHandler userControlDataGridaTestTypes.DataGrid.DoubleClickRow, AddressOf Select_Click
         Else
             AddHandler userControlDataGridaTestTypes.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
         End If

@@ -135,7 +135,7 @@ Public Class aTestsWorkWith
     ''' </summary>
     Private Sub aTestsWorkWith_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            AddHandler Me.userControlDataGridaTests.DataGrid.DoubleClick, AddressOf Select_Click
+            AddHandler Me.userControlDataGridaTests.DataGrid.DoubleClickRow, AddressOf Select_Click
         Else
             AddHandler Me.userControlDataGridaTests.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
         End If

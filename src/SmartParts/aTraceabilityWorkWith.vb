@@ -128,10 +128,10 @@ Namespace SmartParts
 
 
         ' The double-click action is chosen once, at load time. Changing WorkWithMode afterwards
-        ' does not rewire it. In Select mode any double-click on the grid selects; otherwise only
+        ' does not rewire it. In Select mode a double-click on a row selects; otherwise only
         ' a row double-click opens it for update.
         If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            AddHandler Me.userControlDataGridaTraceability.DataGrid.DoubleClick, AddressOf Select_Click
+            AddHandler Me.userControlDataGridaTraceability.DataGrid.DoubleClickRow, AddressOf Select_Click
         Else
             AddHandler Me.userControlDataGridaTraceability.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
         End If

@@ -126,10 +126,10 @@ Namespace SmartParts
 
 		Private Sub aVariationMaterialsWorkWith_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load			
 			' Handlers are attached once at Load, so WorkWithMode must be set before the control
-			' loads. In Select mode a double-click anywhere on the grid picks the row; otherwise a
+			' loads. In Select mode a double-click on a row picks the row; otherwise a
 			' row double-click opens it for update.
 			If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-				AddHandler CType(userControlDataGridaVariationMaterials.DataGrid, Control).DoubleClick, AddressOf Select_Click
+				AddHandler userControlDataGridaVariationMaterials.DataGrid.DoubleClickRow, AddressOf Select_Click
 			Else
 				AddHandler userControlDataGridaVariationMaterials.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
 			End If

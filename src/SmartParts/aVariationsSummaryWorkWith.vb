@@ -108,9 +108,8 @@ Partial Public Class aVariationsSummaryWorkWith
         ' Handlers are wired once, at Load, from the mode set at that moment, so WorkWithMode must
         ' be assigned before the control loads.
         If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            ' In Select mode any double-click on the grid picks the current row, not only a
-            ' double-click on a row.
-            AddHandler userControlDataGridaVariationsSummary.DataGrid.DoubleClick, AddressOf Me.Select_Click
+            ' In Select mode a double-click on a row picks the current row.
+            AddHandler userControlDataGridaVariationsSummary.DataGrid.DoubleClickRow, AddressOf Me.Select_Click
         Else
             AddHandler userControlDataGridaVariationsSummary.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow
         End If

@@ -138,11 +138,11 @@ Namespace SmartParts
 
     Private Sub aVariationsWorkWith_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        ' In Selection mode a double-click anywhere on the grid selects the row. Otherwise a
+        ' In Selection mode a double-click on a row selects the row. Otherwise a
         ' double-click on a row opens it for update. The handler is chosen once at Load, so
         ' WorkWithMode must be set before the control loads.
         If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            AddHandler userControlDataGridaVariations.DataGrid.DoubleClick, AddressOf Select_Click
+            AddHandler userControlDataGridaVariations.DataGrid.DoubleClickRow, AddressOf Select_Click
         Else
             AddHandler userControlDataGridaVariations.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow
         End If

@@ -140,7 +140,7 @@ Namespace SmartParts
             ' Handlers are wired here on Load, so WorkWithMode must be set before the control
             ' loads. Setting it later changes the title but not the double-click behaviour.
             If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-                AddHandler Me.userControlDataGridaWeldEmployeeLink.DataGrid.DoubleClick, AddressOf Me.Select_Click
+                AddHandler Me.userControlDataGridaWeldEmployeeLink.DataGrid.DoubleClickRow, AddressOf Me.Select_Click
             Else
                 AddHandler Me.userControlDataGridaWeldEmployeeLink.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
             End If

@@ -158,12 +158,12 @@ Public Class aWeldTestsWorkWith
 #Region "User Control Events"
 
   ''' <summary>
-  ''' In Selection mode a double-click anywhere selects. Otherwise a double-click on a row opens it
+  ''' In Selection mode a double-click on a row selects. Otherwise a double-click on a row opens it
   ''' for update. The grid is made read-only because changes go through the controller's commands.
   ''' </summary>
   Private Sub aWeldTestsWorkWith_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
     If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-      AddHandler userControlDataGridaWeldTests.DataGrid.DoubleClick, AddressOf Select_Click
+      AddHandler userControlDataGridaWeldTests.DataGrid.DoubleClickRow, AddressOf Select_Click
     Else
       AddHandler userControlDataGridaWeldTests.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
     End If

@@ -111,7 +111,7 @@ Public Class aWeldTypesWorkWith
 
   Private Sub aWeldTypesWorkWith_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
     If m_WorkWithMode = CompositeUIAttributes.WorkWithMode.Select Then
-      AddHandler userControlDataGridaWeldTypes.DataGrid.DoubleClick, AddressOf Select_Click
+      AddHandler userControlDataGridaWeldTypes.DataGrid.DoubleClickRow, AddressOf Select_Click
     Else
       AddHandler userControlDataGridaWeldTypes.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
     End If

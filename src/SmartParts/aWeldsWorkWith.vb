@@ -141,10 +141,10 @@ Namespace SmartParts
 #Region "Event Handlers"
         Private Sub aWeldsWorkWith_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
             ' These handlers are attached once at Load, so WorkWithMode must be set before the
-            ' control loads. In Select mode a double-click anywhere on the grid picks the current
+            ' control loads. In Select mode a double-click on a row picks the current
             ' row; otherwise a double-click on a row opens it for update.
             If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-                AddHandler userControlDataGridaWelds.DataGrid.DoubleClick, AddressOf Select_Click
+                AddHandler userControlDataGridaWelds.DataGrid.DoubleClickRow, AddressOf Select_Click
             Else
                 AddHandler userControlDataGridaWelds.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
             End If

@@ -132,10 +132,10 @@ Namespace SmartParts
         Private Sub aWorkHoursWorkWith_Load(ByVal sender As Object, ByVal e As System.EventArgs)
 
             ' The double-click wiring is chosen once, on Load, so WorkWithMode must be set before
-            ' the control loads. In Select mode any double-click on the grid selects the current
+            ' the control loads. In Select mode a double-click on a row selects the current
             ' row. Otherwise only a row double-click opens it for update.
             If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-                AddHandler userControlDataGridaWorkHours.DataGrid.DoubleClick, New EventHandler(AddressOf Me.Select_Click)
+                AddHandler userControlDataGridaWorkHours.DataGrid.DoubleClickRow, AddressOf Me.Select_Click
             Else
                 AddHandler userControlDataGridaWorkHours.DataGrid.DoubleClickRow, New Infragistics.Win.UltraWinGrid.DoubleClickRowEventHandler(AddressOf Me.DataGrid_DoubleClickRow)
             End If

@@ -117,7 +117,7 @@ Public Class aWorkSummaryWorkWith
         ' the control loads. In a selection list a double-click selects the row; otherwise it
         ' opens the row for update.
         If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            AddHandler Me.userControlDataGridaWorkSummary.DataGrid.DoubleClick, AddressOf Me.Select_Click
+            AddHandler Me.userControlDataGridaWorkSummary.DataGrid.DoubleClickRow, AddressOf Me.Select_Click
         Else
             AddHandler userControlDataGridaWorkSummary.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
         End If

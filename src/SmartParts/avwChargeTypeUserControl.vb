@@ -118,7 +118,7 @@ Partial Public Class avwChargeTypeUserControl
         ' The double-click handler is picked once, when the control loads. WorkWithMode must
         ' therefore be set before Load, because a later change does not rewire it.
         If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            AddHandler Me.userControlDataGridavwChargeType.DataGrid.DoubleClick, AddressOf Select_Click
+            AddHandler Me.userControlDataGridavwChargeType.DataGrid.DoubleClickRow, AddressOf Select_Click
         Else
             AddHandler Me.userControlDataGridavwChargeType.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
         End If

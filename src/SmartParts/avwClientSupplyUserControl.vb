@@ -111,7 +111,7 @@ Partial Public Class avwClientSupplyUserControl
         ' In Select mode a double-click picks the current row. The handler is attached once, when
         ' the control loads, so WorkWithMode must be set before Load.
         If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            AddHandler userControlDataGridavwClientSupply.DataGrid.DoubleClick, AddressOf Select_Click
+            AddHandler userControlDataGridavwClientSupply.DataGrid.DoubleClickRow, AddressOf Select_Click
         End If
 
         userControlDataGridavwClientSupply.DataGrid.DisplayLayout.Override.AllowDelete = Infragistics.Win.DefaultableBoolean.False

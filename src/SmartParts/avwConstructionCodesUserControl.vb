@@ -128,9 +128,9 @@ Public Class avwConstructionCodesUserControl
 
     Private Sub avwConstructionCodesUserControl_Load(ByVal sender As Object, ByVal e As System.EventArgs)
         ' Grid handlers are chosen once, at load. Changing WorkWithMode afterwards does not switch
-        ' them. In Select mode a double-click anywhere on the grid picks the current row.
+        ' them. In Select mode a double-click on a row picks the current row.
         If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            AddHandler userControlDataGridavwConstructionCodes.DataGrid.DoubleClick, AddressOf Select_Click
+            AddHandler userControlDataGridavwConstructionCodes.DataGrid.DoubleClickRow, AddressOf Select_Click
            
         Else
             AddHandler userControlDataGridavwConstructionCodes.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow

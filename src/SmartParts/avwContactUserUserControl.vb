@@ -153,7 +153,7 @@ Namespace SmartParts
             ' The double-click handler is picked once, at Load, so WorkWithMode has to be set
             ' before the control loads. Changing it later does not rewire the grid.
             If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then            'Add Events
-                AddHandler userControlDataGridavwContactUser.DataGrid.DoubleClick, AddressOf Select_Click
+                AddHandler userControlDataGridavwContactUser.DataGrid.DoubleClickRow, AddressOf Select_Click
             Else
                 AddHandler userControlDataGridavwContactUser.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow
             End If

@@ -112,10 +112,10 @@ Partial Public Class avwEmployeeProceduresUserControl
     End Sub
 
     Private Sub avwEmployeeProceduresUserControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        ' In a selection list a double-click anywhere in the grid selects the current row; in
+        ' In a selection list a double-click on a row selects the current row; in
         ' other modes it goes to the row handler.
         If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            AddHandler Me.userControlDataGridavwEmployeeProcedures.DataGrid.DoubleClick, AddressOf Me.Select_Click
+            AddHandler Me.userControlDataGridavwEmployeeProcedures.DataGrid.DoubleClickRow, AddressOf Me.Select_Click
         Else
             AddHandler Me.userControlDataGridavwEmployeeProcedures.DataGrid.DoubleClickRow, New DoubleClickRowEventHandler(AddressOf Me.DataGrid_DoubleClickRow)
         End If

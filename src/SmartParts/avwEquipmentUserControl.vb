@@ -144,7 +144,7 @@ Namespace SmartParts
             ' The double-click handler is picked once, on Load. WorkWithMode must be set before
             ' the control loads, or the wrong handler stays attached.
             If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-                AddHandler userControlDataGridavwEquipment.DataGrid.DoubleClick, AddressOf Select_Click
+                AddHandler userControlDataGridavwEquipment.DataGrid.DoubleClickRow, AddressOf Select_Click
             Else
                 AddHandler userControlDataGridavwEquipment.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow
             End If

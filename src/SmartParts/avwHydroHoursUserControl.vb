@@ -181,8 +181,8 @@ Namespace SmartParts
             ' The handler is chosen once at load, so WorkWithMode must be set before the control
             ' loads. Setting it later changes only the title, not the double-click behaviour.
             If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-                ' In selection mode a double-click anywhere on the grid confirms the current row.
-                AddHandler userControlDataGridavwHydroHours.DataGrid.DoubleClick, AddressOf Me.Select_Click
+                ' In selection mode a double-click on a row confirms the current row.
+                AddHandler userControlDataGridavwHydroHours.DataGrid.DoubleClickRow, AddressOf Me.Select_Click
             Else
                 AddHandler userControlDataGridavwHydroHours.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow
             End If

@@ -113,10 +113,10 @@ Public Class avwHydroSummaryGetIDUserControl
     End Sub
 
     Private Sub avwHydroSummaryGetIDUserControl_Load(ByVal sender As Object, ByVal e As System.EventArgs)
-        ' In Select mode a double-click on the grid picks the current row; otherwise the row
+        ' In Select mode a double-click on a row picks the current row; otherwise the row
         ' double-click handler does nothing.
         If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            AddHandler Me.userControlDataGridavwHydroSummaryGetID.DataGrid.DoubleClick, AddressOf Me.Select_Click
+            AddHandler Me.userControlDataGridavwHydroSummaryGetID.DataGrid.DoubleClickRow, AddressOf Me.Select_Click
         Else
             AddHandler Me.userControlDataGridavwHydroSummaryGetID.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
         End If

@@ -117,7 +117,7 @@ Namespace SmartParts
             ' The double-click handler is chosen once, at load, so WorkWithMode must be set before
             ' the control loads. Changing it later does not rewire the grid.
             If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-                AddHandler userControlDataGridavwHydroSummary.DataGrid.DoubleClick, AddressOf Select_Click
+                AddHandler userControlDataGridavwHydroSummary.DataGrid.DoubleClickRow, AddressOf Select_Click
             Else
                 AddHandler userControlDataGridavwHydroSummary.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
             End If

@@ -164,10 +164,10 @@ Namespace SmartParts
         ''' </summary>
         Private Sub avwInventoryUserControl_Load(ByVal sender As Object, ByVal e As EventArgs)
 
-            ' In Select mode a double-click anywhere on the grid selects the current row and
+            ' In Select mode a double-click on a row selects the current row and
             ' closes the parent form.
             If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-                AddHandler userControlDataGridavwInventory.DataGrid.DoubleClick, AddressOf Select_Click
+                AddHandler userControlDataGridavwInventory.DataGrid.DoubleClickRow, AddressOf Select_Click
             Else
                 AddHandler userControlDataGridavwInventory.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
             End If

@@ -134,7 +134,7 @@ Partial Public Class avwJobDetailsUserControl
         ' The double-click handler is chosen once, at Load, so WorkWithMode must be set before the
         ' control loads. Changing the mode later does not rewire the grid.
         If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            AddHandler Me.userControlDataGridavwJobDetails.DataGrid.DoubleClick, AddressOf Me.Select_Click
+            AddHandler Me.userControlDataGridavwJobDetails.DataGrid.DoubleClickRow, AddressOf Me.Select_Click
         Else
             AddHandler Me.userControlDataGridavwJobDetails.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow
         End If

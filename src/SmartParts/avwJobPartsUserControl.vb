@@ -179,10 +179,10 @@ Partial Public Class avwJobPartsUserControl
 
         'Agrega un manejador de doble click en caso de que esten en seleccion
         If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            ' DoubleClick fires anywhere on the grid, not only on a row. SelectHandler then takes
-            ' whichever row is current. WorkWithMode must be set before Load, or the browse
+            ' DoubleClickRow fires only on a row. SelectHandler then takes
+            ' that row, now current. WorkWithMode must be set before Load, or the browse
             ' handler is attached instead.
-            AddHandler userControlDataGridavwJobParts.DataGrid.DoubleClick, AddressOf Select_Click
+            AddHandler userControlDataGridavwJobParts.DataGrid.DoubleClickRow, AddressOf Select_Click
         Else
             AddHandler userControlDataGridavwJobParts.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
         End If

@@ -122,9 +122,9 @@ Namespace SmartParts
 
             'Configure Control according to work with mode
             If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-                ' In Select mode, a double-click anywhere on the grid goes through SelectHandler
+                ' In Select mode, a double-click on a row goes through SelectHandler
                 ' and its Active-status check.
-                AddHandler userControlDataGridavwJobSections.DataGrid.DoubleClick, AddressOf Select_Click
+                AddHandler userControlDataGridavwJobSections.DataGrid.DoubleClickRow, AddressOf Select_Click
             Else
                 AddHandler userControlDataGridavwJobSections.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
             End If

@@ -110,7 +110,7 @@ Partial Public Class avwJobTestsUserControl
         ' In Select mode a double-click picks the current row. The handler is attached once, when
         ' the control loads, so WorkWithMode must be set before Load.
         If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            AddHandler userControlDataGridavwJobTests.DataGrid.DoubleClick, AddressOf Select_Click
+            AddHandler userControlDataGridavwJobTests.DataGrid.DoubleClickRow, AddressOf Select_Click
         End If
 
         userControlDataGridavwJobTests.DataGrid.DisplayLayout.Override.AllowDelete = Infragistics.Win.DefaultableBoolean.False

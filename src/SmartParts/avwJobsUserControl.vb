@@ -122,7 +122,7 @@ Namespace SmartParts
             ' The double-click handler is chosen once, at Load. WorkWithMode must be set before
             ' the control loads, and later changes do not rewire it.
             If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-                AddHandler userControlDataGridavwJobs.DataGrid.DoubleClick, AddressOf Me.Select_Click
+                AddHandler userControlDataGridavwJobs.DataGrid.DoubleClickRow, AddressOf Me.Select_Click
             Else
                 AddHandler userControlDataGridavwJobs.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow
             End If

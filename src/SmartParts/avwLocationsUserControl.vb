@@ -116,10 +116,9 @@ Namespace SmartParts
         End Sub
 
 		Private Sub avwLocationsUserControl_Load(ByVal sender As Object, ByVal e As EventArgs)
-			' In Select mode a double-click anywhere on the grid selects the current row, not only
-			' a double-click on a row.
+			' In Select mode a double-click on a row selects the current row.
 			If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-                AddHandler userControlDataGridavwLocations.DataGrid.DoubleClick, New EventHandler(AddressOf Me.Select_Click)
+                AddHandler userControlDataGridavwLocations.DataGrid.DoubleClickRow, AddressOf Me.Select_Click
 			Else
                 AddHandler userControlDataGridavwLocations.DataGrid.DoubleClickRow, New DoubleClickRowEventHandler(AddressOf Me.DataGrid_DoubleClickRow)
 			End If

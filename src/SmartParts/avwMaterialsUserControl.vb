@@ -152,9 +152,9 @@ Partial Public Class avwMaterialsUserControl
         ' set before the control loads, and changing it later does not swap them.
         If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
 
-            'Add Handler for Double Click Event
+            'Add Handler for Double Click on Row Event
 
-            AddHandler userControlDataGridavwMaterials.DataGrid.DoubleClick, AddressOf Select_Click
+            AddHandler userControlDataGridavwMaterials.DataGrid.DoubleClickRow, AddressOf Select_Click
         Else
             'Add Handler for Double Click on Row Event
             AddHandler userControlDataGridavwMaterials.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow

@@ -118,7 +118,7 @@ Public Class avwMeasureUnitsUserControl
         ' Double-click handlers are chosen once, at Load. WorkWithMode must be set before the
         ' control loads, because changing it later does not swap the handler.
         If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            AddHandler Me.userControlDataGridavwMeasureUnits.DataGrid.DoubleClick, AddressOf Me.Select_Click
+            AddHandler Me.userControlDataGridavwMeasureUnits.DataGrid.DoubleClickRow, AddressOf Me.Select_Click
         Else
             AddHandler userControlDataGridavwMeasureUnits.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
         End If

@@ -147,10 +147,10 @@ Namespace SmartParts
         End Sub
 
         Private Sub avwNDTRequestUserControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
-            ' In Select mode a double-click anywhere on the grid selects the current row and
+            ' In Select mode a double-click on a row selects the current row and
             ' closes the dialog.
             If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-                AddHandler userControlDataGridavwNDTRequest.DataGrid.DoubleClick, AddressOf Select_Click
+                AddHandler userControlDataGridavwNDTRequest.DataGrid.DoubleClickRow, AddressOf Select_Click
             Else
                 AddHandler userControlDataGridavwNDTRequest.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
             End If

@@ -105,9 +105,9 @@ Public Class avwOrderJobsUserControl
     Private Sub avwOrderJobsUserControl_Load(ByVal sender As Object, ByVal e As System.EventArgs)
 
         ' WorkWithMode must be set before Load, because these handlers are wired only once, here.
-        ' In Select mode a double-click anywhere on the grid picks the current row.
+        ' In Select mode a double-click on a row picks the current row.
         If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            AddHandler userControlDataGridavwOrderJobs.DataGrid.DoubleClick, AddressOf Me.Select_Click
+            AddHandler userControlDataGridavwOrderJobs.DataGrid.DoubleClickRow, AddressOf Me.Select_Click
         Else
             AddHandler userControlDataGridavwOrderJobs.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
         End If

@@ -180,9 +180,8 @@ Namespace SmartParts
 			' The double-click handler is wired once, at Load, so WorkWithMode must be set before
 			' the control loads. Changing it later does not swap the handler.
 			If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-				' In Select mode, a double-click anywhere on the grid selects the current row, not
-				' only a double-click on a row.
-				AddHandler Me.userControlDataGridavwOrderParts.DataGrid.DoubleClick, AddressOf Select_Click
+				' In Select mode, a double-click on a row selects the current row.
+				AddHandler Me.userControlDataGridavwOrderParts.DataGrid.DoubleClickRow, AddressOf Select_Click
 			Else
             AddHandler Me.userControlDataGridavwOrderParts.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
 			End If

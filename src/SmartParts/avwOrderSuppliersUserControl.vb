@@ -149,9 +149,9 @@ Public Class avwOrderSuppliersUserControl
         ' The double-click handlers are attached once, at Load. WorkWithMode must be set before
         ' the control loads, and a later change does not swap them.
         If (m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select) Then
-            ' In Selection mode a double-click anywhere on the grid selects the current row and
+            ' In Selection mode a double-click on a row selects the current row and
             ' closes the dialog.
-            AddHandler userControlDataGridavwOrderSuppliers.DataGrid.DoubleClick, AddressOf Select_Click
+            AddHandler userControlDataGridavwOrderSuppliers.DataGrid.DoubleClickRow, AddressOf Select_Click
         Else
             AddHandler userControlDataGridavwOrderSuppliers.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
         End If

@@ -157,9 +157,9 @@ Namespace SmartParts
     Private Sub avwOrdersBySupplierUserControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            ' In Select mode a double-click anywhere on the grid selects the current row. In other
+            ' In Select mode a double-click on a row selects the current row. In other
             ' modes DoubleClickRow is wired to a handler that does nothing.
-            AddHandler userControlDataGridavwOrdersBySupplier.DataGrid.DoubleClick, AddressOf Select_Click
+            AddHandler userControlDataGridavwOrdersBySupplier.DataGrid.DoubleClickRow, AddressOf Select_Click
         Else
             AddHandler userControlDataGridavwOrdersBySupplier.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
         End If

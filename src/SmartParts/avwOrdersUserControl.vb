@@ -150,10 +150,10 @@ Partial Public Class avwOrdersUserControl
 
 
   Private Sub avwOrdersUserControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
-    ' In Selection mode, a double-click anywhere on the grid selects the current row and closes
+    ' In Selection mode, a double-click on a row selects the current row and closes
     ' the parent form. Otherwise the row double-click handler does nothing.
     If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-      AddHandler userControlDataGridavwOrders.DataGrid.DoubleClick, AddressOf Select_Click
+      AddHandler userControlDataGridavwOrders.DataGrid.DoubleClickRow, AddressOf Select_Click
     Else
       AddHandler userControlDataGridavwOrders.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
     End If

@@ -122,9 +122,9 @@ Public Class avwPartCategoriesUserControl
 #Region "Form Events"
 
     Private Sub avwPartCategoriesUserControl_Load(ByVal sender As Object, ByVal e As System.EventArgs)
-        ' In Select mode, a double-click on the grid picks the current row and closes the dialog.
+        ' In Select mode, a double-click on a row picks the current row and closes the dialog.
         If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            AddHandler userControlDataGridavwPartCategories.DataGrid.DoubleClick, AddressOf Me.Select_Click
+            AddHandler userControlDataGridavwPartCategories.DataGrid.DoubleClickRow, AddressOf Me.Select_Click
         Else
             AddHandler userControlDataGridavwPartCategories.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow
         End If

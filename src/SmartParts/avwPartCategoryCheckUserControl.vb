@@ -120,10 +120,10 @@ Namespace SmartParts
             smartPartInfo1.Description = smartPartInfo1.Title
         End Sub
         Private Sub avwPartCategoryCheckUserControl_Load(ByVal sender As Object, ByVal e As System.EventArgs)
-            ' In Select mode, a double-click anywhere on the grid selects the current row and
+            ' In Select mode, a double-click on a row selects the current row and
             ' closes the dialog.
             If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-                AddHandler userControlDataGridavwPartCategoryCheck.DataGrid.DoubleClick, AddressOf Select_Click
+                AddHandler userControlDataGridavwPartCategoryCheck.DataGrid.DoubleClickRow, AddressOf Select_Click
             Else
                 AddHandler userControlDataGridavwPartCategoryCheck.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
             End If

@@ -126,7 +126,7 @@ Partial Public Class avwPartCheckNumberUserControl
         ' In Select mode a double click picks the current row. In work-with mode the row
         ' double-click handler does nothing.
         If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            AddHandler userControlDataGridavwPartCheckNumber.DataGrid.DoubleClick, AddressOf Select_Click
+            AddHandler userControlDataGridavwPartCheckNumber.DataGrid.DoubleClickRow, AddressOf Select_Click
         Else
             AddHandler userControlDataGridavwPartCheckNumber.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
         End If

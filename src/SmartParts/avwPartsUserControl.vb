@@ -106,10 +106,10 @@ Namespace SmartParts
 #Region "Form event Handlers"
         Private Sub avwPartsUserControl_Load(ByVal sender As Object, ByVal e As System.EventArgs)
             ' These handlers are attached once, on Load, so WorkWithMode must be set before the
-            ' control loads. In select mode, a double-click anywhere on the grid picks the current
+            ' control loads. In select mode, a double-click on a row picks the current
             ' row.
             If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-                AddHandler Me.userControlDataGridavwParts.DataGrid.DoubleClick, AddressOf Me.Select_Click
+                AddHandler Me.userControlDataGridavwParts.DataGrid.DoubleClickRow, AddressOf Me.Select_Click
             Else
                 AddHandler Me.userControlDataGridavwParts.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow
             End If

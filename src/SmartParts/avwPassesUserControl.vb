@@ -141,10 +141,10 @@ Public Class avwPassesUserControl
     ''' </remarks>
     Private Sub avwPassesUserControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' The handlers are chosen once, at Load, so WorkWithMode must be set before the control
-        ' loads. In Select mode a double click anywhere on the grid control selects the current
+        ' loads. In Select mode a double click on a row selects the current
         ' row.
         If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            AddHandler DirectCast(Me.userControlDataGridavwPasses.DataGrid, Control).DoubleClick, AddressOf Select_Click
+            AddHandler Me.userControlDataGridavwPasses.DataGrid.DoubleClickRow, AddressOf Select_Click
         Else
             AddHandler Me.userControlDataGridavwPasses.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
         End If

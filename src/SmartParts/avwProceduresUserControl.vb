@@ -116,7 +116,7 @@ Partial Public Class avwProceduresUserControl
         ' The double-click handler is chosen once, at Load time. WorkWithMode must therefore be
         ' set before the control loads, since changing it later does not rewire the grid.
         If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            AddHandler CType(Me.userControlDataGridavwProcedures.DataGrid, Control).DoubleClick, AddressOf Select_Click
+            AddHandler Me.userControlDataGridavwProcedures.DataGrid.DoubleClickRow, AddressOf Select_Click
         Else
             AddHandler Me.userControlDataGridavwProcedures.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
         End If

@@ -133,11 +133,11 @@ Public Class avwProcessesUserControl
         smartPartInfo1.Description = smartPartInfo1.Title
     End Sub
     Private Sub avwProcessesUserControl_Load(ByVal sender As Object, ByVal e As System.EventArgs)
-        ' In Select mode, a double-click anywhere on the grid selects the current row. Other modes
+        ' In Select mode, a double-click on a row selects the current row. Other modes
         ' hook DoubleClickRow instead.
         If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             'Evento agregado a la Grilla
-            AddHandler userControlDataGridavwProcesses.DataGrid.DoubleClick, AddressOf Me.Select_Click
+            AddHandler userControlDataGridavwProcesses.DataGrid.DoubleClickRow, AddressOf Me.Select_Click
         Else
             AddHandler userControlDataGridavwProcesses.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow
         End If

@@ -59,11 +59,11 @@ Namespace SmartParts
         Private m_RowSelected As DataRow
         Private Sub avwQuoteCategoriesUserControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
             ' WorkWithMode must be set before Load runs, since it is read only here. In selector
-            ' mode a double click anywhere on the grid selects the current row. Other modes use
+            ' mode a double click on a row selects the current row. Other modes use
             ' the row double click handler.
             Select Case m_WorkWithMode
                 Case Deklarit.Practices.CompositeUI.WorkWithMode.Select
-                    AddHandler userControlDataGridavwQuoteCategories.DataGrid.DoubleClick, AddressOf Select_Click
+                    AddHandler userControlDataGridavwQuoteCategories.DataGrid.DoubleClickRow, AddressOf Select_Click
                 Case Else
                     AddHandler userControlDataGridavwQuoteCategories.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow
             End Select

@@ -143,7 +143,7 @@ Partial Public Class avwQuoteCheckUserControl
         ' here only once. In Select mode a double-click picks the current row and closes the
         ' dialog.
         If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            AddHandler Me.userControlDataGridavwQuoteCheck.DataGrid.DoubleClick, AddressOf Me.Select_Click
+            AddHandler Me.userControlDataGridavwQuoteCheck.DataGrid.DoubleClickRow, AddressOf Me.Select_Click
         Else
             AddHandler Me.userControlDataGridavwQuoteCheck.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow
         End If

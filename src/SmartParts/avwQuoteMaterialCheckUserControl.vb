@@ -129,7 +129,7 @@ Partial Public Class avwQuoteMaterialCheckUserControl
     Private Sub avwQuoteMaterialCheckUserControl_Load(ByVal sender As Object, ByVal e As System.EventArgs)
 
         If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            AddHandler userControlDataGridavwQuoteMaterialCheck.DataGrid.DoubleClick, AddressOf Me.Select_Click
+            AddHandler userControlDataGridavwQuoteMaterialCheck.DataGrid.DoubleClickRow, AddressOf Me.Select_Click
         Else
 
             AddHandler userControlDataGridavwQuoteMaterialCheck.DataGrid.DoubleClickRow, _

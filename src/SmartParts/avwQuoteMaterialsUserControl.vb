@@ -109,9 +109,9 @@ Public Class avwQuoteMaterialsUserControl
 
     Private Sub avwQuoteMaterialsUserControl_Load(ByVal sender As Object, ByVal e As System.EventArgs)
         ' WorkWithMode is read only here, so it must be assigned before the control loads. In
-        ' Selection mode a double-click anywhere on the grid selects the current row.
+        ' Selection mode a double-click on a row selects the current row.
         If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            AddHandler CType(userControlDataGridavwQuoteMaterials.DataGrid, Infragistics.Win.UltraWinGrid.UltraGrid).DoubleClick, AddressOf Me.Select_Click
+            AddHandler CType(userControlDataGridavwQuoteMaterials.DataGrid, Infragistics.Win.UltraWinGrid.UltraGrid).DoubleClickRow, AddressOf Me.Select_Click
         Else
             AddHandler Me.userControlDataGridavwQuoteMaterials.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow
         End If

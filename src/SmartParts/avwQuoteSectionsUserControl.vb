@@ -134,10 +134,10 @@ Partial Public Class avwQuoteSectionsUserControl
     Private Sub avwQuoteSectionsUserControl_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' The double-click behaviour is attached once, on Load, so WorkWithMode must be set before
-        ' the control loads. In select mode a double-click anywhere on the grid selects the
+        ' the control loads. In select mode a double-click on a row selects the
         ' current row.
         If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            AddHandler userControlDataGridavwQuoteSections.DataGrid.DoubleClick, New System.EventHandler(AddressOf Select_Click)
+            AddHandler userControlDataGridavwQuoteSections.DataGrid.DoubleClickRow, AddressOf Select_Click
         Else
             AddHandler userControlDataGridavwQuoteSections.DataGrid.DoubleClickRow, New DoubleClickRowEventHandler(AddressOf Me.DataGrid_DoubleClickRow)
         End If

@@ -140,9 +140,9 @@ Partial Public Class avwQuoteSummaryUserControl
   Private Sub avwQuoteSummaryUserControl_Load(ByVal sender As Object, ByVal e As System.EventArgs)
 
     ' WorkWithMode must be set before Load, because the double-click wiring is chosen only here.
-    ' In Selection mode, a double-click anywhere on the grid selects the current row.
+    ' In Selection mode, a double-click on a row selects the current row.
     If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-      AddHandler Me.userControlDataGridavwQuoteSummary.DataGrid.DoubleClick, AddressOf Select_Click
+      AddHandler Me.userControlDataGridavwQuoteSummary.DataGrid.DoubleClickRow, AddressOf Select_Click
     Else
       AddHandler Me.userControlDataGridavwQuoteSummary.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
     End If

@@ -116,7 +116,7 @@ Partial Public Class avwSpoolTestsUserControl
         ' Handlers are attached at Load, so WorkWithMode must be set before the control loads. In
         ' Select mode a double-click selects the current row.
         If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            AddHandler userControlDataGridavwSpoolTests.DataGrid.DoubleClick, AddressOf Select_Click
+            AddHandler userControlDataGridavwSpoolTests.DataGrid.DoubleClickRow, AddressOf Select_Click
         Else
             AddHandler userControlDataGridavwSpoolTests.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
         End If

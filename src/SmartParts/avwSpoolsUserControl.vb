@@ -201,7 +201,7 @@ Namespace SmartParts
             ' ''  Add CommandHandlerMethod  while we are loading (Designer Mode Not Supported)
 
             If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-                AddHandler Me.userControlDataGridavwSpools.DataGrid.DoubleClick, AddressOf Select_Click
+                AddHandler Me.userControlDataGridavwSpools.DataGrid.DoubleClickRow, AddressOf Select_Click
             Else
                 AddHandler Me.userControlDataGridavwSpools.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow
             End If

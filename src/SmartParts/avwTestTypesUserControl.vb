@@ -113,9 +113,9 @@ Partial Public Class avwTestTypesUserControl
 
     Private Sub avwTestTypesUserControl_Load(ByVal sender As Object, ByVal e As System.EventArgs)
         ' Double-click is wired in Load because the mode is set after construction. In
-        ' SelectFromList a double-click anywhere on the grid selects the current row.
+        ' SelectFromList a double-click on a row selects the current row.
         If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            AddHandler Me.userControlDataGridavwTestTypes.DataGrid.DoubleClick, AddressOf Select_Click
+            AddHandler Me.userControlDataGridavwTestTypes.DataGrid.DoubleClickRow, AddressOf Select_Click
         Else
             AddHandler Me.userControlDataGridavwTestTypes.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
         End If

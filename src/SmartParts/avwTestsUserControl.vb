@@ -122,7 +122,7 @@ Public Class avwTestsUserControl
         ' The mode must be set before Load runs. Select mode returns a row on double click, and
         ' the other modes attach the row double click handler instead.
         If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            AddHandler Me.userControlDataGridavwTests.DataGrid.DoubleClick, AddressOf Select_Click
+            AddHandler Me.userControlDataGridavwTests.DataGrid.DoubleClickRow, AddressOf Select_Click
         Else
             AddHandler Me.userControlDataGridavwTests.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
         End If

@@ -111,7 +111,7 @@ Public Class avwTraceabilityUserControl
         ' The mode must be set before Load. Only one double-click handler is attached, and
         ' changing WorkWithMode afterwards does not swap it.
         If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            AddHandler Me.userControlDataGridavwTraceability.DataGrid.DoubleClick, AddressOf Me.Select_Click
+            AddHandler Me.userControlDataGridavwTraceability.DataGrid.DoubleClickRow, AddressOf Me.Select_Click
         Else
             AddHandler Me.userControlDataGridavwTraceability.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow
         End If

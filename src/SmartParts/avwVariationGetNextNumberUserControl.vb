@@ -125,9 +125,9 @@ Namespace SmartParts
         ''' </summary>
         Private Sub avwVariationGetNextNumberUserControl_Load(ByVal sender As Object, ByVal e As EventArgs)
             If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-                ' In Select mode a double click anywhere on the grid selects the current row and
+                ' In Select mode a double click on a row selects the current row and
                 ' closes the dialog.
-                AddHandler Me.userControlDataGridavwVariationGetNextNumber.DataGrid.DoubleClick, AddressOf Select_Click
+                AddHandler Me.userControlDataGridavwVariationGetNextNumber.DataGrid.DoubleClickRow, AddressOf Select_Click
             Else
                 AddHandler Me.userControlDataGridavwVariationGetNextNumber.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
             End If

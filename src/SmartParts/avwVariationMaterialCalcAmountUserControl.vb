@@ -123,9 +123,9 @@ Namespace SmartParts
   Private Sub avwVariationMaterialCalcAmountUserControl_Load(ByVal sender As Object, ByVal e As System.EventArgs)
     'If in Select or read only do not allow adds , updates , deletes
     If m_WorkWithMode = DeKlarit.Practices.CompositeUI.WorkWithMode.Select Then
-      ' In Select mode a double-click anywhere on the grid selects the current row. Other modes
+      ' In Select mode a double-click on a row selects the current row. Other modes
       ' hook the row double-click instead.
-      AddHandler userControlDataGridavwVariationMaterialCalcAmount.DataGrid.DoubleClick, AddressOf Me.Select_Click
+      AddHandler userControlDataGridavwVariationMaterialCalcAmount.DataGrid.DoubleClickRow, AddressOf Me.Select_Click
     Else
       AddHandler userControlDataGridavwVariationMaterialCalcAmount.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow
     End If

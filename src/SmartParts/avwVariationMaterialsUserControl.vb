@@ -134,10 +134,10 @@ Namespace SmartParts
         Private Sub avwVariationMaterialsUserControl_Load(ByVal sender As Object, ByVal e As System.EventArgs)
 
             ' The double-click handlers are chosen when the control loads, so WorkWithMode must be
-            ' set before Load. In Selection mode a double-click anywhere on the grid selects the
+            ' set before Load. In Selection mode a double-click on a row selects the
             ' current row.
             If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-                AddHandler userControlDataGridavwVariationMaterials.DataGrid.DoubleClick, AddressOf Select_Click
+                AddHandler userControlDataGridavwVariationMaterials.DataGrid.DoubleClickRow, AddressOf Select_Click
             Else
                 AddHandler userControlDataGridavwVariationMaterials.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
             End If

@@ -198,9 +198,9 @@ Public Partial Class avwVariationSummaryDGUserControl
 
 
         ' Double-click handlers are attached once, at Load, so WorkWithMode must be set before the
-        ' control loads. In Select mode any double-click on the grid selects the current row.
+        ' control loads. In Select mode a double-click on a row selects the current row.
         If (m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select) Then
-            AddHandler userControlDataGridavwVariationSummaryDG.DataGrid.DoubleClick, AddressOf Select_Click
+            AddHandler userControlDataGridavwVariationSummaryDG.DataGrid.DoubleClickRow, AddressOf Select_Click
         Else
             AddHandler userControlDataGridavwVariationSummaryDG.DataGrid.DoubleClickRow, New Infragistics.Win.UltraWinGrid.DoubleClickRowEventHandler(AddressOf DataGrid_DoubleClickRow)
         End If

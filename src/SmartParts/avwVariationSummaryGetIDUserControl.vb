@@ -135,9 +135,9 @@ Public Partial Class avwVariationSummaryGetIDUserControl
   Private Sub avwVariationSummaryGetIDUserControl_Load(ByVal sender As Object, ByVal e As System.EventArgs)
 
     ' The double-click handler is chosen once, at Load, so WorkWithMode must be set before the
-    ' control loads. In Select mode a double-click anywhere on the grid selects the current row.
+    ' control loads. In Select mode a double-click on a row selects the current row.
     If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-      AddHandler Me.userControlDataGridavwVariationSummaryGetID.DataGrid.DoubleClick, AddressOf Select_Click
+      AddHandler Me.userControlDataGridavwVariationSummaryGetID.DataGrid.DoubleClickRow, AddressOf Select_Click
     Else
       AddHandler Me.userControlDataGridavwVariationSummaryGetID.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
     End If

@@ -134,7 +134,7 @@ Namespace SmartParts
             'WorkWith
             '
             If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-                AddHandler Me.userControlDataGridavwVariationSummary.DataGrid.DoubleClick, AddressOf Select_Click
+                AddHandler Me.userControlDataGridavwVariationSummary.DataGrid.DoubleClickRow, AddressOf Select_Click
             Else
                 AddHandler Me.userControlDataGridavwVariationSummary.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
             End If

@@ -115,11 +115,11 @@ Public Class avwVariationUserControl
 
     Private Sub avwVariationUserControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim condition As Boolean
-        ' In select mode a double-click anywhere on the grid selects the current row. Other modes
+        ' In select mode a double-click on a row selects the current row. Other modes
         ' get the row handler instead.
         condition = m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select
         If condition Then
-            AddHandler userControlDataGridavwVariation.DataGrid.DoubleClick, AddressOf Select_Click
+            AddHandler userControlDataGridavwVariation.DataGrid.DoubleClickRow, AddressOf Select_Click
         Else
             AddHandler userControlDataGridavwVariation.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
         End If

@@ -136,10 +136,9 @@ Public Class avwWeldEmployeeLinkUserControl
     Private Sub avwWeldEmployeeLinkUserControl_Load(ByVal sender As Object, ByVal e As System.EventArgs)
 
         ' The double-click handler is picked once, at Load, so WorkWithMode must be set before the
-        ' control loads. In Select mode any double-click on the grid selects, not only a
-        ' double-click on a row.
+        ' control loads. In Select mode only a double-click on a row selects.
         If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            AddHandler userControlDataGridavwWeldEmployeeLink.DataGrid.DoubleClick, AddressOf Select_Click
+            AddHandler userControlDataGridavwWeldEmployeeLink.DataGrid.DoubleClickRow, AddressOf Select_Click
         Else
             AddHandler userControlDataGridavwWeldEmployeeLink.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow
         End If

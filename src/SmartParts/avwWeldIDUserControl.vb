@@ -207,10 +207,10 @@ Namespace SmartParts
         Private Sub avwWeldIDUserControl_Load(ByVal sender As Object, _
             ByVal e As EventArgs)
 
-            ' In selection mode a double-click anywhere on the grid selects the current row and
+            ' In selection mode a double-click on a row selects the current row and
             ' closes the parent dialog with OK.
             If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-                AddHandler userControlDataGridavwWeldID.DataGrid.DoubleClick, _
+                AddHandler userControlDataGridavwWeldID.DataGrid.DoubleClickRow, _
                                     AddressOf Select_Click
             Else
 

@@ -153,11 +153,11 @@ Partial Public Class avwWeldNumberUserControl
     Private Sub avwWeldNumberUserControl_Load(ByVal sender As Object, ByVal e As EventArgs)
 
 
-        ' Select mode turns a grid double click into a selection. Other modes use DoubleClickRow,
+        ' Select mode turns a row double click into a selection. Other modes use DoubleClickRow,
         ' whose handler does nothing.
         If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             ' Gestione dell'evento Double click su riga della griglia
-            AddHandler userControlDataGridavwWeldNumber.DataGrid.DoubleClick, AddressOf Select_Click
+            AddHandler userControlDataGridavwWeldNumber.DataGrid.DoubleClickRow, AddressOf Select_Click
         Else
             AddHandler userControlDataGridavwWeldNumber.DataGrid.DoubleClickRow, _
                                                    AddressOf DataGrid_DoubleClickRow

@@ -137,9 +137,9 @@ Partial Public Class avwWeldOrderUserControl
     Private Sub avwWeldOrderUserControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         ' The mode must be set before Load, because the double-click wiring is chosen here once.
-        ' In Select mode a double-click anywhere on the grid selects the current row.
+        ' In Select mode a double-click on a row selects the current row.
         If (Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select) Then
-            AddHandler Me.userControlDataGridavwWeldOrder.DataGrid.DoubleClick, AddressOf Select_Click
+            AddHandler Me.userControlDataGridavwWeldOrder.DataGrid.DoubleClickRow, AddressOf Select_Click
         Else
             AddHandler Me.userControlDataGridavwWeldOrder.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
         End If

@@ -142,7 +142,7 @@ Partial Public Class avwWeldTestsUserControl
     Private Sub avwWeldTestsUserControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
         'gestione delle proprietà della griglia
         If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            AddHandler Me.userControlDataGridavwWeldTests.DataGrid.DoubleClick, AddressOf Select_Click
+            AddHandler Me.userControlDataGridavwWeldTests.DataGrid.DoubleClickRow, AddressOf Select_Click
         Else
             AddHandler Me.userControlDataGridavwWeldTests.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
         End If

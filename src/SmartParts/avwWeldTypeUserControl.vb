@@ -134,10 +134,10 @@ Public Class avwWeldTypeUserControl
 
         Dim SelectionMode As Boolean = Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select
 
-        ' In Select mode a double click anywhere on the grid selects the current row. Other modes
+        ' In Select mode a double click on a row selects the current row. Other modes
         ' attach the row double click handler.
         If SelectionMode Then
-            AddHandler Me.userControlDataGridavwWeldType.DataGrid.DoubleClick, AddressOf Select_Click
+            AddHandler Me.userControlDataGridavwWeldType.DataGrid.DoubleClickRow, AddressOf Select_Click
 
         Else
             AddHandler Me.userControlDataGridavwWeldType.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow

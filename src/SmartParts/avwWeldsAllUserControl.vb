@@ -143,10 +143,10 @@ Namespace SmartParts
     End Sub
 
     Private Sub avwWeldsAllUserControl_Load(ByVal sender As Object, ByVal e As System.EventArgs)
-        ' In Select mode a double click anywhere on the grid selects the current row and closes
+        ' In Select mode a double click on a row selects the current row and closes
         ' the dialog.
         If (m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select) Then
-            AddHandler CType(userControlDataGridavwWeldsAll.DataGrid, System.Windows.Forms.Control).DoubleClick, AddressOf Select_Click
+            AddHandler userControlDataGridavwWeldsAll.DataGrid.DoubleClickRow, AddressOf Select_Click
         Else
             AddHandler userControlDataGridavwWeldsAll.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
         End If

@@ -125,10 +125,10 @@ Public Property Controller() As Controllers.aWeldsController
 #Region " Control events "
 
     Private Sub avwWeldsUserControl_Load(ByVal sender As Object, ByVal e As System.EventArgs)
-        ' In SelectForOpen mode a double click anywhere on the grid selects the current row.
+        ' In SelectForOpen mode a double click on a row selects the current row.
         ' Otherwise only DoubleClickRow is handled.
         If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            AddHandler Me.userControlDataGridavwWelds.DataGrid.DoubleClick, AddressOf Me.Select_Click
+            AddHandler Me.userControlDataGridavwWelds.DataGrid.DoubleClickRow, AddressOf Me.Select_Click
         Else
             AddHandler Me.userControlDataGridavwWelds.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
         End If

@@ -112,7 +112,7 @@ Partial Public Class avwWorkHoursUserControl
         ' The double-click handler is chosen once, at Load. WorkWithMode must be set before the
         ' control loads, and changing it later does not swap handlers.
         If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            AddHandler Me.userControlDataGridavwWorkHours.DataGrid.DoubleClick, AddressOf Select_Click
+            AddHandler Me.userControlDataGridavwWorkHours.DataGrid.DoubleClickRow, AddressOf Select_Click
         Else
             AddHandler Me.userControlDataGridavwWorkHours.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
         End If

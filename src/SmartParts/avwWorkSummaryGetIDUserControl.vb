@@ -114,7 +114,7 @@ Public Sub AddSelectedRowProviderService()
     Private Sub avwWorkSummaryGetIDUserControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
       If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
         ' In Select mode a double-click selects the current row and closes the form.
-        AddHandler userControlDataGridavwWorkSummaryGetID.DataGrid.DoubleClick, AddressOf Me.Select_Click
+        AddHandler userControlDataGridavwWorkSummaryGetID.DataGrid.DoubleClickRow, AddressOf Me.Select_Click
       Else
         ' Double Click Row Handler
         AddHandler userControlDataGridavwWorkSummaryGetID.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow

@@ -160,9 +160,9 @@ Namespace SmartParts
         ''' </summary>
         Private Sub avwWorkSummaryUserControl_Load(ByVal sender As Object, ByVal e As System.EventArgs)
             If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-                ' In selection-list mode, a double-click anywhere on the grid selects the current
+                ' In selection-list mode, a double-click on a row selects the current
                 ' row and closes the dialog.
-                AddHandler Me.userControlDataGridavwWorkSummary.DataGrid.DoubleClick, AddressOf Me.Select_Click
+                AddHandler Me.userControlDataGridavwWorkSummary.DataGrid.DoubleClickRow, AddressOf Me.Select_Click
             Else
                 AddHandler Me.userControlDataGridavwWorkSummary.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow
             End If

@@ -125,10 +125,9 @@ Namespace SmartParts
             Dim selectionMode As Boolean = (m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select)
 
             If (selectionMode) Then
-                ' Selection mode hooks DoubleClick on the whole grid rather than DoubleClickRow,
-                ' so a double-click anywhere selects whatever row is current, which can be
-                ' Nothing.
-                AddHandler userControlDataGridavwc1EmployeeProcedures.DataGrid.DoubleClick, AddressOf Select_Click
+                ' Selection mode hooks DoubleClickRow, so only a double-click on a row selects
+                ' that row.
+                AddHandler userControlDataGridavwc1EmployeeProcedures.DataGrid.DoubleClickRow, AddressOf Select_Click
             Else
                 AddHandler userControlDataGridavwc1EmployeeProcedures.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
             End If

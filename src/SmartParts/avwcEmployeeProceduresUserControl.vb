@@ -130,7 +130,7 @@ Public Class avwcEmployeeProceduresUserControl
 		' and not rewired.
 		If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
 
-			AddHandler userControlDataGridavwcEmployeeProcedures.DataGrid.DoubleClick, AddressOf Select_Click
+			AddHandler userControlDataGridavwcEmployeeProcedures.DataGrid.DoubleClickRow, AddressOf Select_Click
 		Else
 			AddHandler userControlDataGridavwcEmployeeProcedures.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
 		End If

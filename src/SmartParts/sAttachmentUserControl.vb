@@ -92,7 +92,7 @@ Namespace SmartParts
             ' WorkWithMode must be set before Load, because the double-click handler is picked
             ' here once and never swapped.
             If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-                AddHandler userControlDataGridsAttachment.DataGrid.DoubleClick, AddressOf Select_Click
+                AddHandler userControlDataGridsAttachment.DataGrid.DoubleClickRow, AddressOf Select_Click
             Else
                 AddHandler userControlDataGridsAttachment.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
             End If

@@ -147,7 +147,7 @@ Public Property Controller() As Controllers.xCompaniesController
     ''' </summary>
     Private Sub sCompaniesUserControl_Load(ByVal sender As Object, ByVal e As System.EventArgs)
         If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            AddHandler userControlDataGridsCompanies.DataGrid.DoubleClick, AddressOf Select_Click
+            AddHandler userControlDataGridsCompanies.DataGrid.DoubleClickRow, AddressOf Select_Click
         Else
             AddHandler userControlDataGridsCompanies.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
         End If

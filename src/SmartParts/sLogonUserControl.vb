@@ -117,7 +117,7 @@ Namespace SmartParts
             ' In selection mode a double-click selects the row and closes the dialog. Otherwise
             ' the DoubleClickRow handler does nothing.
             If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-                AddHandler userControlDataGridsLogon.DataGrid.DoubleClick, AddressOf Select_Click
+                AddHandler userControlDataGridsLogon.DataGrid.DoubleClickRow, AddressOf Select_Click
             Else
                 AddHandler userControlDataGridsLogon.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
             End If

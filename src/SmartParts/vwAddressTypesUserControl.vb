@@ -142,10 +142,10 @@ Public Class vwAddressTypesUserControl
     Private Sub vwAddressTypesUserControl_Load(ByVal sender As Object, ByVal e As System.EventArgs)
 
         ' Handlers are attached at Load, so WorkWithMode must be set before the control loads. In
-        ' select mode a double-click on the grid selects the current row.
+        ' select mode a double-click on a row selects the current row.
         Dim TheModeIsSelect As Boolean = m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select
         If TheModeIsSelect Then
-            AddHandler userControlDataGridvwAddressTypes.DataGrid.DoubleClick, AddressOf Select_Click
+            AddHandler userControlDataGridvwAddressTypes.DataGrid.DoubleClickRow, AddressOf Select_Click
 
         Else
             AddHandler userControlDataGridvwAddressTypes.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow

@@ -120,12 +120,12 @@ Namespace SmartParts
         ''' <summary>
         ''' Which double-click event gets wired is decided once, here, from m_WorkWithMode.
         ''' WorkWithMode must therefore be set before the control loads. In select mode a
-        ''' double-click anywhere on the grid selects the current row.
+        ''' double-click on a row selects the current row.
         ''' </summary>
         Private Sub vwAddressUserControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
             'Register Events
             If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-                AddHandler userControlDataGridvwAddress.DataGrid.DoubleClick, AddressOf Me.Select_Click
+                AddHandler userControlDataGridvwAddress.DataGrid.DoubleClickRow, AddressOf Me.Select_Click
             Else
                 AddHandler userControlDataGridvwAddress.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow
             End If

@@ -167,10 +167,10 @@ Partial Public Class vwAttachmentTypeUserControl
 
   Private Sub vwAttachmentTypeUserControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
     ' The double-click handler is chosen once, at Load, so WorkWithMode must be set before the
-    ' control loads. In Select mode, a double-click anywhere on the grid selects the current row
+    ' control loads. In Select mode, a double-click on a row selects the current row
     ' and closes the parent form.
     If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-      AddHandler Me.userControlDataGridvwAttachmentType.DataGrid.DoubleClick, AddressOf Select_Click
+      AddHandler Me.userControlDataGridvwAttachmentType.DataGrid.DoubleClickRow, AddressOf Select_Click
     Else
       AddHandler Me.userControlDataGridvwAttachmentType.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
     End If

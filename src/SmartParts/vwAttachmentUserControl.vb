@@ -107,9 +107,9 @@ Partial Public Class vwAttachmentUserControl
     End Sub
 
     Private Sub vwAttachmentUserControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        ' If Launch case is Select than Add DoubleClick Event in order to select current row
+        ' If Launch case is Select than Add DoubleClickRow Event in order to select current row
         If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            AddHandler userControlDataGridvwAttachment.DataGrid.DoubleClick, AddressOf Me.Select_Click
+            AddHandler userControlDataGridvwAttachment.DataGrid.DoubleClickRow, AddressOf Me.Select_Click
         Else
             AddHandler userControlDataGridvwAttachment.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow
         End If

@@ -169,9 +169,9 @@ Partial Public Class vwCompaniesUserControl
 
         'Add Handlers According with the WorkWithMode
         If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            ' In Select mode a double-click anywhere on the grid picks the current row and closes
+            ' In Select mode a double-click on a row picks the current row and closes
             ' the host dialog. Otherwise double-clicks go to DataGrid_DoubleClickRow.
-            AddHandler Me.userControlDataGridvwCompanies.DataGrid.DoubleClick, AddressOf Select_Click
+            AddHandler Me.userControlDataGridvwCompanies.DataGrid.DoubleClickRow, AddressOf Select_Click
         Else
             AddHandler userControlDataGridvwCompanies.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
         End If

@@ -120,10 +120,10 @@ Public Partial Class vwCompanyInfoContactsUserControl
     Private Sub vwCompanyInfoContactsUserControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         ' Handlers are attached at Load rather than in the constructor because WorkWithMode is
-        ' assigned after construction. In Select mode a double click anywhere on the grid selects
+        ' assigned after construction. In Select mode a double click on a row selects
         ' the current row.
         If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            AddHandler CType(Me.userControlDataGridvwCompanyInfoContacts.DataGrid, System.Windows.Forms.Control).DoubleClick, AddressOf Select_Click
+            AddHandler Me.userControlDataGridvwCompanyInfoContacts.DataGrid.DoubleClickRow, AddressOf Select_Click
         Else
             AddHandler userControlDataGridvwCompanyInfoContacts.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
         End If

@@ -136,13 +136,13 @@ Namespace SmartParts
 
         ''' <summary>
         ''' The double-click handler is picked once, from the mode at load time, so WorkWithMode
-        ''' must be set before the control loads. In Select mode a double-click anywhere on the grid
+        ''' must be set before the control loads. In Select mode a double-click on a row
         ''' selects and closes the dialog.
         ''' </summary>
         Private Sub vwCompanyTypesUserControl_Load(ByVal sender As Object, ByVal e As System.EventArgs)
 
             If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-                AddHandler userControlDataGridvwCompanyTypes.DataGrid.DoubleClick, AddressOf Select_Click
+                AddHandler userControlDataGridvwCompanyTypes.DataGrid.DoubleClickRow, AddressOf Select_Click
 
             Else
                 AddHandler userControlDataGridvwCompanyTypes.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow

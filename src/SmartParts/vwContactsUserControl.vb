@@ -206,7 +206,7 @@ Namespace SmartParts
             ' The double-click handler is chosen once, at Load. WorkWithMode must be set before
             ' the control loads, and changing it later does not rewire the grid.
             If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-                AddHandler userControlDataGridvwContacts.DataGrid.DoubleClick, AddressOf Select_Click
+                AddHandler userControlDataGridvwContacts.DataGrid.DoubleClickRow, AddressOf Select_Click
             Else
                 AddHandler userControlDataGridvwContacts.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
             End If

@@ -173,7 +173,7 @@ Public Class vwCountriesUserControl
         ' control is shown. Changing the mode later does not swap the handler.
         If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
             'Add Double Click handler for provide Select behavior
-            AddHandler Me.userControlDataGridvwCountries.DataGrid.DoubleClick, AddressOf Select_Click
+            AddHandler Me.userControlDataGridvwCountries.DataGrid.DoubleClickRow, AddressOf Select_Click
         Else
             'Add Double Click handler for provide Edit behavior
             AddHandler Me.userControlDataGridvwCountries.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
@@ -253,8 +253,8 @@ Public Class vwCountriesUserControl
     '           that the form was called in a select mode. 
     '*******************************************************************************
     Private Sub Select_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        ' Select mode hooks the grid's DoubleClick, which fires for a double-click anywhere on the
-        ' grid. The selected row is therefore whichever row is current.
+        ' Select mode hooks the grid's DoubleClickRow, which fires for a double-click on a row.
+        ' The selected row is therefore the row double-clicked.
         SelectHandler(sender, e)
     End Sub
 

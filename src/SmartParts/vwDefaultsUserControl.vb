@@ -153,7 +153,7 @@ Namespace SmartParts
     ''' </summary>
     Private Sub vwDefaultsUserControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            AddHandler Me.userControlDataGridvwDefaults.DataGrid.DoubleClick, AddressOf Select_Click
+            AddHandler Me.userControlDataGridvwDefaults.DataGrid.DoubleClickRow, AddressOf Select_Click
         Else
             AddHandler Me.userControlDataGridvwDefaults.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
         End If

@@ -148,7 +148,7 @@ Namespace SmartParts
         ''' </summary>
         Private Sub vwDepartmentUserControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
             If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-                AddHandler userControlDataGridvwDepartment.DataGrid.DoubleClick, AddressOf Select_Click
+                AddHandler userControlDataGridvwDepartment.DataGrid.DoubleClickRow, AddressOf Select_Click
             Else
                 AddHandler Me.userControlDataGridvwDepartment.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow
             End If

@@ -99,9 +99,9 @@ Namespace SmartParts
         Private Sub vwPostcodesUserControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
             ' Handlers are chosen once, at Load, so WorkWithMode must be set before the control
-            ' loads. In Select mode a double click anywhere on the grid picks the current row.
+            ' loads. In Select mode a double click on a row picks the current row.
             If (m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select) Then
-                AddHandler userControlDataGridvwPostcodes.DataGrid.DoubleClick, AddressOf Select_Click
+                AddHandler userControlDataGridvwPostcodes.DataGrid.DoubleClickRow, AddressOf Select_Click
             Else
                 AddHandler userControlDataGridvwPostcodes.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
             End If

@@ -141,10 +141,10 @@ Namespace SmartParts
         ''' Set properties and configuration of dataGrid. 
         ''' </summary>
         Private Sub vwPrivilegesUserControl_Load(ByVal sender As Object, ByVal e As EventArgs)
-            ' In Find mode any double click on the grid control, not just on a row, selects the
+            ' In Find mode only a double click on a row selects the
             ' current row and closes the dialog.
             If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-                AddHandler CType(userControlDataGridvwPrivileges.DataGrid, Control).DoubleClick, AddressOf Select_Click
+                AddHandler userControlDataGridvwPrivileges.DataGrid.DoubleClickRow, AddressOf Select_Click
             Else
                 AddHandler userControlDataGridvwPrivileges.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
             End If

@@ -110,10 +110,10 @@ Namespace SmartParts
         End Sub
 
         Private Sub vwSaluteUserControl_Load(ByVal sender As Object, ByVal e As System.EventArgs)
-            ' In Select mode a double-click anywhere on the grid selects the current row. The
+            ' In Select mode a double-click on a row selects the current row. The
             ' handler is chosen once, at load, from the mode set at that time.
             If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-                AddHandler Me.userControlDataGridvwSalute.DataGrid.DoubleClick, AddressOf Me.Select_Click
+                AddHandler Me.userControlDataGridvwSalute.DataGrid.DoubleClickRow, AddressOf Me.Select_Click
             Else
                 AddHandler Me.userControlDataGridvwSalute.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow
             End If

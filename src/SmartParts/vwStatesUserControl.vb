@@ -134,10 +134,10 @@ Public Class vwStatesUserControl
 
     Private Sub vwStatesUserControl_Load(ByVal sender As Object, ByVal e As System.EventArgs)
 
-        ' In Selection mode, any double-click on the grid selects the current row and closes the
+        ' In Selection mode, a double-click on a row selects the current row and closes the
         ' dialog.
         If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            AddHandler CType(userControlDataGridvwStates.DataGrid, Control).DoubleClick, AddressOf Me.Select_Click
+            AddHandler userControlDataGridvwStates.DataGrid.DoubleClickRow, AddressOf Me.Select_Click
         Else
             AddHandler userControlDataGridvwStates.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
         End If

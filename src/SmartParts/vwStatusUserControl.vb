@@ -133,9 +133,9 @@ Namespace SmartParts
         Private Sub vwStatusUserControl_Load(ByVal sender As Object, ByVal e As System.EventArgs)
 
             If (m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select) Then
-                ' This fires for any double-click on the grid, not only on a row, and selects the
+                ' This fires only for a double-click on a row, and selects the
                 ' current row.
-                AddHandler Me.userControlDataGridvwStatus.DataGrid.DoubleClick, AddressOf Select_Click
+                AddHandler Me.userControlDataGridvwStatus.DataGrid.DoubleClickRow, AddressOf Select_Click
             Else
                 AddHandler Me.userControlDataGridvwStatus.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
             End If

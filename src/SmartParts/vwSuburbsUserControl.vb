@@ -156,8 +156,8 @@ Namespace SmartParts
 
             'Attach default command
             If (m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select) Then
-                ' In select mode, double-clicking the grid returns whatever row is current.
-                AddHandler Me.userControlDataGridvwSuburbs.DataGrid.DoubleClick, AddressOf Select_Click
+                ' In select mode, double-clicking a row returns that row.
+                AddHandler Me.userControlDataGridvwSuburbs.DataGrid.DoubleClickRow, AddressOf Select_Click
             Else
                 AddHandler userControlDataGridvwSuburbs.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow
             End If

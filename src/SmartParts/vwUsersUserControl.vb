@@ -101,7 +101,7 @@ Partial Public Class vwUsersUserControl
         ' WorkWithMode must therefore be set before Load; changing it later does not rewire the
         ' grid.
         If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            AddHandler userControlDataGridvwUsers.DataGrid.DoubleClick, AddressOf Select_Click
+            AddHandler userControlDataGridvwUsers.DataGrid.DoubleClickRow, AddressOf Select_Click
         Else
             AddHandler userControlDataGridvwUsers.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
         End If

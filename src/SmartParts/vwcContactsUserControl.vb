@@ -135,7 +135,7 @@ Namespace SmartParts
     ''' </summary>
     Private Sub vwcContactsUserControl_Load(ByVal sender As Object, ByVal e As System.EventArgs)
         If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            AddHandler userControlDataGridvwcContacts.DataGrid.DoubleClick, AddressOf Select_Click
+            AddHandler userControlDataGridvwcContacts.DataGrid.DoubleClickRow, AddressOf Select_Click
         Else
             AddHandler userControlDataGridvwcContacts.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
         End If

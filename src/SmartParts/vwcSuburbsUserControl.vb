@@ -130,10 +130,10 @@ Namespace SmartParts
 
         Private Sub vwcSuburbsUserControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
             ' The handlers are attached here rather than in the constructor, so WorkWithMode must
-            ' be set before the control loads. Select mode selects on any double-click in the
-            ' grid; other modes use the row double-click handler.
+            ' be set before the control loads. Select mode selects on a double-click on a
+            ' row; other modes use the row double-click handler.
             If (m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select) Then
-                AddHandler Me.userControlDataGridvwcSuburbs.DataGrid.DoubleClick, AddressOf Select_Click
+                AddHandler Me.userControlDataGridvwcSuburbs.DataGrid.DoubleClickRow, AddressOf Select_Click
 
             Else
                 AddHandler Me.userControlDataGridvwcSuburbs.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow

@@ -126,7 +126,7 @@ Namespace SmartParts
 
             'Set Datagrid behavior
             If m_WorkWithMode = DeKlarit.Practices.CompositeUI.WorkWithMode.Select Then
-                AddHandler Me.userControlDataGridxAddressTypes.DataGrid.DoubleClick, AddressOf Select_Click
+                AddHandler Me.userControlDataGridxAddressTypes.DataGrid.DoubleClickRow, AddressOf Select_Click
             Else
                 'WorkwithMode.WorkWith, WorkwithMode.View
                 AddHandler userControlDataGridxAddressTypes.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow

@@ -120,10 +120,10 @@ Partial Public Class xAddressesWorkWith
     Private Sub xAddressesWorkWith_Load(ByVal sender As Object, ByVal e As EventArgs)
         With userControlDataGridxAddresses.DataGrid
             ' Handlers are attached here, not in the constructor, because WorkWithMode is only set
-            ' after construction. Select mode reacts to a double-click anywhere on the grid; other
+            ' after construction. Select mode reacts to a double-click on a row; other
             ' modes react only to a row double-click.
             If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-                AddHandler .DoubleClick, AddressOf Select_Click
+                AddHandler .DoubleClickRow, AddressOf Select_Click
             Else
                 AddHandler .DoubleClickRow, AddressOf DataGrid_DoubleClickRow
             End If

@@ -133,9 +133,9 @@ Namespace SmartParts
 
         Private Sub xAttachmentTypeWorkWith_Load(ByVal sender As Object, ByVal e As EventArgs)
             If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-                ' In selection mode a double-click anywhere on the grid picks the current row and
+                ' In selection mode a double-click on a row picks the current row and
                 ' closes the dialog.
-                AddHandler userControlDataGridxAttachmentType.DataGrid.DoubleClick, AddressOf Me.Select_Click
+                AddHandler userControlDataGridxAttachmentType.DataGrid.DoubleClickRow, AddressOf Me.Select_Click
             Else
                 AddHandler userControlDataGridxAttachmentType.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
             End If

@@ -137,12 +137,12 @@ Public Class xAttachmentWorkWith
     End Sub
 
     ''' <summary>
-    ''' In Select mode a double-click anywhere on the grid picks the row. Otherwise a double-click
+    ''' In Select mode a double-click on a row picks the row. Otherwise a double-click
     ''' on a row opens Update.
     ''' </summary>
     Private Sub xAttachmentWorkWith_Load(ByVal sender As Object, ByVal e As EventArgs)
         If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            AddHandler userControlDataGridxAttachment.DataGrid.DoubleClick, AddressOf Me.Select_Click
+            AddHandler userControlDataGridxAttachment.DataGrid.DoubleClickRow, AddressOf Me.Select_Click
         Else
             AddHandler userControlDataGridxAttachment.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow
         End If

@@ -124,7 +124,7 @@ Namespace SmartParts
             'Set the default action for SELECT MODE
             If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 'Set the double click action
-                AddHandler Me.userControlDataGridxCompanies.DataGrid.DoubleClick, AddressOf Select_Click
+                AddHandler Me.userControlDataGridxCompanies.DataGrid.DoubleClickRow, AddressOf Select_Click
             Else
                 'Set the default action on change mode
                 AddHandler Me.userControlDataGridxCompanies.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow

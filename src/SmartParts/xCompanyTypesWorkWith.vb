@@ -145,9 +145,9 @@ Partial Public Class xCompanyTypesWorkWith
         ' The handler is chosen once at Load. WorkWithMode must be set before the control loads,
         ' and a later change does not rewire double-click.
         If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            ' Select mode listens to DoubleClick on the whole grid, so it fires even when no row
-            ' is under the pointer.
-            AddHandler Me.userControlDataGridxCompanyTypes.DataGrid.DoubleClick, AddressOf Select_Click
+            ' Select mode listens to DoubleClickRow, so it fires only when a row is under the
+            ' pointer.
+            AddHandler Me.userControlDataGridxCompanyTypes.DataGrid.DoubleClickRow, AddressOf Select_Click
         Else
             AddHandler Me.userControlDataGridxCompanyTypes.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow
         End If

@@ -104,7 +104,7 @@ Partial Public Class xConfigurationsWorkWith
     ''' </summary>
     Private Sub xConfigurationsWorkWith_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            AddHandler userControlDataGridxConfigurations.DataGrid.DoubleClick, AddressOf Select_Click
+            AddHandler userControlDataGridxConfigurations.DataGrid.DoubleClickRow, AddressOf Select_Click
         Else
             AddHandler userControlDataGridxConfigurations.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
         End If

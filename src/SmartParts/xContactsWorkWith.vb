@@ -120,9 +120,9 @@ Public Class xContactsWorkWith
 
     Private Sub xContactsWorkWith_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' The double-click handler is chosen once, at load, so WorkWithMode must be set before the
-        ' control loads. Select mode reacts to a double-click anywhere on the grid.
+        ' control loads. Select mode reacts to a double-click on a row.
         If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            AddHandler userControlDataGridxContacts.DataGrid.DoubleClick, AddressOf Select_Click
+            AddHandler userControlDataGridxContacts.DataGrid.DoubleClickRow, AddressOf Select_Click
         Else
             AddHandler userControlDataGridxContacts.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
         End If

@@ -163,12 +163,12 @@ Namespace SmartParts
         End Sub
 
         ''' <summary>
-        ''' In Selection mode a double-click anywhere on the grid selects and closes; otherwise a
+        ''' In Selection mode a double-click on a row selects and closes; otherwise a
         ''' double-click on a row opens it for update.
         ''' </summary>
         Private Sub xCountriesWorkWith_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
             If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-                AddHandler userControlDataGridxCountries.DataGrid.DoubleClick, AddressOf Select_Click
+                AddHandler userControlDataGridxCountries.DataGrid.DoubleClickRow, AddressOf Select_Click
             Else
                 AddHandler userControlDataGridxCountries.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
             End If

@@ -110,9 +110,9 @@ Namespace SmartParts
         Private Sub xDefaultsWorkWith_Load(ByVal sender As Object, ByVal e As System.EventArgs)
             'find xDefaults Record.
             If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-                ' In Select mode a double click anywhere on the grid selects. Other modes open the
+                ' In Select mode a double click on a row selects. Other modes open the
                 ' current row for update only through a row double click.
-                AddHandler userControlDataGridxDefaults.DataGrid.DoubleClick, AddressOf Select_Click
+                AddHandler userControlDataGridxDefaults.DataGrid.DoubleClickRow, AddressOf Select_Click
             Else
                 AddHandler userControlDataGridxDefaults.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
             End If

@@ -134,10 +134,10 @@ Partial Public Class xDepartmentWorkWith
 
     Private Sub xDepartmentWorkWith_Load(ByVal sender As Object, ByVal e As System.EventArgs)
 
-        ' In Select mode a double-click anywhere on the grid selects the current row. In other
+        ' In Select mode a double-click on a row selects the current row. In other
         ' modes a double-click on a row opens it for update.
         If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            AddHandler Me.userControlDataGridxDepartment.DataGrid.DoubleClick, AddressOf Select_Click
+            AddHandler Me.userControlDataGridxDepartment.DataGrid.DoubleClickRow, AddressOf Select_Click
         Else
             AddHandler userControlDataGridxDepartment.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
         End If

@@ -105,7 +105,7 @@ Partial Public Class xErrorLoggingWorkWith
     ''' </summary>
     Private Sub xErrorLoggingWorkWith_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            AddHandler userControlDataGridxErrorLogging.DataGrid.DoubleClick, AddressOf Select_Click
+            AddHandler userControlDataGridxErrorLogging.DataGrid.DoubleClickRow, AddressOf Select_Click
         Else
             AddHandler userControlDataGridxErrorLogging.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
         End If

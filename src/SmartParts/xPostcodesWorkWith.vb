@@ -134,10 +134,10 @@ Partial Public Class xPostcodesWorkWith
     Private Sub xPostcodesWorkWith_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
 
-		' In Selection mode a double-click anywhere on the grid selects and closes; otherwise a
+		' In Selection mode a double-click on a row selects and closes; otherwise a
 		' row double-click opens the row for update.
 		If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            AddHandler userControlDataGridxPostcodes.DataGrid.DoubleClick, AddressOf Select_Click
+            AddHandler userControlDataGridxPostcodes.DataGrid.DoubleClickRow, AddressOf Select_Click
         Else
 			AddHandler userControlDataGridxPostcodes.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
         End If

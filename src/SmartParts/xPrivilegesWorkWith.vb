@@ -136,10 +136,10 @@ Partial Public Class xPrivilegesWorkWith
     ''' handlers. These settings are applied before FillData so the first load already shows them.
     ''' </summary>
     Private Sub xPrivilegesWorkWith_Load(ByVal sender As Object, ByVal e As System.EventArgs)
-      ' In Select mode a double-click anywhere on the grid selects the current row. Otherwise a
+      ' In Select mode a double-click on a row selects the current row. Otherwise a
       ' row double-click opens that row for update.
       If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-        AddHandler userControlDataGridxPrivileges.DataGrid.DoubleClick, AddressOf Select_Click
+        AddHandler userControlDataGridxPrivileges.DataGrid.DoubleClickRow, AddressOf Select_Click
       Else
                 AddHandler userControlDataGridxPrivileges.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
       End If

@@ -120,12 +120,12 @@ Partial Public Class xSalutationWorkWith
     End Sub
 
     ''' <summary>
-    ''' Selection mode makes a double-click anywhere on the grid select and close. Other modes open
+    ''' Selection mode makes a double-click on a row select and close. Other modes open
     ''' the row for update through DoubleClickRow.
     ''' </summary>
     Private Sub xSalutationWorkWith_Load(ByVal sender As Object, ByVal e As System.EventArgs)
         If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            AddHandler Me.userControlDataGridxSalutation.DataGrid.DoubleClick, AddressOf Me.Select_Click
+            AddHandler Me.userControlDataGridxSalutation.DataGrid.DoubleClickRow, AddressOf Me.Select_Click
         Else
             AddHandler Me.userControlDataGridxSalutation.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow
         End If

@@ -110,7 +110,7 @@ Namespace SmartParts
         ' Which handler is attached depends on the mode at Load time. WorkWithMode must therefore
         ' be set before the control loads, because later changes do not rewire the handlers.
         If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            AddHandler userControlDataGridxStates.DataGrid.DoubleClick, AddressOf Select_Click
+            AddHandler userControlDataGridxStates.DataGrid.DoubleClickRow, AddressOf Select_Click
         Else
             AddHandler userControlDataGridxStates.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
         End If

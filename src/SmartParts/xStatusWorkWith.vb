@@ -107,10 +107,10 @@ Namespace SmartParts
 
         Private Sub xStatusWorkWith_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
             ' Handlers are attached here, so WorkWithMode must be set before the control loads. In
-            ' Select mode a double-click anywhere on the grid selects the current row. Otherwise
+            ' Select mode a double-click on a row selects the current row. Otherwise
             ' only a double-click on a row opens it for update.
             If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-                AddHandler CType(userControlDataGridxStatus.DataGrid, System.Windows.Forms.Control).DoubleClick, AddressOf Select_Click
+                AddHandler userControlDataGridxStatus.DataGrid.DoubleClickRow, AddressOf Select_Click
             Else
                 AddHandler userControlDataGridxStatus.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
             End If

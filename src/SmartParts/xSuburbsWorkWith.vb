@@ -157,10 +157,10 @@ Namespace SmartParts
 #Region " Form Events Handle"
 
         Private Sub xSuburbsWorkWith_Load(ByVal sender As Object, ByVal e As System.EventArgs)
-            ' Selection mode hooks the plain DoubleClick, so a double-click anywhere on the grid
+            ' Selection mode hooks DoubleClickRow, so a double-click on a row
             ' selects the current row. The other mode hooks only row double-clicks.
             If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-                AddHandler userControlDataGridxSuburbs.DataGrid.DoubleClick, AddressOf Select_Click
+                AddHandler userControlDataGridxSuburbs.DataGrid.DoubleClickRow, AddressOf Select_Click
             Else
                 AddHandler userControlDataGridxSuburbs.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
             End If

@@ -118,9 +118,8 @@ Partial Public Class xUsersWorkWith
     ''' </summary>
     Private Sub xUsersWorkWith_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            ' In Selection mode any double-click on the grid control selects the current row, not
-            ' only a double-click on a row.
-            AddHandler DirectCast(userControlDataGridxUsers.DataGrid, Control).DoubleClick, AddressOf Select_Click
+            ' In Selection mode a double-click on a row selects the current row.
+            AddHandler userControlDataGridxUsers.DataGrid.DoubleClickRow, AddressOf Select_Click
         Else
             AddHandler userControlDataGridxUsers.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
         End If
