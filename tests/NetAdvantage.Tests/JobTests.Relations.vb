@@ -208,4 +208,40 @@ Partial Public Class JobTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' In a selection list, a double-click on a column header (as to sort) leaves the list open;
+    ''' one on a row picks that row.
+    ''' </summary>
+    <Fact()>
+    Public Sub ASelectionListPicksTheRowDoubleClickedButNothingOnAHeaderDoubleClick()
+        Dim stored As DataRow = Store("aChargeType")
+        Dim picked As Object = Nothing
+        Try
+            WhenDialog(Sub(form)
+                           Dim field As TextBox = References(form).First(Function(t) t.DataBindings(0).BindingMemberInfo.BindingField = "ChargeTypeID")
+                           WhenDialog(Sub(list)
+                                          Dim dataGrid As DataGridView = Grid(list)
+                                          Dim doubleClick As Action(Of Integer) =
+                                              Sub(y)
+                                                  Cursor.Position = dataGrid.PointToScreen(New Drawing.Point(5, y))
+                                                  For Each msg As Integer In {&H201, &H202, &H203, &H202}
+                                                      dataGrid.WindowTarget.OnMessage(Message.Create(dataGrid.Handle, msg, New IntPtr(If(msg = &H202, 0, 1)), New IntPtr(y << 16 Or 5)))
+                                                  Next
+                                                  Application.DoEvents()
+                                              End Sub
+                                          doubleClick(dataGrid.ColumnHeadersHeight \ 2)
+                                          Assert.Equal(DialogResult.None, list.DialogResult)
+                                          picked = Keys(list)(0)
+                                          doubleClick(dataGrid.GetRowDisplayRectangle(0, True).Y + 5)
+                                      End Sub)
+                           field.Controls.OfType(Of Button)().Single().PerformClick()
+                           Assert.Equal(CInt(picked), CInt(CallByName(field, "Value", CallType.Get)))
+                       End Sub)
+            Click(Open("aHydroHours"), "Insert")
+            Assert.NotNull(picked)
+        Finally
+            Remove(stored)
+        End Try
+    End Sub
+
 End Class
