@@ -125,7 +125,7 @@ Partial Public Class vwLicensesUserControl
         ' FillByRow must therefore be set before Load, because setting them later does not rewire
         ' handlers or re-run LoadDefault.
         If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            AddHandler CType(userControlDataGridvwLicenses.DataGrid, System.Windows.Forms.Control).DoubleClick, AddressOf Me.Select_Click
+            AddHandler userControlDataGridvwLicenses.DataGrid.DoubleClickRow, AddressOf Me.Select_Click
         Else
             'in work mode when you do double click in a row it goes to edit mode.
             'There is a risk of reentrance when doing a double click how in general

@@ -93,10 +93,10 @@ Namespace SmartParts
 
     Private Sub xLicenseServerWorkWith_Load(ByVal sender As Object, ByVal e As EventArgs)
 
-        ' In a selection list any double-click selects and closes the dialog. Otherwise a
+        ' In a selection list a double-click on a row selects and closes the dialog. Otherwise a
         ' double-click on a row opens the current record for update.
         If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            AddHandler userControlDataGridxLicenseServer.DataGrid.DoubleClick, AddressOf Select_Click
+            AddHandler userControlDataGridxLicenseServer.DataGrid.DoubleClickRow, AddressOf Select_Click
         Else
             AddHandler userControlDataGridxLicenseServer.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow
         End If

@@ -134,7 +134,7 @@ Namespace SmartParts
             ' does not swap it. In selection mode a double-click picks the row and closes the
             ' dialog. Otherwise it opens the row for update.
             If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-                AddHandler Me.userControlDataGridxLicenses.DataGrid.DoubleClick, AddressOf Select_Click
+                AddHandler Me.userControlDataGridxLicenses.DataGrid.DoubleClickRow, AddressOf Select_Click
             Else
                 AddHandler Me.userControlDataGridxLicenses.DataGrid.DoubleClickRow, AddressOf DataGrid_DoubleClickRow
             End If
