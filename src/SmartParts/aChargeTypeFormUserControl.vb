@@ -239,6 +239,9 @@ Namespace SmartParts
                 m_CurrentRow = m_Controller.DataSet.aChargeType(0)
                 'The new foreign key fields must be the same as the old instance
                 Deklarit.Practices.CompositeUI.DataSetUtil.CopyForeignKeyValues(m_CurrentRow, m_ForeignKeys)
+                m_Mode = DeklaritMode.Insert
+                m_BaseMethods.Mode = m_Mode
+                m_BaseMethods.FormLoadStyle()
                 SetFocusInFirstField()
             End If
 

@@ -231,6 +231,9 @@ Partial Public Class aConstructionCodesFormUserControl
                 ' The foreign key controls stay hidden from Initialize, so only the values need
                 ' copying again.
                 DataSetUtil.CopyForeignKeyValues(Me.m_CurrentRow, Me.m_ForeignKeys)
+                Me.m_Mode = DeklaritMode.Insert
+                Me.m_BaseMethods.Mode = Me.m_Mode
+                Me.m_BaseMethods.FormLoadStyle()
 
                 Me.SetFocusInFirstField()
 

@@ -164,6 +164,9 @@ Partial Public Class aProceduresFormUserControl
                 m_CurrentRow = Me.m_Controller.DataSet.aProcedures(0)
                 'Copy values in foreign keys from previous instance
                 DataSetUtil.CopyForeignKeyValues(m_CurrentRow, m_ForeignKeys)
+                Me.m_Mode = DeklaritMode.Insert
+                Me.m_BaseMethods.Mode = Me.m_Mode
+                Me.m_BaseMethods.FormLoadStyle()
                 'Set Focus in first field
                 Me.SetFocusInFirstField()
             End If

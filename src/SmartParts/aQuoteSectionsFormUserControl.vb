@@ -240,6 +240,9 @@ Public Class aQuoteSectionsFormUserControl
 
         ' setting the foreign key values
         Deklarit.Practices.CompositeUI.DataSetUtil.CopyForeignKeyValues(CType(m_CurrentRow, DataRow), m_ForeignKeys)
+        m_Mode = DeklaritMode.Insert
+        m_BaseMethods.Mode = m_Mode
+        m_BaseMethods.FormLoadStyle()
         SetFocusInFirstField()
       End If
     End If

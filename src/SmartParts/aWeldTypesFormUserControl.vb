@@ -183,6 +183,9 @@ Namespace SmartParts
                     ' The parent keys kept from Initialize are copied again so each new record
                     ' stays linked to the same parent.
                     Deklarit.Practices.CompositeUI.DataSetUtil.CopyForeignKeyValues(Me.m_CurrentRow, m_ForeignKeys)
+                    Me.m_Mode = DeklaritMode.Insert
+                    Me.m_BaseMethods.Mode() = Me.m_Mode
+                    Me.m_BaseMethods.FormLoadStyle()
                     SetFocusInFirstField()
                 End If
             End If

@@ -226,6 +226,9 @@ Partial Public Class aWeldsFormUserControl
             ChangeBinding()
             m_CurrentRow = m_Controller.DataSet.aWelds(0)
             DataSetUtil.CopyForeignKeyValues(m_CurrentRow, m_ForeignKeys)
+            m_Mode = DeklaritMode.Insert
+            m_BaseMethods.Mode = m_Mode
+            m_BaseMethods.FormLoadStyle()
             SetFocusInFirstField()
         End If
     End Sub

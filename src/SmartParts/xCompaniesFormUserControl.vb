@@ -205,6 +205,9 @@ Partial Public Class xCompaniesFormUserControl
                 ChangeBinding()
                 m_CurrentRow = m_Controller.DataSet.xCompanies(0)
                 DataSetUtil.CopyForeignKeyValues(m_CurrentRow, m_ForeignKeys)
+                m_Mode = DeklaritMode.Insert
+                Me.m_BaseMethods.Mode = Me.m_Mode
+                Me.m_BaseMethods.FormLoadStyle()
                 SetFocusInFirstField()
             End If
         End If

@@ -229,6 +229,9 @@ Namespace SmartParts
                     ' Carries the parent key values held in m_ForeignKeys into the new record, so
                     ' it stays linked to the same parent.
                     DataSetUtil.CopyForeignKeyValues(m_CurrentRow, m_ForeignKeys)
+                    m_Mode = DeklaritMode.Insert
+                    m_BaseMethods.Mode = m_Mode
+                    m_BaseMethods.FormLoadStyle()
                     SetFocusInFirstField()
                 End If
             End If

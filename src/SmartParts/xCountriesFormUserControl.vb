@@ -209,6 +209,9 @@ Partial Public Class xCountriesFormUserControl
                 ' The parent's keys from Initialize are copied again so the next record stays
                 ' attached to the same parent.
                 Deklarit.Practices.CompositeUI.DataSetUtil.CopyForeignKeyValues(m_CurrentRow, m_ForeignKeys)
+                Me.m_Mode = Deklarit.Practices.CompositeUI.DeklaritMode.Insert
+                Me.m_BaseMethods.Mode = Me.m_Mode
+                m_BaseMethods.FormLoadStyle()
 
                 SetFocusInFirstField()
             End If

@@ -201,6 +201,9 @@ Partial Public Class xStatesFormUserControl
                 m_CurrentRow = m_Controller.DataSet.xStates(0)
                 ' set the foreign keys values 
                 DataSetUtil.CopyForeignKeyValues(m_CurrentRow, m_ForeignKeys)
+                Me.m_Mode = Deklarit.Practices.CompositeUI.DeklaritMode.Insert
+                m_BaseMethods.Mode = Me.m_Mode
+                m_BaseMethods.FormLoadStyle()
                 Me.SetFocusInFirstField()
             End If
         End If

@@ -198,6 +198,9 @@ Public Class xStatusFormUserControl
 
                 ' copy the foreign key values into the new row
                 DataSetUtil.CopyForeignKeyValues(m_CurrentRow, m_ForeignKeys)
+                m_Mode = DeklaritMode.Insert
+                m_BaseMethods.Mode = m_Mode
+                m_BaseMethods.FormLoadStyle()
 
                 SetFocusInFirstField()
             End If
