@@ -190,6 +190,9 @@ Public Class aSpoolsFormUserControl
                 ' The new row gets the same foreign key values held in m_ForeignKeys, so the next
                 ' spool stays under the same parent.
                 DataSetUtil.CopyForeignKeyValues(m_CurrentRow, m_ForeignKeys)
+                m_Mode = DeklaritMode.Insert
+                m_BaseMethods.Mode = m_Mode
+                m_BaseMethods.FormLoadStyle()
                 SetFocusInFirstField()
             End If
         End If
@@ -211,10 +214,10 @@ Public Class aSpoolsFormUserControl
 
     Public Sub ResumeBindingPostUpdate() Implements Deklarit.Practices.CompositeUI.IBusinessComponentUserControl.ResumeBindingPostUpdate
         If Not Me.dsaSpoolsDataSet1.aSpools.Rows(0) Is Nothing Then
-            ' After a successful update, when the base still reports insert, the form is put back
-            ' into insert mode and its insert styling is reapplied.
+            ' After a saved insert the record exists: the form is put into update mode and its
+            ' styling is reapplied.
             If m_BaseMethods.IsInsert() Then
-                m_Mode = DeklaritMode.Insert
+                m_Mode = DeklaritMode.Update
                 m_BaseMethods.Mode = m_Mode
                 m_BaseMethods.FormLoadStyle()
             End If

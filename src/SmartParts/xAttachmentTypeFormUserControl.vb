@@ -172,6 +172,9 @@ Namespace SmartParts
                 ' Carries the stored foreign key values into the new row so it keeps the same
                 ' parent values as the saved one.
                 Deklarit.Practices.CompositeUI.DataSetUtil.CopyForeignKeyValues(m_CurrentRow, m_ForeignKeys)
+                m_Mode = DeklaritMode.Insert
+                m_BaseMethods.Mode = m_Mode
+                m_BaseMethods.FormLoadStyle()
                 SetFocusInFirstField()
             End If
 
@@ -199,11 +202,11 @@ Namespace SmartParts
 
 
     Public Sub ResumeBindingPostUpdate() Implements IBusinessComponentUserControl.ResumeBindingPostUpdate
-        ' Runs after an update. It returns to insert mode only when the base methods report an
+        ' Runs after an update. It switches to update mode only when the base methods report an
         ' insert.
         If dsxAttachmentTypeDataSet1.xAttachmentType.Rows(0) IsNot Nothing Then
             If m_BaseMethods.IsInsert Then
-                m_Mode = DeklaritMode.Insert
+                m_Mode = DeklaritMode.Update
                 m_BaseMethods.Mode = m_Mode
                 m_BaseMethods.FormLoadStyle()
 

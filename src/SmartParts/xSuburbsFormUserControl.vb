@@ -214,6 +214,9 @@ Namespace SmartParts
                 ' same parent. Controls hidden in Initialize stay hidden because only the data
                 ' source changes.
                 DataSetUtil.CopyForeignKeyValues(m_CurrentRow, m_ForeignKeys)
+                Me.m_Mode = DeklaritMode.Insert
+                m_BaseMethods.Mode = Me.m_Mode
+                m_BaseMethods.FormLoadStyle()
                 Me.SetFocusInFirstField()
             End If
         End Sub
@@ -237,7 +240,7 @@ Namespace SmartParts
         Public Sub ResumeBindingPostUpdate() Implements IBusinessComponentUserControl.ResumeBindingPostUpdate
             If Me.dsxSuburbsDataSet1.xSuburbs.Rows(0) IsNot Nothing Then
                 If m_BaseMethods.IsInsert Then
-                    Me.m_Mode = DeklaritMode.Insert
+                    Me.m_Mode = DeklaritMode.Update
                     m_BaseMethods.Mode = Me.m_Mode
                     m_BaseMethods.FormLoadStyle()
                 End If

@@ -149,6 +149,9 @@ Partial Public Class xUsersFormUserControl
                 Me.ChangeBinding()
                 Me.m_CurrentRow = Me.m_Controller.DataSet.xUsers(0)
                 DataSetUtil.CopyForeignKeyValues(Me.m_CurrentRow, m_ForeignKeys)
+                Me.m_Mode = Deklarit.Practices.CompositeUI.DeklaritMode.Insert
+                Me.m_BaseMethods.Mode = Me.m_Mode
+                Me.m_BaseMethods.FormLoadStyle()
                 SetFocusInFirstField()
             End If
         End If
@@ -172,7 +175,7 @@ Partial Public Class xUsersFormUserControl
         row = Me.dsxUsersDataSet1.xUsers.Rows(0)
         If Not row Is Nothing Then
             If Me.m_BaseMethods.IsInsert Then
-                Me.m_Mode = Deklarit.Practices.CompositeUI.DeklaritMode.Insert
+                Me.m_Mode = Deklarit.Practices.CompositeUI.DeklaritMode.Update
                 Me.m_BaseMethods.Mode = Me.m_Mode
                 Me.m_BaseMethods.FormLoadStyle()
             End If
