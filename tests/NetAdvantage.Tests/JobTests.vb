@@ -237,4 +237,26 @@ Partial Public Class JobTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The New commands for child records follow the record: enabled once Save stored a new
+    ''' record, disabled on the unsaved record Save and New gives.
+    ''' </summary>
+    <Theory(), InlineData("xSuburbs", "NewxAddresses"), InlineData("xDepartment", "NewxContacts")>
+    Public Sub ChildRecordsCanBeMadeOnceANewRecordIsSaved(ByVal entry As String, ByVal command As String)
+        Dim list As Control = Open(entry)
+        Dim value As Integer = New Random().Next(1000, 9990)
+        Dim enabled As String = ""
+        WhenDialog(Sub(form)
+                       Dim item As ToolStripItem = form.ToolStrip.CommandItems().Single(Function(i) i.Name = command)
+                       Type(form, value)
+                       Click(form, "Save")
+                       enabled &= item.Enabled.ToString()
+                       Click(form, "SaveAndNew")
+                       enabled &= "," & item.Enabled.ToString()
+                   End Sub)
+        Click(list, "Insert")
+        Assert.Equal("True,False", enabled)
+        Remove(Stored(entry, Keys(list)(Assert.Single(RowsWith(list, value.ToString())))))
+    End Sub
+
 End Class
