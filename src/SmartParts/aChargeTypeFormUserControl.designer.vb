@@ -65,7 +65,7 @@ Namespace SmartParts
             Me.contextMenu1 = New System.Windows.Forms.ContextMenu
             Me.SetNullItem = New System.Windows.Forms.MenuItem
             Me.toolTip1 = New System.Windows.Forms.ToolTip(components)
-            Me.errorProvider1 = New System.Windows.Forms.ErrorProvider
+            Me.errorProvider1 = New System.Windows.Forms.ErrorProvider(Me.components)
             Me.errorProviderValidator1 = New Deklarit.Win.ErrorProviderValidator(components)
             Me.bindingSourceaChargeType = New System.Windows.Forms.BindingSource(components)
             CType(Me.bindingSourceaChargeType, System.ComponentModel.ISupportInitialize).BeginInit()

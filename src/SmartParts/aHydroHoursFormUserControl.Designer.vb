@@ -48,7 +48,7 @@ Partial Class aHydroHoursFormUserControl
         Me.contextMenu1 = New System.Windows.Forms.ContextMenu
         Me.SetNullItem = New System.Windows.Forms.MenuItem
         Me.toolTip1 = New System.Windows.Forms.ToolTip(Me.components)
-        Me.errorProvider1 = New System.Windows.Forms.ErrorProvider
+        Me.errorProvider1 = New System.Windows.Forms.ErrorProvider(Me.components)
         Me.errorProviderValidator1 = New Deklarit.Win.ErrorProviderValidator(Me.components)
         Me.bindingSourceaHydroHours = New System.Windows.Forms.BindingSource(Me.components)
         CType(Me.bindingSourceaHydroHours, System.ComponentModel.ISupportInitialize).BeginInit()

@@ -65,7 +65,7 @@ Partial Public Class aQuotesFormUserControl
         Me.contextMenu1 = New System.Windows.Forms.ContextMenu
         Me.SetNullItem = New System.Windows.Forms.MenuItem
         Me.toolTip1 = New System.Windows.Forms.ToolTip(Me.components)
-        Me.errorProvider1 = New System.Windows.Forms.ErrorProvider
+        Me.errorProvider1 = New System.Windows.Forms.ErrorProvider(Me.components)
         Me.errorProviderValidator1 = New DeKlarit.Win.ErrorProviderValidator(Me.components)
         Me.bindingSourceaQuotes = New System.Windows.Forms.BindingSource(Me.components)
         CType(Me.bindingSourceaQuotes, System.ComponentModel.ISupportInitialize).BeginInit()

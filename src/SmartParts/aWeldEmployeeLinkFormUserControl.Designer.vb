@@ -44,7 +44,7 @@ Partial Class aWeldEmployeeLinkFormUserControl
         Me.contextMenu1 = New System.Windows.Forms.ContextMenu()
         Me.SetNullItem = New System.Windows.Forms.MenuItem()
         Me.toolTip1 = New System.Windows.Forms.ToolTip(Me.components)
-        Me.errorProvider1 = New System.Windows.Forms.ErrorProvider()
+        Me.errorProvider1 = New System.Windows.Forms.ErrorProvider(Me.components)
         Me.errorProviderValidator1 = New Deklarit.Win.ErrorProviderValidator(Me.components)
         Me.bindingSourceaWeldEmployeeLink = New System.Windows.Forms.BindingSource(Me.components)
         CType(Me.bindingSourceaWeldEmployeeLink, System.ComponentModel.ISupportInitialize).BeginInit()

@@ -28,7 +28,7 @@ Partial Public Class aWeldsFormUserControl
         Me.contextMenu1 = New ContextMenu
         Me.SetNullItem = New MenuItem
         Me.toolTip1 = New System.Windows.Forms.ToolTip(Me.components)
-        Me.errorProvider1 = New ErrorProvider
+        Me.errorProvider1 = New ErrorProvider(Me.components)
         Me.errorProviderValidator1 = New Deklarit.Win.ErrorProviderValidator(Me.components)
         Me.bindingSourceaWelds = New BindingSource(Me.components)
 
