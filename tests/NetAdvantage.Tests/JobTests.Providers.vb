@@ -166,4 +166,21 @@ Partial Public Class JobTests
         Return row(data.Tables(0).PrimaryKey(0))
     End Function
 
+    ''' <summary>A fractional quote group typed into avwQuoteCategories' group parameter lists that group's quote lines only.</summary>
+    <Fact()>
+    Public Sub AQuoteCategoriesGroupParameterTakesAFractionalGroup()
+        Dim other As DataRow = Store("aQuotes")
+        Dim quote As DataRow = Store("aQuotes")
+        quote("QuoteGroup") = 1.5D
+        Adapter("aQuotes").Update(quote.Table.DataSet)
+        Try
+            Dim screen As Control = Open("avwQuoteCategories")
+            Descendants(Of Control)(screen).Single(Function(c) c.Name = "textlngGroup").Text = (1.5D).ToString()
+            Click(screen, "Refresh")
+            Assert.Equal(New Object() {quote("QuoteID")}, Grid(screen).DataView.Cast(Of DataRowView)().Select(Function(r) r("QuoteID")).ToArray())
+        Finally
+            Remove(quote, other)
+        End Try
+    End Sub
+
 End Class
