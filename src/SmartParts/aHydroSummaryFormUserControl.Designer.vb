@@ -242,7 +242,7 @@ Partial Class aHydroSummaryFormUserControl
         Me.textHydroSummaryCharge.PromptChar = Global.Microsoft.VisualBasic.ChrW(32)
         AddHandler Me.textHydroSummaryCharge.Enter, AddressOf Me.numericEditor_Enter
         Me.textHydroSummaryCharge.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.bindingSourceaHydroSummary, "HydroSummaryCharge"))
-        Me.textHydroSummaryCharge.NumericType = Infragistics.Win.UltraWinEditors.NumericType.Integer
+        Me.textHydroSummaryCharge.NumericType = Infragistics.Win.UltraWinEditors.NumericType.Double
         Me.textHydroSummaryCharge.MaxValue = Decimal.MaxValue
         Me.textHydroSummaryCharge.MinValue = Decimal.MinValue
         Me.textHydroSummaryCharge.MaskInput = "{LOC}-nnnnnnnn.nn"
@@ -408,7 +408,7 @@ Partial Class aHydroSummaryFormUserControl
         Me.textHydroSummaryTotal.PromptChar = Global.Microsoft.VisualBasic.ChrW(32)
         AddHandler Me.textHydroSummaryTotal.Enter, AddressOf Me.numericEditor_Enter
         Me.textHydroSummaryTotal.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.bindingSourceaHydroSummary, "HydroSummaryTotal"))
-        Me.textHydroSummaryTotal.NumericType = Infragistics.Win.UltraWinEditors.NumericType.Integer
+        Me.textHydroSummaryTotal.NumericType = Infragistics.Win.UltraWinEditors.NumericType.Double
         Me.textHydroSummaryTotal.MaxValue = Decimal.MaxValue
         Me.textHydroSummaryTotal.MinValue = Decimal.MinValue
         Me.textHydroSummaryTotal.MaskInput = "{LOC}-nnnnnnnn.nn"
@@ -451,7 +451,7 @@ Partial Class aHydroSummaryFormUserControl
         Me.textHydroSummaryVarianceTotal.PromptChar = Global.Microsoft.VisualBasic.ChrW(32)
         AddHandler Me.textHydroSummaryVarianceTotal.Enter, AddressOf Me.numericEditor_Enter
         Me.textHydroSummaryVarianceTotal.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.bindingSourceaHydroSummary, "HydroSummaryVarianceTotal"))
-        Me.textHydroSummaryVarianceTotal.NumericType = Infragistics.Win.UltraWinEditors.NumericType.Integer
+        Me.textHydroSummaryVarianceTotal.NumericType = Infragistics.Win.UltraWinEditors.NumericType.Double
         Me.textHydroSummaryVarianceTotal.MaxValue = Decimal.MaxValue
         Me.textHydroSummaryVarianceTotal.MinValue = Decimal.MinValue
         Me.textHydroSummaryVarianceTotal.MaskInput = "{LOC}-nnnnnnnn.nn"
