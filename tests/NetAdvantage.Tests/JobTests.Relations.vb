@@ -244,4 +244,22 @@ Partial Public Class JobTests
         End Try
     End Sub
 
+    ''' <summary>A charge with cents typed into an aHydroSummary form is saved as typed.</summary>
+    <Fact()>
+    Public Sub AHydroSummaryFormSavesAChargeWithCents()
+        Dim key As Object = Store("aHydroSummary")("HydroSummaryID")
+        Try
+            WhenDialog(Sub(form)
+                           Dim charge As Control = Descendants(Of Control)(form).Single(Function(c) c.Name = "textHydroSummaryCharge")
+                           form.ActiveControl = charge
+                           charge.Text = (12.5D).ToString()
+                           Click(form, "SaveAndClose")
+                       End Sub)
+            Publish("aHydroSummary", DeklaritMode.Update, "HydroSummaryID", key)
+            Assert.Equal(Of Object)(12.5D, Stored("aHydroSummary", key)("HydroSummaryCharge"))
+        Finally
+            Remove(Stored("aHydroSummary", key))
+        End Try
+    End Sub
+
 End Class
