@@ -139,7 +139,7 @@ Public Class avwConstructionCodesUserControl
         ' The grid is read-only for edits and deletes.
         Me.userControlDataGridavwConstructionCodes.DataGrid.DisplayLayout.Override.AllowDelete = Infragistics.Win.DefaultableBoolean.False
         Me.userControlDataGridavwConstructionCodes.DataGrid.DisplayLayout.Override.AllowUpdate = Infragistics.Win.DefaultableBoolean.False
-        Me.userControlDataGridavwConstructionCodes.DataGrid.DisplayLayout.Override.AllowAddNew = Infragistics.Win.UltraWinGrid.AllowAddNew.Yes
+        Me.userControlDataGridavwConstructionCodes.DataGrid.DisplayLayout.Override.AllowAddNew = Infragistics.Win.UltraWinGrid.AllowAddNew.No
         Me.userControlDataGridavwConstructionCodes.DataGrid.DisplayLayout.Override.AllowRowFiltering = Infragistics.Win.DefaultableBoolean.True
         Me.userControlDataGridavwConstructionCodes.DataGrid.DisplayLayout.ViewStyleBand = Infragistics.Win.UltraWinGrid.ViewStyleBand.OutlookGroupBy
         Me.userControlDataGridavwConstructionCodes.DataGrid.DisplayLayout.Override.HeaderClickAction = Infragistics.Win.UltraWinGrid.HeaderClickAction.SortSingle
