@@ -387,16 +387,16 @@ Namespace SmartParts
         <LocalCommandHandler("ExportExcel")> _
         Public Sub ExportExcelHandler(ByVal sender As System.Object, ByVal e As EventArgs)
             If Me.m_Controller.WorkItem.Status = WorkItemStatus.Active Then
-                Using sveFileDialog As New System.Windows.Forms.SaveFileDialog
-                sveFileDialog.DefaultExt = "xls"
-                sveFileDialog.Filter = "Excel file (*.xls)|*.xls"
-                If sveFileDialog.ShowDialog() = DialogResult.OK Then
+                Using saveFileDialog As New System.Windows.Forms.SaveFileDialog
+                saveFileDialog.DefaultExt = "xls"
+                saveFileDialog.Filter = "Excel file (*.xls)|*.xls"
+                If saveFileDialog.ShowDialog() = DialogResult.OK Then
                     Using UltraGridExcelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
-                    UltraGridExcelExporter.Export(Me.userControlDataGridaSpoolTests.DataGrid, sveFileDialog.FileName)
+                    UltraGridExcelExporter.Export(Me.userControlDataGridaSpoolTests.DataGrid, saveFileDialog.FileName)
                     End Using
                     ' The exported file is opened with whatever program the system associates with
                     ' .xls.
-                    System.Diagnostics.Process.Start(sveFileDialog.FileName)
+                    System.Diagnostics.Process.Start(saveFileDialog.FileName)
                 End If
                 End Using
             End If

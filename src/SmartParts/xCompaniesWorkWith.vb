@@ -179,20 +179,20 @@ Namespace SmartParts
         End Sub
 
         Private Sub FillFillByCompanyTypeID()
-            Dim formULabel As String = ""
+            Dim formLabel As String = ""
             userControlDataGridxCompanies.FillMethod = "FillByCompanyTypeID"
             ' FillByRow must be set before filling in this mode. The "CompanyTypeID" value is
             ' converted to Int64, so a DBNull or non-numeric value throws here.
             userControlDataGridxCompanies.FillByCompanyTypeIDCompanyTypeID = CType(GetValueFromRow("CompanyTypeID", "CompanyTypeID"), System.Int64)
             ' The label is built with a leading comma that Substring(1) strips later, e.g. id 42
             ' gives ",42 " and then "42 ".
-            formULabel += "," + userControlDataGridxCompanies.FillByCompanyTypeIDCompanyTypeID.ToString() + " "
+            formLabel += "," + userControlDataGridxCompanies.FillByCompanyTypeIDCompanyTypeID.ToString() + " "
             ' The title is overridden only when the filter row has no description.
             If DeKlarit.Win.Helper.FormHelperClass.GetDescription(m_FillByRow).Length = 0 Then
                 If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-                    Me.Text = Resources.Select + "xCompanies " + Resources.For + " " + formULabel.Substring(1)
+                    Me.Text = Resources.Select + "xCompanies " + Resources.For + " " + formLabel.Substring(1)
                 Else
-                    Me.Text = Resources.Workwith + "xCompanies " + Resources.For + " " + formULabel.Substring(1)
+                    Me.Text = Resources.Workwith + "xCompanies " + Resources.For + " " + formLabel.Substring(1)
                 End If
             End If
         End Sub
