@@ -168,7 +168,6 @@ Partial Public Class xPrivilegesWorkWith
     ''' </summary>
     Public Overridable Sub FillData() Implements IFilteredView.FillData
       Try
-        Dim fillByMethodTemp As String = Me.m_FillByMethod
         userControlDataGridxPrivileges.FillMethod = "Fill"
         userControlDataGridxPrivileges.Fill()
 

@@ -152,7 +152,6 @@ Partial Public Class xSalutationWorkWith
     ''' </summary>
     Public Overridable Sub FillData() Implements IFilteredView.FillData
         Try
-            Dim fillbyMEthodTemp As String = Me.m_FillByMethod
             Me.userControlDataGridxSalutation.FillMethod = "Fill"
 
             Me.userControlDataGridxSalutation.Fill()
