@@ -44,7 +44,7 @@ Partial Class aHydroHoursWorkWith
         '
         'ultraGridPrintDocument1
         '
-        Me.ultraGridPrintDocument1.Grid = CType(Me.userControlDataGridaHydroHours.DataGrid, Infragistics.Win.UltraWinGrid.UltraGrid)
+        Me.ultraGridPrintDocument1.Grid = Me.userControlDataGridaHydroHours.DataGrid
         '
         'aHydroHoursWorkWith
         '

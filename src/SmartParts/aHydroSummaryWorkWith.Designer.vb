@@ -41,7 +41,7 @@ Partial Public Class aHydroSummaryWorkWith
         '
         'ultraGridPrintDocument1
         '
-        Me.ultraGridPrintDocument1.Grid = CType(Me.userControlDataGridaHydroSummary.DataGrid, Infragistics.Win.UltraWinGrid.UltraGrid)
+        Me.ultraGridPrintDocument1.Grid = Me.userControlDataGridaHydroSummary.DataGrid
         '
         'aHydroSummaryWorkWith
         '

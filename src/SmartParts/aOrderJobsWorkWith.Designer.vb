@@ -49,7 +49,7 @@ Namespace SmartParts
         '
         'ultraGridPrintDocument1
         '
-        Me.ultraGridPrintDocument1.Grid = CType(Me.userControlDataGridaOrderJobs.DataGrid, Infragistics.Win.UltraWinGrid.UltraGrid)
+        Me.ultraGridPrintDocument1.Grid = Me.userControlDataGridaOrderJobs.DataGrid
         '
         'aOrderJobsWorkWith
         '

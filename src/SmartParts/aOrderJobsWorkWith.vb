@@ -96,7 +96,7 @@ Namespace SmartParts
             ' exposes this grid's selected rows to the work item as an
             ' ISelectedRowsProviderService.
             Dim aService As Deklarit.Practices.CompositeUI.NetAdvantage.Services.UltraGridSelectedRowsProviderService(Of ValtatiaGeneric.aOrderJobsDataSet)
-            aService = New Deklarit.Practices.CompositeUI.NetAdvantage.Services.UltraGridSelectedRowsProviderService(Of ValtatiaGeneric.aOrderJobsDataSet)(CType(Me.userControlDataGridaOrderJobs.DataGrid, UltraGrid))
+            aService = New Deklarit.Practices.CompositeUI.NetAdvantage.Services.UltraGridSelectedRowsProviderService(Of ValtatiaGeneric.aOrderJobsDataSet)(Me.userControlDataGridaOrderJobs.DataGrid)
 
             'Add service
             Me.m_Controller.WorkItem.Services.Add(GetType(Deklarit.Practices.CompositeUI.Services.ISelectedRowsProviderService), aService)
@@ -175,12 +175,12 @@ Namespace SmartParts
             End If
 
             'va avec le service generique
-            CType(Me.userControlDataGridaOrderJobs.DataGrid, UltraGrid).DisplayLayout.Override.AllowDelete = DefaultableBoolean.False
+            Me.userControlDataGridaOrderJobs.DataGrid.DisplayLayout.Override.AllowDelete = DefaultableBoolean.False
             ' The grid is made read-only because all changes go through the controller commands.
-            CType(Me.userControlDataGridaOrderJobs.DataGrid, UltraGrid).DisplayLayout.Override.AllowUpdate = DefaultableBoolean.False
-            CType(Me.userControlDataGridaOrderJobs.DataGrid, UltraGrid).DisplayLayout.Override.AllowAddNew = AllowAddNew.No
-            CType(Me.userControlDataGridaOrderJobs.DataGrid, UltraGrid).DisplayLayout.Override.AllowRowFiltering = DefaultableBoolean.True
-            CType(Me.userControlDataGridaOrderJobs.DataGrid, UltraGrid).DisplayLayout.Override.HeaderClickAction = HeaderClickAction.SortMulti
+            Me.userControlDataGridaOrderJobs.DataGrid.DisplayLayout.Override.AllowUpdate = DefaultableBoolean.False
+            Me.userControlDataGridaOrderJobs.DataGrid.DisplayLayout.Override.AllowAddNew = AllowAddNew.No
+            Me.userControlDataGridaOrderJobs.DataGrid.DisplayLayout.Override.AllowRowFiltering = DefaultableBoolean.True
+            Me.userControlDataGridaOrderJobs.DataGrid.DisplayLayout.Override.HeaderClickAction = HeaderClickAction.SortMulti
 
             'Fetch Data
             FillData()
@@ -296,7 +296,7 @@ Namespace SmartParts
         Private Sub DataGrid_DoubleClickRow(ByVal sender As Object, ByVal e As DoubleClickRowEventArgs)
             ' if no grid load in progress and grid has a current row (i.e. is not empty) and there is an active cell in it
             If Not userControlDataGridaOrderJobs.DataGrid.GridLoading AndAlso
-                Not CType(userControlDataGridaOrderJobs.DataGrid, UltraGrid).ActiveRow Is Nothing AndAlso
+                Not userControlDataGridaOrderJobs.DataGrid.ActiveRow Is Nothing AndAlso
                 Not userControlDataGridaOrderJobs.DataGrid.ActiveCell Is Nothing Then
                 ' Edit the record
                 DefaultAction()
@@ -319,9 +319,9 @@ Namespace SmartParts
 #Region "DataGrid actions"
         Private Sub DataGrid_SetFocus()
             ' The count check keeps Rows(0) from being read on an empty grid.
-            If CType(userControlDataGridaOrderJobs.DataGrid, UltraGrid).Rows.Count > 0 _
-                AndAlso Not CType(userControlDataGridaOrderJobs.DataGrid, UltraGrid).Rows(0) Is Nothing Then
-                CType(userControlDataGridaOrderJobs.DataGrid, UltraGrid).Rows(0).Activate()
+            If userControlDataGridaOrderJobs.DataGrid.Rows.Count > 0 _
+                AndAlso Not userControlDataGridaOrderJobs.DataGrid.Rows(0) Is Nothing Then
+                userControlDataGridaOrderJobs.DataGrid.Rows(0).Activate()
             End If
         End Sub
 #End Region
@@ -404,7 +404,7 @@ Namespace SmartParts
 
                 If fileSchemaDialog.ShowDialog() = DialogResult.OK Then
                     Using excelExporter As New UltraGridExcelExporter()
-                    excelExporter.Export(CType(userControlDataGridaOrderJobs.DataGrid, UltraGrid), fileSchemaDialog.FileName)
+                    excelExporter.Export(userControlDataGridaOrderJobs.DataGrid, fileSchemaDialog.FileName)
                     End Using
                     ' This opens the exported file with whatever program the system has associated
                     ' with .xls files.

@@ -57,7 +57,7 @@ Partial Public Class aPassesWorkWith
     Public Sub AddSelectedRowProviderService()
         ' Runs after build-up, when the injected controller is set. It registers the grid in the
         ' work item so other parts can read the selected rows.
-        Dim service As ISelectedRowsProviderService = New UltraGridSelectedRowsProviderService(Of ValtatiaGeneric.aPassesDataSet)(CType(userControlDataGridaPasses.DataGrid, Infragistics.Win.UltraWinGrid.UltraGrid))
+        Dim service As ISelectedRowsProviderService = New UltraGridSelectedRowsProviderService(Of ValtatiaGeneric.aPassesDataSet)(userControlDataGridaPasses.DataGrid)
         m_Controller.WorkItem.Services.Add(GetType(ISelectedRowsProviderService), service)
 
     End Sub

@@ -38,7 +38,7 @@ Namespace SmartParts
             '
             'ultraGridPrintDocument1
             '
-            Me.ultraGridPrintDocument1.Grid = CType(Me.userControlDataGridaQuoteSummary.DataGrid, Infragistics.Win.UltraWinGrid.UltraGrid)
+            Me.ultraGridPrintDocument1.Grid = Me.userControlDataGridaQuoteSummary.DataGrid
             '
             'aQuoteSummaryWorkWith
             '

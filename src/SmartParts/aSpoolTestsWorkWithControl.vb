@@ -143,7 +143,7 @@ Namespace SmartParts
             If m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
                 AddHandler Me.userControlDataGridaSpoolTests.DataGrid.DoubleClickRow, AddressOf Me.Select_Click
             Else
-                AddHandler CType(Me.userControlDataGridaSpoolTests.DataGrid, Infragistics.Win.UltraWinGrid.UltraGrid).DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow
+                AddHandler Me.userControlDataGridaSpoolTests.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow
             End If
 
             ' The grid is read-only, so changes go only through the controller commands.

@@ -82,7 +82,7 @@ Namespace SmartParts
         ''' </summary>
         <OnBuiltUp()> _
         Public Sub AddSelectedRowProviderService()
-            Dim service As New UltraGridSelectedRowsProviderService(Of aWeldEmployeeLinkDataSet)(CType(userControlDataGridaWeldEmployeeLink.DataGrid, Infragistics.Win.UltraWinGrid.UltraGrid))
+            Dim service As New UltraGridSelectedRowsProviderService(Of aWeldEmployeeLinkDataSet)(userControlDataGridaWeldEmployeeLink.DataGrid)
 
             m_Controller.WorkItem.Services.Add(GetType(ISelectedRowsProviderService), service)
         End Sub

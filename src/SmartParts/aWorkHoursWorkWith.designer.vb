@@ -43,7 +43,7 @@ Partial Class aWorkHoursWorkWith
         '
         'ultraGridPrintDocument1
         '
-        Me.ultraGridPrintDocument1.Grid = CType(Me.userControlDataGridaWorkHours.DataGrid, Infragistics.Win.UltraWinGrid.UltraGrid)
+        Me.ultraGridPrintDocument1.Grid = Me.userControlDataGridaWorkHours.DataGrid
         '
         'aWorkHoursWorkWith
         '

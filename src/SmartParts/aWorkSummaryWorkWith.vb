@@ -221,7 +221,7 @@ Public Class aWorkSummaryWorkWith
         End If
         ' Both an active row and an active cell are needed. A double-click that leaves no active
         ' cell does nothing.
-        If Not CType(Me.userControlDataGridaWorkSummary.DataGrid, Infragistics.Win.UltraWinGrid.UltraGrid).ActiveRow Is Nothing _
+        If Not Me.userControlDataGridaWorkSummary.DataGrid.ActiveRow Is Nothing _
             AndAlso Not Me.userControlDataGridaWorkSummary.DataGrid.ActiveCell Is Nothing Then
             DefaultAction()
         End If

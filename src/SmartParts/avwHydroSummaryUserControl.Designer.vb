@@ -112,7 +112,7 @@ Namespace SmartParts
             '
             'ultraGridPrintDocument1
             '
-            Me.ultraGridPrintDocument1.Grid = CType(Me.userControlDataGridavwHydroSummary.DataGrid, Infragistics.Win.UltraWinGrid.UltraGrid)
+            Me.ultraGridPrintDocument1.Grid = Me.userControlDataGridavwHydroSummary.DataGrid
             '
             'avwHydroSummaryUserControl
             '

@@ -293,7 +293,7 @@ Namespace SmartParts
                 sfd.Filter = "Excel file (*.xls)|*.xls"
                 If sfd.ShowDialog() = DialogResult.OK Then
                     Using ultraGridExcelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
-                    ultraGridExcelExporter.Export(CType(userControlDataGridavwHydroSummary.DataGrid, Infragistics.Win.UltraWinGrid.UltraGrid), sfd.FileName)
+                    ultraGridExcelExporter.Export(userControlDataGridavwHydroSummary.DataGrid, sfd.FileName)
                     End Using
                     ' Opens the exported file with whatever program is registered for .xls.
                     Process.Start(sfd.FileName)

@@ -187,7 +187,7 @@ Namespace SmartParts
             Me.userControlDataGridavwInventory.TabIndex = 6
             Me.userControlDataGridavwInventory.Location = New System.Drawing.Point(0, 0)
             Me.userControlDataGridavwInventory.Size = New System.Drawing.Size(645, 350)
-            Me.ultraGridPrintDocument1.Grid = CType(Me.userControlDataGridavwInventory.DataGrid, Infragistics.Win.UltraWinGrid.UltraGrid)
+            Me.ultraGridPrintDocument1.Grid = Me.userControlDataGridavwInventory.DataGrid
             Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
             Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
             Me.DockPadding.All = 5

@@ -108,7 +108,7 @@ Partial Class avwQuoteMaterialsUserControl
         '
         'ultraGridPrintDocument1
         '
-        Me.ultraGridPrintDocument1.Grid = CType(Me.userControlDataGridavwQuoteMaterials.DataGrid, Infragistics.Win.UltraWinGrid.UltraGrid)
+        Me.ultraGridPrintDocument1.Grid = Me.userControlDataGridavwQuoteMaterials.DataGrid
         '
         'aQuoteMaterialsWorkWith
         '

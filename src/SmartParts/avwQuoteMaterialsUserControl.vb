@@ -68,7 +68,7 @@ Public Class avwQuoteMaterialsUserControl
         ' OnBuiltUp runs after the CreateNew Controller has been injected, so m_Controller and its
         ' WorkItem are available here. The grid is registered as the work item's
         ' ISelectedRowsProviderService.
-        Dim SelectedRowProviderService As New UltraGridSelectedRowsProviderService(Of ValtatiaGeneric.avwQuoteMaterialsDataSet)(CType(Me.userControlDataGridavwQuoteMaterials.DataGrid, Infragistics.Win.UltraWinGrid.UltraGrid))
+        Dim SelectedRowProviderService As New UltraGridSelectedRowsProviderService(Of ValtatiaGeneric.avwQuoteMaterialsDataSet)(Me.userControlDataGridavwQuoteMaterials.DataGrid)
         Me.m_Controller.WorkItem.Services.Add(GetType(ISelectedRowsProviderService), SelectedRowProviderService)
     End Sub
 
@@ -111,7 +111,7 @@ Public Class avwQuoteMaterialsUserControl
         ' WorkWithMode is read only here, so it must be assigned before the control loads. In
         ' Selection mode a double-click on a row selects the current row.
         If Me.m_WorkWithMode = Deklarit.Practices.CompositeUI.WorkWithMode.Select Then
-            AddHandler CType(userControlDataGridavwQuoteMaterials.DataGrid, Infragistics.Win.UltraWinGrid.UltraGrid).DoubleClickRow, AddressOf Me.Select_Click
+            AddHandler userControlDataGridavwQuoteMaterials.DataGrid.DoubleClickRow, AddressOf Me.Select_Click
         Else
             AddHandler Me.userControlDataGridavwQuoteMaterials.DataGrid.DoubleClickRow, AddressOf Me.DataGrid_DoubleClickRow
         End If

@@ -97,7 +97,7 @@ Partial Public Class avwTestTypesUserControl
         '
         'ultraGridPrintDocument1
         '
-        Me.ultraGridPrintDocument1.Grid = CType(Me.userControlDataGridavwTestTypes.DataGrid, Infragistics.Win.UltraWinGrid.UltraGrid)
+        Me.ultraGridPrintDocument1.Grid = Me.userControlDataGridavwTestTypes.DataGrid
         '
         'aTestTypesWorkWith
         '

@@ -73,7 +73,7 @@ Public Class avwTestsUserControl
 
     <OnBuiltUp()> _
     Public Sub AddSelectedRowProviderService()
-        Dim selectedRowsProvider As New UltraGridSelectedRowsProviderService(Of avwTestsDataSet)(CType(Me.userControlDataGridavwTests.DataGrid, UltraGrid))
+        Dim selectedRowsProvider As New UltraGridSelectedRowsProviderService(Of avwTestsDataSet)(Me.userControlDataGridavwTests.DataGrid)
         Me.m_Controller.WorkItem.Services.Add(GetType(ISelectedRowsProviderService), selectedRowsProvider)
     End Sub
 

@@ -85,7 +85,7 @@ Partial Public Class avwWeldOrderUserControl
     <Deklarit.Practices.CompositeUI.BuilderStrategies.OnBuiltUp()> _
     Public Sub AddSelectedRowProviderService()
         Dim pService As UltraGridSelectedRowsProviderService(Of ValtatiaGeneric.avwWeldOrderDataSet)
-        pService = New UltraGridSelectedRowsProviderService(Of ValtatiaGeneric.avwWeldOrderDataSet)(CType(Me.userControlDataGridavwWeldOrder.DataGrid, Infragistics.Win.UltraWinGrid.UltraGrid))
+        pService = New UltraGridSelectedRowsProviderService(Of ValtatiaGeneric.avwWeldOrderDataSet)(Me.userControlDataGridavwWeldOrder.DataGrid)
         Me.m_Controller.WorkItem.Services.Add(GetType(ISelectedRowsProviderService), pService)
     End Sub
 

@@ -105,7 +105,7 @@ Partial Public Class vwAttachmentTypeUserControl
         ' This runs only after dependency injection has set the controller through the CreateNew
         ' property, so m_Controller.WorkItem is already available here. The grid's selected rows
         ' are published to that WorkItem as its ISelectedRowsProviderService.
-        Dim SelectedRowsProviderService As New Deklarit.Practices.CompositeUI.NetAdvantage.Services.UltraGridSelectedRowsProviderService(Of ValtatiaGeneric.vwAttachmentTypeDataSet)(DirectCast(Me.userControlDataGridvwAttachmentType.DataGrid, Infragistics.Win.UltraWinGrid.UltraGrid))
+        Dim SelectedRowsProviderService As New Deklarit.Practices.CompositeUI.NetAdvantage.Services.UltraGridSelectedRowsProviderService(Of ValtatiaGeneric.vwAttachmentTypeDataSet)(Me.userControlDataGridvwAttachmentType.DataGrid)
         Me.m_Controller.WorkItem.Services.Add(GetType(Deklarit.Practices.CompositeUI.Services.ISelectedRowsProviderService), SelectedRowsProviderService)
 
     End Sub

@@ -101,7 +101,7 @@ Partial Class vwAttachmentUserControl
         Me.userControlDataGridvwAttachment.TabIndex = 6
         Me.userControlDataGridvwAttachment.Location = New System.Drawing.Point(0, 0)
         Me.userControlDataGridvwAttachment.Size = New System.Drawing.Size(645, 350)
-        Me.ultraGridPrintDocument1.Grid = CType(Me.userControlDataGridvwAttachment.DataGrid, Infragistics.Win.UltraWinGrid.UltraGrid)
+        Me.ultraGridPrintDocument1.Grid = Me.userControlDataGridvwAttachment.DataGrid
         '
         'xAttachment
         '

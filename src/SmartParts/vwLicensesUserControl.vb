@@ -65,7 +65,7 @@ Partial Public Class vwLicensesUserControl
 
     <Deklarit.Practices.CompositeUI.BuilderStrategies.OnBuiltUp()> _
     Public Sub AddSelectedRowProviderService()
-        Dim selectedRowsProviderService As New Deklarit.Practices.CompositeUI.NetAdvantage.Services.UltraGridSelectedRowsProviderService(Of ValtatiaGeneric.vwLicensesDataSet)(CType(userControlDataGridvwLicenses.DataGrid, Infragistics.Win.UltraWinGrid.UltraGrid))
+        Dim selectedRowsProviderService As New Deklarit.Practices.CompositeUI.NetAdvantage.Services.UltraGridSelectedRowsProviderService(Of ValtatiaGeneric.vwLicensesDataSet)(userControlDataGridvwLicenses.DataGrid)
         m_Controller.WorkItem.Services.Add(GetType(Deklarit.Practices.CompositeUI.Services.ISelectedRowsProviderService), selectedRowsProviderService)
     End Sub
 

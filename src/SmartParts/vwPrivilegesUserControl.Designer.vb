@@ -108,7 +108,7 @@ Namespace SmartParts
             Me.userControlDataGridvwPrivileges.TabIndex = 6
             Me.userControlDataGridvwPrivileges.Location = New System.Drawing.Point(0, 0)
             Me.userControlDataGridvwPrivileges.Size = New System.Drawing.Size(645, 350)
-            Me.ultraGridPrintDocument1.Grid = CType(Me.userControlDataGridvwPrivileges.DataGrid, Infragistics.Win.UltraWinGrid.UltraGrid)
+            Me.ultraGridPrintDocument1.Grid = Me.userControlDataGridvwPrivileges.DataGrid
             Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
             Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
             Me.DockPadding.All = 5

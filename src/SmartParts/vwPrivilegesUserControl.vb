@@ -79,7 +79,7 @@ Namespace SmartParts
         Public Sub AddSelectedRowProviderService()
             ' Runs after the builder has injected the controller, so m_Controller and its work
             ' item are available here.
-            Dim selectedRows As New UltraGridSelectedRowsProviderService(Of vwPrivilegesDataSet)(CType(userControlDataGridvwPrivileges.DataGrid, UltraGrid))
+            Dim selectedRows As New UltraGridSelectedRowsProviderService(Of vwPrivilegesDataSet)(userControlDataGridvwPrivileges.DataGrid)
             m_Controller.WorkItem.Services.Add(GetType(ISelectedRowsProviderService), selectedRows)
         End Sub
 
@@ -336,7 +336,7 @@ Namespace SmartParts
                 excelFilter.Filter = "Excel file (*.xls)|*.xls"
                 If excelFilter.ShowDialog() = DialogResult.OK Then
                     Using ultraExcelExporter As New Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
-                    ultraExcelExporter.Export(CType(userControlDataGridvwPrivileges.DataGrid, UltraGrid), excelFilter.FileName)
+                    ultraExcelExporter.Export(userControlDataGridvwPrivileges.DataGrid, excelFilter.FileName)
                     End Using
                     ' Opens the exported file with the program the system associates with its
                     ' extension.

@@ -105,7 +105,7 @@ Namespace SmartParts
             Me.userControlDataGridvwStatus.Size = New System.Drawing.Size(645, 350)
 
 
-            Me.ultraGridPrintDocument1.Grid = CType(userControlDataGridvwStatus.DataGrid, Infragistics.Win.UltraWinGrid.UltraGrid)
+            Me.ultraGridPrintDocument1.Grid = userControlDataGridvwStatus.DataGrid
             Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
             Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
             Me.DockPadding.All = 5

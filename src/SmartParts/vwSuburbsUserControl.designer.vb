@@ -105,7 +105,7 @@ Namespace SmartParts
             Me.userControlDataGridvwSuburbs.TabIndex = 6
             Me.userControlDataGridvwSuburbs.Location = New System.Drawing.Point(0, 0)
             Me.userControlDataGridvwSuburbs.Size = New System.Drawing.Size(645, 350)
-            Me.ultraGridPrintDocument1.Grid = CType(Me.userControlDataGridvwSuburbs.DataGrid, Infragistics.Win.UltraWinGrid.UltraGrid)
+            Me.ultraGridPrintDocument1.Grid = Me.userControlDataGridvwSuburbs.DataGrid
             Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
             Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
             Me.DockPadding.All = 5

@@ -35,7 +35,7 @@ Namespace SmartParts
             Me.userControlDataGridxCompanies.FillAtStartup = False
             Me.userControlDataGridxCompanies.TabIndex = 6
             Me.userControlDataGridxCompanies.Size = New System.Drawing.Size(728, 400)
-            Me.ultraGridPrintDocument1.Grid = CType(Me.userControlDataGridxCompanies.DataGrid, Infragistics.Win.UltraWinGrid.UltraGrid)
+            Me.ultraGridPrintDocument1.Grid = Me.userControlDataGridxCompanies.DataGrid
             Me.Controls.Add(Me.userControlDataGridxCompanies)
             Me.AutoScaleDimensions = New System.Drawing.SizeF(6, 13)
             Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font

@@ -41,7 +41,7 @@ Partial Class xContactsWorkWith
         '
         'ultraGridPrintDocument1
         '
-        Me.ultraGridPrintDocument1.Grid = CType(Me.userControlDataGridxContacts.DataGrid, Infragistics.Win.UltraWinGrid.UltraGrid)
+        Me.ultraGridPrintDocument1.Grid = Me.userControlDataGridxContacts.DataGrid
         '
         'xContactsWorkWith
         '

@@ -197,7 +197,7 @@ Partial Public Class xUsersWorkWith
         ' Ignored while the grid is loading. Otherwise the row opens for update only when both an
         ' active row and an active cell exist.
         If userControlDataGridxUsers.DataGrid.GridLoading Then
-        ElseIf CType(userControlDataGridxUsers.DataGrid, Infragistics.Win.UltraWinGrid.UltraGrid).ActiveRow IsNot Nothing AndAlso userControlDataGridxUsers.DataGrid.ActiveCell IsNot Nothing Then
+        ElseIf userControlDataGridxUsers.DataGrid.ActiveRow IsNot Nothing AndAlso userControlDataGridxUsers.DataGrid.ActiveCell IsNot Nothing Then
             DefaultAction()
         End If
     End Sub
@@ -207,8 +207,8 @@ Partial Public Class xUsersWorkWith
         End If
     End Sub
     Private Sub DataGrid_SetFocus()
-        If CType(userControlDataGridxUsers.DataGrid, Infragistics.Win.UltraWinGrid.UltraGrid).Rows.Count > 0 AndAlso CType(userControlDataGridxUsers.DataGrid, Infragistics.Win.UltraWinGrid.UltraGrid).Rows(0) IsNot Nothing Then
-            CType(userControlDataGridxUsers.DataGrid, Infragistics.Win.UltraWinGrid.UltraGrid).Rows(0).Activate()
+        If userControlDataGridxUsers.DataGrid.Rows.Count > 0 AndAlso userControlDataGridxUsers.DataGrid.Rows(0) IsNot Nothing Then
+            userControlDataGridxUsers.DataGrid.Rows(0).Activate()
         End If
     End Sub
 
