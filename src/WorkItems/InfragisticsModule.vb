@@ -36,23 +36,23 @@ Public Class xStatesSelectionListWorkItem
       With UICommandDefinitionContainer
         ' The permission string pairs xStates.Select with a negated xStates.Update, separated by a
         ' semicolon. Keep it in step with the Update command's permission below.
-        .Add(New UICommandDefinition("View", Deklarit.Resources.Resources.toolDisplay, Site & ".Tasks", 15, Nothing, "xStates.Select;!xStates.Update"))
-        .Add(New UICommandDefinition("Insert", Deklarit.Resources.Resources.toolInsert, Site & ".Tasks", 0, Keys.Insert, "xStates.Insert"))
-        .Add(New UICommandDefinition("Update", Deklarit.Resources.Resources.toolUpdate, Site & ".Tasks", 1, Nothing, "xStates.Update"))
-        .Add(New UICommandDefinition("Delete", Deklarit.Resources.Resources.toolDelete, Site & ".Tasks", 2, Keys.Delete, "xStates.Delete"))
+        .Add(New UICommandDefinition("View", Deklarit.Resources.Resources.toolDisplay, Site & ".Tasks", DeklaritCommands.View, Nothing, "xStates.Select;!xStates.Update"))
+        .Add(New UICommandDefinition("Insert", Deklarit.Resources.Resources.toolInsert, Site & ".Tasks", DeklaritCommands.Insert, Keys.Insert, "xStates.Insert"))
+        .Add(New UICommandDefinition("Update", Deklarit.Resources.Resources.toolUpdate, Site & ".Tasks", DeklaritCommands.Update, Nothing, "xStates.Update"))
+        .Add(New UICommandDefinition("Delete", Deklarit.Resources.Resources.toolDelete, Site & ".Tasks", DeklaritCommands.Delete, Keys.Delete, "xStates.Delete"))
         ' Copy creates a new record, so it is gated by the Insert permission rather than by a Copy
         ' permission.
-        .Add(New UICommandDefinition("Copy", Deklarit.Resources.Resources.toolCopy, Site & ".Tasks", 12, Nothing, "xStates.Insert"))
-        .Add(New UICommandDefinition("Refresh", Deklarit.Resources.Resources.toolRefresh, Site & ".Tasks", 3, Keys.F5, "xStates.Select"))
-        .Add(New UICommandDefinition("FillAll", Deklarit.Resources.Resources.toolLoadAll, Site & ".Tasks", 9, Keys.F6, "xStates.Select"))
-                .Add(New UICommandDefinition("Print", Deklarit.Resources.Resources.toolPrint, Site & ".Tasks", 5, Keys.Control Or Keys.P, "xStates.Select"))
+        .Add(New UICommandDefinition("Copy", Deklarit.Resources.Resources.toolCopy, Site & ".Tasks", DeklaritCommands.Copy, Nothing, "xStates.Insert"))
+        .Add(New UICommandDefinition("Refresh", Deklarit.Resources.Resources.toolRefresh, Site & ".Tasks", DeklaritCommands.ReLoad, Keys.F5, "xStates.Select"))
+        .Add(New UICommandDefinition("FillAll", Deklarit.Resources.Resources.toolLoadAll, Site & ".Tasks", DeklaritCommands.FillAll, Keys.F6, "xStates.Select"))
+                .Add(New UICommandDefinition("Print", Deklarit.Resources.Resources.toolPrint, Site & ".Tasks", DeklaritCommands.Print, Keys.Control Or Keys.P, "xStates.Select"))
                 ' Export is the parent group for ExportExcel, which places itself under Site &
                 ' ".Export". Renaming this key would orphan that child.
                 .Add(New UICommandDefinition("Export", Deklarit.Resources.Resources.toolExport, Site, False, True))
-                .Add(New UICommandDefinition("ExportExcel", Deklarit.Resources.Resources.toolExportExcel, Site & ".Export", 8, Nothing, "xStates.Select"))
+                .Add(New UICommandDefinition("ExportExcel", Deklarit.Resources.Resources.toolExportExcel, Site & ".Export", DeklaritCommands.ExportToExcel, Nothing, "xStates.Select"))
                 ' This relationship link is gated by the related entity's permission
                 ' (xAddresses.Select), not by an xStates permission.
-                .Add(New UICommandDefinition("xAddresses", "xAddresses", Site & ".Relationships", 11, Nothing, "xAddresses.Select"))
+                .Add(New UICommandDefinition("xAddresses", "xAddresses", Site & ".Relationships", DeklaritCommands.RelatedTable, Nothing, "xAddresses.Select"))
                 ' Parent group for the relationship links that use Site & ".Relationships".
                 .Add(New UICommandDefinition("Relationships", Deklarit.Resources.Resources.toolRelations, Site, False, True))
             End With
@@ -93,11 +93,11 @@ Public Class xStatesWorkItem
 
     ' Offered only conditionally on the invocation entity key, for when this form is opened from
     ' another form. Its permission is set on the next line rather than in the constructor.
-    uic = New UICommandDefinition("NewxAddresses", "xAddresses", xStates.Site & ".New", 3, Nothing, DeklaritMode.EnableInDisplay)
+    uic = New UICommandDefinition("NewxAddresses", "xAddresses", xStates.Site & ".New", DeklaritCommands.NewRelatedDataUserControl, Nothing, DeklaritMode.EnableInDisplay)
     uic.PermissionName = "xAddresses.Insert"
     xStates.UICommandDefinitionContainer.Add(uic)
 
-    uic = New UICommandDefinition("ViewxAddresses", "xAddresses", xStates.Site & ".View", 3, Nothing, DeklaritMode.EnableInDisplay)
+    uic = New UICommandDefinition("ViewxAddresses", "xAddresses", xStates.Site & ".View", DeklaritCommands.NewRelatedDataUserControl, Nothing, DeklaritMode.EnableInDisplay)
     uic.PermissionName = "xAddresses.Select"
     xStates.UICommandDefinitionContainer.Add(uic)
 
@@ -141,17 +141,17 @@ Public Class xStatesWorkWithWorkItem
       ' The Tasks group that the View through FillAll and Print commands place themselves under
       ' via Site & ".Tasks".
       .Add(New UICommandDefinition("Tasks", Deklarit.Resources.Resources.Tasks, Site, True))
-      .Add(New UICommandDefinition("View", Deklarit.Resources.Resources.toolDisplay, Site & ".Tasks", 15, Nothing, "xStates.Select;!xStates.Update"))
-            .Add(New UICommandDefinition("Insert", Deklarit.Resources.Resources.toolInsert, Site & ".Tasks", 0, Keys.Insert, "xStates.Insert"))
-            .Add(New UICommandDefinition("Update", Deklarit.Resources.Resources.toolUpdate, Site & ".Tasks", 1, Nothing, "xStates.Update"))
-            .Add(New UICommandDefinition("Delete", Deklarit.Resources.Resources.toolDelete, Site & ".Tasks", 2, Keys.Delete, "xStates.Delete"))
-            .Add(New UICommandDefinition("Copy", Deklarit.Resources.Resources.toolCopy, Site & ".Tasks", 12, Nothing, "xStates.Insert"))
-            .Add(New UICommandDefinition("Refresh", Deklarit.Resources.Resources.toolRefresh, Site & ".Tasks", 3, Keys.F5, "xStates.Select"))
-            .Add(New UICommandDefinition("FillAll", Deklarit.Resources.Resources.toolLoadAll, Site & ".Tasks", 9, Keys.F6, "xStates.Select"))
-            .Add(New UICommandDefinition("Print", Deklarit.Resources.Resources.toolPrint, Site & ".Tasks", 5, Keys.Control Or Keys.P, "xStates.Select"))
+      .Add(New UICommandDefinition("View", Deklarit.Resources.Resources.toolDisplay, Site & ".Tasks", DeklaritCommands.View, Nothing, "xStates.Select;!xStates.Update"))
+            .Add(New UICommandDefinition("Insert", Deklarit.Resources.Resources.toolInsert, Site & ".Tasks", DeklaritCommands.Insert, Keys.Insert, "xStates.Insert"))
+            .Add(New UICommandDefinition("Update", Deklarit.Resources.Resources.toolUpdate, Site & ".Tasks", DeklaritCommands.Update, Nothing, "xStates.Update"))
+            .Add(New UICommandDefinition("Delete", Deklarit.Resources.Resources.toolDelete, Site & ".Tasks", DeklaritCommands.Delete, Keys.Delete, "xStates.Delete"))
+            .Add(New UICommandDefinition("Copy", Deklarit.Resources.Resources.toolCopy, Site & ".Tasks", DeklaritCommands.Copy, Nothing, "xStates.Insert"))
+            .Add(New UICommandDefinition("Refresh", Deklarit.Resources.Resources.toolRefresh, Site & ".Tasks", DeklaritCommands.ReLoad, Keys.F5, "xStates.Select"))
+            .Add(New UICommandDefinition("FillAll", Deklarit.Resources.Resources.toolLoadAll, Site & ".Tasks", DeklaritCommands.FillAll, Keys.F6, "xStates.Select"))
+            .Add(New UICommandDefinition("Print", Deklarit.Resources.Resources.toolPrint, Site & ".Tasks", DeklaritCommands.Print, Keys.Control Or Keys.P, "xStates.Select"))
             .Add(New UICommandDefinition("Export", Deklarit.Resources.Resources.toolExport, Site, False, True))
-            .Add(New UICommandDefinition("ExportExcel", Deklarit.Resources.Resources.toolExportExcel, Site & ".Export", 8, Nothing, "xStates.Select"))
-            .Add(New UICommandDefinition("xAddresses", "xAddresses", Site & ".Relationships", 11, Nothing, "xAddresses.Select"))
+            .Add(New UICommandDefinition("ExportExcel", Deklarit.Resources.Resources.toolExportExcel, Site & ".Export", DeklaritCommands.ExportToExcel, Nothing, "xStates.Select"))
+            .Add(New UICommandDefinition("xAddresses", "xAddresses", Site & ".Relationships", DeklaritCommands.RelatedTable, Nothing, "xAddresses.Select"))
             .Add(New UICommandDefinition("Relationships", Deklarit.Resources.Resources.toolRelations, Site, False, True))
 
     End With
@@ -184,18 +184,18 @@ Public Class xStatusSelectionListWorkItem
     ' When addCrudCommands is False, no commands are registered.
     If (addCrudCommands) Then
       With UICommandDefinitionContainer
-        .Add(New UICommandDefinition("View", Deklarit.Resources.Resources.toolDisplay, Site & ".Tasks", 15, Nothing, "xStatus.Select;!xStatus.Update"))
-        .Add(New UICommandDefinition("Insert", Deklarit.Resources.Resources.toolInsert, Site & ".Tasks", 0, Keys.Insert, "xStatus.Insert"))
-        .Add(New UICommandDefinition("Update", Deklarit.Resources.Resources.toolUpdate, Site & ".Tasks", 1, Nothing, "xStatus.Update"))
-        .Add(New UICommandDefinition("Delete", Deklarit.Resources.Resources.toolDelete, Site & ".Tasks", 2, Keys.Delete, "xStatus.Delete"))
-        .Add(New UICommandDefinition("Copy", Deklarit.Resources.Resources.toolCopy, Site & ".Tasks", 12, Nothing, "xStatus.Insert"))
-        .Add(New UICommandDefinition("Refresh", Deklarit.Resources.Resources.toolRefresh, Site & ".Tasks", 3, Keys.F5, "xStatus.Select"))
-        .Add(New UICommandDefinition("FillAll", Deklarit.Resources.Resources.toolLoadAll, Site & ".Tasks", 9, Keys.F6, "xStatus.Select"))
-                .Add(New UICommandDefinition("Print", Deklarit.Resources.Resources.toolPrint, Site & ".Tasks", 5, Keys.Control Or Keys.P, "xStatus.Select"))
+        .Add(New UICommandDefinition("View", Deklarit.Resources.Resources.toolDisplay, Site & ".Tasks", DeklaritCommands.View, Nothing, "xStatus.Select;!xStatus.Update"))
+        .Add(New UICommandDefinition("Insert", Deklarit.Resources.Resources.toolInsert, Site & ".Tasks", DeklaritCommands.Insert, Keys.Insert, "xStatus.Insert"))
+        .Add(New UICommandDefinition("Update", Deklarit.Resources.Resources.toolUpdate, Site & ".Tasks", DeklaritCommands.Update, Nothing, "xStatus.Update"))
+        .Add(New UICommandDefinition("Delete", Deklarit.Resources.Resources.toolDelete, Site & ".Tasks", DeklaritCommands.Delete, Keys.Delete, "xStatus.Delete"))
+        .Add(New UICommandDefinition("Copy", Deklarit.Resources.Resources.toolCopy, Site & ".Tasks", DeklaritCommands.Copy, Nothing, "xStatus.Insert"))
+        .Add(New UICommandDefinition("Refresh", Deklarit.Resources.Resources.toolRefresh, Site & ".Tasks", DeklaritCommands.ReLoad, Keys.F5, "xStatus.Select"))
+        .Add(New UICommandDefinition("FillAll", Deklarit.Resources.Resources.toolLoadAll, Site & ".Tasks", DeklaritCommands.FillAll, Keys.F6, "xStatus.Select"))
+                .Add(New UICommandDefinition("Print", Deklarit.Resources.Resources.toolPrint, Site & ".Tasks", DeklaritCommands.Print, Keys.Control Or Keys.P, "xStatus.Select"))
                 .Add(New UICommandDefinition("Export", Deklarit.Resources.Resources.toolExport, Site, False, True))
-                .Add(New UICommandDefinition("ExportExcel", Deklarit.Resources.Resources.toolExportExcel, Site & ".Export", 8, Nothing, "xStatus.Select"))
+                .Add(New UICommandDefinition("ExportExcel", Deklarit.Resources.Resources.toolExportExcel, Site & ".Export", DeklaritCommands.ExportToExcel, Nothing, "xStatus.Select"))
         ' Gated by aJobs.Select, not by an xStatus permission.
-        .Add(New UICommandDefinition("aJobs", "aJobs", Site & ".Relationships", 11, Nothing, "aJobs.Select"))
+        .Add(New UICommandDefinition("aJobs", "aJobs", Site & ".Relationships", DeklaritCommands.RelatedTable, Nothing, "aJobs.Select"))
         .Add(New UICommandDefinition("Relationships", Deklarit.Resources.Resources.toolRelations, Site, False, True))
       End With
     End If
@@ -228,11 +228,11 @@ Public Class xStatusWorkItem
     Dim uic As UICommandDefinition = Nothing
 
     ' The detail commands point to aJobs, each gated by the matching aJobs permission.
-    uic = New UICommandDefinition("NewaJobs", "aJobs", xStatus.Site & ".New", 3, Nothing, DeklaritMode.EnableInDisplay)
+    uic = New UICommandDefinition("NewaJobs", "aJobs", xStatus.Site & ".New", DeklaritCommands.NewRelatedDataUserControl, Nothing, DeklaritMode.EnableInDisplay)
     uic.PermissionName = "aJobs.Insert"
     xStatus.UICommandDefinitionContainer.Add(uic)
 
-    uic = New UICommandDefinition("ViewaJobs", "aJobs", xStatus.Site & ".View", 3, Nothing, DeklaritMode.EnableInDisplay)
+    uic = New UICommandDefinition("ViewaJobs", "aJobs", xStatus.Site & ".View", DeklaritCommands.NewRelatedDataUserControl, Nothing, DeklaritMode.EnableInDisplay)
     uic.PermissionName = "aJobs.Select"
     xStatus.UICommandDefinitionContainer.Add(uic)
 
@@ -270,17 +270,17 @@ Public Class xStatusWorkWithWorkItem
 
     With UICommandDefinitionContainer
       .Add(New UICommandDefinition("Tasks", Deklarit.Resources.Resources.Tasks, Site, True))
-      .Add(New UICommandDefinition("View", Deklarit.Resources.Resources.toolDisplay, Site & ".Tasks", 15, Nothing, "xStatus.Select;!xStatus.Update"))
-            .Add(New UICommandDefinition("Insert", Deklarit.Resources.Resources.toolInsert, Site & ".Tasks", 0, Keys.Insert, "xStatus.Insert"))
-            .Add(New UICommandDefinition("Update", Deklarit.Resources.Resources.toolUpdate, Site & ".Tasks", 1, Nothing, "xStatus.Update"))
-            .Add(New UICommandDefinition("Delete", Deklarit.Resources.Resources.toolDelete, Site & ".Tasks", 2, Keys.Delete, "xStatus.Delete"))
-            .Add(New UICommandDefinition("Copy", Deklarit.Resources.Resources.toolCopy, Site & ".Tasks", 12, Nothing, "xStatus.Insert"))
-            .Add(New UICommandDefinition("Refresh", Deklarit.Resources.Resources.toolRefresh, Site & ".Tasks", 3, Keys.F5, "xStatus.Select"))
-            .Add(New UICommandDefinition("FillAll", Deklarit.Resources.Resources.toolLoadAll, Site & ".Tasks", 9, Keys.F6, "xStatus.Select"))
-            .Add(New UICommandDefinition("Print", Deklarit.Resources.Resources.toolPrint, Site & ".Tasks", 5, Keys.Control Or Keys.P, "xStatus.Select"))
+      .Add(New UICommandDefinition("View", Deklarit.Resources.Resources.toolDisplay, Site & ".Tasks", DeklaritCommands.View, Nothing, "xStatus.Select;!xStatus.Update"))
+            .Add(New UICommandDefinition("Insert", Deklarit.Resources.Resources.toolInsert, Site & ".Tasks", DeklaritCommands.Insert, Keys.Insert, "xStatus.Insert"))
+            .Add(New UICommandDefinition("Update", Deklarit.Resources.Resources.toolUpdate, Site & ".Tasks", DeklaritCommands.Update, Nothing, "xStatus.Update"))
+            .Add(New UICommandDefinition("Delete", Deklarit.Resources.Resources.toolDelete, Site & ".Tasks", DeklaritCommands.Delete, Keys.Delete, "xStatus.Delete"))
+            .Add(New UICommandDefinition("Copy", Deklarit.Resources.Resources.toolCopy, Site & ".Tasks", DeklaritCommands.Copy, Nothing, "xStatus.Insert"))
+            .Add(New UICommandDefinition("Refresh", Deklarit.Resources.Resources.toolRefresh, Site & ".Tasks", DeklaritCommands.ReLoad, Keys.F5, "xStatus.Select"))
+            .Add(New UICommandDefinition("FillAll", Deklarit.Resources.Resources.toolLoadAll, Site & ".Tasks", DeklaritCommands.FillAll, Keys.F6, "xStatus.Select"))
+            .Add(New UICommandDefinition("Print", Deklarit.Resources.Resources.toolPrint, Site & ".Tasks", DeklaritCommands.Print, Keys.Control Or Keys.P, "xStatus.Select"))
             .Add(New UICommandDefinition("Export", Deklarit.Resources.Resources.toolExport, Site, False, True))
-            .Add(New UICommandDefinition("ExportExcel", Deklarit.Resources.Resources.toolExportExcel, Site & ".Export", 8, Nothing, "xStatus.Select"))
-            .Add(New UICommandDefinition("aJobs", "aJobs", Site & ".Relationships", 11, Nothing, "aJobs.Select"))
+            .Add(New UICommandDefinition("ExportExcel", Deklarit.Resources.Resources.toolExportExcel, Site & ".Export", DeklaritCommands.ExportToExcel, Nothing, "xStatus.Select"))
+            .Add(New UICommandDefinition("aJobs", "aJobs", Site & ".Relationships", DeklaritCommands.RelatedTable, Nothing, "aJobs.Select"))
             .Add(New UICommandDefinition("Relationships", Deklarit.Resources.Resources.toolRelations, Site, False, True))
 
     End With
@@ -312,17 +312,17 @@ Public Class xSuburbsSelectionListWorkItem
     ' When addCrudCommands is False, no commands are registered.
     If (addCrudCommands) Then
       With UICommandDefinitionContainer
-        .Add(New UICommandDefinition("View", Deklarit.Resources.Resources.toolDisplay, Site & ".Tasks", 15, Nothing, "xSuburbs.Select;!xSuburbs.Update"))
-        .Add(New UICommandDefinition("Insert", Deklarit.Resources.Resources.toolInsert, Site & ".Tasks", 0, Keys.Insert, "xSuburbs.Insert"))
-        .Add(New UICommandDefinition("Update", Deklarit.Resources.Resources.toolUpdate, Site & ".Tasks", 1, Nothing, "xSuburbs.Update"))
-        .Add(New UICommandDefinition("Delete", Deklarit.Resources.Resources.toolDelete, Site & ".Tasks", 2, Keys.Delete, "xSuburbs.Delete"))
-        .Add(New UICommandDefinition("Copy", Deklarit.Resources.Resources.toolCopy, Site & ".Tasks", 12, Nothing, "xSuburbs.Insert"))
-        .Add(New UICommandDefinition("Refresh", Deklarit.Resources.Resources.toolRefresh, Site & ".Tasks", 3, Keys.F5, "xSuburbs.Select"))
-        .Add(New UICommandDefinition("FillAll", Deklarit.Resources.Resources.toolLoadAll, Site & ".Tasks", 9, Keys.F6, "xSuburbs.Select"))
-                .Add(New UICommandDefinition("Print", Deklarit.Resources.Resources.toolPrint, Site & ".Tasks", 5, Keys.Control Or Keys.P, "xSuburbs.Select"))
+        .Add(New UICommandDefinition("View", Deklarit.Resources.Resources.toolDisplay, Site & ".Tasks", DeklaritCommands.View, Nothing, "xSuburbs.Select;!xSuburbs.Update"))
+        .Add(New UICommandDefinition("Insert", Deklarit.Resources.Resources.toolInsert, Site & ".Tasks", DeklaritCommands.Insert, Keys.Insert, "xSuburbs.Insert"))
+        .Add(New UICommandDefinition("Update", Deklarit.Resources.Resources.toolUpdate, Site & ".Tasks", DeklaritCommands.Update, Nothing, "xSuburbs.Update"))
+        .Add(New UICommandDefinition("Delete", Deklarit.Resources.Resources.toolDelete, Site & ".Tasks", DeklaritCommands.Delete, Keys.Delete, "xSuburbs.Delete"))
+        .Add(New UICommandDefinition("Copy", Deklarit.Resources.Resources.toolCopy, Site & ".Tasks", DeklaritCommands.Copy, Nothing, "xSuburbs.Insert"))
+        .Add(New UICommandDefinition("Refresh", Deklarit.Resources.Resources.toolRefresh, Site & ".Tasks", DeklaritCommands.ReLoad, Keys.F5, "xSuburbs.Select"))
+        .Add(New UICommandDefinition("FillAll", Deklarit.Resources.Resources.toolLoadAll, Site & ".Tasks", DeklaritCommands.FillAll, Keys.F6, "xSuburbs.Select"))
+                .Add(New UICommandDefinition("Print", Deklarit.Resources.Resources.toolPrint, Site & ".Tasks", DeklaritCommands.Print, Keys.Control Or Keys.P, "xSuburbs.Select"))
                 .Add(New UICommandDefinition("Export", Deklarit.Resources.Resources.toolExport, Site, False, True))
-                .Add(New UICommandDefinition("ExportExcel", Deklarit.Resources.Resources.toolExportExcel, Site & ".Export", 8, Nothing, "xSuburbs.Select"))
-                .Add(New UICommandDefinition("xAddresses", "xAddresses", Site & ".Relationships", 11, Nothing, "xAddresses.Select"))
+                .Add(New UICommandDefinition("ExportExcel", Deklarit.Resources.Resources.toolExportExcel, Site & ".Export", DeklaritCommands.ExportToExcel, Nothing, "xSuburbs.Select"))
+                .Add(New UICommandDefinition("xAddresses", "xAddresses", Site & ".Relationships", DeklaritCommands.RelatedTable, Nothing, "xAddresses.Select"))
                 .Add(New UICommandDefinition("Relationships", Deklarit.Resources.Resources.toolRelations, Site, False, True))
             End With
     End If
@@ -355,11 +355,11 @@ Public Class xSuburbsWorkItem
     Dim uic As UICommandDefinition = Nothing
 
     ' Gated by xAddresses.Insert and shown only conditionally on the invocation entity key.
-    uic = New UICommandDefinition("NewxAddresses", "xAddresses", xSuburbs.Site & ".New", 3, Nothing, DeklaritMode.EnableInDisplay)
+    uic = New UICommandDefinition("NewxAddresses", "xAddresses", xSuburbs.Site & ".New", DeklaritCommands.NewRelatedDataUserControl, Nothing, DeklaritMode.EnableInDisplay)
     uic.PermissionName = "xAddresses.Insert"
     xSuburbs.UICommandDefinitionContainer.Add(uic)
 
-    uic = New UICommandDefinition("ViewxAddresses", "xAddresses", xSuburbs.Site & ".View", 3, Nothing, DeklaritMode.EnableInDisplay)
+    uic = New UICommandDefinition("ViewxAddresses", "xAddresses", xSuburbs.Site & ".View", DeklaritCommands.NewRelatedDataUserControl, Nothing, DeklaritMode.EnableInDisplay)
     uic.PermissionName = "xAddresses.Select"
     xSuburbs.UICommandDefinitionContainer.Add(uic)
 

@@ -29,34 +29,34 @@ Namespace WorkItems
                     Me.Site, True), _
                 New UICommandDefinition("View", _
                     Deklarit.Resources.Resources.toolDisplay, _
-                    Me.Site & ".Tasks", 15, Nothing, "aInvoices.Select;!aInvoices.Update"), _
+                    Me.Site & ".Tasks", DeklaritCommands.View, Nothing, "aInvoices.Select;!aInvoices.Update"), _
                 New UICommandDefinition("Insert", _
                     Deklarit.Resources.Resources.toolInsert, _
-                    Me.Site & ".Tasks", 0, Keys.Insert, "aInvoices.Insert"), _
+                    Me.Site & ".Tasks", DeklaritCommands.Insert, Keys.Insert, "aInvoices.Insert"), _
                 New UICommandDefinition("Update", _
                     Deklarit.Resources.Resources.toolUpdate, _
-                    Me.Site & ".Tasks", 1, Nothing, "aInvoices.Update"), _
+                    Me.Site & ".Tasks", DeklaritCommands.Update, Nothing, "aInvoices.Update"), _
                 New UICommandDefinition("Delete", _
                     Deklarit.Resources.Resources.toolDelete, _
-                    Me.Site & ".Tasks", 2, Keys.Delete, "aInvoices.Delete"), _
+                    Me.Site & ".Tasks", DeklaritCommands.Delete, Keys.Delete, "aInvoices.Delete"), _
                 New UICommandDefinition("Copy", _
                     Deklarit.Resources.Resources.toolCopy, _
-                    Me.Site & ".Tasks", 12, Nothing, "aInvoices.Insert"), _
+                    Me.Site & ".Tasks", DeklaritCommands.Copy, Nothing, "aInvoices.Insert"), _
                 New UICommandDefinition("Refresh", _
                     Deklarit.Resources.Resources.toolRefresh, _
-                    Me.Site & ".Tasks", 3, Keys.F5, "aInvoices.Select"), _
+                    Me.Site & ".Tasks", DeklaritCommands.ReLoad, Keys.F5, "aInvoices.Select"), _
                 New UICommandDefinition("FillAll", _
                     Deklarit.Resources.Resources.toolLoadAll, _
-                    Me.Site & ".Tasks", 9, Keys.F6, "aInvoices.Select"), _
+                    Me.Site & ".Tasks", DeklaritCommands.FillAll, Keys.F6, "aInvoices.Select"), _
                 New UICommandDefinition("Print", _
                     Deklarit.Resources.Resources.toolPrint, _
-                    Me.Site & ".Tasks", 5, Keys.P Or Keys.Control, "aInvoices.Select"), _
+                    Me.Site & ".Tasks", DeklaritCommands.Print, Keys.P Or Keys.Control, "aInvoices.Select"), _
                 New UICommandDefinition("Export", _
                     Deklarit.Resources.Resources.toolExport, _
                     Me.Site, False, True, DeklaritMode.None), _
                 New UICommandDefinition("ExportExcel", _
                     Deklarit.Resources.Resources.toolExportExcel, _
-                    Me.Site & ".Export", 8, Nothing, "aInvoices.Select"), _
+                    Me.Site & ".Export", DeklaritCommands.ExportToExcel, Nothing, "aInvoices.Select"), _
                 New UICommandDefinition("Relationships", _
                     Deklarit.Resources.Resources.toolRelations, _
                     Me.Site, False, True, DeklaritMode.None)})
@@ -98,34 +98,34 @@ Namespace WorkItems
                 Me.UICommandDefinitionContainer.Add(New UICommandDefinition() { _
                     New UICommandDefinition("View", _
                         Deklarit.Resources.Resources.toolDisplay, _
-                        Me.Site & ".Tasks", 15, Nothing, "aJobParts.Select;!aJobParts.Update"), _
+                        Me.Site & ".Tasks", DeklaritCommands.View, Nothing, "aJobParts.Select;!aJobParts.Update"), _
                     New UICommandDefinition("Insert", _
                         Deklarit.Resources.Resources.toolInsert, _
-                        Me.Site & ".Tasks", 0, Keys.Insert, "aJobParts.Insert"), _
+                        Me.Site & ".Tasks", DeklaritCommands.Insert, Keys.Insert, "aJobParts.Insert"), _
                     New UICommandDefinition("Update", _
                         Deklarit.Resources.Resources.toolUpdate, _
-                        Me.Site & ".Tasks", 1, Nothing, "aJobParts.Update"), _
+                        Me.Site & ".Tasks", DeklaritCommands.Update, Nothing, "aJobParts.Update"), _
                     New UICommandDefinition("Delete", _
                         Deklarit.Resources.Resources.toolDelete, _
-                        Me.Site & ".Tasks", 2, Keys.Delete, "aJobParts.Delete"), _
+                        Me.Site & ".Tasks", DeklaritCommands.Delete, Keys.Delete, "aJobParts.Delete"), _
                     New UICommandDefinition("Copy", _
                         Deklarit.Resources.Resources.toolCopy, _
-                        Me.Site & ".Tasks", 12, Nothing, "aJobParts.Insert"), _
+                        Me.Site & ".Tasks", DeklaritCommands.Copy, Nothing, "aJobParts.Insert"), _
                     New UICommandDefinition("Refresh", _
                         Deklarit.Resources.Resources.toolRefresh, _
-                        Me.Site & ".Tasks", 3, Keys.F5, "aJobParts.Select"), _
+                        Me.Site & ".Tasks", DeklaritCommands.ReLoad, Keys.F5, "aJobParts.Select"), _
                     New UICommandDefinition("FillAll", _
                         Deklarit.Resources.Resources.toolLoadAll, _
-                        Me.Site & ".Tasks", 9, Keys.F6, "aJobParts.Select"), _
+                        Me.Site & ".Tasks", DeklaritCommands.FillAll, Keys.F6, "aJobParts.Select"), _
                     New UICommandDefinition("Print", _
                         Deklarit.Resources.Resources.toolPrint, _
-                        Me.Site & ".Tasks", 5, Keys.P Or Keys.Control, "aJobParts.Select"), _
+                        Me.Site & ".Tasks", DeklaritCommands.Print, Keys.P Or Keys.Control, "aJobParts.Select"), _
                     New UICommandDefinition("Export", _
                         Deklarit.Resources.Resources.toolExport, _
                         Me.Site, False, True, DeklaritMode.None), _
                     New UICommandDefinition("ExportExcel", _
                         Deklarit.Resources.Resources.toolExportExcel, _
-                        Me.Site & ".Export", 8, Nothing, "aJobParts.Select"), _
+                        Me.Site & ".Export", DeklaritCommands.ExportToExcel, Nothing, "aJobParts.Select"), _
                     New UICommandDefinition("Relationships", _
                         Deklarit.Resources.Resources.toolRelations, _
                         Me.Site, False, True, DeklaritMode.None)})
@@ -210,34 +210,34 @@ Namespace WorkItems
                     Me.Site, True), _
                 New UICommandDefinition("View", _
                     Deklarit.Resources.Resources.toolDisplay, _
-                    Me.Site & ".Tasks", 15, Nothing, "aJobParts.Select;!aJobParts.Update"), _
+                    Me.Site & ".Tasks", DeklaritCommands.View, Nothing, "aJobParts.Select;!aJobParts.Update"), _
                 New UICommandDefinition("Insert", _
                     Deklarit.Resources.Resources.toolInsert, _
-                    Me.Site & ".Tasks", 0, Keys.Insert, "aJobParts.Insert"), _
+                    Me.Site & ".Tasks", DeklaritCommands.Insert, Keys.Insert, "aJobParts.Insert"), _
                 New UICommandDefinition("Update", _
                     Deklarit.Resources.Resources.toolUpdate, _
-                    Me.Site & ".Tasks", 1, Nothing, "aJobParts.Update"), _
+                    Me.Site & ".Tasks", DeklaritCommands.Update, Nothing, "aJobParts.Update"), _
                 New UICommandDefinition("Delete", _
                     Deklarit.Resources.Resources.toolDelete, _
-                    Me.Site & ".Tasks", 2, Keys.Delete, "aJobParts.Delete"), _
+                    Me.Site & ".Tasks", DeklaritCommands.Delete, Keys.Delete, "aJobParts.Delete"), _
                 New UICommandDefinition("Copy", _
                     Deklarit.Resources.Resources.toolCopy, _
-                    Me.Site & ".Tasks", 12, Nothing, "aJobParts.Insert"), _
+                    Me.Site & ".Tasks", DeklaritCommands.Copy, Nothing, "aJobParts.Insert"), _
                 New UICommandDefinition("Refresh", _
                     Deklarit.Resources.Resources.toolRefresh, _
-                    Me.Site & ".Tasks", 3, Keys.F5, "aJobParts.Select"), _
+                    Me.Site & ".Tasks", DeklaritCommands.ReLoad, Keys.F5, "aJobParts.Select"), _
                 New UICommandDefinition("FillAll", _
                     Deklarit.Resources.Resources.toolLoadAll, _
-                    Me.Site & ".Tasks", 9, Keys.F6, "aJobParts.Select"), _
+                    Me.Site & ".Tasks", DeklaritCommands.FillAll, Keys.F6, "aJobParts.Select"), _
                 New UICommandDefinition("Print", _
                     Deklarit.Resources.Resources.toolPrint, _
-                    Me.Site & ".Tasks", 5, Keys.P Or Keys.Control, "aJobParts.Select"), _
+                    Me.Site & ".Tasks", DeklaritCommands.Print, Keys.P Or Keys.Control, "aJobParts.Select"), _
                 New UICommandDefinition("Export", _
                     Deklarit.Resources.Resources.toolExport, _
                     Me.Site, False, True, DeklaritMode.None), _
                 New UICommandDefinition("ExportExcel", _
                     Deklarit.Resources.Resources.toolExportExcel, _
-                    Me.Site & ".Export", 8, Nothing, "aJobParts.Select"), _
+                    Me.Site & ".Export", DeklaritCommands.ExportToExcel, Nothing, "aJobParts.Select"), _
                 New UICommandDefinition("Relationships", _
                     Deklarit.Resources.Resources.toolRelations, _
                     Me.Site, False, True, DeklaritMode.None)})
@@ -277,37 +277,37 @@ Namespace WorkItems
                 Me.UICommandDefinitionContainer.Add(New UICommandDefinition() { _
                     New UICommandDefinition("View", _
                         Deklarit.Resources.Resources.toolDisplay, _
-                        Me.Site & ".Tasks", 15, Nothing, "aJobSections.Select;!aJobSections.Update"), _
+                        Me.Site & ".Tasks", DeklaritCommands.View, Nothing, "aJobSections.Select;!aJobSections.Update"), _
                     New UICommandDefinition("Insert", _
                         Deklarit.Resources.Resources.toolInsert, _
-                        Me.Site & ".Tasks", 0, Keys.Insert, "aJobSections.Insert"), _
+                        Me.Site & ".Tasks", DeklaritCommands.Insert, Keys.Insert, "aJobSections.Insert"), _
                     New UICommandDefinition("Update", _
                         Deklarit.Resources.Resources.toolUpdate, _
-                        Me.Site & ".Tasks", 1, Nothing, "aJobSections.Update"), _
+                        Me.Site & ".Tasks", DeklaritCommands.Update, Nothing, "aJobSections.Update"), _
                     New UICommandDefinition("Delete", _
                         Deklarit.Resources.Resources.toolDelete, _
-                        Me.Site & ".Tasks", 2, Keys.Delete, "aJobSections.Delete"), _
+                        Me.Site & ".Tasks", DeklaritCommands.Delete, Keys.Delete, "aJobSections.Delete"), _
                     New UICommandDefinition("Copy", _
                         Deklarit.Resources.Resources.toolCopy, _
-                        Me.Site & ".Tasks", 12, Nothing, "aJobSections.Insert"), _
+                        Me.Site & ".Tasks", DeklaritCommands.Copy, Nothing, "aJobSections.Insert"), _
                     New UICommandDefinition("Refresh", _
                         Deklarit.Resources.Resources.toolRefresh, _
-                        Me.Site & ".Tasks", 3, Keys.F5, "aJobSections.Select"), _
+                        Me.Site & ".Tasks", DeklaritCommands.ReLoad, Keys.F5, "aJobSections.Select"), _
                     New UICommandDefinition("FillAll", _
                         Deklarit.Resources.Resources.toolLoadAll, _
-                        Me.Site & ".Tasks", 9, Keys.F6, "aJobSections.Select"), _
+                        Me.Site & ".Tasks", DeklaritCommands.FillAll, Keys.F6, "aJobSections.Select"), _
                     New UICommandDefinition("Print", _
                         Deklarit.Resources.Resources.toolPrint, _
-                        Me.Site & ".Tasks", 5, Keys.P Or Keys.Control, "aJobSections.Select"), _
+                        Me.Site & ".Tasks", DeklaritCommands.Print, Keys.P Or Keys.Control, "aJobSections.Select"), _
                     New UICommandDefinition("Export", _
                         Deklarit.Resources.Resources.toolExport, _
                         Me.Site, False, True, DeklaritMode.None), _
                     New UICommandDefinition("ExportExcel", _
                         Deklarit.Resources.Resources.toolExportExcel, _
-                        Me.Site & ".Export", 8, Nothing, "aJobSections.Select"), _
+                        Me.Site & ".Export", DeklaritCommands.ExportToExcel, Nothing, "aJobSections.Select"), _
                     New UICommandDefinition("aQuotes", _
                         "aQuotes", _
-                        Me.Site & ".Relationships", 11, Nothing, "aQuotes.Select"), _
+                        Me.Site & ".Relationships", DeklaritCommands.RelatedTable, Nothing, "aQuotes.Select"), _
                     New UICommandDefinition("Relationships", _
                         Deklarit.Resources.Resources.toolRelations, _
                         Me.Site, False, True, DeklaritMode.None)})
@@ -351,12 +351,12 @@ Namespace WorkItems
             ' form's ".New" and ".View" groups. Their permissions are set through the property
             ' after construction, and they name aQuotes rather than aJobSections.
             newCommand = New UICommandDefinition( _
-                "NewaQuotes", "aQuotes", Me.aJobSections.Site & ".New", 3, Nothing, DeklaritMode.EnableInDisplay)
+                "NewaQuotes", "aQuotes", Me.aJobSections.Site & ".New", DeklaritCommands.NewRelatedDataUserControl, Nothing, DeklaritMode.EnableInDisplay)
             newCommand.PermissionName = "aQuotes.Insert"
             Me.aJobSections.UICommandDefinitionContainer.Add(newCommand)
 
             newCommand = New UICommandDefinition( _
-                "ViewaQuotes", "aQuotes", Me.aJobSections.Site & ".View", 3, Nothing, DeklaritMode.EnableInDisplay)
+                "ViewaQuotes", "aQuotes", Me.aJobSections.Site & ".View", DeklaritCommands.NewRelatedDataUserControl, Nothing, DeklaritMode.EnableInDisplay)
             newCommand.PermissionName = "aQuotes.Select"
             Me.aJobSections.UICommandDefinitionContainer.Add(newCommand)
 
@@ -399,37 +399,37 @@ Namespace WorkItems
                     Me.Site, True), _
                 New UICommandDefinition("View", _
                     Deklarit.Resources.Resources.toolDisplay, _
-                    Me.Site & ".Tasks", 15, Nothing, "aJobSections.Select;!aJobSections.Update"), _
+                    Me.Site & ".Tasks", DeklaritCommands.View, Nothing, "aJobSections.Select;!aJobSections.Update"), _
                 New UICommandDefinition("Insert", _
                     Deklarit.Resources.Resources.toolInsert, _
-                    Me.Site & ".Tasks", 0, Keys.Insert, "aJobSections.Insert"), _
+                    Me.Site & ".Tasks", DeklaritCommands.Insert, Keys.Insert, "aJobSections.Insert"), _
                 New UICommandDefinition("Update", _
                     Deklarit.Resources.Resources.toolUpdate, _
-                    Me.Site & ".Tasks", 1, Nothing, "aJobSections.Update"), _
+                    Me.Site & ".Tasks", DeklaritCommands.Update, Nothing, "aJobSections.Update"), _
                 New UICommandDefinition("Delete", _
                     Deklarit.Resources.Resources.toolDelete, _
-                    Me.Site & ".Tasks", 2, Keys.Delete, "aJobSections.Delete"), _
+                    Me.Site & ".Tasks", DeklaritCommands.Delete, Keys.Delete, "aJobSections.Delete"), _
                 New UICommandDefinition("Copy", _
                     Deklarit.Resources.Resources.toolCopy, _
-                    Me.Site & ".Tasks", 12, Nothing, "aJobSections.Insert"), _
+                    Me.Site & ".Tasks", DeklaritCommands.Copy, Nothing, "aJobSections.Insert"), _
                 New UICommandDefinition("Refresh", _
                     Deklarit.Resources.Resources.toolRefresh, _
-                    Me.Site & ".Tasks", 3, Keys.F5, "aJobSections.Select"), _
+                    Me.Site & ".Tasks", DeklaritCommands.ReLoad, Keys.F5, "aJobSections.Select"), _
                 New UICommandDefinition("FillAll", _
                     Deklarit.Resources.Resources.toolLoadAll, _
-                    Me.Site & ".Tasks", 9, Keys.F6, "aJobSections.Select"), _
+                    Me.Site & ".Tasks", DeklaritCommands.FillAll, Keys.F6, "aJobSections.Select"), _
                 New UICommandDefinition("Print", _
                     Deklarit.Resources.Resources.toolPrint, _
-                    Me.Site & ".Tasks", 5, Keys.P Or Keys.Control, "aJobSections.Select"), _
+                    Me.Site & ".Tasks", DeklaritCommands.Print, Keys.P Or Keys.Control, "aJobSections.Select"), _
                 New UICommandDefinition("Export", _
                     Deklarit.Resources.Resources.toolExport, _
                     Me.Site, False, True, DeklaritMode.None), _
                 New UICommandDefinition("ExportExcel", _
                     Deklarit.Resources.Resources.toolExportExcel, _
-                    Me.Site & ".Export", 8, Nothing, "aJobSections.Select"), _
+                    Me.Site & ".Export", DeklaritCommands.ExportToExcel, Nothing, "aJobSections.Select"), _
                 New UICommandDefinition("aQuotes", _
                     "aQuotes", _
-                    Me.Site & ".Relationships", 11, Nothing, "aQuotes.Select"), _
+                    Me.Site & ".Relationships", DeklaritCommands.RelatedTable, Nothing, "aQuotes.Select"), _
                 New UICommandDefinition("Relationships", _
                     Deklarit.Resources.Resources.toolRelations, _
                     Me.Site, False, True, DeklaritMode.None)})

@@ -34,28 +34,28 @@ Namespace WorkItems
          New Deklarit.Practices.CompositeUI.UICommandDefinition("Tasks", _
                   Deklarit.Resources.Resources.Tasks, Me.Site, True), _
          New Deklarit.Practices.CompositeUI.UICommandDefinition("View", _
-                  Deklarit.Resources.Resources.toolDisplay, Me.Site & ".Tasks", 15, Nothing, _
+                  Deklarit.Resources.Resources.toolDisplay, Me.Site & ".Tasks", DeklaritCommands.View, Nothing, _
                   "xDepartment.Select;!xDepartment.Update"), _
          New Deklarit.Practices.CompositeUI.UICommandDefinition("Insert", _
-                  Deklarit.Resources.Resources.toolInsert, Me.Site & ".Tasks", 0, Windows.Forms.Keys.Insert, "xDepartment.Insert"), _
+                  Deklarit.Resources.Resources.toolInsert, Me.Site & ".Tasks", DeklaritCommands.Insert, Windows.Forms.Keys.Insert, "xDepartment.Insert"), _
          New Deklarit.Practices.CompositeUI.UICommandDefinition("Update", _
-                  Deklarit.Resources.Resources.toolUpdate, Me.Site & ".Tasks", 1, Nothing, "xDepartment.Update"), _
+                  Deklarit.Resources.Resources.toolUpdate, Me.Site & ".Tasks", DeklaritCommands.Update, Nothing, "xDepartment.Update"), _
          New Deklarit.Practices.CompositeUI.UICommandDefinition("Delete", _
-                  Deklarit.Resources.Resources.toolDelete, Me.Site & ".Tasks", 2, Windows.Forms.Keys.Delete, "xDepartment.Delete"), _
+                  Deklarit.Resources.Resources.toolDelete, Me.Site & ".Tasks", DeklaritCommands.Delete, Windows.Forms.Keys.Delete, "xDepartment.Delete"), _
          New Deklarit.Practices.CompositeUI.UICommandDefinition("Copy", _
-                  Deklarit.Resources.Resources.toolCopy, Me.Site & ".Tasks", 12, Nothing, "xDepartment.Insert"), _
+                  Deklarit.Resources.Resources.toolCopy, Me.Site & ".Tasks", DeklaritCommands.Copy, Nothing, "xDepartment.Insert"), _
          New Deklarit.Practices.CompositeUI.UICommandDefinition("Refresh", _
-                  Deklarit.Resources.Resources.toolRefresh, Me.Site & ".Tasks", 3, Windows.Forms.Keys.F5, "xDepartment.Select"), _
+                  Deklarit.Resources.Resources.toolRefresh, Me.Site & ".Tasks", DeklaritCommands.ReLoad, Windows.Forms.Keys.F5, "xDepartment.Select"), _
          New Deklarit.Practices.CompositeUI.UICommandDefinition("FillAll", _
-                  Deklarit.Resources.Resources.toolLoadAll, Me.Site & ".Tasks", 9, Windows.Forms.Keys.F6, "xDepartment.Select"), _
+                  Deklarit.Resources.Resources.toolLoadAll, Me.Site & ".Tasks", DeklaritCommands.FillAll, Windows.Forms.Keys.F6, "xDepartment.Select"), _
          New Deklarit.Practices.CompositeUI.UICommandDefinition("Print", _
-                  Deklarit.Resources.Resources.toolPrint, Me.Site & ".Tasks", 5, Windows.Forms.Keys.P Or Windows.Forms.Keys.Control, "xDepartment.Select"), _
+                  Deklarit.Resources.Resources.toolPrint, Me.Site & ".Tasks", DeklaritCommands.Print, Windows.Forms.Keys.P Or Windows.Forms.Keys.Control, "xDepartment.Select"), _
          New Deklarit.Practices.CompositeUI.UICommandDefinition("Export", _
                   Deklarit.Resources.Resources.toolExport, Me.Site, False, True), _
          New Deklarit.Practices.CompositeUI.UICommandDefinition("ExportExcel", _
-                  Deklarit.Resources.Resources.toolExportExcel, Me.Site & ".Export", 8, Nothing, "xDepartment.Select"), _
+                  Deklarit.Resources.Resources.toolExportExcel, Me.Site & ".Export", DeklaritCommands.ExportToExcel, Nothing, "xDepartment.Select"), _
          New Deklarit.Practices.CompositeUI.UICommandDefinition("xContacts", _
-                  "xContacts", Me.Site & ".Relationships", 11, Nothing, "xContacts.Select"), _
+                  "xContacts", Me.Site & ".Relationships", DeklaritCommands.RelatedTable, Nothing, "xContacts.Select"), _
          New Deklarit.Practices.CompositeUI.UICommandDefinition("Relationships", _
                   Deklarit.Resources.Resources.toolRelations, Me.Site, False, True))
       End Sub
@@ -98,27 +98,27 @@ Namespace WorkItems
          If addCrudCommands Then
             UICommandDefinitionContainer.Add( _
                New Deklarit.Practices.CompositeUI.UICommandDefinition("View", _
-                        Deklarit.Resources.Resources.toolDisplay, Me.Site & ".Tasks", 15, Nothing, "xDepartment.Select;!xDepartment.Update"), _
+                        Deklarit.Resources.Resources.toolDisplay, Me.Site & ".Tasks", DeklaritCommands.View, Nothing, "xDepartment.Select;!xDepartment.Update"), _
                New Deklarit.Practices.CompositeUI.UICommandDefinition("Insert", _
-                        Deklarit.Resources.Resources.toolInsert, Me.Site & ".Tasks", 0, Windows.Forms.Keys.Insert, "xDepartment.Insert"), _
+                        Deklarit.Resources.Resources.toolInsert, Me.Site & ".Tasks", DeklaritCommands.Insert, Windows.Forms.Keys.Insert, "xDepartment.Insert"), _
                New Deklarit.Practices.CompositeUI.UICommandDefinition("Update", _
-                        Deklarit.Resources.Resources.toolUpdate, Me.Site & ".Tasks", 1, Nothing, "xDepartment.Update"), _
+                        Deklarit.Resources.Resources.toolUpdate, Me.Site & ".Tasks", DeklaritCommands.Update, Nothing, "xDepartment.Update"), _
                New Deklarit.Practices.CompositeUI.UICommandDefinition("Delete", _
-                        Deklarit.Resources.Resources.toolDelete, Me.Site & ".Tasks", 2, Windows.Forms.Keys.Delete, "xDepartment.Delete"), _
+                        Deklarit.Resources.Resources.toolDelete, Me.Site & ".Tasks", DeklaritCommands.Delete, Windows.Forms.Keys.Delete, "xDepartment.Delete"), _
                New Deklarit.Practices.CompositeUI.UICommandDefinition("Copy", _
-                        Deklarit.Resources.Resources.toolCopy, Me.Site & ".Tasks", 12, Nothing, "xDepartment.Insert"), _
+                        Deklarit.Resources.Resources.toolCopy, Me.Site & ".Tasks", DeklaritCommands.Copy, Nothing, "xDepartment.Insert"), _
                New Deklarit.Practices.CompositeUI.UICommandDefinition("Refresh", _
-                        Deklarit.Resources.Resources.toolRefresh, Me.Site & ".Tasks", 3, Windows.Forms.Keys.F5, "xDepartment.Select"), _
+                        Deklarit.Resources.Resources.toolRefresh, Me.Site & ".Tasks", DeklaritCommands.ReLoad, Windows.Forms.Keys.F5, "xDepartment.Select"), _
                New Deklarit.Practices.CompositeUI.UICommandDefinition("FillAll", _
-                        Deklarit.Resources.Resources.toolLoadAll, Me.Site & ".Tasks", 9, Windows.Forms.Keys.F6, "xDepartment.Select"), _
+                        Deklarit.Resources.Resources.toolLoadAll, Me.Site & ".Tasks", DeklaritCommands.FillAll, Windows.Forms.Keys.F6, "xDepartment.Select"), _
                New Deklarit.Practices.CompositeUI.UICommandDefinition("Print", _
-                        Deklarit.Resources.Resources.toolPrint, Me.Site & ".Tasks", 5, Windows.Forms.Keys.P Or Windows.Forms.Keys.Control, "xDepartment.Select"), _
+                        Deklarit.Resources.Resources.toolPrint, Me.Site & ".Tasks", DeklaritCommands.Print, Windows.Forms.Keys.P Or Windows.Forms.Keys.Control, "xDepartment.Select"), _
                New Deklarit.Practices.CompositeUI.UICommandDefinition("Export", _
                         Deklarit.Resources.Resources.toolExport, Me.Site, False, True), _
                New Deklarit.Practices.CompositeUI.UICommandDefinition("ExportExcel", _
-                        Deklarit.Resources.Resources.toolExportExcel, Me.Site & ".Export", 8, Nothing, "xDepartment.Select"), _
+                        Deklarit.Resources.Resources.toolExportExcel, Me.Site & ".Export", DeklaritCommands.ExportToExcel, Nothing, "xDepartment.Select"), _
                New Deklarit.Practices.CompositeUI.UICommandDefinition("xContacts", _
-                        "xContacts", Me.Site & ".Relationships", 11, Nothing, "xContacts.Select"), _
+                        "xContacts", Me.Site & ".Relationships", DeklaritCommands.RelatedTable, Nothing, "xContacts.Select"), _
                New Deklarit.Practices.CompositeUI.UICommandDefinition("Relationships", _
                         Deklarit.Resources.Resources.toolRelations, Me.Site, False, True))
          End If
@@ -165,13 +165,13 @@ Namespace WorkItems
          Dim cmd As Deklarit.Practices.CompositeUI.UICommandDefinition = Nothing
          ' The same cmd variable is reused. Each definition is added to the container before the
          ' variable is reassigned, so both commands end up registered.
-         cmd = New Deklarit.Practices.CompositeUI.UICommandDefinition("NewxContacts", "xContacts", xDepartment.Site & ".New", 3, Nothing, Deklarit.Practices.CompositeUI.DeklaritMode.EnableInDisplay)
+         cmd = New Deklarit.Practices.CompositeUI.UICommandDefinition("NewxContacts", "xContacts", xDepartment.Site & ".New", DeklaritCommands.NewRelatedDataUserControl, Nothing, Deklarit.Practices.CompositeUI.DeklaritMode.EnableInDisplay)
          ' These relationship commands get their permission through PermissionName. Creating a
          ' contact from a department requires xContacts.Insert.
          cmd.PermissionName = "xContacts.Insert"
          xDepartment.UICommandDefinitionContainer.Add(cmd)
          ' Opening a department's contacts requires xContacts.Select.
-         cmd = New Deklarit.Practices.CompositeUI.UICommandDefinition("ViewxContacts", "xContacts", xDepartment.Site & ".View", 3, Nothing, Deklarit.Practices.CompositeUI.DeklaritMode.EnableInDisplay)
+         cmd = New Deklarit.Practices.CompositeUI.UICommandDefinition("ViewxContacts", "xContacts", xDepartment.Site & ".View", DeklaritCommands.NewRelatedDataUserControl, Nothing, Deklarit.Practices.CompositeUI.DeklaritMode.EnableInDisplay)
          cmd.PermissionName = "xContacts.Select"
          xDepartment.UICommandDefinitionContainer.Add(cmd)
          ' Base initialization runs last, once the form definition and all of its commands are
@@ -231,25 +231,25 @@ Namespace WorkItems
          New Deklarit.Practices.CompositeUI.UICommandDefinition("Tasks", _
                   Deklarit.Resources.Resources.Tasks, Me.Site, True), _
          New Deklarit.Practices.CompositeUI.UICommandDefinition("View", _
-                  Deklarit.Resources.Resources.toolDisplay, Me.Site & ".Tasks", 15, Nothing, "xDefaults.Select;!xDefaults.Update"), _
+                  Deklarit.Resources.Resources.toolDisplay, Me.Site & ".Tasks", DeklaritCommands.View, Nothing, "xDefaults.Select;!xDefaults.Update"), _
          New Deklarit.Practices.CompositeUI.UICommandDefinition("Insert", _
-                  Deklarit.Resources.Resources.toolInsert, Me.Site & ".Tasks", 0, Windows.Forms.Keys.Insert, "xDefaults.Insert"), _
+                  Deklarit.Resources.Resources.toolInsert, Me.Site & ".Tasks", DeklaritCommands.Insert, Windows.Forms.Keys.Insert, "xDefaults.Insert"), _
          New Deklarit.Practices.CompositeUI.UICommandDefinition("Update", _
-                  Deklarit.Resources.Resources.toolUpdate, Me.Site & ".Tasks", 1, Nothing, "xDefaults.Update"), _
+                  Deklarit.Resources.Resources.toolUpdate, Me.Site & ".Tasks", DeklaritCommands.Update, Nothing, "xDefaults.Update"), _
          New Deklarit.Practices.CompositeUI.UICommandDefinition("Delete", _
-                  Deklarit.Resources.Resources.toolDelete, Me.Site & ".Tasks", 2, Windows.Forms.Keys.Delete, "xDefaults.Delete"), _
+                  Deklarit.Resources.Resources.toolDelete, Me.Site & ".Tasks", DeklaritCommands.Delete, Windows.Forms.Keys.Delete, "xDefaults.Delete"), _
          New Deklarit.Practices.CompositeUI.UICommandDefinition("Copy", _
-                  Deklarit.Resources.Resources.toolCopy, Me.Site & ".Tasks", 12, Nothing, "xDefaults.Insert"), _
+                  Deklarit.Resources.Resources.toolCopy, Me.Site & ".Tasks", DeklaritCommands.Copy, Nothing, "xDefaults.Insert"), _
          New Deklarit.Practices.CompositeUI.UICommandDefinition("Refresh", _
-                  Deklarit.Resources.Resources.toolRefresh, Me.Site & ".Tasks", 3, Windows.Forms.Keys.F5, "xDefaults.Select"), _
+                  Deklarit.Resources.Resources.toolRefresh, Me.Site & ".Tasks", DeklaritCommands.ReLoad, Windows.Forms.Keys.F5, "xDefaults.Select"), _
          New Deklarit.Practices.CompositeUI.UICommandDefinition("FillAll", _
-                  Deklarit.Resources.Resources.toolLoadAll, Me.Site & ".Tasks", 9, Windows.Forms.Keys.F6, "xDefaults.Select"), _
+                  Deklarit.Resources.Resources.toolLoadAll, Me.Site & ".Tasks", DeklaritCommands.FillAll, Windows.Forms.Keys.F6, "xDefaults.Select"), _
          New Deklarit.Practices.CompositeUI.UICommandDefinition("Print", _
-                  Deklarit.Resources.Resources.toolPrint, Me.Site & ".Tasks", 5, Windows.Forms.Keys.P Or Windows.Forms.Keys.Control, "xDefaults.Select"), _
+                  Deklarit.Resources.Resources.toolPrint, Me.Site & ".Tasks", DeklaritCommands.Print, Windows.Forms.Keys.P Or Windows.Forms.Keys.Control, "xDefaults.Select"), _
          New Deklarit.Practices.CompositeUI.UICommandDefinition("Export", _
                   Deklarit.Resources.Resources.toolExport, Me.Site, False, True), _
          New Deklarit.Practices.CompositeUI.UICommandDefinition("ExportExcel", _
-                  Deklarit.Resources.Resources.toolExportExcel, Me.Site & ".Export", 8, Nothing, "xDefaults.Select"), _
+                  Deklarit.Resources.Resources.toolExportExcel, Me.Site & ".Export", DeklaritCommands.ExportToExcel, Nothing, "xDefaults.Select"), _
          New Deklarit.Practices.CompositeUI.UICommandDefinition("Relationships", _
                   Deklarit.Resources.Resources.toolRelations, Me.Site, False, True))
       End Sub
@@ -278,25 +278,25 @@ Namespace WorkItems
          New Deklarit.Practices.CompositeUI.UICommandDefinition("Tasks", _
                     Deklarit.Resources.Resources.Tasks, Me.Site, True), _
          New Deklarit.Practices.CompositeUI.UICommandDefinition("View", _
-                    Deklarit.Resources.Resources.toolDisplay, Me.Site & ".Tasks", 15, Nothing, "xErrorLogging.Select;!xErrorLogging.Update"), _
+                    Deklarit.Resources.Resources.toolDisplay, Me.Site & ".Tasks", DeklaritCommands.View, Nothing, "xErrorLogging.Select;!xErrorLogging.Update"), _
          New Deklarit.Practices.CompositeUI.UICommandDefinition("Insert", _
-                    Deklarit.Resources.Resources.toolInsert, Me.Site & ".Tasks", 0, Windows.Forms.Keys.Insert, "xErrorLogging.Insert"), _
+                    Deklarit.Resources.Resources.toolInsert, Me.Site & ".Tasks", DeklaritCommands.Insert, Windows.Forms.Keys.Insert, "xErrorLogging.Insert"), _
          New Deklarit.Practices.CompositeUI.UICommandDefinition("Update", _
-                    Deklarit.Resources.Resources.toolUpdate, Me.Site & ".Tasks", 1, Nothing, "xErrorLogging.Update"), _
+                    Deklarit.Resources.Resources.toolUpdate, Me.Site & ".Tasks", DeklaritCommands.Update, Nothing, "xErrorLogging.Update"), _
          New Deklarit.Practices.CompositeUI.UICommandDefinition("Delete", _
-                    Deklarit.Resources.Resources.toolDelete, Me.Site & ".Tasks", 2, Windows.Forms.Keys.Delete, "xErrorLogging.Delete"), _
+                    Deklarit.Resources.Resources.toolDelete, Me.Site & ".Tasks", DeklaritCommands.Delete, Windows.Forms.Keys.Delete, "xErrorLogging.Delete"), _
          New Deklarit.Practices.CompositeUI.UICommandDefinition("Copy", _
-                    Deklarit.Resources.Resources.toolCopy, Me.Site & ".Tasks", 12, Nothing, "xErrorLogging.Insert"), _
+                    Deklarit.Resources.Resources.toolCopy, Me.Site & ".Tasks", DeklaritCommands.Copy, Nothing, "xErrorLogging.Insert"), _
          New Deklarit.Practices.CompositeUI.UICommandDefinition("Refresh", _
-                    Deklarit.Resources.Resources.toolRefresh, Me.Site & ".Tasks", 3, Windows.Forms.Keys.F5, "xErrorLogging.Select"), _
+                    Deklarit.Resources.Resources.toolRefresh, Me.Site & ".Tasks", DeklaritCommands.ReLoad, Windows.Forms.Keys.F5, "xErrorLogging.Select"), _
          New Deklarit.Practices.CompositeUI.UICommandDefinition("FillAll", _
-                    Deklarit.Resources.Resources.toolLoadAll, Me.Site & ".Tasks", 9, Windows.Forms.Keys.F6, "xErrorLogging.Select"), _
+                    Deklarit.Resources.Resources.toolLoadAll, Me.Site & ".Tasks", DeklaritCommands.FillAll, Windows.Forms.Keys.F6, "xErrorLogging.Select"), _
          New Deklarit.Practices.CompositeUI.UICommandDefinition("Print", _
-                    Deklarit.Resources.Resources.toolPrint, Me.Site & ".Tasks", 5, Windows.Forms.Keys.P Or Windows.Forms.Keys.Control, "xErrorLogging.Select"), _
+                    Deklarit.Resources.Resources.toolPrint, Me.Site & ".Tasks", DeklaritCommands.Print, Windows.Forms.Keys.P Or Windows.Forms.Keys.Control, "xErrorLogging.Select"), _
          New Deklarit.Practices.CompositeUI.UICommandDefinition("Export", _
                     Deklarit.Resources.Resources.toolExport, Me.Site, False, True), _
          New Deklarit.Practices.CompositeUI.UICommandDefinition("ExportExcel", _
-                    Deklarit.Resources.Resources.toolExportExcel, Me.Site & ".Export", 8, Nothing, "xErrorLogging.Select"), _
+                    Deklarit.Resources.Resources.toolExportExcel, Me.Site & ".Export", DeklaritCommands.ExportToExcel, Nothing, "xErrorLogging.Select"), _
          New Deklarit.Practices.CompositeUI.UICommandDefinition("Relationships", _
                     Deklarit.Resources.Resources.toolRelations, Me.Site, False, True))
       End Sub
@@ -330,25 +330,25 @@ Namespace WorkItems
          If addCrudCommands Then
             UICommandDefinitionContainer.Add( _
                New Deklarit.Practices.CompositeUI.UICommandDefinition("View", _
-                        Deklarit.Resources.Resources.toolDisplay, Me.Site & ".Tasks", 15, Nothing, "xErrorLogging.Select;!xErrorLogging.Update"), _
+                        Deklarit.Resources.Resources.toolDisplay, Me.Site & ".Tasks", DeklaritCommands.View, Nothing, "xErrorLogging.Select;!xErrorLogging.Update"), _
                New Deklarit.Practices.CompositeUI.UICommandDefinition("Insert", _
-                        Deklarit.Resources.Resources.toolInsert, Me.Site & ".Tasks", 0, Windows.Forms.Keys.Insert, "xErrorLogging.Insert"), _
+                        Deklarit.Resources.Resources.toolInsert, Me.Site & ".Tasks", DeklaritCommands.Insert, Windows.Forms.Keys.Insert, "xErrorLogging.Insert"), _
                New Deklarit.Practices.CompositeUI.UICommandDefinition("Update", _
-                        Deklarit.Resources.Resources.toolUpdate, Me.Site & ".Tasks", 1, Nothing, "xErrorLogging.Update"), _
+                        Deklarit.Resources.Resources.toolUpdate, Me.Site & ".Tasks", DeklaritCommands.Update, Nothing, "xErrorLogging.Update"), _
                New Deklarit.Practices.CompositeUI.UICommandDefinition("Delete", _
-                        Deklarit.Resources.Resources.toolDelete, Me.Site & ".Tasks", 2, Windows.Forms.Keys.Delete, "xErrorLogging.Delete"), _
+                        Deklarit.Resources.Resources.toolDelete, Me.Site & ".Tasks", DeklaritCommands.Delete, Windows.Forms.Keys.Delete, "xErrorLogging.Delete"), _
                New Deklarit.Practices.CompositeUI.UICommandDefinition("Copy", _
-                        Deklarit.Resources.Resources.toolCopy, Me.Site & ".Tasks", 12, Nothing, "xErrorLogging.Insert"), _
+                        Deklarit.Resources.Resources.toolCopy, Me.Site & ".Tasks", DeklaritCommands.Copy, Nothing, "xErrorLogging.Insert"), _
                New Deklarit.Practices.CompositeUI.UICommandDefinition("Refresh", _
-                        Deklarit.Resources.Resources.toolRefresh, Me.Site & ".Tasks", 3, Windows.Forms.Keys.F5, "xErrorLogging.Select"), _
+                        Deklarit.Resources.Resources.toolRefresh, Me.Site & ".Tasks", DeklaritCommands.ReLoad, Windows.Forms.Keys.F5, "xErrorLogging.Select"), _
                New Deklarit.Practices.CompositeUI.UICommandDefinition("FillAll", _
-                        Deklarit.Resources.Resources.toolLoadAll, Me.Site & ".Tasks", 9, Windows.Forms.Keys.F6, "xErrorLogging.Select"), _
+                        Deklarit.Resources.Resources.toolLoadAll, Me.Site & ".Tasks", DeklaritCommands.FillAll, Windows.Forms.Keys.F6, "xErrorLogging.Select"), _
                New Deklarit.Practices.CompositeUI.UICommandDefinition("Print", _
-                        Deklarit.Resources.Resources.toolPrint, Me.Site & ".Tasks", 5, Windows.Forms.Keys.P Or Windows.Forms.Keys.Control, "xErrorLogging.Select"), _
+                        Deklarit.Resources.Resources.toolPrint, Me.Site & ".Tasks", DeklaritCommands.Print, Windows.Forms.Keys.P Or Windows.Forms.Keys.Control, "xErrorLogging.Select"), _
                New Deklarit.Practices.CompositeUI.UICommandDefinition("Export", _
                         Deklarit.Resources.Resources.toolExport, Me.Site, False, True), _
                New Deklarit.Practices.CompositeUI.UICommandDefinition("ExportExcel", _
-                        Deklarit.Resources.Resources.toolExportExcel, Me.Site & ".Export", 8, Nothing, "xErrorLogging.Select"), _
+                        Deklarit.Resources.Resources.toolExportExcel, Me.Site & ".Export", DeklaritCommands.ExportToExcel, Nothing, "xErrorLogging.Select"), _
                New Deklarit.Practices.CompositeUI.UICommandDefinition("Relationships", _
                         Deklarit.Resources.Resources.toolRelations, Me.Site, False, True))
          End If

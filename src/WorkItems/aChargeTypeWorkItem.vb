@@ -33,7 +33,7 @@ Inherits FormWorkItemBase
 		' Each related entity gets a pair of commands. New sits under ".New" and needs that
 		' entity's Insert permission; View sits under ".View" and needs its Select permission.
 		item = New UICommandDefinition("NewaHydroHours", "aHydroHours", _
-									   Me.aChargeType.Site & ".New", 3, Nothing, _
+									   Me.aChargeType.Site & ".New", DeklaritCommands.NewRelatedDataUserControl, Nothing, _
 									   DeklaritMode.EnableInDisplay)
 		' This constructor overload takes a mode rather than a permission string, so the
 		' permission is set separately here.
@@ -41,67 +41,67 @@ Inherits FormWorkItemBase
 		Me.aChargeType.UICommandDefinitionContainer.Add(item)
 
 		item = New UICommandDefinition("ViewaHydroHours", "aHydroHours", _
-									   Me.aChargeType.Site & ".View", 3, Nothing, _
+									   Me.aChargeType.Site & ".View", DeklaritCommands.NewRelatedDataUserControl, Nothing, _
 									   DeklaritMode.EnableInDisplay)
 		item.PermissionName = "aHydroHours.Select"
 		Me.aChargeType.UICommandDefinitionContainer.Add(item)
 
 		item = New UICommandDefinition("NewaHydroSummary", "aHydroSummary", _
-									   Me.aChargeType.Site & ".New", 3, Nothing, _
+									   Me.aChargeType.Site & ".New", DeklaritCommands.NewRelatedDataUserControl, Nothing, _
 									   DeklaritMode.EnableInDisplay)
 		item.PermissionName = "aHydroSummary.Insert"
 		Me.aChargeType.UICommandDefinitionContainer.Add(item)
 
 		item = New UICommandDefinition("ViewaHydroSummary", "aHydroSummary", _
-									   Me.aChargeType.Site & ".View", 3, Nothing, _
+									   Me.aChargeType.Site & ".View", DeklaritCommands.NewRelatedDataUserControl, Nothing, _
 									   DeklaritMode.EnableInDisplay)
 		item.PermissionName = "aHydroSummary.Select"
 		Me.aChargeType.UICommandDefinitionContainer.Add(item)
 
 		item = New UICommandDefinition("NewaVariations", "aVariations", _
-									   Me.aChargeType.Site & ".New", 3, Nothing, _
+									   Me.aChargeType.Site & ".New", DeklaritCommands.NewRelatedDataUserControl, Nothing, _
 									   DeklaritMode.EnableInDisplay)
 		item.PermissionName = "aVariations.Insert"
 		Me.aChargeType.UICommandDefinitionContainer.Add(item)
 
 		item = New UICommandDefinition("ViewaVariations", "aVariations", _
-									   Me.aChargeType.Site & ".View", 3, Nothing, _
+									   Me.aChargeType.Site & ".View", DeklaritCommands.NewRelatedDataUserControl, Nothing, _
 									   DeklaritMode.EnableInDisplay)
 		item.PermissionName = "aVariations.Select"
 		Me.aChargeType.UICommandDefinitionContainer.Add(item)
 
 		item = New UICommandDefinition("NewaVariationsSummary", "aVariationsSummary", _
-									   Me.aChargeType.Site & ".New", 3, Nothing, _
+									   Me.aChargeType.Site & ".New", DeklaritCommands.NewRelatedDataUserControl, Nothing, _
 									   DeklaritMode.EnableInDisplay)
 		item.PermissionName = "aVariationsSummary.Insert"
 		Me.aChargeType.UICommandDefinitionContainer.Add(item)
 
 		item = New UICommandDefinition("ViewaVariationsSummary", "aVariationsSummary", _
-									   Me.aChargeType.Site & ".View", 3, Nothing, _
+									   Me.aChargeType.Site & ".View", DeklaritCommands.NewRelatedDataUserControl, Nothing, _
 									   DeklaritMode.EnableInDisplay)
 		item.PermissionName = "aVariationsSummary.Select"
 		Me.aChargeType.UICommandDefinitionContainer.Add(item)
 
 		item = New UICommandDefinition("NewaWorkHours", "aWorkHours", _
-									   Me.aChargeType.Site & ".New", 3, Nothing, _
+									   Me.aChargeType.Site & ".New", DeklaritCommands.NewRelatedDataUserControl, Nothing, _
 									   DeklaritMode.EnableInDisplay)
 		item.PermissionName = "aWorkHours.Insert"
 		Me.aChargeType.UICommandDefinitionContainer.Add(item)
 
 		item = New UICommandDefinition("ViewaWorkHours", "aWorkHours", _
-									   Me.aChargeType.Site & ".View", 3, Nothing, _
+									   Me.aChargeType.Site & ".View", DeklaritCommands.NewRelatedDataUserControl, Nothing, _
 									   DeklaritMode.EnableInDisplay)
 		item.PermissionName = "aWorkHours.Select"
 		Me.aChargeType.UICommandDefinitionContainer.Add(item)
 
 		item = New UICommandDefinition("NewaWorkSummary", "aWorkSummary", _
-									   Me.aChargeType.Site & ".New", 3, Nothing, _
+									   Me.aChargeType.Site & ".New", DeklaritCommands.NewRelatedDataUserControl, Nothing, _
 									   DeklaritMode.EnableInDisplay)
 		item.PermissionName = "aWorkSummary.Insert"
 		Me.aChargeType.UICommandDefinitionContainer.Add(item)
 
 		item = New UICommandDefinition("ViewaWorkSummary", "aWorkSummary", _
-									   Me.aChargeType.Site & ".View", 3, Nothing, _
+									   Me.aChargeType.Site & ".View", DeklaritCommands.NewRelatedDataUserControl, Nothing, _
 									   DeklaritMode.EnableInDisplay)
 		item.PermissionName = "aWorkSummary.Select"
 		Me.aChargeType.UICommandDefinitionContainer.Add(item)

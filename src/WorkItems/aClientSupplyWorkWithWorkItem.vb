@@ -21,16 +21,16 @@ Inherits WorkWithWorkItemBase(Of NetAdvantage.SmartParts.aClientSupplyWorkWith)
 		'WorkWith Menu
 		Me.UICommandDefinitionContainer.Add(New UICommandDefinition() { _
 			New UICommandDefinition("Tasks", Deklarit.Resources.Resources.Tasks, Me.Site, True), _
-			New UICommandDefinition("View", Deklarit.Resources.Resources.toolDisplay, Me.Site & ".Tasks", 15, Nothing, "aClientSupply.Select;!aClientSupply.Update"), _
-			New UICommandDefinition("Insert", Deklarit.Resources.Resources.toolInsert, Me.Site & ".Tasks", 0, Keys.Insert, "aClientSupply.Insert"), _
-			New UICommandDefinition("Update", Deklarit.Resources.Resources.toolUpdate, Me.Site & ".Tasks", 1, Nothing, "aClientSupply.Update"), _
-			New UICommandDefinition("Delete", Deklarit.Resources.Resources.toolDelete, Me.Site & ".Tasks", 2, Keys.Delete, "aClientSupply.Delete"), _
-			New UICommandDefinition("Copy", Deklarit.Resources.Resources.toolCopy, Me.Site & ".Tasks", 12, Nothing, "aClientSupply.Insert"), _
-			New UICommandDefinition("Refresh", Deklarit.Resources.Resources.toolRefresh, Me.Site & ".Tasks", 3, Keys.F5, "aClientSupply.Select"), _
-			New UICommandDefinition("FillAll", Deklarit.Resources.Resources.toolLoadAll, Me.Site & ".Tasks", 9, Keys.F6, "aClientSupply.Select"), _
-			New UICommandDefinition("Print", Deklarit.Resources.Resources.toolPrint, Me.Site & ".Tasks", 5, Keys.Control Or Keys.P, "aClientSupply.Select"), _
+			New UICommandDefinition("View", Deklarit.Resources.Resources.toolDisplay, Me.Site & ".Tasks", DeklaritCommands.View, Nothing, "aClientSupply.Select;!aClientSupply.Update"), _
+			New UICommandDefinition("Insert", Deklarit.Resources.Resources.toolInsert, Me.Site & ".Tasks", DeklaritCommands.Insert, Keys.Insert, "aClientSupply.Insert"), _
+			New UICommandDefinition("Update", Deklarit.Resources.Resources.toolUpdate, Me.Site & ".Tasks", DeklaritCommands.Update, Nothing, "aClientSupply.Update"), _
+			New UICommandDefinition("Delete", Deklarit.Resources.Resources.toolDelete, Me.Site & ".Tasks", DeklaritCommands.Delete, Keys.Delete, "aClientSupply.Delete"), _
+			New UICommandDefinition("Copy", Deklarit.Resources.Resources.toolCopy, Me.Site & ".Tasks", DeklaritCommands.Copy, Nothing, "aClientSupply.Insert"), _
+			New UICommandDefinition("Refresh", Deklarit.Resources.Resources.toolRefresh, Me.Site & ".Tasks", DeklaritCommands.ReLoad, Keys.F5, "aClientSupply.Select"), _
+			New UICommandDefinition("FillAll", Deklarit.Resources.Resources.toolLoadAll, Me.Site & ".Tasks", DeklaritCommands.FillAll, Keys.F6, "aClientSupply.Select"), _
+			New UICommandDefinition("Print", Deklarit.Resources.Resources.toolPrint, Me.Site & ".Tasks", DeklaritCommands.Print, Keys.Control Or Keys.P, "aClientSupply.Select"), _
 			New UICommandDefinition("Export", Deklarit.Resources.Resources.toolExport, Me.Site, False, True, DeklaritMode.None), _
-			New UICommandDefinition("ExportExcel", Deklarit.Resources.Resources.toolExportExcel, Me.Site & ".Export", 8, Nothing, "aClientSupply.Select"), _
+			New UICommandDefinition("ExportExcel", Deklarit.Resources.Resources.toolExportExcel, Me.Site & ".Export", DeklaritCommands.ExportToExcel, Nothing, "aClientSupply.Select"), _
 			New UICommandDefinition("Relationships", Deklarit.Resources.Resources.toolRelations, Me.Site, False, True, DeklaritMode.None) _
 		})
 	End Sub

@@ -12,25 +12,25 @@ Public Class aEmployeeProceduresWorkWithWorkItem
         UICommandDefinitionContainer.Add(New UICommandDefinition( _
             "Tasks", Resources.Tasks, Site, True), _
         New UICommandDefinition( _
-            "View", Resources.toolDisplay, Site + ".Tasks", 15, Nothing, "aEmployeeProcedures.Select;!aEmployeeProcedures.Update"), _
+            "View", Resources.toolDisplay, Site + ".Tasks", DeklaritCommands.View, Nothing, "aEmployeeProcedures.Select;!aEmployeeProcedures.Update"), _
         New UICommandDefinition( _
-            "Insert", Resources.toolInsert, Site + ".Tasks", 0, Keys.Insert, "aEmployeeProcedures.Insert"), _
+            "Insert", Resources.toolInsert, Site + ".Tasks", DeklaritCommands.Insert, Keys.Insert, "aEmployeeProcedures.Insert"), _
         New UICommandDefinition( _
-            "Update", Resources.toolUpdate, Site + ".Tasks", 1, Nothing, "aEmployeeProcedures.Update"), _
+            "Update", Resources.toolUpdate, Site + ".Tasks", DeklaritCommands.Update, Nothing, "aEmployeeProcedures.Update"), _
         New UICommandDefinition( _
-            "Delete", Resources.toolDelete, Site + ".Tasks", 2, Keys.Delete, "aEmployeeProcedures.Delete"), _
+            "Delete", Resources.toolDelete, Site + ".Tasks", DeklaritCommands.Delete, Keys.Delete, "aEmployeeProcedures.Delete"), _
         New UICommandDefinition( _
-            "Copy", Resources.toolCopy, Site + ".Tasks", 12, Nothing, "aEmployeeProcedures.Insert"), _
+            "Copy", Resources.toolCopy, Site + ".Tasks", DeklaritCommands.Copy, Nothing, "aEmployeeProcedures.Insert"), _
         New UICommandDefinition( _
-            "Refresh", Resources.toolRefresh, Site + ".Tasks", 3, Keys.F5, "aEmployeeProcedures.Select"), _
+            "Refresh", Resources.toolRefresh, Site + ".Tasks", DeklaritCommands.ReLoad, Keys.F5, "aEmployeeProcedures.Select"), _
         New UICommandDefinition( _
-            "FillAll", Resources.toolLoadAll, Site + ".Tasks", 9, Keys.F6, "aEmployeeProcedures.Select"), _
+            "FillAll", Resources.toolLoadAll, Site + ".Tasks", DeklaritCommands.FillAll, Keys.F6, "aEmployeeProcedures.Select"), _
         New UICommandDefinition( _
-            "Print", Resources.toolPrint, Site + ".Tasks", 5, Keys.Control Or Keys.P, "aEmployeeProcedures.Select"), _
+            "Print", Resources.toolPrint, Site + ".Tasks", DeklaritCommands.Print, Keys.Control Or Keys.P, "aEmployeeProcedures.Select"), _
         New UICommandDefinition( _
             "Export", Resources.toolExport, Site, False), _
         New UICommandDefinition( _
-            "ExportExcel", Resources.toolExportExcel, Site + ".Export", 8, Nothing, "aEmployeeProcedures.Select"), _
+            "ExportExcel", Resources.toolExportExcel, Site + ".Export", DeklaritCommands.ExportToExcel, Nothing, "aEmployeeProcedures.Select"), _
         New UICommandDefinition( _
             "Relationships", Resources.toolRelations, Site, False))
     End Sub

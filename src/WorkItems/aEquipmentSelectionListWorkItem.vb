@@ -19,25 +19,25 @@ Public Class aEquipmentSelectionListWorkItem
         If addCrudCommands Then
             Me.UICommandDefinitionContainer.Add( _
                 New UICommandDefinition(
-                    "View", Resources.toolDisplay, Me.Site & ".Tasks", 15, Nothing, "aEquipment.Select;!aEquipment.Update"), _
+                    "View", Resources.toolDisplay, Me.Site & ".Tasks", DeklaritCommands.View, Nothing, "aEquipment.Select;!aEquipment.Update"), _
                 New UICommandDefinition(
-                    "Insert", Resources.toolInsert, Me.Site & ".Tasks", 0, Keys.Insert, "aEquipment.Insert"), _
+                    "Insert", Resources.toolInsert, Me.Site & ".Tasks", DeklaritCommands.Insert, Keys.Insert, "aEquipment.Insert"), _
                 New UICommandDefinition(
-                    "Update", Resources.toolUpdate, Me.Site & ".Tasks", 1, Nothing, "aEquipment.Update"), _
+                    "Update", Resources.toolUpdate, Me.Site & ".Tasks", DeklaritCommands.Update, Nothing, "aEquipment.Update"), _
                 New UICommandDefinition(
-                    "Delete", Resources.toolDelete, Me.Site & ".Tasks", 2, Keys.Delete, "aEquipment.Delete"), _
+                    "Delete", Resources.toolDelete, Me.Site & ".Tasks", DeklaritCommands.Delete, Keys.Delete, "aEquipment.Delete"), _
                 New UICommandDefinition(
-                    "Copy", Resources.toolCopy, Me.Site & ".Tasks", 12, Nothing, "aEquipment.Insert"), _
+                    "Copy", Resources.toolCopy, Me.Site & ".Tasks", DeklaritCommands.Copy, Nothing, "aEquipment.Insert"), _
                 New UICommandDefinition(
-                    "Refresh", Resources.toolRefresh, Me.Site & ".Tasks", 3, Keys.F5, "aEquipment.Select"), _
+                    "Refresh", Resources.toolRefresh, Me.Site & ".Tasks", DeklaritCommands.ReLoad, Keys.F5, "aEquipment.Select"), _
                 New UICommandDefinition(
-                    "FillAll", Resources.toolLoadAll, Me.Site & ".Tasks", 9, Keys.F6, "aEquipment.Select"), _
+                    "FillAll", Resources.toolLoadAll, Me.Site & ".Tasks", DeklaritCommands.FillAll, Keys.F6, "aEquipment.Select"), _
                 New UICommandDefinition(
-                    "Print", Resources.toolPrint, Me.Site & ".Tasks", 5, Keys.Control Or Keys.P, "aEquipment.Select"), _
+                    "Print", Resources.toolPrint, Me.Site & ".Tasks", DeklaritCommands.Print, Keys.Control Or Keys.P, "aEquipment.Select"), _
                 New UICommandDefinition(
                     "Export", Resources.toolExport, Me.Site, False), _
                 New UICommandDefinition(
-                    "ExportExcel", Resources.toolExportExcel, Me.Site & ".Export", 8, Nothing, "aEquipment.Select"), _
+                    "ExportExcel", Resources.toolExportExcel, Me.Site & ".Export", DeklaritCommands.ExportToExcel, Nothing, "aEquipment.Select"), _
                 New UICommandDefinition(
                     "Relationships", Resources.toolRelations, Me.Site, False) _
                 )

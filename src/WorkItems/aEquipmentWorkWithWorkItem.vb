@@ -12,25 +12,25 @@ Public Class aEquipmentWorkWithWorkItem
         UICommandDefinitionContainer.Add(New UICommandDefinition( _
             "Tasks", Resources.Tasks, Site, True), _
         New UICommandDefinition( _
-            "View", Resources.toolDisplay, Site + ".Tasks", 15, Nothing, "aEquipment.Select;!aEquipment.Update"), _
+            "View", Resources.toolDisplay, Site + ".Tasks", DeklaritCommands.View, Nothing, "aEquipment.Select;!aEquipment.Update"), _
         New UICommandDefinition( _
-            "Insert", Resources.toolInsert, Site + ".Tasks", 0, Keys.Insert, "aEquipment.Insert"), _
+            "Insert", Resources.toolInsert, Site + ".Tasks", DeklaritCommands.Insert, Keys.Insert, "aEquipment.Insert"), _
         New UICommandDefinition( _
-            "Update", Resources.toolUpdate, Site + ".Tasks", 1, Nothing, "aEquipment.Update"), _
+            "Update", Resources.toolUpdate, Site + ".Tasks", DeklaritCommands.Update, Nothing, "aEquipment.Update"), _
         New UICommandDefinition( _
-            "Delete", Resources.toolDelete, Site + ".Tasks", 2, Keys.Delete, "aEquipment.Delete"), _
+            "Delete", Resources.toolDelete, Site + ".Tasks", DeklaritCommands.Delete, Keys.Delete, "aEquipment.Delete"), _
         New UICommandDefinition( _
-            "Copy", Resources.toolCopy, Site + ".Tasks", 12, Nothing, "aEquipment.Insert"), _
+            "Copy", Resources.toolCopy, Site + ".Tasks", DeklaritCommands.Copy, Nothing, "aEquipment.Insert"), _
         New UICommandDefinition( _
-            "Refresh", Resources.toolRefresh, Site + ".Tasks", 3, Keys.F5, "aEquipment.Select"), _
+            "Refresh", Resources.toolRefresh, Site + ".Tasks", DeklaritCommands.ReLoad, Keys.F5, "aEquipment.Select"), _
         New UICommandDefinition( _
-            "FillAll", Resources.toolLoadAll, Site + ".Tasks", 9, Keys.F6, "aEquipment.Select"), _
+            "FillAll", Resources.toolLoadAll, Site + ".Tasks", DeklaritCommands.FillAll, Keys.F6, "aEquipment.Select"), _
         New UICommandDefinition( _
-            "Print", Resources.toolPrint, Site + ".Tasks", 5, Keys.Control Or Keys.P, "aEquipment.Select"), _
+            "Print", Resources.toolPrint, Site + ".Tasks", DeklaritCommands.Print, Keys.Control Or Keys.P, "aEquipment.Select"), _
         New UICommandDefinition( _
             "Export", Resources.toolExport, Site, False), _
         New UICommandDefinition( _
-            "ExportExcel", Resources.toolExportExcel, Site + ".Export", 8, Nothing, "aEquipment.Select"), _
+            "ExportExcel", Resources.toolExportExcel, Site + ".Export", DeklaritCommands.ExportToExcel, Nothing, "aEquipment.Select"), _
         New UICommandDefinition( _
             "Relationships", Resources.toolRelations, Site, False))
     End Sub

@@ -19,25 +19,25 @@ Public Class aHydroHoursSelectionListWorkItem
         If addCrudCommands Then
             Me.UICommandDefinitionContainer.Add( _
                 New UICommandDefinition(
-                    "View", Resources.toolDisplay, Me.Site & ".Tasks", 15, Nothing, "aHydroHours.Select;!aHydroHours.Update"), _
+                    "View", Resources.toolDisplay, Me.Site & ".Tasks", DeklaritCommands.View, Nothing, "aHydroHours.Select;!aHydroHours.Update"), _
                 New UICommandDefinition(
-                    "Insert", Resources.toolInsert, Me.Site & ".Tasks", 0, Keys.Insert, "aHydroHours.Insert"), _
+                    "Insert", Resources.toolInsert, Me.Site & ".Tasks", DeklaritCommands.Insert, Keys.Insert, "aHydroHours.Insert"), _
                 New UICommandDefinition(
-                    "Update", Resources.toolUpdate, Me.Site & ".Tasks", 1, Nothing, "aHydroHours.Update"), _
+                    "Update", Resources.toolUpdate, Me.Site & ".Tasks", DeklaritCommands.Update, Nothing, "aHydroHours.Update"), _
                 New UICommandDefinition(
-                    "Delete", Resources.toolDelete, Me.Site & ".Tasks", 2, Keys.Delete, "aHydroHours.Delete"), _
+                    "Delete", Resources.toolDelete, Me.Site & ".Tasks", DeklaritCommands.Delete, Keys.Delete, "aHydroHours.Delete"), _
                 New UICommandDefinition(
-                    "Copy", Resources.toolCopy, Me.Site & ".Tasks", 12, Nothing, "aHydroHours.Insert"), _
+                    "Copy", Resources.toolCopy, Me.Site & ".Tasks", DeklaritCommands.Copy, Nothing, "aHydroHours.Insert"), _
                 New UICommandDefinition(
-                    "Refresh", Resources.toolRefresh, Me.Site & ".Tasks", 3, Keys.F5, "aHydroHours.Select"), _
+                    "Refresh", Resources.toolRefresh, Me.Site & ".Tasks", DeklaritCommands.ReLoad, Keys.F5, "aHydroHours.Select"), _
                 New UICommandDefinition(
-                    "FillAll", Resources.toolLoadAll, Me.Site & ".Tasks", 9, Keys.F6, "aHydroHours.Select"), _
+                    "FillAll", Resources.toolLoadAll, Me.Site & ".Tasks", DeklaritCommands.FillAll, Keys.F6, "aHydroHours.Select"), _
                 New UICommandDefinition(
-                    "Print", Resources.toolPrint, Me.Site & ".Tasks", 5, Keys.Control Or Keys.P, "aHydroHours.Select"), _
+                    "Print", Resources.toolPrint, Me.Site & ".Tasks", DeklaritCommands.Print, Keys.Control Or Keys.P, "aHydroHours.Select"), _
                 New UICommandDefinition(
                     "Export", Resources.toolExport, Me.Site, False), _
                 New UICommandDefinition(
-                    "ExportExcel", Resources.toolExportExcel, Me.Site & ".Export", 8, Nothing, "aHydroHours.Select"), _
+                    "ExportExcel", Resources.toolExportExcel, Me.Site & ".Export", DeklaritCommands.ExportToExcel, Nothing, "aHydroHours.Select"), _
                 New UICommandDefinition(
                     "Relationships", Resources.toolRelations, Me.Site, False) _
                 )

@@ -13,25 +13,25 @@ Public Class aHydroHoursWorkWithWorkItem
         UICommandDefinitionContainer.Add(New UICommandDefinition( _
             "Tasks", Resources.Tasks, Site, True), _
         New UICommandDefinition( _
-            "View", Resources.toolDisplay, Site + ".Tasks", 15, Nothing, "aHydroHours.Select;!aHydroHours.Update"), _
+            "View", Resources.toolDisplay, Site + ".Tasks", DeklaritCommands.View, Nothing, "aHydroHours.Select;!aHydroHours.Update"), _
         New UICommandDefinition( _
-            "Insert", Resources.toolInsert, Site + ".Tasks", 0, Keys.Insert, "aHydroHours.Insert"), _
+            "Insert", Resources.toolInsert, Site + ".Tasks", DeklaritCommands.Insert, Keys.Insert, "aHydroHours.Insert"), _
         New UICommandDefinition( _
-            "Update", Resources.toolUpdate, Site + ".Tasks", 1, Nothing, "aHydroHours.Update"), _
+            "Update", Resources.toolUpdate, Site + ".Tasks", DeklaritCommands.Update, Nothing, "aHydroHours.Update"), _
         New UICommandDefinition( _
-            "Delete", Resources.toolDelete, Site + ".Tasks", 2, Keys.Delete, "aHydroHours.Delete"), _
+            "Delete", Resources.toolDelete, Site + ".Tasks", DeklaritCommands.Delete, Keys.Delete, "aHydroHours.Delete"), _
         New UICommandDefinition( _
-            "Copy", Resources.toolCopy, Site + ".Tasks", 12, Nothing, "aHydroHours.Insert"), _
+            "Copy", Resources.toolCopy, Site + ".Tasks", DeklaritCommands.Copy, Nothing, "aHydroHours.Insert"), _
         New UICommandDefinition( _
-            "Refresh", Resources.toolRefresh, Site + ".Tasks", 3, Keys.F5, "aHydroHours.Select"), _
+            "Refresh", Resources.toolRefresh, Site + ".Tasks", DeklaritCommands.ReLoad, Keys.F5, "aHydroHours.Select"), _
         New UICommandDefinition( _
-            "FillAll", Resources.toolLoadAll, Site + ".Tasks", 9, Keys.F6, "aHydroHours.Select"), _
+            "FillAll", Resources.toolLoadAll, Site + ".Tasks", DeklaritCommands.FillAll, Keys.F6, "aHydroHours.Select"), _
         New UICommandDefinition( _
-            "Print", Resources.toolPrint, Site + ".Tasks", 5, Keys.Control Or Keys.P, "aHydroHours.Select"), _
+            "Print", Resources.toolPrint, Site + ".Tasks", DeklaritCommands.Print, Keys.Control Or Keys.P, "aHydroHours.Select"), _
         New UICommandDefinition( _
             "Export", Resources.toolExport, Site, False), _
         New UICommandDefinition( _
-            "ExportExcel", Resources.toolExportExcel, Site + ".Export", 8, Nothing, "aHydroHours.Select"), _
+            "ExportExcel", Resources.toolExportExcel, Site + ".Export", DeklaritCommands.ExportToExcel, Nothing, "aHydroHours.Select"), _
         New UICommandDefinition( _
             "Relationships", Resources.toolRelations, Site, False))
     End Sub

@@ -37,16 +37,16 @@ Namespace WorkItems
                 ' it adds a record. ExportExcel sits under the Export entry added in this call.
                 ' Keep keys and permissions equal to the work-with list.
                 UICommandDefinitionContainer.Add( _
-                 New UICommandDefinition("View", Resources.toolDisplay, MyBase.Site & ".Tasks", 15, Nothing, "aInventory.Select;!aInventory.Update"), _
-                 New UICommandDefinition("Insert", Resources.toolInsert, Site & ".Tasks", 0, System.Windows.Forms.Keys.Insert, "aInventory.Insert"), _
-                 New UICommandDefinition("Update", Resources.toolUpdate, Site & ".Tasks", 1, Nothing, "aInventory.Update"), _
-                 New UICommandDefinition("Delete", Resources.toolDelete, Site & ".Tasks", 2, System.Windows.Forms.Keys.Delete, "aInventory.Delete"), _
-                 New UICommandDefinition("Copy", Resources.toolCopy, Site & ".Tasks", 12, Nothing, "aInventory.Insert"), _
-                    New UICommandDefinition("Refresh", Resources.toolRefresh, Site & ".Tasks", 3, System.Windows.Forms.Keys.F5, "aInventory.Select"), _
-                    New UICommandDefinition("FillAll", Resources.toolLoadAll, Site & ".Tasks", 9, System.Windows.Forms.Keys.F6, "aInventory.Select"), _
-                    New UICommandDefinition("Print", Resources.toolPrint, Site & ".Tasks", 5, System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.P, "aInventory.Select"), _
+                 New UICommandDefinition("View", Resources.toolDisplay, MyBase.Site & ".Tasks", DeklaritCommands.View, Nothing, "aInventory.Select;!aInventory.Update"), _
+                 New UICommandDefinition("Insert", Resources.toolInsert, Site & ".Tasks", DeklaritCommands.Insert, System.Windows.Forms.Keys.Insert, "aInventory.Insert"), _
+                 New UICommandDefinition("Update", Resources.toolUpdate, Site & ".Tasks", DeklaritCommands.Update, Nothing, "aInventory.Update"), _
+                 New UICommandDefinition("Delete", Resources.toolDelete, Site & ".Tasks", DeklaritCommands.Delete, System.Windows.Forms.Keys.Delete, "aInventory.Delete"), _
+                 New UICommandDefinition("Copy", Resources.toolCopy, Site & ".Tasks", DeklaritCommands.Copy, Nothing, "aInventory.Insert"), _
+                    New UICommandDefinition("Refresh", Resources.toolRefresh, Site & ".Tasks", DeklaritCommands.ReLoad, System.Windows.Forms.Keys.F5, "aInventory.Select"), _
+                    New UICommandDefinition("FillAll", Resources.toolLoadAll, Site & ".Tasks", DeklaritCommands.FillAll, System.Windows.Forms.Keys.F6, "aInventory.Select"), _
+                    New UICommandDefinition("Print", Resources.toolPrint, Site & ".Tasks", DeklaritCommands.Print, System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.P, "aInventory.Select"), _
                     New UICommandDefinition("Export", Resources.toolExport, Site), _
-                        New UICommandDefinition("ExportExcel", Resources.toolExportExcel, Site & ".Export", 8, Nothing, "aInventory.Select"), _
+                        New UICommandDefinition("ExportExcel", Resources.toolExportExcel, Site & ".Export", DeklaritCommands.ExportToExcel, Nothing, "aInventory.Select"), _
                     New UICommandDefinition("Relationships", Resources.toolRelations, Site) _
                     )
             End If

@@ -28,56 +28,56 @@ Namespace WorkItems
                      "View", _
                       Bitmaps.toolDisplay, _
                       Me.Site + ".Tasks", _
-                      15, _
+                      DeklaritCommands.View, _
                       Nothing, _
                       "aJobTests.Select;!aJobTests.Update"), _
                      New UICommandDefinition( _
                      "Insert", _
                       Bitmaps.toolInsert, _
                       Me.Site + ".Tasks", _
-                      0, _
+                      DeklaritCommands.Insert, _
                       Keys.Insert, _
                       "aJobTests.Insert"), _
                       New UICommandDefinition( _
                       "Update", _
                       Bitmaps.toolUpdate, _
                       Me.Site + ".Tasks", _
-                      1, _
+                      DeklaritCommands.Update, _
                       Nothing, _
                       "aJobTests.Update"), _
                      New UICommandDefinition( _
                       "Delete", _
                        Bitmaps.toolDelete, _
                        Me.Site + ".Tasks", _
-                       2, _
+                       DeklaritCommands.Delete, _
                        Keys.Delete, _
                       "aJobTests.Delete"), _
                       New UICommandDefinition( _
                        "Copy", _
                       Bitmaps.toolCopy, _
                         Me.Site + ".Tasks", _
-                        12, _
+                        DeklaritCommands.Copy, _
                         Nothing, _
                        "aJobTests.Insert"), _
                      New UICommandDefinition( _
                        "Refresh", _
                        Bitmaps.toolRefresh, _
                        Me.Site + ".Tasks", _
-                       3, _
+                       DeklaritCommands.ReLoad, _
                        Keys.F5, _
                       "aJobTests.Select"), _
                       New UICommandDefinition( _
                       "FillAll", _
                        Bitmaps.toolLoadAll, _
                        Me.Site + ".Tasks", _
-                       9, _
+                       DeklaritCommands.FillAll, _
                        Keys.F6, _
                         "aJobTests.Select"), _
                       New UICommandDefinition( _
                        "Print", _
                        Bitmaps.toolPrint, _
                        Me.Site + ".Tasks", _
-                       5, _
+                       DeklaritCommands.Print, _
                        Keys.P Or Keys.Control, _
                       "aJobTests.Select"), _
                       New UICommandDefinition( _
@@ -90,7 +90,7 @@ Namespace WorkItems
                          "ExportExcel", _
                          Bitmaps.toolExportExcel, _
                          Me.Site + ".Export", _
-                         8, _
+                         DeklaritCommands.ExportToExcel, _
                           Nothing, _
                        "aJobTests.Select"), _
                       New UICommandDefinition( _

@@ -30,10 +30,10 @@ Namespace WorkItems
             ' The New and View aInventory entries go under the form's ".New" and ".View" paths.
             ' Each entry gets its aInventory permission before it is added. cmnd is reassigned,
             ' but each Add receives its own instance.
-            cmnd = New UICommandDefinition("NewaInventory", "aInventory", Me.aLocations.Site + ".New", 3)
+            cmnd = New UICommandDefinition("NewaInventory", "aInventory", Me.aLocations.Site + ".New", DeklaritCommands.NewRelatedDataUserControl)
             cmnd.PermissionName = "aInventory.Insert"
             Me.aLocations.UICommandDefinitionContainer.Add(cmnd)
-            cmnd = New UICommandDefinition("ViewaInventory", "aInventory", Me.aLocations.Site + ".View", 3)
+            cmnd = New UICommandDefinition("ViewaInventory", "aInventory", Me.aLocations.Site + ".View", DeklaritCommands.NewRelatedDataUserControl)
             cmnd.PermissionName = "aInventory.Select"
             Me.aLocations.UICommandDefinitionContainer.Add(cmnd)
             MyBase.OnInitialized()

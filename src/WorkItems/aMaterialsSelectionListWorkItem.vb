@@ -43,56 +43,56 @@ Namespace WorkItems
                     "View", _
                     Bitmaps.toolDisplay, _
                     Me.Site + ".Tasks", _
-                    15, _
+                    DeklaritCommands.View, _
                     Nothing, _
                     "aMaterials.Select;!aMaterials.Update"), _
                     New UICommandDefinition( _
                     "Insert", _
                     Bitmaps.toolInsert, _
                     Me.Site + ".Tasks", _
-                    0, _
+                    DeklaritCommands.Insert, _
                     System.Windows.Forms.Keys.Insert, _
                     "aMaterials.Insert"), _
                     New UICommandDefinition( _
                      "Update", _
                      Bitmaps.toolUpdate, _
                      Me.Site + ".Tasks", _
-                     1, _
+                     DeklaritCommands.Update, _
                      Nothing, _
                      "aMaterials.Update"), _
                      New UICommandDefinition( _
                      "Delete", _
                     Bitmaps.toolDelete, _
                       Me.Site + ".Tasks", _
-                      2, _
+                      DeklaritCommands.Delete, _
                       Keys.Delete, _
                     "aMaterials.Delete"), _
                      New UICommandDefinition( _
                       "Copy", _
                      Bitmaps.toolCopy, _
                        Me.Site + ".Tasks", _
-                       12, _
+                       DeklaritCommands.Copy, _
                        Nothing, _
                        "aMaterials.Insert"), _
                      New UICommandDefinition( _
                       "Refresh", _
                      Bitmaps.toolRefresh, _
                         Me.Site + ".Tasks", _
-                        3, _
+                        DeklaritCommands.ReLoad, _
                         Keys.F5, _
                         "aMaterials.Select"), _
                       New UICommandDefinition( _
                       "FillAll", _
                      Bitmaps.toolLoadAll, _
                       Me.Site + ".Tasks", _
-                      9, _
+                      DeklaritCommands.FillAll, _
                       Keys.F6, _
                       "aMaterials.Select"), _
                      New UICommandDefinition( _
                       "Print", _
                      Bitmaps.toolPrint, _
                       Me.Site + ".Tasks", _
-                      5, _
+                      DeklaritCommands.Print, _
                       Keys.P Or Keys.Control, _
                      "aMaterials.Select"), _
                      New UICommandDefinition( _
@@ -105,13 +105,13 @@ Namespace WorkItems
                         "ExportExcel", _
                        Bitmaps.toolExportExcel, _
                        Me.Site + ".Export", _
-                       8, _
+                       DeklaritCommands.ExportToExcel, _
                           Nothing, _
                        "aMaterials.Select"), _
                       New UICommandDefinition( _
                        "aJobs", _
                      "aJobs", _
-                     Me.Site + ".Relationships", 11, _
+                     Me.Site + ".Relationships", DeklaritCommands.RelatedTable, _
                           Nothing, _
                        "aJobs.Select"), _
                       New UICommandDefinition( _

@@ -30,10 +30,10 @@ Namespace WorkItems
             ' The New and View aJobs entries go under the form's ".New" and ".View" paths and need
             ' aJobs.Insert and aJobs.Select respectively. Each permission is set before its Add.
             ' cmnd is reassigned, but each Add receives its own instance.
-            cmnd = New UICommandDefinition("NewaJobs", "aJobs", Me.aMaterials.Site + ".New", 3)
+            cmnd = New UICommandDefinition("NewaJobs", "aJobs", Me.aMaterials.Site + ".New", DeklaritCommands.NewRelatedDataUserControl)
             cmnd.PermissionName = "aJobs.Insert"
             Me.aMaterials.UICommandDefinitionContainer.Add(cmnd)
-            cmnd = New UICommandDefinition("ViewaJobs", "aJobs", Me.aMaterials.Site + ".View", 3)
+            cmnd = New UICommandDefinition("ViewaJobs", "aJobs", Me.aMaterials.Site + ".View", DeklaritCommands.NewRelatedDataUserControl)
             cmnd.PermissionName = "aJobs.Select"
             Me.aMaterials.UICommandDefinitionContainer.Add(cmnd)
             MyBase.OnInitialized()

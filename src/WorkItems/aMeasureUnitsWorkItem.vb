@@ -33,12 +33,12 @@ Namespace WorkItems
             Dim cmd As UICommandDefinition = Nothing
             ' NewaParts and ViewaParts share index 3 but sit in different groups, .New and .View.
             ' Both use DeklaritMode.Update.
-            cmd = New UICommandDefinition("NewaParts", "aParts", aMeasureUnits.Site & ".New", 3, Nothing, DeklaritMode.Update)
+            cmd = New UICommandDefinition("NewaParts", "aParts", aMeasureUnits.Site & ".New", DeklaritCommands.NewRelatedDataUserControl, Nothing, DeklaritMode.Update)
             ' This overload takes a mode rather than a permission string, so the permission is set
             ' separately. Adding a part needs aParts.Insert.
             cmd.PermissionName = "aParts.Insert"
             aMeasureUnits.UICommandDefinitionContainer.Add(cmd)
-            cmd = New UICommandDefinition("ViewaParts", "aParts", aMeasureUnits.Site & ".View", 3, Nothing, DeklaritMode.Update)
+            cmd = New UICommandDefinition("ViewaParts", "aParts", aMeasureUnits.Site & ".View", DeklaritCommands.NewRelatedDataUserControl, Nothing, DeklaritMode.Update)
             cmd.PermissionName = "aParts.Select"
             aMeasureUnits.UICommandDefinitionContainer.Add(cmd)
             ' Base initialization runs last, once the form and all its commands are registered.

@@ -25,17 +25,17 @@ Namespace WorkItems
             'Tasks Related
             Me.UICommandDefinitionContainer.Add(New UICommandDefinition() { _
             New UICommandDefinition("Tasks", Resources.Tasks, Site, True), _
-            New UICommandDefinition("View", Resources.toolDisplay, Site & ".Tasks", 15, _
+            New UICommandDefinition("View", Resources.toolDisplay, Site & ".Tasks", DeklaritCommands.View, _
                            Nothing, "aNDTRequest.Select;!aNDTRequest.Update"), _
-                New UICommandDefinition("Insert", Resources.toolInsert, Site & ".Tasks", 0, Windows.Forms.Keys.Insert, "aNDTRequest.Insert"), _
-                New UICommandDefinition("Update", Resources.toolUpdate, Site & ".Tasks", 1, Nothing, "aNDTRequest.Update"), _
-                New UICommandDefinition("Delete", Resources.toolDelete, Site & ".Tasks", 2, Windows.Forms.Keys.Delete, "aNDTRequest.Delete"), _
-                New UICommandDefinition("Copy", Resources.toolCopy, Site & ".Tasks", 12, Nothing, "aNDTRequest.Insert"), _
-                New UICommandDefinition("Refresh", Resources.toolRefresh, Site & ".Tasks", 3, Windows.Forms.Keys.F5, "aNDTRequest.Select"), _
-                New UICommandDefinition("FillAll", Resources.toolLoadAll, Site & ".Tasks", 9, Windows.Forms.Keys.F6, "aNDTRequest.Select"), _
-                New UICommandDefinition("Print", Resources.toolPrint, Site & ".Tasks", 5, Windows.Forms.Keys.Control Or Windows.Forms.Keys.P, "aNDTRequest.Select"), _
+                New UICommandDefinition("Insert", Resources.toolInsert, Site & ".Tasks", DeklaritCommands.Insert, Windows.Forms.Keys.Insert, "aNDTRequest.Insert"), _
+                New UICommandDefinition("Update", Resources.toolUpdate, Site & ".Tasks", DeklaritCommands.Update, Nothing, "aNDTRequest.Update"), _
+                New UICommandDefinition("Delete", Resources.toolDelete, Site & ".Tasks", DeklaritCommands.Delete, Windows.Forms.Keys.Delete, "aNDTRequest.Delete"), _
+                New UICommandDefinition("Copy", Resources.toolCopy, Site & ".Tasks", DeklaritCommands.Copy, Nothing, "aNDTRequest.Insert"), _
+                New UICommandDefinition("Refresh", Resources.toolRefresh, Site & ".Tasks", DeklaritCommands.ReLoad, Windows.Forms.Keys.F5, "aNDTRequest.Select"), _
+                New UICommandDefinition("FillAll", Resources.toolLoadAll, Site & ".Tasks", DeklaritCommands.FillAll, Windows.Forms.Keys.F6, "aNDTRequest.Select"), _
+                New UICommandDefinition("Print", Resources.toolPrint, Site & ".Tasks", DeklaritCommands.Print, Windows.Forms.Keys.Control Or Windows.Forms.Keys.P, "aNDTRequest.Select"), _
                 New UICommandDefinition("Export", Resources.toolExport, Site, False, True, DeklaritMode.None), _
-                New UICommandDefinition("ExportExcel", Resources.toolExportExcel, Site & ".Export", 8, Nothing, "aNDTRequest.Select"), _
+                New UICommandDefinition("ExportExcel", Resources.toolExportExcel, Site & ".Export", DeklaritCommands.ExportToExcel, Nothing, "aNDTRequest.Select"), _
                 New UICommandDefinition("Relationships", Resources.toolRelations, Site, False, True, DeklaritMode.None) _
                 })
         End Sub

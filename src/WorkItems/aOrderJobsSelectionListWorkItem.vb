@@ -31,16 +31,16 @@ Namespace WorkItems
                     ' View pairs Select with a "!"-prefixed Update entry. Keys.Insert, Delete, F5,
                     ' F6 and Ctrl+P are the shortcuts.
                     .Add(New UICommandDefinition() { _
-                        New UICommandDefinition("View", Resources.toolDisplay, Site & ".Tasks", 15, Nothing, "aOrderJobs.Select;!aOrderJobs.Update"), _
-                        New UICommandDefinition("Insert", Resources.toolInsert, Site & ".Tasks", 0, Keys.Insert, "aOrderJobs.Insert"), _
-                        New UICommandDefinition("Update", Resources.toolUpdate, Site & ".Tasks", 1, Nothing, "aOrderJobs.Update"), _
-                        New UICommandDefinition("Delete", Resources.toolDelete, Site & ".Tasks", 2, Keys.Delete, "aOrderJobs.Delete"), _
-                        New UICommandDefinition("Copy", Resources.toolCopy, Site & ".Tasks", 12, Nothing, "aOrderJobs.Insert"), _
-                        New UICommandDefinition("Refresh", Resources.toolRefresh, Site & ".Tasks", 3, Keys.F5, "aOrderJobs.Select"), _
-                        New UICommandDefinition("FillAll", Resources.toolLoadAll, Site & ".Tasks", 9, Keys.F6, "aOrderJobs.Select"), _
-                        New UICommandDefinition("Print", Resources.toolPrint, Site & ".Tasks", 5, Keys.Control Or Keys.P, "aOrderJobs.Select"), _
+                        New UICommandDefinition("View", Resources.toolDisplay, Site & ".Tasks", DeklaritCommands.View, Nothing, "aOrderJobs.Select;!aOrderJobs.Update"), _
+                        New UICommandDefinition("Insert", Resources.toolInsert, Site & ".Tasks", DeklaritCommands.Insert, Keys.Insert, "aOrderJobs.Insert"), _
+                        New UICommandDefinition("Update", Resources.toolUpdate, Site & ".Tasks", DeklaritCommands.Update, Nothing, "aOrderJobs.Update"), _
+                        New UICommandDefinition("Delete", Resources.toolDelete, Site & ".Tasks", DeklaritCommands.Delete, Keys.Delete, "aOrderJobs.Delete"), _
+                        New UICommandDefinition("Copy", Resources.toolCopy, Site & ".Tasks", DeklaritCommands.Copy, Nothing, "aOrderJobs.Insert"), _
+                        New UICommandDefinition("Refresh", Resources.toolRefresh, Site & ".Tasks", DeklaritCommands.ReLoad, Keys.F5, "aOrderJobs.Select"), _
+                        New UICommandDefinition("FillAll", Resources.toolLoadAll, Site & ".Tasks", DeklaritCommands.FillAll, Keys.F6, "aOrderJobs.Select"), _
+                        New UICommandDefinition("Print", Resources.toolPrint, Site & ".Tasks", DeklaritCommands.Print, Keys.Control Or Keys.P, "aOrderJobs.Select"), _
                         New UICommandDefinition("Export", Resources.toolExport, Site, False, True), _
-                        New UICommandDefinition("ExportExcel", Resources.toolExportExcel, Site & ".Export", 8, Nothing, "aOrderJobs.Select"), _
+                        New UICommandDefinition("ExportExcel", Resources.toolExportExcel, Site & ".Export", DeklaritCommands.ExportToExcel, Nothing, "aOrderJobs.Select"), _
                         New UICommandDefinition("Relationships", Resources.toolRelations, Site, False, True) _
                     })
                 End With

@@ -30,16 +30,16 @@ Namespace WorkItems
                     ' path. Copy needs the Insert permission because it creates a record. Only
                     ' View pairs Select with a "!"-prefixed Update entry.
                     .Add(New UICommandDefinition() { _
-                        New UICommandDefinition("View", Resources.toolDisplay, Site & ".Tasks", 15, Nothing, "aOrderParts.Select;!aOrderParts.Update"), _
-                        New UICommandDefinition("Insert", Resources.toolInsert, Site & ".Tasks", 0, Keys.Insert, "aOrderParts.Insert"), _
-                        New UICommandDefinition("Update", Resources.toolUpdate, Site & ".Tasks", 1, Nothing, "aOrderParts.Update"), _
-                        New UICommandDefinition("Delete", Resources.toolDelete, Site & ".Tasks", 2, Keys.Delete, "aOrderParts.Delete"), _
-                        New UICommandDefinition("Copy", Resources.toolCopy, Site & ".Tasks", 12, Nothing, "aOrderParts.Insert"), _
-                        New UICommandDefinition("Refresh", Resources.toolRefresh, Site & ".Tasks", 3, Keys.F5, "aOrderParts.Select"), _
-                        New UICommandDefinition("FillAll", Resources.toolLoadAll, Site & ".Tasks", 9, Keys.F6, "aOrderParts.Select"), _
-                        New UICommandDefinition("Print", Resources.toolPrint, Site & ".Tasks", 5, Keys.Control Or Keys.P, "aOrderParts.Select"), _
+                        New UICommandDefinition("View", Resources.toolDisplay, Site & ".Tasks", DeklaritCommands.View, Nothing, "aOrderParts.Select;!aOrderParts.Update"), _
+                        New UICommandDefinition("Insert", Resources.toolInsert, Site & ".Tasks", DeklaritCommands.Insert, Keys.Insert, "aOrderParts.Insert"), _
+                        New UICommandDefinition("Update", Resources.toolUpdate, Site & ".Tasks", DeklaritCommands.Update, Nothing, "aOrderParts.Update"), _
+                        New UICommandDefinition("Delete", Resources.toolDelete, Site & ".Tasks", DeklaritCommands.Delete, Keys.Delete, "aOrderParts.Delete"), _
+                        New UICommandDefinition("Copy", Resources.toolCopy, Site & ".Tasks", DeklaritCommands.Copy, Nothing, "aOrderParts.Insert"), _
+                        New UICommandDefinition("Refresh", Resources.toolRefresh, Site & ".Tasks", DeklaritCommands.ReLoad, Keys.F5, "aOrderParts.Select"), _
+                        New UICommandDefinition("FillAll", Resources.toolLoadAll, Site & ".Tasks", DeklaritCommands.FillAll, Keys.F6, "aOrderParts.Select"), _
+                        New UICommandDefinition("Print", Resources.toolPrint, Site & ".Tasks", DeklaritCommands.Print, Keys.Control Or Keys.P, "aOrderParts.Select"), _
                         New UICommandDefinition("Export", Resources.toolExport, Site, False, True), _
-                        New UICommandDefinition("ExportExcel", Resources.toolExportExcel, Site & ".Export", 8, Nothing, "aOrderParts.Select"), _
+                        New UICommandDefinition("ExportExcel", Resources.toolExportExcel, Site & ".Export", DeklaritCommands.ExportToExcel, Nothing, "aOrderParts.Select"), _
                         New UICommandDefinition("Relationships", Resources.toolRelations, Site, False, True) _
                     })
                 End With

@@ -31,20 +31,20 @@ Namespace WorkItems
                     ' all four share image index 11. Copy needs the Insert permission because it
                     ' creates a record.
                     .Add(New UICommandDefinition() { _
-                        New UICommandDefinition("View", Resources.toolDisplay, Site & ".Tasks", 15, Nothing, "aOrders.Select;!aOrders.Update"), _
-                        New UICommandDefinition("Insert", Resources.toolInsert, Site & ".Tasks", 0, Keys.Insert, "aOrders.Insert"), _
-                        New UICommandDefinition("Update", Resources.toolUpdate, Site & ".Tasks", 1, Nothing, "aOrders.Update"), _
-                        New UICommandDefinition("Delete", Resources.toolDelete, Site & ".Tasks", 2, Keys.Delete, "aOrders.Delete"), _
-                        New UICommandDefinition("Copy", Resources.toolCopy, Site & ".Tasks", 12, Nothing, "aOrders.Insert"), _
-                        New UICommandDefinition("Refresh", Resources.toolRefresh, Site & ".Tasks", 3, Keys.F5, "aOrders.Select"), _
-                        New UICommandDefinition("FillAll", Resources.toolLoadAll, Site & ".Tasks", 9, Keys.F6, "aOrders.Select"), _
-                        New UICommandDefinition("Print", Resources.toolPrint, Site & ".Tasks", 5, Keys.Control Or Keys.P, "aOrders.Select"), _
+                        New UICommandDefinition("View", Resources.toolDisplay, Site & ".Tasks", DeklaritCommands.View, Nothing, "aOrders.Select;!aOrders.Update"), _
+                        New UICommandDefinition("Insert", Resources.toolInsert, Site & ".Tasks", DeklaritCommands.Insert, Keys.Insert, "aOrders.Insert"), _
+                        New UICommandDefinition("Update", Resources.toolUpdate, Site & ".Tasks", DeklaritCommands.Update, Nothing, "aOrders.Update"), _
+                        New UICommandDefinition("Delete", Resources.toolDelete, Site & ".Tasks", DeklaritCommands.Delete, Keys.Delete, "aOrders.Delete"), _
+                        New UICommandDefinition("Copy", Resources.toolCopy, Site & ".Tasks", DeklaritCommands.Copy, Nothing, "aOrders.Insert"), _
+                        New UICommandDefinition("Refresh", Resources.toolRefresh, Site & ".Tasks", DeklaritCommands.ReLoad, Keys.F5, "aOrders.Select"), _
+                        New UICommandDefinition("FillAll", Resources.toolLoadAll, Site & ".Tasks", DeklaritCommands.FillAll, Keys.F6, "aOrders.Select"), _
+                        New UICommandDefinition("Print", Resources.toolPrint, Site & ".Tasks", DeklaritCommands.Print, Keys.Control Or Keys.P, "aOrders.Select"), _
                         New UICommandDefinition("Export", Resources.toolExport, Site, False, True), _
-                        New UICommandDefinition("ExportExcel", Resources.toolExportExcel, Site & ".Export", 8, Nothing, "aOrders.Select"), _
-                        New UICommandDefinition("aOrderJobs", "aOrderJobs", Site & ".Relationships", 11, Nothing, "aOrderJobs.Select"), _
-                        New UICommandDefinition("aOrderParts", "aOrderParts", Site & ".Relationships", 11, Nothing, "aOrderParts.Select"), _
-                        New UICommandDefinition("aOrderSuppliers", "aOrderSuppliers", Site & ".Relationships", 11, Nothing, "aOrderSuppliers.Select"), _
-                        New UICommandDefinition("aReceivedOrder", "aReceivedOrder", Site & ".Relationships", 11, Nothing, "aReceivedOrder.Select"), _
+                        New UICommandDefinition("ExportExcel", Resources.toolExportExcel, Site & ".Export", DeklaritCommands.ExportToExcel, Nothing, "aOrders.Select"), _
+                        New UICommandDefinition("aOrderJobs", "aOrderJobs", Site & ".Relationships", DeklaritCommands.RelatedTable, Nothing, "aOrderJobs.Select"), _
+                        New UICommandDefinition("aOrderParts", "aOrderParts", Site & ".Relationships", DeklaritCommands.RelatedTable, Nothing, "aOrderParts.Select"), _
+                        New UICommandDefinition("aOrderSuppliers", "aOrderSuppliers", Site & ".Relationships", DeklaritCommands.RelatedTable, Nothing, "aOrderSuppliers.Select"), _
+                        New UICommandDefinition("aReceivedOrder", "aReceivedOrder", Site & ".Relationships", DeklaritCommands.RelatedTable, Nothing, "aReceivedOrder.Select"), _
                         New UICommandDefinition("Relationships", Resources.toolRelations, Site, False, True) _
                     })
                 End With

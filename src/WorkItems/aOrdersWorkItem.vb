@@ -29,31 +29,31 @@ Namespace WorkItems
             ' New entries go under Site & ".New" and need the related entity's Insert permission.
             ' View entries go under Site & ".View" and need its Select permission. Both kinds are
             ' built with DeklaritMode.Update.
-            o_UICommandDefinition = New UICommandDefinition("NewaOrderJobs", "aOrderJobs", aOrders.Site & ".New", 3, Nothing, DeklaritMode.Update)
+            o_UICommandDefinition = New UICommandDefinition("NewaOrderJobs", "aOrderJobs", aOrders.Site & ".New", DeklaritCommands.NewRelatedDataUserControl, Nothing, DeklaritMode.Update)
             o_UICommandDefinition.PermissionName = "aOrderJobs.Insert"
             aOrders.UICommandDefinitionContainer.Add(o_UICommandDefinition)
-            o_UICommandDefinition = New UICommandDefinition("ViewaOrderJobs", "aOrderJobs", aOrders.Site & ".View", 3, Nothing, DeklaritMode.Update)
+            o_UICommandDefinition = New UICommandDefinition("ViewaOrderJobs", "aOrderJobs", aOrders.Site & ".View", DeklaritCommands.NewRelatedDataUserControl, Nothing, DeklaritMode.Update)
             o_UICommandDefinition.PermissionName = "aOrderJobs.Select"
             aOrders.UICommandDefinitionContainer.Add(o_UICommandDefinition)
 
-            o_UICommandDefinition = New UICommandDefinition("NewaOrderParts", "aOrderParts", aOrders.Site & ".New", 3, Nothing, DeklaritMode.Update)
+            o_UICommandDefinition = New UICommandDefinition("NewaOrderParts", "aOrderParts", aOrders.Site & ".New", DeklaritCommands.NewRelatedDataUserControl, Nothing, DeklaritMode.Update)
             o_UICommandDefinition.PermissionName = "aOrderParts.Insert"
             aOrders.UICommandDefinitionContainer.Add(o_UICommandDefinition)
-            o_UICommandDefinition = New UICommandDefinition("ViewaOrderParts", "aOrderParts", aOrders.Site & ".View", 3, Nothing, DeklaritMode.Update)
+            o_UICommandDefinition = New UICommandDefinition("ViewaOrderParts", "aOrderParts", aOrders.Site & ".View", DeklaritCommands.NewRelatedDataUserControl, Nothing, DeklaritMode.Update)
             o_UICommandDefinition.PermissionName = "aOrderParts.Select"
             aOrders.UICommandDefinitionContainer.Add(o_UICommandDefinition)
 
-            o_UICommandDefinition = New UICommandDefinition("NewaOrderSuppliers", "aOrderSuppliers", aOrders.Site & ".New", 3, Nothing, DeklaritMode.Update)
+            o_UICommandDefinition = New UICommandDefinition("NewaOrderSuppliers", "aOrderSuppliers", aOrders.Site & ".New", DeklaritCommands.NewRelatedDataUserControl, Nothing, DeklaritMode.Update)
             o_UICommandDefinition.PermissionName = "aOrderSuppliers.Insert"
             aOrders.UICommandDefinitionContainer.Add(o_UICommandDefinition)
-            o_UICommandDefinition = New UICommandDefinition("ViewaOrderSuppliers", "aOrderSuppliers", aOrders.Site & ".View", 3, Nothing, DeklaritMode.Update)
+            o_UICommandDefinition = New UICommandDefinition("ViewaOrderSuppliers", "aOrderSuppliers", aOrders.Site & ".View", DeklaritCommands.NewRelatedDataUserControl, Nothing, DeklaritMode.Update)
             o_UICommandDefinition.PermissionName = "aOrderSuppliers.Select"
             aOrders.UICommandDefinitionContainer.Add(o_UICommandDefinition)
 
-            o_UICommandDefinition = New UICommandDefinition("NewaReceivedOrder", "aReceivedOrder", aOrders.Site & ".New", 3, Nothing, DeklaritMode.Update)
+            o_UICommandDefinition = New UICommandDefinition("NewaReceivedOrder", "aReceivedOrder", aOrders.Site & ".New", DeklaritCommands.NewRelatedDataUserControl, Nothing, DeklaritMode.Update)
             o_UICommandDefinition.PermissionName = "aReceivedOrder.Insert"
             aOrders.UICommandDefinitionContainer.Add(o_UICommandDefinition)
-            o_UICommandDefinition = New UICommandDefinition("ViewaReceivedOrder", "aReceivedOrder", aOrders.Site & ".View", 3, Nothing, DeklaritMode.Update)
+            o_UICommandDefinition = New UICommandDefinition("ViewaReceivedOrder", "aReceivedOrder", aOrders.Site & ".View", DeklaritCommands.NewRelatedDataUserControl, Nothing, DeklaritMode.Update)
             o_UICommandDefinition.PermissionName = "aReceivedOrder.Select"
             aOrders.UICommandDefinitionContainer.Add(o_UICommandDefinition)
 

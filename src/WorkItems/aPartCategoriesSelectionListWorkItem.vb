@@ -32,17 +32,17 @@ Namespace WorkItems
                 ' permission. ExportExcel hangs under the hidden Export parent. Copy needs
                 ' aPartCategories.Insert, just as Insert does.
                 UICommandDefinitionContainer.Add(New UICommandDefinition() { _
-                            New UICommandDefinition("View", Resources.toolDisplay, Site & ".Tasks", 15, Nothing, "aPartCategories.Select;!aPartCategories.Update"), _
-                            New UICommandDefinition("Insert", Resources.toolInsert, Site & ".Tasks", 0, New Keys?(Keys.Insert), "aPartCategories.Insert"), _
-                                        New UICommandDefinition("Update", Resources.toolUpdate, Site & ".Tasks", 1, Nothing, "aPartCategories.Update"), _
-                     New UICommandDefinition("Delete", Resources.toolDelete, Site & ".Tasks", 2, New Keys?(Keys.Delete), "aPartCategories.Delete"), _
-             New UICommandDefinition("Copy", Resources.toolCopy, Site & ".Tasks", 12, Nothing, "aPartCategories.Insert"), _
-            New UICommandDefinition("Refresh", Resources.toolRefresh, Site & ".Tasks", 3, New Keys?(Keys.F5), "aPartCategories.Select"), _
-                                    New UICommandDefinition("FillAll", Resources.toolLoadAll, Site & ".Tasks", 9, New Keys?(Keys.F6), "aPartCategories.Select"), _
-                                 New UICommandDefinition("Print", Resources.toolPrint, Site & ".Tasks", 5, New Keys?(Keys.P Or Keys.Control), "aPartCategories.Select"), _
+                            New UICommandDefinition("View", Resources.toolDisplay, Site & ".Tasks", DeklaritCommands.View, Nothing, "aPartCategories.Select;!aPartCategories.Update"), _
+                            New UICommandDefinition("Insert", Resources.toolInsert, Site & ".Tasks", DeklaritCommands.Insert, New Keys?(Keys.Insert), "aPartCategories.Insert"), _
+                                        New UICommandDefinition("Update", Resources.toolUpdate, Site & ".Tasks", DeklaritCommands.Update, Nothing, "aPartCategories.Update"), _
+                     New UICommandDefinition("Delete", Resources.toolDelete, Site & ".Tasks", DeklaritCommands.Delete, New Keys?(Keys.Delete), "aPartCategories.Delete"), _
+             New UICommandDefinition("Copy", Resources.toolCopy, Site & ".Tasks", DeklaritCommands.Copy, Nothing, "aPartCategories.Insert"), _
+            New UICommandDefinition("Refresh", Resources.toolRefresh, Site & ".Tasks", DeklaritCommands.ReLoad, New Keys?(Keys.F5), "aPartCategories.Select"), _
+                                    New UICommandDefinition("FillAll", Resources.toolLoadAll, Site & ".Tasks", DeklaritCommands.FillAll, New Keys?(Keys.F6), "aPartCategories.Select"), _
+                                 New UICommandDefinition("Print", Resources.toolPrint, Site & ".Tasks", DeklaritCommands.Print, New Keys?(Keys.P Or Keys.Control), "aPartCategories.Select"), _
                                  New UICommandDefinition("Export", Resources.toolExport, Site, False, True, DeklaritMode.None), _
-                                        New UICommandDefinition("ExportExcel", Resources.toolExportExcel, Site & ".Export", 8, Nothing, "aPartCategories.Select"), _
-                                   New UICommandDefinition("aParts", "aParts", Site & ".Relationships", 11, Nothing, "aParts.Select"), _
+                                        New UICommandDefinition("ExportExcel", Resources.toolExportExcel, Site & ".Export", DeklaritCommands.ExportToExcel, Nothing, "aPartCategories.Select"), _
+                                   New UICommandDefinition("aParts", "aParts", Site & ".Relationships", DeklaritCommands.RelatedTable, Nothing, "aParts.Select"), _
                                    New UICommandDefinition("Relationships", Resources.toolRelations, Site, False, True, DeklaritMode.None)})
             End If
         End Sub

@@ -24,10 +24,10 @@ Namespace WorkItems
 
             ' New goes under ".New" and is gated by aParts.Insert. View goes under ".View" and is
             ' gated by aParts.Select. Both permissions belong to aParts, not aPartCategories.
-            o_UICommandDefinition = New UICommandDefinition("NewaParts", "aParts", aPartCategories.Site & ".New", 3, Nothing, DeklaritMode.Update)
+            o_UICommandDefinition = New UICommandDefinition("NewaParts", "aParts", aPartCategories.Site & ".New", DeklaritCommands.NewRelatedDataUserControl, Nothing, DeklaritMode.Update)
             o_UICommandDefinition.PermissionName = "aParts.Insert"
             aPartCategories.UICommandDefinitionContainer.Add(o_UICommandDefinition)
-            o_UICommandDefinition = New UICommandDefinition("ViewaParts", "aParts", aPartCategories.Site & ".View", 3, Nothing, DeklaritMode.Update)
+            o_UICommandDefinition = New UICommandDefinition("ViewaParts", "aParts", aPartCategories.Site & ".View", DeklaritCommands.NewRelatedDataUserControl, Nothing, DeklaritMode.Update)
             o_UICommandDefinition.PermissionName = "aParts.Select"
             aPartCategories.UICommandDefinitionContainer.Add(o_UICommandDefinition)
 

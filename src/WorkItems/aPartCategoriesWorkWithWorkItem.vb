@@ -24,17 +24,17 @@ Public Class aPartCategoriesWorkWithWorkItem
         ' flags into the Ctrl+P shortcut.
         UICommandDefinitionContainer.Add(New UICommandDefinition() { _
             New UICommandDefinition("Tasks", Resources.Tasks, Site, True), _
-            New UICommandDefinition("View", Resources.toolDisplay, Site & ".Tasks", 15, Nothing, "aPartCategories.Select;!aPartCategories.Update"), _
-            New UICommandDefinition("Insert", Resources.toolInsert, Site & ".Tasks", 0, Keys.Insert, "aPartCategories.Insert"), _
-            New UICommandDefinition("Update", Resources.toolUpdate, Site & ".Tasks", 1, Nothing, "aPartCategories.Update"), _
-            New UICommandDefinition("Delete", Resources.toolDelete, Site & ".Tasks", 2, Keys.Delete, "aPartCategories.Delete"), _
-            New UICommandDefinition("Copy", Resources.toolCopy, Site & ".Tasks", 12, Nothing, "aPartCategories.Insert"), _
-            New UICommandDefinition("Refresh", Resources.toolRefresh, Site & ".Tasks", 3, Keys.F5, "aPartCategories.Select"), _
-            New UICommandDefinition("FillAll", Resources.toolLoadAll, Site & ".Tasks", 9, Keys.F6, "aPartCategories.Select"), _
-            New UICommandDefinition("Print", Resources.toolPrint, Site & ".Tasks", 5, Keys.P Or Keys.Control, "aPartCategories.Select"), _
+            New UICommandDefinition("View", Resources.toolDisplay, Site & ".Tasks", DeklaritCommands.View, Nothing, "aPartCategories.Select;!aPartCategories.Update"), _
+            New UICommandDefinition("Insert", Resources.toolInsert, Site & ".Tasks", DeklaritCommands.Insert, Keys.Insert, "aPartCategories.Insert"), _
+            New UICommandDefinition("Update", Resources.toolUpdate, Site & ".Tasks", DeklaritCommands.Update, Nothing, "aPartCategories.Update"), _
+            New UICommandDefinition("Delete", Resources.toolDelete, Site & ".Tasks", DeklaritCommands.Delete, Keys.Delete, "aPartCategories.Delete"), _
+            New UICommandDefinition("Copy", Resources.toolCopy, Site & ".Tasks", DeklaritCommands.Copy, Nothing, "aPartCategories.Insert"), _
+            New UICommandDefinition("Refresh", Resources.toolRefresh, Site & ".Tasks", DeklaritCommands.ReLoad, Keys.F5, "aPartCategories.Select"), _
+            New UICommandDefinition("FillAll", Resources.toolLoadAll, Site & ".Tasks", DeklaritCommands.FillAll, Keys.F6, "aPartCategories.Select"), _
+            New UICommandDefinition("Print", Resources.toolPrint, Site & ".Tasks", DeklaritCommands.Print, Keys.P Or Keys.Control, "aPartCategories.Select"), _
             New UICommandDefinition("Export", Resources.toolExport, Site, False, True, DeklaritMode.None), _
-            New UICommandDefinition("ExportExcel", Resources.toolExportExcel, Site & ".Export", 8, Nothing, "aPartCategories.Select"), _
-            New UICommandDefinition("aParts", "aParts", Site & ".Relationships", 11, Nothing, "aParts.Select"), _
+            New UICommandDefinition("ExportExcel", Resources.toolExportExcel, Site & ".Export", DeklaritCommands.ExportToExcel, Nothing, "aPartCategories.Select"), _
+            New UICommandDefinition("aParts", "aParts", Site & ".Relationships", DeklaritCommands.RelatedTable, Nothing, "aParts.Select"), _
             New UICommandDefinition("Relationships", Resources.toolRelations, Site, False, True, DeklaritMode.None) _
         })
     End Sub

@@ -33,20 +33,20 @@ Public Class aPartsSelectionListWorkItem
             ' permission. View is the only entry whose permission string holds two names, the
             ' second prefixed with "!", so keep it in step with the Update entry.
             UICommandDefinitionContainer.Add(New UICommandDefinition() { _
-                New UICommandDefinition("View", Resources.toolDisplay, Site & ".Tasks", 15, Nothing, "aParts.Select;!aParts.Update"), _
-                New UICommandDefinition("Insert", Resources.toolInsert, Site & ".Tasks", 0, Keys.Insert, "aParts.Insert"), _
-                New UICommandDefinition("Update", Resources.toolUpdate, Site & ".Tasks", 1, Nothing, "aParts.Update"), _
-                New UICommandDefinition("Delete", Resources.toolDelete, Site & ".Tasks", 2, Keys.Delete, "aParts.Delete"), _
-                New UICommandDefinition("Copy", Resources.toolCopy, Site & ".Tasks", 12, Nothing, "aParts.Insert"), _
-                New UICommandDefinition("Refresh", Resources.toolRefresh, Site & ".Tasks", 3, Keys.F5, "aParts.Select"), _
-                New UICommandDefinition("FillAll", Resources.toolLoadAll, Site & ".Tasks", 9, Keys.F6, "aParts.Select"), _
-                New UICommandDefinition("Print", Resources.toolPrint, Site & ".Tasks", 5, Keys.P Or Keys.Control, "aParts.Select"), _
+                New UICommandDefinition("View", Resources.toolDisplay, Site & ".Tasks", DeklaritCommands.View, Nothing, "aParts.Select;!aParts.Update"), _
+                New UICommandDefinition("Insert", Resources.toolInsert, Site & ".Tasks", DeklaritCommands.Insert, Keys.Insert, "aParts.Insert"), _
+                New UICommandDefinition("Update", Resources.toolUpdate, Site & ".Tasks", DeklaritCommands.Update, Nothing, "aParts.Update"), _
+                New UICommandDefinition("Delete", Resources.toolDelete, Site & ".Tasks", DeklaritCommands.Delete, Keys.Delete, "aParts.Delete"), _
+                New UICommandDefinition("Copy", Resources.toolCopy, Site & ".Tasks", DeklaritCommands.Copy, Nothing, "aParts.Insert"), _
+                New UICommandDefinition("Refresh", Resources.toolRefresh, Site & ".Tasks", DeklaritCommands.ReLoad, Keys.F5, "aParts.Select"), _
+                New UICommandDefinition("FillAll", Resources.toolLoadAll, Site & ".Tasks", DeklaritCommands.FillAll, Keys.F6, "aParts.Select"), _
+                New UICommandDefinition("Print", Resources.toolPrint, Site & ".Tasks", DeklaritCommands.Print, Keys.P Or Keys.Control, "aParts.Select"), _
                 New UICommandDefinition("Export", Resources.toolExport, Site, False, True, DeklaritMode.None), _
-                New UICommandDefinition("ExportExcel", Resources.toolExportExcel, Site & ".Export", 8, Nothing, "aParts.Select"), _
-                New UICommandDefinition("aInventory", "aInventory", Site & ".Relationships", 11, Nothing, "aInventory.Select"), _
-                New UICommandDefinition("aJobParts", "aJobParts", Site & ".Relationships", 11, Nothing, "aJobParts.Select"), _
-                New UICommandDefinition("aOrderParts", "aOrderParts", Site & ".Relationships", 11, Nothing, "aOrderParts.Select"), _
-                New UICommandDefinition("aQuoteMaterials", "aQuoteMaterials", Site & ".Relationships", 11, Nothing, "aQuoteMaterials.Select"), _
+                New UICommandDefinition("ExportExcel", Resources.toolExportExcel, Site & ".Export", DeklaritCommands.ExportToExcel, Nothing, "aParts.Select"), _
+                New UICommandDefinition("aInventory", "aInventory", Site & ".Relationships", DeklaritCommands.RelatedTable, Nothing, "aInventory.Select"), _
+                New UICommandDefinition("aJobParts", "aJobParts", Site & ".Relationships", DeklaritCommands.RelatedTable, Nothing, "aJobParts.Select"), _
+                New UICommandDefinition("aOrderParts", "aOrderParts", Site & ".Relationships", DeklaritCommands.RelatedTable, Nothing, "aOrderParts.Select"), _
+                New UICommandDefinition("aQuoteMaterials", "aQuoteMaterials", Site & ".Relationships", DeklaritCommands.RelatedTable, Nothing, "aQuoteMaterials.Select"), _
                 New UICommandDefinition("Relationships", Resources.toolRelations, Site, False, True, DeklaritMode.None) _
             })
 

@@ -31,37 +31,37 @@ Public Class aPartsWorkItem
         ' "New..." commands go under the form's ".New" menu and need Insert on the target.
         ' "View..." commands go under ".View" and need Select. All of them use
         ' DeklaritMode.Update.
-        uicommandDefinitionn = New Deklarit.Practices.CompositeUI.UICommandDefinition("NewaInventory", "aInventory", aParts.Site & ".New", 3, Nothing, Deklarit.Practices.CompositeUI.DeklaritMode.Update)
+        uicommandDefinitionn = New Deklarit.Practices.CompositeUI.UICommandDefinition("NewaInventory", "aInventory", aParts.Site & ".New", Deklarit.Practices.CompositeUI.DeklaritCommands.NewRelatedDataUserControl, Nothing, Deklarit.Practices.CompositeUI.DeklaritMode.Update)
         uicommandDefinitionn.PermissionName = "aInventory.Insert"
         ' The same variable is reassigned for each command, so every definition is added before
         ' the next one replaces it.
         aParts.UICommandDefinitionContainer.Add(uicommandDefinitionn)
 
-        uicommandDefinitionn = New Deklarit.Practices.CompositeUI.UICommandDefinition("ViewaInventory", "aInventory", aParts.Site & ".View", 3, Nothing, Deklarit.Practices.CompositeUI.DeklaritMode.Update)
+        uicommandDefinitionn = New Deklarit.Practices.CompositeUI.UICommandDefinition("ViewaInventory", "aInventory", aParts.Site & ".View", Deklarit.Practices.CompositeUI.DeklaritCommands.NewRelatedDataUserControl, Nothing, Deklarit.Practices.CompositeUI.DeklaritMode.Update)
         uicommandDefinitionn.PermissionName = "aInventory.Select"
         aParts.UICommandDefinitionContainer.Add(uicommandDefinitionn)
 
-        uicommandDefinitionn = New Deklarit.Practices.CompositeUI.UICommandDefinition("NewaJobParts", "aJobParts", aParts.Site & ".New", 3, Nothing, Deklarit.Practices.CompositeUI.DeklaritMode.Update)
+        uicommandDefinitionn = New Deklarit.Practices.CompositeUI.UICommandDefinition("NewaJobParts", "aJobParts", aParts.Site & ".New", Deklarit.Practices.CompositeUI.DeklaritCommands.NewRelatedDataUserControl, Nothing, Deklarit.Practices.CompositeUI.DeklaritMode.Update)
         uicommandDefinitionn.PermissionName = "aJobParts.Insert"
         aParts.UICommandDefinitionContainer.Add(uicommandDefinitionn)
 
-        uicommandDefinitionn = New Deklarit.Practices.CompositeUI.UICommandDefinition("ViewaJobParts", "aJobParts", aParts.Site & ".View", 3, Nothing, Deklarit.Practices.CompositeUI.DeklaritMode.Update)
+        uicommandDefinitionn = New Deklarit.Practices.CompositeUI.UICommandDefinition("ViewaJobParts", "aJobParts", aParts.Site & ".View", Deklarit.Practices.CompositeUI.DeklaritCommands.NewRelatedDataUserControl, Nothing, Deklarit.Practices.CompositeUI.DeklaritMode.Update)
         uicommandDefinitionn.PermissionName = "aJobParts.Select"
         aParts.UICommandDefinitionContainer.Add(uicommandDefinitionn)
 
-        uicommandDefinitionn = New Deklarit.Practices.CompositeUI.UICommandDefinition("NewaOrderParts", "aOrderParts", aParts.Site & ".New", 3, Nothing, Deklarit.Practices.CompositeUI.DeklaritMode.Update)
+        uicommandDefinitionn = New Deklarit.Practices.CompositeUI.UICommandDefinition("NewaOrderParts", "aOrderParts", aParts.Site & ".New", Deklarit.Practices.CompositeUI.DeklaritCommands.NewRelatedDataUserControl, Nothing, Deklarit.Practices.CompositeUI.DeklaritMode.Update)
         uicommandDefinitionn.PermissionName = "aOrderParts.Insert"
         aParts.UICommandDefinitionContainer.Add(uicommandDefinitionn)
 
-        uicommandDefinitionn = New Deklarit.Practices.CompositeUI.UICommandDefinition("ViewaOrderParts", "aOrderParts", aParts.Site & ".View", 3, Nothing, Deklarit.Practices.CompositeUI.DeklaritMode.Update)
+        uicommandDefinitionn = New Deklarit.Practices.CompositeUI.UICommandDefinition("ViewaOrderParts", "aOrderParts", aParts.Site & ".View", Deklarit.Practices.CompositeUI.DeklaritCommands.NewRelatedDataUserControl, Nothing, Deklarit.Practices.CompositeUI.DeklaritMode.Update)
         uicommandDefinitionn.PermissionName = "aOrderParts.Select"
         aParts.UICommandDefinitionContainer.Add(uicommandDefinitionn)
 
-        uicommandDefinitionn = New Deklarit.Practices.CompositeUI.UICommandDefinition("NewaQuoteMaterials", "aQuoteMaterials", aParts.Site & ".New", 3, Nothing, Deklarit.Practices.CompositeUI.DeklaritMode.Update)
+        uicommandDefinitionn = New Deklarit.Practices.CompositeUI.UICommandDefinition("NewaQuoteMaterials", "aQuoteMaterials", aParts.Site & ".New", Deklarit.Practices.CompositeUI.DeklaritCommands.NewRelatedDataUserControl, Nothing, Deklarit.Practices.CompositeUI.DeklaritMode.Update)
         uicommandDefinitionn.PermissionName = "aQuoteMaterials.Insert"
         aParts.UICommandDefinitionContainer.Add(uicommandDefinitionn)
 
-        uicommandDefinitionn = New Deklarit.Practices.CompositeUI.UICommandDefinition("ViewaQuoteMaterials", "aQuoteMaterials", aParts.Site & ".View", 3, Nothing, Deklarit.Practices.CompositeUI.DeklaritMode.Update)
+        uicommandDefinitionn = New Deklarit.Practices.CompositeUI.UICommandDefinition("ViewaQuoteMaterials", "aQuoteMaterials", aParts.Site & ".View", Deklarit.Practices.CompositeUI.DeklaritCommands.NewRelatedDataUserControl, Nothing, Deklarit.Practices.CompositeUI.DeklaritMode.Update)
         uicommandDefinitionn.PermissionName = "aQuoteMaterials.Select"
         aParts.UICommandDefinitionContainer.Add(uicommandDefinitionn)
 

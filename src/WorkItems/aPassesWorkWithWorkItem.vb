@@ -22,16 +22,16 @@ Public Class aPassesWorkWithWorkItem
         ' must match the group names defined here.
         UICommandDefinitionContainer.Add(New UICommandDefinition() { _
             New UICommandDefinition("Tasks", Resources.Tasks, Site, True), _
-            New UICommandDefinition("View", Resources.toolDisplay, Site & ".Tasks", 15, Nothing, "aPasses.Select;!aPasses.Update"), _
-            New UICommandDefinition("Insert", Resources.toolInsert, Site & ".Tasks", 0, Keys.Insert, "aPasses.Insert"), _
-            New UICommandDefinition("Update", Resources.toolUpdate, Site & ".Tasks", 1, Nothing, "aPasses.Update"), _
-            New UICommandDefinition("Delete", Resources.toolDelete, Site & ".Tasks", 2, Keys.Delete, "aPasses.Delete"), _
-            New UICommandDefinition("Copy", Resources.toolCopy, Site & ".Tasks", 12, Nothing, "aPasses.Insert"), _
-            New UICommandDefinition("Refresh", Resources.toolRefresh, Site & ".Tasks", 3, Keys.F5, "aPasses.Select"), _
-            New UICommandDefinition("FillAll", Resources.toolLoadAll, Site & ".Tasks", 9, Keys.F6, "aPasses.Select"), _
-            New UICommandDefinition("Print", Resources.toolPrint, Site & ".Tasks", 5, Keys.P Or Keys.Control, "aPasses.Select"), _
+            New UICommandDefinition("View", Resources.toolDisplay, Site & ".Tasks", DeklaritCommands.View, Nothing, "aPasses.Select;!aPasses.Update"), _
+            New UICommandDefinition("Insert", Resources.toolInsert, Site & ".Tasks", DeklaritCommands.Insert, Keys.Insert, "aPasses.Insert"), _
+            New UICommandDefinition("Update", Resources.toolUpdate, Site & ".Tasks", DeklaritCommands.Update, Nothing, "aPasses.Update"), _
+            New UICommandDefinition("Delete", Resources.toolDelete, Site & ".Tasks", DeklaritCommands.Delete, Keys.Delete, "aPasses.Delete"), _
+            New UICommandDefinition("Copy", Resources.toolCopy, Site & ".Tasks", DeklaritCommands.Copy, Nothing, "aPasses.Insert"), _
+            New UICommandDefinition("Refresh", Resources.toolRefresh, Site & ".Tasks", DeklaritCommands.ReLoad, Keys.F5, "aPasses.Select"), _
+            New UICommandDefinition("FillAll", Resources.toolLoadAll, Site & ".Tasks", DeklaritCommands.FillAll, Keys.F6, "aPasses.Select"), _
+            New UICommandDefinition("Print", Resources.toolPrint, Site & ".Tasks", DeklaritCommands.Print, Keys.P Or Keys.Control, "aPasses.Select"), _
             New UICommandDefinition("Export", Resources.toolExport, Site, False, True, DeklaritMode.None), _
-            New UICommandDefinition("ExportExcel", Resources.toolExportExcel, Site & ".Export", 8, Nothing, "aPasses.Select"), _
+            New UICommandDefinition("ExportExcel", Resources.toolExportExcel, Site & ".Export", DeklaritCommands.ExportToExcel, Nothing, "aPasses.Select"), _
             New UICommandDefinition("Relationships", Resources.toolRelations, Site, False, True, DeklaritMode.None) _
         })
     End Sub

@@ -27,14 +27,14 @@ Namespace WorkItems
             Dim tmpCommand As Deklarit.Practices.CompositeUI.UICommandDefinition = Nothing
 
             'New Relation Commands
-            tmpCommand = New UICommandDefinition("NewaEmployeeProcedures", "aEmployeeProcedures", Me.aProcedures.Site & ".New", 3, Nothing, DeklaritMode.EnableInDisplay)
+            tmpCommand = New UICommandDefinition("NewaEmployeeProcedures", "aEmployeeProcedures", Me.aProcedures.Site & ".New", DeklaritCommands.NewRelatedDataUserControl, Nothing, DeklaritMode.EnableInDisplay)
             ' Relation commands are gated by the related entity's permissions: Insert for creating
             ' one here, Select for viewing below.
             tmpCommand.PermissionName = "aEmployeeProcedures.Insert"
             Me.aProcedures.UICommandDefinitionContainer.Add(tmpCommand)
 
             'View Relation Commands
-            tmpCommand = New UICommandDefinition("ViewaEmployeeProcedures", "aEmployeeProcedures", Me.aProcedures.Site & ".View", 3, Nothing, DeklaritMode.EnableInDisplay)
+            tmpCommand = New UICommandDefinition("ViewaEmployeeProcedures", "aEmployeeProcedures", Me.aProcedures.Site & ".View", DeklaritCommands.NewRelatedDataUserControl, Nothing, DeklaritMode.EnableInDisplay)
             tmpCommand.PermissionName = "aEmployeeProcedures.Select"
             Me.aProcedures.UICommandDefinitionContainer.Add(tmpCommand)
             ' Runs last, after the form and all of its commands are registered.

@@ -30,16 +30,16 @@ Public Class aQuoteMaterialsWorkWithWorkItem
         ' View string pairs Select with an Update entry prefixed by "!".
         UICommandDefinitionContainer.Add(New UICommandDefinition() { _
             New UICommandDefinition("Tasks", Deklarit.Resources.Resources.Tasks, Site, True), _
-            New UICommandDefinition("View", Deklarit.Resources.Resources.toolDisplay, String.Concat(Site, ".Tasks"), 15, Nothing, "aQuoteMaterials.Select;!aQuoteMaterials.Update"), _
-            New UICommandDefinition("Insert", Deklarit.Resources.Resources.toolInsert, String.Concat(Site, ".Tasks"), 0, Keys.Insert, "aQuoteMaterials.Insert"), _
-            New UICommandDefinition("Update", Deklarit.Resources.Resources.toolUpdate, String.Concat(Site, ".Tasks"), 1, Nothing, "aQuoteMaterials.Update"), _
-            New UICommandDefinition("Delete", Deklarit.Resources.Resources.toolDelete, String.Concat(Site, ".Tasks"), 2, Keys.Delete, "aQuoteMaterials.Delete"), _
-            New UICommandDefinition("Copy", Deklarit.Resources.Resources.toolCopy, String.Concat(Site, ".Tasks"), 12, Nothing, "aQuoteMaterials.Insert"), _
-            New UICommandDefinition("Refresh", Deklarit.Resources.Resources.toolRefresh, String.Concat(Site, ".Tasks"), 3, Keys.F5, "aQuoteMaterials.Select"), _
-            New UICommandDefinition("FillAll", Deklarit.Resources.Resources.toolLoadAll, String.Concat(Site, ".Tasks"), 9, Keys.F6, "aQuoteMaterials.Select"), _
-            New UICommandDefinition("Print", Deklarit.Resources.Resources.toolPrint, String.Concat(Site, ".Tasks"), 5, Keys.Control Or Keys.P, "aQuoteMaterials.Select"), _
+            New UICommandDefinition("View", Deklarit.Resources.Resources.toolDisplay, String.Concat(Site, ".Tasks"), DeklaritCommands.View, Nothing, "aQuoteMaterials.Select;!aQuoteMaterials.Update"), _
+            New UICommandDefinition("Insert", Deklarit.Resources.Resources.toolInsert, String.Concat(Site, ".Tasks"), DeklaritCommands.Insert, Keys.Insert, "aQuoteMaterials.Insert"), _
+            New UICommandDefinition("Update", Deklarit.Resources.Resources.toolUpdate, String.Concat(Site, ".Tasks"), DeklaritCommands.Update, Nothing, "aQuoteMaterials.Update"), _
+            New UICommandDefinition("Delete", Deklarit.Resources.Resources.toolDelete, String.Concat(Site, ".Tasks"), DeklaritCommands.Delete, Keys.Delete, "aQuoteMaterials.Delete"), _
+            New UICommandDefinition("Copy", Deklarit.Resources.Resources.toolCopy, String.Concat(Site, ".Tasks"), DeklaritCommands.Copy, Nothing, "aQuoteMaterials.Insert"), _
+            New UICommandDefinition("Refresh", Deklarit.Resources.Resources.toolRefresh, String.Concat(Site, ".Tasks"), DeklaritCommands.ReLoad, Keys.F5, "aQuoteMaterials.Select"), _
+            New UICommandDefinition("FillAll", Deklarit.Resources.Resources.toolLoadAll, String.Concat(Site, ".Tasks"), DeklaritCommands.FillAll, Keys.F6, "aQuoteMaterials.Select"), _
+            New UICommandDefinition("Print", Deklarit.Resources.Resources.toolPrint, String.Concat(Site, ".Tasks"), DeklaritCommands.Print, Keys.Control Or Keys.P, "aQuoteMaterials.Select"), _
             New UICommandDefinition("Export", Deklarit.Resources.Resources.toolExport, Site, False, True, DeklaritMode.None), _
-            New UICommandDefinition("ExportExcel", Deklarit.Resources.Resources.toolExportExcel, String.Concat(Site, ".Export"), 8, Nothing, "aQuoteMaterials.Select"), _
+            New UICommandDefinition("ExportExcel", Deklarit.Resources.Resources.toolExportExcel, String.Concat(Site, ".Export"), DeklaritCommands.ExportToExcel, Nothing, "aQuoteMaterials.Select"), _
             New UICommandDefinition("Relationships", Deklarit.Resources.Resources.toolRelations, Site, False, True, DeklaritMode.None) _
         })
 

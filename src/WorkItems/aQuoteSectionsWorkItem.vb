@@ -44,7 +44,7 @@ Public Class aQuoteSectionsWorkItem
         ' Child commands are gated by aQuotes permissions, not aQuoteSections ones. They sit under
         ' the form's ".New" and ".View" sites.
         cmd = New UICommandDefinition("NewaQuotes", "aQuotes", _
-        aQuoteSections.Site & ".New", 3, Nothing, _
+        aQuoteSections.Site & ".New", DeklaritCommands.NewRelatedDataUserControl, Nothing, _
         DeklaritMode.EnableInDisplay)
         cmd.PermissionName = "aQuotes.Insert"
         ' cmd is reused below, so each definition is added before the variable is reassigned.
@@ -52,7 +52,7 @@ Public Class aQuoteSectionsWorkItem
 
         ' Add child form View commands
         cmd = New UICommandDefinition("ViewaQuotes", "aQuotes", _
-        aQuoteSections.Site & ".View", 3, Nothing, _
+        aQuoteSections.Site & ".View", DeklaritCommands.NewRelatedDataUserControl, Nothing, _
         DeklaritMode.EnableInDisplay)
         cmd.PermissionName = "aQuotes.Select"
         aQuoteSections.UICommandDefinitionContainer.Add(cmd)

@@ -23,17 +23,17 @@ Public Class aQuoteSectionsWorkWithWorkItem
         ' Update entry prefixed by "!".
         UICommandDefinitionContainer.Add(New UICommandDefinition() { _
             New UICommandDefinition("Tasks", Deklarit.Resources.Resources.Tasks, Site, True), _
-            New UICommandDefinition("View", Deklarit.Resources.Resources.toolDisplay, String.Concat(Site, ".Tasks"), 15, Nothing, "aQuoteSections.Select;!aQuoteSections.Update"), _
-            New UICommandDefinition("Insert", Deklarit.Resources.Resources.toolInsert, String.Concat(Site, ".Tasks"), 0, Keys.Insert, "aQuoteSections.Insert"), _
-            New UICommandDefinition("Update", Deklarit.Resources.Resources.toolUpdate, String.Concat(Site, ".Tasks"), 1, Nothing, "aQuoteSections.Update"), _
-            New UICommandDefinition("Delete", Deklarit.Resources.Resources.toolDelete, String.Concat(Site, ".Tasks"), 2, Keys.Delete, "aQuoteSections.Delete"), _
-            New UICommandDefinition("Copy", Deklarit.Resources.Resources.toolCopy, String.Concat(Site, ".Tasks"), 12, Nothing, "aQuoteSections.Insert"), _
-            New UICommandDefinition("Refresh", Deklarit.Resources.Resources.toolRefresh, String.Concat(Site, ".Tasks"), 3, Keys.F5, "aQuoteSections.Select"), _
-            New UICommandDefinition("FillAll", Deklarit.Resources.Resources.toolLoadAll, String.Concat(Site, ".Tasks"), 9, Keys.F6, "aQuoteSections.Select"), _
-            New UICommandDefinition("Print", Deklarit.Resources.Resources.toolPrint, String.Concat(Site, ".Tasks"), 5, Keys.Control Or Keys.P, "aQuoteSections.Select"), _
+            New UICommandDefinition("View", Deklarit.Resources.Resources.toolDisplay, String.Concat(Site, ".Tasks"), DeklaritCommands.View, Nothing, "aQuoteSections.Select;!aQuoteSections.Update"), _
+            New UICommandDefinition("Insert", Deklarit.Resources.Resources.toolInsert, String.Concat(Site, ".Tasks"), DeklaritCommands.Insert, Keys.Insert, "aQuoteSections.Insert"), _
+            New UICommandDefinition("Update", Deklarit.Resources.Resources.toolUpdate, String.Concat(Site, ".Tasks"), DeklaritCommands.Update, Nothing, "aQuoteSections.Update"), _
+            New UICommandDefinition("Delete", Deklarit.Resources.Resources.toolDelete, String.Concat(Site, ".Tasks"), DeklaritCommands.Delete, Keys.Delete, "aQuoteSections.Delete"), _
+            New UICommandDefinition("Copy", Deklarit.Resources.Resources.toolCopy, String.Concat(Site, ".Tasks"), DeklaritCommands.Copy, Nothing, "aQuoteSections.Insert"), _
+            New UICommandDefinition("Refresh", Deklarit.Resources.Resources.toolRefresh, String.Concat(Site, ".Tasks"), DeklaritCommands.ReLoad, Keys.F5, "aQuoteSections.Select"), _
+            New UICommandDefinition("FillAll", Deklarit.Resources.Resources.toolLoadAll, String.Concat(Site, ".Tasks"), DeklaritCommands.FillAll, Keys.F6, "aQuoteSections.Select"), _
+            New UICommandDefinition("Print", Deklarit.Resources.Resources.toolPrint, String.Concat(Site, ".Tasks"), DeklaritCommands.Print, Keys.Control Or Keys.P, "aQuoteSections.Select"), _
             New UICommandDefinition("Export", Deklarit.Resources.Resources.toolExport, Site, False, True, DeklaritMode.None), _
-            New UICommandDefinition("ExportExcel", Deklarit.Resources.Resources.toolExportExcel, String.Concat(Site, ".Export"), 8, Nothing, "aQuoteSections.Select"), _
-            New UICommandDefinition("aQuotes", "aQuotes", String.Concat(Site, ".Relationships"), 11, Nothing, "aQuotes.Select"), _
+            New UICommandDefinition("ExportExcel", Deklarit.Resources.Resources.toolExportExcel, String.Concat(Site, ".Export"), DeklaritCommands.ExportToExcel, Nothing, "aQuoteSections.Select"), _
+            New UICommandDefinition("aQuotes", "aQuotes", String.Concat(Site, ".Relationships"), DeklaritCommands.RelatedTable, Nothing, "aQuotes.Select"), _
             New UICommandDefinition("Relationships", Deklarit.Resources.Resources.toolRelations, Site, False, True, DeklaritMode.None) _
         })
 

@@ -35,16 +35,16 @@ Namespace WorkItems
             ' change both together.
             Me.UICommandDefinitionContainer.Add(New Deklarit.Practices.CompositeUI.UICommandDefinition() { _
                 New Deklarit.Practices.CompositeUI.UICommandDefinition("Tasks", Resources.Tasks, Me.Site, True), _
-                New Deklarit.Practices.CompositeUI.UICommandDefinition("View", Resources.toolDisplay, Me.Site & ".Tasks", 15, Nothing, "aQuoteSummary.Select;!aQuoteSummary.Update"), _
-                New Deklarit.Practices.CompositeUI.UICommandDefinition("Insert", Resources.toolInsert, Me.Site & ".Tasks", 0, Keys.Insert, "aQuoteSummary.Insert"), _
-                New Deklarit.Practices.CompositeUI.UICommandDefinition("Update", Resources.toolUpdate, Me.Site & ".Tasks", 1, Nothing, "aQuoteSummary.Update"), _
-                New Deklarit.Practices.CompositeUI.UICommandDefinition("Delete", Resources.toolDelete, Me.Site & ".Tasks", 2, Keys.Delete, "aQuoteSummary.Delete"), _
-                New Deklarit.Practices.CompositeUI.UICommandDefinition("Copy", Resources.toolCopy, Me.Site & ".Tasks", 12, Nothing, "aQuoteSummary.Insert"), _
-                New Deklarit.Practices.CompositeUI.UICommandDefinition("Refresh", Resources.toolRefresh, Me.Site & ".Tasks", 3, Keys.F5, "aQuoteSummary.Select"), _
-                New Deklarit.Practices.CompositeUI.UICommandDefinition("FillAll", Resources.toolLoadAll, Me.Site & ".Tasks", 9, Keys.F6, "aQuoteSummary.Select"), _
-                New Deklarit.Practices.CompositeUI.UICommandDefinition("Print", Resources.toolPrint, Me.Site & ".Tasks", 5, Keys.P Or Keys.Control, "aQuoteSummary.Select"), _
+                New Deklarit.Practices.CompositeUI.UICommandDefinition("View", Resources.toolDisplay, Me.Site & ".Tasks", DeklaritCommands.View, Nothing, "aQuoteSummary.Select;!aQuoteSummary.Update"), _
+                New Deklarit.Practices.CompositeUI.UICommandDefinition("Insert", Resources.toolInsert, Me.Site & ".Tasks", DeklaritCommands.Insert, Keys.Insert, "aQuoteSummary.Insert"), _
+                New Deklarit.Practices.CompositeUI.UICommandDefinition("Update", Resources.toolUpdate, Me.Site & ".Tasks", DeklaritCommands.Update, Nothing, "aQuoteSummary.Update"), _
+                New Deklarit.Practices.CompositeUI.UICommandDefinition("Delete", Resources.toolDelete, Me.Site & ".Tasks", DeklaritCommands.Delete, Keys.Delete, "aQuoteSummary.Delete"), _
+                New Deklarit.Practices.CompositeUI.UICommandDefinition("Copy", Resources.toolCopy, Me.Site & ".Tasks", DeklaritCommands.Copy, Nothing, "aQuoteSummary.Insert"), _
+                New Deklarit.Practices.CompositeUI.UICommandDefinition("Refresh", Resources.toolRefresh, Me.Site & ".Tasks", DeklaritCommands.ReLoad, Keys.F5, "aQuoteSummary.Select"), _
+                New Deklarit.Practices.CompositeUI.UICommandDefinition("FillAll", Resources.toolLoadAll, Me.Site & ".Tasks", DeklaritCommands.FillAll, Keys.F6, "aQuoteSummary.Select"), _
+                New Deklarit.Practices.CompositeUI.UICommandDefinition("Print", Resources.toolPrint, Me.Site & ".Tasks", DeklaritCommands.Print, Keys.P Or Keys.Control, "aQuoteSummary.Select"), _
                 New Deklarit.Practices.CompositeUI.UICommandDefinition("Export", Resources.toolExport, Me.Site, False, True, Deklarit.Practices.CompositeUI.DeklaritMode.None), _
-                New Deklarit.Practices.CompositeUI.UICommandDefinition("ExportExcel", Resources.toolExportExcel, Me.Site & ".Export", 8, Nothing, "aQuoteSummary.Select"), _
+                New Deklarit.Practices.CompositeUI.UICommandDefinition("ExportExcel", Resources.toolExportExcel, Me.Site & ".Export", DeklaritCommands.ExportToExcel, Nothing, "aQuoteSummary.Select"), _
                 New Deklarit.Practices.CompositeUI.UICommandDefinition("Relationships", Resources.toolRelations, Me.Site, False, True, Deklarit.Practices.CompositeUI.DeklaritMode.None)})
 
 

@@ -23,16 +23,16 @@ Namespace WorkItems
             ' DeklaritMode.none and no permission.
             UICommandDefinitionContainer.Add(New UICommandDefinition() {
                 New UICommandDefinition("Tasks", Deklarit.Resources.Resources.Tasks, Site, True),
-                New UICommandDefinition("View", Deklarit.Resources.Resources.toolDisplay, Site & ".Tasks", 15, Nothing, "aQuoteTemplates.Select;!aQuoteTemplates.Update"),
-                New UICommandDefinition("Insert", Deklarit.Resources.Resources.toolInsert, Site & ".Tasks", 0, Keys.Insert, "aQuoteTemplates.Insert"),
-                New UICommandDefinition("Update", Deklarit.Resources.Resources.toolUpdate, Site & ".Tasks", 1, Nothing, "aQuoteTemplates.Update"),
-                New UICommandDefinition("Delete", Deklarit.Resources.Resources.toolDelete, Site & ".Tasks", 2, Keys.Delete, "aQuoteTemplates.Delete"),
-                New UICommandDefinition("Copy", Deklarit.Resources.Resources.toolCopy, Site & ".Tasks", 12, Nothing, "aQuoteTemplates.Insert"),
-                New UICommandDefinition("Refresh", Deklarit.Resources.Resources.toolRefresh, Site & ".Tasks", 3, Keys.F5, "aQuoteTemplates.Select"),
-                New UICommandDefinition("FillAll", Deklarit.Resources.Resources.toolLoadAll, Site & ".Tasks", 9, Keys.F6, "aQuoteTemplates.Select"),
-                New UICommandDefinition("Print", Deklarit.Resources.Resources.toolPrint, Site & ".Tasks", 5, Keys.P Or Keys.Control, "aQuoteTemplates.Select"),
+                New UICommandDefinition("View", Deklarit.Resources.Resources.toolDisplay, Site & ".Tasks", DeklaritCommands.View, Nothing, "aQuoteTemplates.Select;!aQuoteTemplates.Update"),
+                New UICommandDefinition("Insert", Deklarit.Resources.Resources.toolInsert, Site & ".Tasks", DeklaritCommands.Insert, Keys.Insert, "aQuoteTemplates.Insert"),
+                New UICommandDefinition("Update", Deklarit.Resources.Resources.toolUpdate, Site & ".Tasks", DeklaritCommands.Update, Nothing, "aQuoteTemplates.Update"),
+                New UICommandDefinition("Delete", Deklarit.Resources.Resources.toolDelete, Site & ".Tasks", DeklaritCommands.Delete, Keys.Delete, "aQuoteTemplates.Delete"),
+                New UICommandDefinition("Copy", Deklarit.Resources.Resources.toolCopy, Site & ".Tasks", DeklaritCommands.Copy, Nothing, "aQuoteTemplates.Insert"),
+                New UICommandDefinition("Refresh", Deklarit.Resources.Resources.toolRefresh, Site & ".Tasks", DeklaritCommands.ReLoad, Keys.F5, "aQuoteTemplates.Select"),
+                New UICommandDefinition("FillAll", Deklarit.Resources.Resources.toolLoadAll, Site & ".Tasks", DeklaritCommands.FillAll, Keys.F6, "aQuoteTemplates.Select"),
+                New UICommandDefinition("Print", Deklarit.Resources.Resources.toolPrint, Site & ".Tasks", DeklaritCommands.Print, Keys.P Or Keys.Control, "aQuoteTemplates.Select"),
                 New UICommandDefinition("Export", Deklarit.Resources.Resources.toolExport, Site, False, True, DeklaritMode.none),
-                New UICommandDefinition("ExportExcel", Deklarit.Resources.Resources.toolExportExcel, Site & ".Export", 8, Nothing, "aQuoteTemplates.Select"),
+                New UICommandDefinition("ExportExcel", Deklarit.Resources.Resources.toolExportExcel, Site & ".Export", DeklaritCommands.ExportToExcel, Nothing, "aQuoteTemplates.Select"),
                 New UICommandDefinition("Relationships", Deklarit.Resources.Resources.toolRelations, Site, False, True, DeklaritMode.none)
             })
         End Sub

@@ -35,16 +35,16 @@ Namespace WorkItems
                 ' children name Site & ".Tasks". Copy needs Insert, and View lists Select plus a
                 ' "!"-prefixed Update.
                 UICommandDefinitionContainer.Add(New UICommandDefinition() {
-                    New UICommandDefinition("View", Deklarit.Resources.Resources.toolDisplay, Site & ".Tasks", 15, Nothing, "aReceivedOrder.Select;!aReceivedOrder.Update"),
-                    New UICommandDefinition("Insert", Deklarit.Resources.Resources.toolInsert, Site & ".Tasks", 0, Keys.Insert, "aReceivedOrder.Insert"),
-                    New UICommandDefinition("Update", Deklarit.Resources.Resources.toolUpdate, Site & ".Tasks", 1, Nothing, "aReceivedOrder.Update"),
-                    New UICommandDefinition("Delete", Deklarit.Resources.Resources.toolDelete, Site & ".Tasks", 2, Keys.Delete, "aReceivedOrder.Delete"),
-                    New UICommandDefinition("Copy", Deklarit.Resources.Resources.toolCopy, Site & ".Tasks", 12, Nothing, "aReceivedOrder.Insert"),
-                    New UICommandDefinition("Refresh", Deklarit.Resources.Resources.toolRefresh, Site & ".Tasks", 3, Keys.F5, "aReceivedOrder.Select"),
-                    New UICommandDefinition("FillAll", Deklarit.Resources.Resources.toolLoadAll, Site & ".Tasks", 9, Keys.F6, "aReceivedOrder.Select"),
-                    New UICommandDefinition("Print", Deklarit.Resources.Resources.toolPrint, Site & ".Tasks", 5, Keys.P Or Keys.Control, "aReceivedOrder.Select"),
+                    New UICommandDefinition("View", Deklarit.Resources.Resources.toolDisplay, Site & ".Tasks", DeklaritCommands.View, Nothing, "aReceivedOrder.Select;!aReceivedOrder.Update"),
+                    New UICommandDefinition("Insert", Deklarit.Resources.Resources.toolInsert, Site & ".Tasks", DeklaritCommands.Insert, Keys.Insert, "aReceivedOrder.Insert"),
+                    New UICommandDefinition("Update", Deklarit.Resources.Resources.toolUpdate, Site & ".Tasks", DeklaritCommands.Update, Nothing, "aReceivedOrder.Update"),
+                    New UICommandDefinition("Delete", Deklarit.Resources.Resources.toolDelete, Site & ".Tasks", DeklaritCommands.Delete, Keys.Delete, "aReceivedOrder.Delete"),
+                    New UICommandDefinition("Copy", Deklarit.Resources.Resources.toolCopy, Site & ".Tasks", DeklaritCommands.Copy, Nothing, "aReceivedOrder.Insert"),
+                    New UICommandDefinition("Refresh", Deklarit.Resources.Resources.toolRefresh, Site & ".Tasks", DeklaritCommands.ReLoad, Keys.F5, "aReceivedOrder.Select"),
+                    New UICommandDefinition("FillAll", Deklarit.Resources.Resources.toolLoadAll, Site & ".Tasks", DeklaritCommands.FillAll, Keys.F6, "aReceivedOrder.Select"),
+                    New UICommandDefinition("Print", Deklarit.Resources.Resources.toolPrint, Site & ".Tasks", DeklaritCommands.Print, Keys.P Or Keys.Control, "aReceivedOrder.Select"),
                     New UICommandDefinition("Export", Deklarit.Resources.Resources.toolExport, Site, False, True, DeklaritMode.none),
-                    New UICommandDefinition("ExportExcel", Deklarit.Resources.Resources.toolExportExcel, Site & ".Export", 8, Nothing, "aReceivedOrder.Select"),
+                    New UICommandDefinition("ExportExcel", Deklarit.Resources.Resources.toolExportExcel, Site & ".Export", DeklaritCommands.ExportToExcel, Nothing, "aReceivedOrder.Select"),
                     New UICommandDefinition("Relationships", Deklarit.Resources.Resources.toolRelations, Site, False, True, DeklaritMode.none)
                 })
             End If

@@ -36,18 +36,18 @@ Namespace WorkItems
                 ' array, and each is gated by the related entity's Select permission rather than
                 ' an aSpools one.
                 UICommandDefinitionContainer.Add(New UICommandDefinition() {
-                    New UICommandDefinition("View", Deklarit.Resources.Resources.toolDisplay, Site & ".Tasks", 15, Nothing, "aSpools.Select;!aSpools.Update"),
-                    New UICommandDefinition("Insert", Deklarit.Resources.Resources.toolInsert, Site & ".Tasks", 0, Keys.Insert, "aSpools.Insert"),
-                    New UICommandDefinition("Update", Deklarit.Resources.Resources.toolUpdate, Site & ".Tasks", 1, Nothing, "aSpools.Update"),
-                    New UICommandDefinition("Delete", Deklarit.Resources.Resources.toolDelete, Site & ".Tasks", 2, Keys.Delete, "aSpools.Delete"),
-                    New UICommandDefinition("Copy", Deklarit.Resources.Resources.toolCopy, Site & ".Tasks", 12, Nothing, "aSpools.Insert"),
-                    New UICommandDefinition("Refresh", Deklarit.Resources.Resources.toolRefresh, Site & ".Tasks", 3, Keys.F5, "aSpools.Select"),
-                    New UICommandDefinition("FillAll", Deklarit.Resources.Resources.toolLoadAll, Site & ".Tasks", 9, Keys.F6, "aSpools.Select"),
-                    New UICommandDefinition("Print", Deklarit.Resources.Resources.toolPrint, Site & ".Tasks", 5, Keys.P Or Keys.Control, "aSpools.Select"),
+                    New UICommandDefinition("View", Deklarit.Resources.Resources.toolDisplay, Site & ".Tasks", DeklaritCommands.View, Nothing, "aSpools.Select;!aSpools.Update"),
+                    New UICommandDefinition("Insert", Deklarit.Resources.Resources.toolInsert, Site & ".Tasks", DeklaritCommands.Insert, Keys.Insert, "aSpools.Insert"),
+                    New UICommandDefinition("Update", Deklarit.Resources.Resources.toolUpdate, Site & ".Tasks", DeklaritCommands.Update, Nothing, "aSpools.Update"),
+                    New UICommandDefinition("Delete", Deklarit.Resources.Resources.toolDelete, Site & ".Tasks", DeklaritCommands.Delete, Keys.Delete, "aSpools.Delete"),
+                    New UICommandDefinition("Copy", Deklarit.Resources.Resources.toolCopy, Site & ".Tasks", DeklaritCommands.Copy, Nothing, "aSpools.Insert"),
+                    New UICommandDefinition("Refresh", Deklarit.Resources.Resources.toolRefresh, Site & ".Tasks", DeklaritCommands.ReLoad, Keys.F5, "aSpools.Select"),
+                    New UICommandDefinition("FillAll", Deklarit.Resources.Resources.toolLoadAll, Site & ".Tasks", DeklaritCommands.FillAll, Keys.F6, "aSpools.Select"),
+                    New UICommandDefinition("Print", Deklarit.Resources.Resources.toolPrint, Site & ".Tasks", DeklaritCommands.Print, Keys.P Or Keys.Control, "aSpools.Select"),
                     New UICommandDefinition("Export", Deklarit.Resources.Resources.toolExport, Site, False, True, DeklaritMode.none),
-                    New UICommandDefinition("ExportExcel", Deklarit.Resources.Resources.toolExportExcel, Site & ".Export", 8, Nothing, "aSpools.Select"),
-                    New UICommandDefinition("aSpoolTests", "aSpoolTests", Site & ".Relationships", 11, Nothing, "aSpoolTests.Select"),
-                    New UICommandDefinition("aWelds", "aWelds", Site & ".Relationships", 11, Nothing, "aWelds.Select"),
+                    New UICommandDefinition("ExportExcel", Deklarit.Resources.Resources.toolExportExcel, Site & ".Export", DeklaritCommands.ExportToExcel, Nothing, "aSpools.Select"),
+                    New UICommandDefinition("aSpoolTests", "aSpoolTests", Site & ".Relationships", DeklaritCommands.RelatedTable, Nothing, "aSpoolTests.Select"),
+                    New UICommandDefinition("aWelds", "aWelds", Site & ".Relationships", DeklaritCommands.RelatedTable, Nothing, "aWelds.Select"),
                     New UICommandDefinition("Relationships", Deklarit.Resources.Resources.toolRelations, Site, False, True, DeklaritMode.none)
                 })
             End If

@@ -35,23 +35,23 @@ Namespace WorkItems
             ' This constructor overload takes a DeklaritMode instead of a permission string, so
             ' PermissionName is set afterwards. Each Add captures the current instance before the
             ' variable is reassigned.
-            CustomCommand = New UICommandDefinition("NewaSpoolTests", "aSpoolTests", aSpools.Site & ".New", 3, Nothing, DeklaritMode.EnableInDisplay)
+            CustomCommand = New UICommandDefinition("NewaSpoolTests", "aSpoolTests", aSpools.Site & ".New", DeklaritCommands.NewRelatedDataUserControl, Nothing, DeklaritMode.EnableInDisplay)
             CustomCommand.PermissionName = "aSpoolTests.Insert"
             aSpools.UICommandDefinitionContainer.Add(CustomCommand)
 
             ' The View entry shares the caption "aSpoolTests" with the New entry. Only the id and
             ' the ".View" parent differ.
-            CustomCommand = New UICommandDefinition("ViewaSpoolTests", "aSpoolTests", aSpools.Site & ".View", 3, Nothing, DeklaritMode.EnableInDisplay)
+            CustomCommand = New UICommandDefinition("ViewaSpoolTests", "aSpoolTests", aSpools.Site & ".View", DeklaritCommands.NewRelatedDataUserControl, Nothing, DeklaritMode.EnableInDisplay)
             CustomCommand.PermissionName = "aSpoolTests.Select"
             aSpools.UICommandDefinitionContainer.Add(CustomCommand)
 
             ' Same pattern for aWelds: the New entry needs aWelds.Insert, and the View entry needs
             ' aWelds.Select.
-            CustomCommand = New UICommandDefinition("NewaWelds", "aWelds", aSpools.Site & ".New", 3, Nothing, DeklaritMode.EnableInDisplay)
+            CustomCommand = New UICommandDefinition("NewaWelds", "aWelds", aSpools.Site & ".New", DeklaritCommands.NewRelatedDataUserControl, Nothing, DeklaritMode.EnableInDisplay)
             CustomCommand.PermissionName = "aWelds.Insert"
             aSpools.UICommandDefinitionContainer.Add(CustomCommand)
 
-            CustomCommand = New UICommandDefinition("ViewaWelds", "aWelds", aSpools.Site & ".View", 3, Nothing, DeklaritMode.EnableInDisplay)
+            CustomCommand = New UICommandDefinition("ViewaWelds", "aWelds", aSpools.Site & ".View", DeklaritCommands.NewRelatedDataUserControl, Nothing, DeklaritMode.EnableInDisplay)
             CustomCommand.PermissionName = "aWelds.Select"
             aSpools.UICommandDefinitionContainer.Add(CustomCommand)
             '-----------------------------------------------------------------------

@@ -43,24 +43,24 @@ Public Class aWeldEmployeeLinkSelectionListWorkItem
                 ' it only through the ".Tasks" path. Copy uses the Insert rule, so anyone who may
                 ' insert may copy. View alone also names Update, with a leading "!".
                 .Add( _
-                    New UICommandDefinition("View", Resources.toolDisplay, Me.Site & ".Tasks", 15, _
+                    New UICommandDefinition("View", Resources.toolDisplay, Me.Site & ".Tasks", DeklaritCommands.View, _
                                 Nothing, "aWeldEmployeeLink.Select;!aWeldEmployeeLink.Update"), _
-                    New UICommandDefinition("Insert", Resources.toolInsert, Me.Site & ".Tasks", 0, _
+                    New UICommandDefinition("Insert", Resources.toolInsert, Me.Site & ".Tasks", DeklaritCommands.Insert, _
                                 Global.System.Windows.Forms.Keys.Insert, "aWeldEmployeeLink.Insert"), _
-                    New UICommandDefinition("Update", Resources.toolUpdate, Me.Site & ".Tasks", 1, _
+                    New UICommandDefinition("Update", Resources.toolUpdate, Me.Site & ".Tasks", DeklaritCommands.Update, _
                                 Nothing, "aWeldEmployeeLink.Update"), _
-                    New UICommandDefinition("Delete", Resources.toolDelete, Me.Site & ".Tasks", 2, _
+                    New UICommandDefinition("Delete", Resources.toolDelete, Me.Site & ".Tasks", DeklaritCommands.Delete, _
                                 Global.System.Windows.Forms.Keys.Delete, "aWeldEmployeeLink.Delete"), _
-                    New UICommandDefinition("Copy", Resources.toolCopy, Me.Site & ".Tasks", 12, _
+                    New UICommandDefinition("Copy", Resources.toolCopy, Me.Site & ".Tasks", DeklaritCommands.Copy, _
                                 Nothing, "aWeldEmployeeLink.Insert"), _
-                    New UICommandDefinition("Refresh", Resources.toolRefresh, Me.Site & ".Tasks", 3, _
+                    New UICommandDefinition("Refresh", Resources.toolRefresh, Me.Site & ".Tasks", DeklaritCommands.ReLoad, _
                                 Global.System.Windows.Forms.Keys.F5, "aWeldEmployeeLink.Select"), _
-                    New UICommandDefinition("FillAll", Resources.toolLoadAll, Me.Site & ".Tasks", 9, _
+                    New UICommandDefinition("FillAll", Resources.toolLoadAll, Me.Site & ".Tasks", DeklaritCommands.FillAll, _
                                 Global.System.Windows.Forms.Keys.F6, "aWeldEmployeeLink.Select"), _
-                    New UICommandDefinition("Print", Resources.toolPrint, Me.Site & ".Tasks", 5, _
+                    New UICommandDefinition("Print", Resources.toolPrint, Me.Site & ".Tasks", DeklaritCommands.Print, _
                                 System.Windows.Forms.Keys.P Or System.Windows.Forms.Keys.Control, "aWeldEmployeeLink.Select"), _
                     New UICommandDefinition("Export", Resources.toolExport, Me.Site, False, True), _
-                    New UICommandDefinition("ExportExcel", Resources.toolExportExcel, Me.Site & ".Export", 8, _
+                    New UICommandDefinition("ExportExcel", Resources.toolExportExcel, Me.Site & ".Export", DeklaritCommands.ExportToExcel, _
                                 Nothing, "aWeldEmployeeLink.Select"), _
                     New UICommandDefinition("Relationships", Resources.toolRelations, Me.Site, False, True) _
                           )

@@ -22,17 +22,17 @@ Namespace WorkItems
             '****************************************************************************
             UICommandDefinitionContainer.Add(New UICommandDefinition() {
                 New UICommandDefinition("Tasks", Resources.Tasks, Site, True),
-                New UICommandDefinition("View", Resources.toolDisplay, Site + ".Tasks", 15, Nothing, "aWeldTypes.Select;!aWeldTypes.Update"),
-                New UICommandDefinition("Insert", Resources.toolInsert, Site + ".Tasks", 0, Keys.Insert, "aWeldTypes.Insert"),
-                New UICommandDefinition("Update", Resources.toolUpdate, Site + ".Tasks", 1, Nothing, "aWeldTypes.Update"),
-                New UICommandDefinition("Delete", Resources.toolDelete, Site + ".Tasks", 2, Keys.Delete, "aWeldTypes.Delete"),
-                New UICommandDefinition("Copy", Resources.toolCopy, Site + ".Tasks", 12, Nothing, "aWeldTypes.Insert"),
-                New UICommandDefinition("Refresh", Resources.toolRefresh, Site + ".Tasks", 3, Keys.F5, "aWeldTypes.Select"),
-                New UICommandDefinition("FillAll", Resources.toolLoadAll, Site + ".Tasks", 9, Keys.F6, "aWeldTypes.Select"),
-                New UICommandDefinition("Print", Resources.toolPrint, Site + ".Tasks", 5, Keys.Control Or Keys.P, "aWeldTypes.Select"),
+                New UICommandDefinition("View", Resources.toolDisplay, Site + ".Tasks", DeklaritCommands.View, Nothing, "aWeldTypes.Select;!aWeldTypes.Update"),
+                New UICommandDefinition("Insert", Resources.toolInsert, Site + ".Tasks", DeklaritCommands.Insert, Keys.Insert, "aWeldTypes.Insert"),
+                New UICommandDefinition("Update", Resources.toolUpdate, Site + ".Tasks", DeklaritCommands.Update, Nothing, "aWeldTypes.Update"),
+                New UICommandDefinition("Delete", Resources.toolDelete, Site + ".Tasks", DeklaritCommands.Delete, Keys.Delete, "aWeldTypes.Delete"),
+                New UICommandDefinition("Copy", Resources.toolCopy, Site + ".Tasks", DeklaritCommands.Copy, Nothing, "aWeldTypes.Insert"),
+                New UICommandDefinition("Refresh", Resources.toolRefresh, Site + ".Tasks", DeklaritCommands.ReLoad, Keys.F5, "aWeldTypes.Select"),
+                New UICommandDefinition("FillAll", Resources.toolLoadAll, Site + ".Tasks", DeklaritCommands.FillAll, Keys.F6, "aWeldTypes.Select"),
+                New UICommandDefinition("Print", Resources.toolPrint, Site + ".Tasks", DeklaritCommands.Print, Keys.Control Or Keys.P, "aWeldTypes.Select"),
                 New UICommandDefinition("Export", Resources.toolExport, Site, False, True, DeklaritMode.None),
-                New UICommandDefinition("ExportExcel", Resources.toolExportExcel, Site + ".Export", 8, Nothing, "aWeldTypes.Select"),
-                New UICommandDefinition("aWelds", "aWelds", Site + ".Relationships", 11, Nothing, "aWelds.Select"),
+                New UICommandDefinition("ExportExcel", Resources.toolExportExcel, Site + ".Export", DeklaritCommands.ExportToExcel, Nothing, "aWeldTypes.Select"),
+                New UICommandDefinition("aWelds", "aWelds", Site + ".Relationships", DeklaritCommands.RelatedTable, Nothing, "aWelds.Select"),
                 New UICommandDefinition("Relationships", Resources.toolRelations, Site, False, True, DeklaritMode.None)
             })
         End Sub

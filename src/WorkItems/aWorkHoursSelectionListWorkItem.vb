@@ -32,16 +32,16 @@ Namespace WorkItems
                 ' Same entries as aWorkHoursWorkWithWorkItem minus "Tasks". Keep both lists in
                 ' step.
                 UICommandDefinitionContainer.Add(New UICommandDefinition() {
-                    New UICommandDefinition("View", Resources.toolDisplay, Site + ".Tasks", 15, Nothing, "aWorkHours.Select;!aWorkHours.Update"),
-                    New UICommandDefinition("Insert", Resources.toolInsert, Site + ".Tasks", 0, Keys.Insert, "aWorkHours.Insert"),
-                    New UICommandDefinition("Update", Resources.toolUpdate, Site + ".Tasks", 1, Nothing, "aWorkHours.Update"),
-                    New UICommandDefinition("Delete", Resources.toolDelete, Site + ".Tasks", 2, Keys.Delete, "aWorkHours.Delete"),
-                    New UICommandDefinition("Copy", Resources.toolCopy, Site + ".Tasks", 12, Nothing, "aWorkHours.Insert"),
-                    New UICommandDefinition("Refresh", Resources.toolRefresh, Site + ".Tasks", 3, Keys.F5, "aWorkHours.Select"),
-                    New UICommandDefinition("FillAll", Resources.toolLoadAll, Site + ".Tasks", 9, Keys.F6, "aWorkHours.Select"),
-                    New UICommandDefinition("Print", Resources.toolPrint, Site + ".Tasks", 5, Keys.Control Or Keys.P, "aWorkHours.Select"),
+                    New UICommandDefinition("View", Resources.toolDisplay, Site + ".Tasks", DeklaritCommands.View, Nothing, "aWorkHours.Select;!aWorkHours.Update"),
+                    New UICommandDefinition("Insert", Resources.toolInsert, Site + ".Tasks", DeklaritCommands.Insert, Keys.Insert, "aWorkHours.Insert"),
+                    New UICommandDefinition("Update", Resources.toolUpdate, Site + ".Tasks", DeklaritCommands.Update, Nothing, "aWorkHours.Update"),
+                    New UICommandDefinition("Delete", Resources.toolDelete, Site + ".Tasks", DeklaritCommands.Delete, Keys.Delete, "aWorkHours.Delete"),
+                    New UICommandDefinition("Copy", Resources.toolCopy, Site + ".Tasks", DeklaritCommands.Copy, Nothing, "aWorkHours.Insert"),
+                    New UICommandDefinition("Refresh", Resources.toolRefresh, Site + ".Tasks", DeklaritCommands.ReLoad, Keys.F5, "aWorkHours.Select"),
+                    New UICommandDefinition("FillAll", Resources.toolLoadAll, Site + ".Tasks", DeklaritCommands.FillAll, Keys.F6, "aWorkHours.Select"),
+                    New UICommandDefinition("Print", Resources.toolPrint, Site + ".Tasks", DeklaritCommands.Print, Keys.Control Or Keys.P, "aWorkHours.Select"),
                     New UICommandDefinition("Export", Resources.toolExport, Site, False, True, DeklaritMode.None),
-                    New UICommandDefinition("ExportExcel", Resources.toolExportExcel, Site + ".Export", 8, Nothing, "aWorkHours.Select"),
+                    New UICommandDefinition("ExportExcel", Resources.toolExportExcel, Site + ".Export", DeklaritCommands.ExportToExcel, Nothing, "aWorkHours.Select"),
                     New UICommandDefinition("Relationships", Resources.toolRelations, Site, False, True, DeklaritMode.None)
                 })
             End If

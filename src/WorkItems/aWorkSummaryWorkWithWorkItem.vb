@@ -24,16 +24,16 @@ Namespace WorkItems
             '****************************************************************************
             UICommandDefinitionContainer.Add(New UICommandDefinition() {
                 New UICommandDefinition("Tasks", Resources.Tasks, Site, True),
-                New UICommandDefinition("View", Resources.toolDisplay, Site + ".Tasks", 15, Nothing, "aWorkSummary.Select;!aWorkSummary.Update"),
-                New UICommandDefinition("Insert", Resources.toolInsert, Site + ".Tasks", 0, Keys.Insert, "aWorkSummary.Insert"),
-                New UICommandDefinition("Update", Resources.toolUpdate, Site + ".Tasks", 1, Nothing, "aWorkSummary.Update"),
-                New UICommandDefinition("Delete", Resources.toolDelete, Site + ".Tasks", 2, Keys.Delete, "aWorkSummary.Delete"),
-                New UICommandDefinition("Copy", Resources.toolCopy, Site + ".Tasks", 12, Nothing, "aWorkSummary.Insert"),
-                New UICommandDefinition("Refresh", Resources.toolRefresh, Site + ".Tasks", 3, Keys.F5, "aWorkSummary.Select"),
-                New UICommandDefinition("FillAll", Resources.toolLoadAll, Site + ".Tasks", 9, Keys.F6, "aWorkSummary.Select"),
-                New UICommandDefinition("Print", Resources.toolPrint, Site + ".Tasks", 5, Keys.Control Or Keys.P, "aWorkSummary.Select"),
+                New UICommandDefinition("View", Resources.toolDisplay, Site + ".Tasks", DeklaritCommands.View, Nothing, "aWorkSummary.Select;!aWorkSummary.Update"),
+                New UICommandDefinition("Insert", Resources.toolInsert, Site + ".Tasks", DeklaritCommands.Insert, Keys.Insert, "aWorkSummary.Insert"),
+                New UICommandDefinition("Update", Resources.toolUpdate, Site + ".Tasks", DeklaritCommands.Update, Nothing, "aWorkSummary.Update"),
+                New UICommandDefinition("Delete", Resources.toolDelete, Site + ".Tasks", DeklaritCommands.Delete, Keys.Delete, "aWorkSummary.Delete"),
+                New UICommandDefinition("Copy", Resources.toolCopy, Site + ".Tasks", DeklaritCommands.Copy, Nothing, "aWorkSummary.Insert"),
+                New UICommandDefinition("Refresh", Resources.toolRefresh, Site + ".Tasks", DeklaritCommands.ReLoad, Keys.F5, "aWorkSummary.Select"),
+                New UICommandDefinition("FillAll", Resources.toolLoadAll, Site + ".Tasks", DeklaritCommands.FillAll, Keys.F6, "aWorkSummary.Select"),
+                New UICommandDefinition("Print", Resources.toolPrint, Site + ".Tasks", DeklaritCommands.Print, Keys.Control Or Keys.P, "aWorkSummary.Select"),
                 New UICommandDefinition("Export", Resources.toolExport, Site, False, True, DeklaritMode.None),
-                New UICommandDefinition("ExportExcel", Resources.toolExportExcel, Site + ".Export", 8, Nothing, "aWorkSummary.Select"),
+                New UICommandDefinition("ExportExcel", Resources.toolExportExcel, Site + ".Export", DeklaritCommands.ExportToExcel, Nothing, "aWorkSummary.Select"),
                 New UICommandDefinition("Relationships", Resources.toolRelations, Site, False, True, DeklaritMode.None)
             })
         End Sub

@@ -37,7 +37,7 @@ Namespace WorkItems
                           "View", _
                           Deklarit.Resources.Resources.toolDisplay, _
                           Me.Site & ".Tasks", _
-                          15, _
+                          Deklarit.Practices.CompositeUI.DeklaritCommands.View, _
                           Nothing, _
                           "xAddressTypes.Select;!xAddressTypes.Update" _
                           ), _
@@ -45,7 +45,7 @@ Namespace WorkItems
                           "Insert", _
                           Deklarit.Resources.Resources.toolInsert, _
                           Me.Site & ".Tasks", _
-                          0, _
+                          Deklarit.Practices.CompositeUI.DeklaritCommands.Insert, _
                           Keys.Insert, _
                           "xAddressTypes.Insert" _
                           ), _
@@ -53,7 +53,7 @@ Namespace WorkItems
                           "Update", _
                           Deklarit.Resources.Resources.toolUpdate, _
                           Me.Site & ".Tasks", _
-                          1, _
+                          Deklarit.Practices.CompositeUI.DeklaritCommands.Update, _
                           Nothing, _
                           "xAddressTypes.Update" _
                           ), _
@@ -61,7 +61,7 @@ Namespace WorkItems
                           "Delete", _
                           Deklarit.Resources.Resources.toolDelete, _
                           Me.Site & ".Tasks", _
-                          2, _
+                          Deklarit.Practices.CompositeUI.DeklaritCommands.Delete, _
                           Keys.Delete, _
                           "xAddressTypes.Delete" _
                           ), _
@@ -69,7 +69,7 @@ Namespace WorkItems
                           "Copy", _
                           Deklarit.Resources.Resources.toolCopy, _
                           Me.Site & ".Tasks", _
-                          12, _
+                          Deklarit.Practices.CompositeUI.DeklaritCommands.Copy, _
                           Nothing, _
                           "xAddressTypes.Insert" _
                           ), _
@@ -77,7 +77,7 @@ Namespace WorkItems
                           "Refresh", _
                           Deklarit.Resources.Resources.toolRefresh, _
                           Me.Site & ".Tasks", _
-                          3, _
+                          Deklarit.Practices.CompositeUI.DeklaritCommands.ReLoad, _
                           Keys.F5, _
                           "xAddressTypes.Select" _
                           ), _
@@ -85,7 +85,7 @@ Namespace WorkItems
                           "FillAll", _
                           Deklarit.Resources.Resources.toolLoadAll, _
                           Me.Site & ".Tasks", _
-                          9, _
+                          Deklarit.Practices.CompositeUI.DeklaritCommands.FillAll, _
                           Keys.F6, _
                           "xAddressTypes.Select" _
                           ), _
@@ -93,7 +93,7 @@ Namespace WorkItems
                           "Print", _
                           Deklarit.Resources.Resources.toolPrint, _
                           Me.Site & ".Tasks", _
-                          5, _
+                          Deklarit.Practices.CompositeUI.DeklaritCommands.Print, _
                           Keys.Control Or Keys.P, _
                           "xAddressTypes.Select" _
                           ), _
@@ -105,7 +105,7 @@ Namespace WorkItems
                           "ExportExcel", _
                           Deklarit.Resources.Resources.toolExportExcel, _
                           Me.Site & ".Export", _
-                          8, _
+                          Deklarit.Practices.CompositeUI.DeklaritCommands.ExportToExcel, _
                           Nothing, _
                           "xAddressTypes.Select" _
                           ), _
@@ -113,7 +113,7 @@ Namespace WorkItems
                           "xAddresses", _
                           "xAddresses", _
                           Me.Site & ".Relationships", _
-                          11, _
+                          Deklarit.Practices.CompositeUI.DeklaritCommands.RelatedTable, _
                           Nothing, _
                           "xAddresses.Select" _
                           ), _
@@ -160,13 +160,13 @@ Namespace WorkItems
             ' container receives two distinct objects.
             Dim commandDefinition As Deklarit.Practices.CompositeUI.UICommandDefinition = Nothing
             ' Placed under the form's ".New" path and built with DeklaritMode.Update.
-            commandDefinition = New Deklarit.Practices.CompositeUI.UICommandDefinition("NewxAddresses", "xAddresses", xAddressTypes.Site & ".New", 3, Nothing, Deklarit.Practices.CompositeUI.DeklaritMode.Update)
+            commandDefinition = New Deklarit.Practices.CompositeUI.UICommandDefinition("NewxAddresses", "xAddresses", xAddressTypes.Site & ".New", Deklarit.Practices.CompositeUI.DeklaritCommands.NewRelatedDataUserControl, Nothing, Deklarit.Practices.CompositeUI.DeklaritMode.Update)
             ' Creating an address from here needs xAddresses.Insert, not any xAddressTypes
             ' permission.
             commandDefinition.PermissionName = "xAddresses.Insert"
             xAddressTypes.UICommandDefinitionContainer.Add(commandDefinition)
             ' Placed under the ".View" path, also with DeklaritMode.Update.
-            commandDefinition = New Deklarit.Practices.CompositeUI.UICommandDefinition("ViewxAddresses", "xAddresses", xAddressTypes.Site & ".View", 3, Nothing, Deklarit.Practices.CompositeUI.DeklaritMode.Update)
+            commandDefinition = New Deklarit.Practices.CompositeUI.UICommandDefinition("ViewxAddresses", "xAddresses", xAddressTypes.Site & ".View", Deklarit.Practices.CompositeUI.DeklaritCommands.NewRelatedDataUserControl, Nothing, Deklarit.Practices.CompositeUI.DeklaritMode.Update)
             ' Viewing related addresses needs xAddresses.Select.
             commandDefinition.PermissionName = "xAddresses.Select"
             xAddressTypes.UICommandDefinitionContainer.Add(commandDefinition)
@@ -212,7 +212,7 @@ Namespace WorkItems
                           "View", _
                           Deklarit.Resources.Resources.toolDisplay, _
                           Me.Site & ".Tasks", _
-                          15, _
+                          Deklarit.Practices.CompositeUI.DeklaritCommands.View, _
                           Nothing, _
                           "xAddressTypes.Select;!xAddressTypes.Update" _
                           ), _
@@ -220,7 +220,7 @@ Namespace WorkItems
                           "Insert", _
                           Deklarit.Resources.Resources.toolInsert, _
                           Me.Site & ".Tasks", _
-                          0, _
+                          Deklarit.Practices.CompositeUI.DeklaritCommands.Insert, _
                           Keys.Insert, _
                           "xAddressTypes.Insert" _
                           ), _
@@ -228,7 +228,7 @@ Namespace WorkItems
                           "Update", _
                           Deklarit.Resources.Resources.toolUpdate, _
                           Me.Site & ".Tasks", _
-                          1, _
+                          Deklarit.Practices.CompositeUI.DeklaritCommands.Update, _
                           Nothing, _
                           "xAddressTypes.Update" _
                           ), _
@@ -236,7 +236,7 @@ Namespace WorkItems
                           "Delete", _
                           Deklarit.Resources.Resources.toolDelete, _
                           Me.Site & ".Tasks", _
-                          2, _
+                          Deklarit.Practices.CompositeUI.DeklaritCommands.Delete, _
                           Keys.Delete, _
                           "xAddressTypes.Delete" _
                           ), _
@@ -244,7 +244,7 @@ Namespace WorkItems
                           "Copy", _
                           Deklarit.Resources.Resources.toolCopy, _
                           Me.Site & ".Tasks", _
-                          12, _
+                          Deklarit.Practices.CompositeUI.DeklaritCommands.Copy, _
                           Nothing, _
                           "xAddressTypes.Insert" _
                           ), _
@@ -252,7 +252,7 @@ Namespace WorkItems
                           "Refresh", _
                           Deklarit.Resources.Resources.toolRefresh, _
                           Me.Site & ".Tasks", _
-                          3, _
+                          Deklarit.Practices.CompositeUI.DeklaritCommands.ReLoad, _
                           Keys.F5, _
                           "xAddressTypes.Select" _
                           ), _
@@ -260,7 +260,7 @@ Namespace WorkItems
                           "FillAll", _
                           Deklarit.Resources.Resources.toolLoadAll, _
                           Me.Site & ".Tasks", _
-                          9, _
+                          Deklarit.Practices.CompositeUI.DeklaritCommands.FillAll, _
                           Keys.F6, _
                           "xAddressTypes.Select" _
                           ), _
@@ -268,7 +268,7 @@ Namespace WorkItems
                           "Print", _
                           Deklarit.Resources.Resources.toolPrint, _
                           Me.Site & ".Tasks", _
-                          5, _
+                          Deklarit.Practices.CompositeUI.DeklaritCommands.Print, _
                           Keys.Control Or Keys.P, _
                           "xAddressTypes.Select" _
                           ), _
@@ -280,7 +280,7 @@ Namespace WorkItems
                           "ExportExcel", _
                           Deklarit.Resources.Resources.toolExportExcel, _
                           Me.Site & ".Export", _
-                          8, _
+                          Deklarit.Practices.CompositeUI.DeklaritCommands.ExportToExcel, _
                           Nothing, _
                           "xAddressTypes.Select" _
                           ), _
@@ -288,7 +288,7 @@ Namespace WorkItems
                           "xAddresses", _
                           "xAddresses", _
                           Me.Site & ".Relationships", _
-                          11, _
+                          Deklarit.Practices.CompositeUI.DeklaritCommands.RelatedTable, _
                           Nothing, _
                           "xAddresses.Select" _
                           ), _

@@ -34,7 +34,7 @@ Namespace WorkItems
                           "View", _
                           Deklarit.Resources.Resources.toolDisplay, _
                           Me.Site & ".Tasks", _
-                          15, _
+                          Deklarit.Practices.CompositeUI.DeklaritCommands.View, _
                           Nothing, _
                           "xAddresses.Select;!xAddresses.Update" _
                           ), _
@@ -42,7 +42,7 @@ Namespace WorkItems
                           "Insert", _
                           Deklarit.Resources.Resources.toolInsert, _
                           Me.Site & ".Tasks", _
-                          0, _
+                          Deklarit.Practices.CompositeUI.DeklaritCommands.Insert, _
                           Keys.Insert, _
                           "xAddresses.Insert" _
                           ), _
@@ -50,7 +50,7 @@ Namespace WorkItems
                           "Update", _
                           Deklarit.Resources.Resources.toolUpdate, _
                           Me.Site & ".Tasks", _
-                          1, _
+                          Deklarit.Practices.CompositeUI.DeklaritCommands.Update, _
                           Nothing, _
                           "xAddresses.Update" _
                           ), _
@@ -58,7 +58,7 @@ Namespace WorkItems
                           "Delete", _
                           Deklarit.Resources.Resources.toolDelete, _
                           Me.Site & ".Tasks", _
-                          2, _
+                          Deklarit.Practices.CompositeUI.DeklaritCommands.Delete, _
                           Keys.Delete, _
                           "xAddresses.Delete" _
                           ), _
@@ -66,7 +66,7 @@ Namespace WorkItems
                           "Copy", _
                           Deklarit.Resources.Resources.toolCopy, _
                           Me.Site & ".Tasks", _
-                          12, _
+                          Deklarit.Practices.CompositeUI.DeklaritCommands.Copy, _
                           Nothing, _
                           "xAddresses.Insert" _
                           ), _
@@ -74,7 +74,7 @@ Namespace WorkItems
                           "Refresh", _
                           Deklarit.Resources.Resources.toolRefresh, _
                           Me.Site & ".Tasks", _
-                          3, _
+                          Deklarit.Practices.CompositeUI.DeklaritCommands.ReLoad, _
                           Keys.F5, _
                           "xAddresses.Select" _
                           ), _
@@ -82,7 +82,7 @@ Namespace WorkItems
                           "FillAll", _
                           Deklarit.Resources.Resources.toolLoadAll, _
                           Me.Site & ".Tasks", _
-                          9, _
+                          Deklarit.Practices.CompositeUI.DeklaritCommands.FillAll, _
                           Keys.F6, _
                           "xAddresses.Select" _
                           ), _
@@ -90,7 +90,7 @@ Namespace WorkItems
                           "Print", _
                           Deklarit.Resources.Resources.toolPrint, _
                           Me.Site & ".Tasks", _
-                          5, _
+                          Deklarit.Practices.CompositeUI.DeklaritCommands.Print, _
                           Keys.Control Or Keys.P, _
                           "xAddresses.Select" _
                           ), _
@@ -102,7 +102,7 @@ Namespace WorkItems
                           "ExportExcel", _
                           Deklarit.Resources.Resources.toolExportExcel, _
                           Me.Site & ".Export", _
-                          8, _
+                          Deklarit.Practices.CompositeUI.DeklaritCommands.ExportToExcel, _
                           Nothing, _
                           "xAddresses.Select" _
                           ), _
@@ -192,7 +192,7 @@ Namespace WorkItems
                           "View", _
                           Deklarit.Resources.Resources.toolDisplay, _
                           Me.Site & ".Tasks", _
-                          15, _
+                          Deklarit.Practices.CompositeUI.DeklaritCommands.View, _
                           Nothing, _
                           "xAddresses.Select;!xAddresses.Update" _
                           ), _
@@ -200,7 +200,7 @@ Namespace WorkItems
                           "Insert", _
                           Deklarit.Resources.Resources.toolInsert, _
                           Me.Site & ".Tasks", _
-                          0, _
+                          Deklarit.Practices.CompositeUI.DeklaritCommands.Insert, _
                           Keys.Insert, _
                           "xAddresses.Insert" _
                           ), _
@@ -208,7 +208,7 @@ Namespace WorkItems
                           "Update", _
                           Deklarit.Resources.Resources.toolUpdate, _
                           Me.Site & ".Tasks", _
-                          1, _
+                          Deklarit.Practices.CompositeUI.DeklaritCommands.Update, _
                           Nothing, _
                           "xAddresses.Update" _
                           ), _
@@ -216,7 +216,7 @@ Namespace WorkItems
                           "Delete", _
                           Deklarit.Resources.Resources.toolDelete, _
                           Me.Site & ".Tasks", _
-                          2, _
+                          Deklarit.Practices.CompositeUI.DeklaritCommands.Delete, _
                           Keys.Delete, _
                           "xAddresses.Delete" _
                           ), _
@@ -224,7 +224,7 @@ Namespace WorkItems
                           "Copy", _
                           Deklarit.Resources.Resources.toolCopy, _
                           Me.Site & ".Tasks", _
-                          12, _
+                          Deklarit.Practices.CompositeUI.DeklaritCommands.Copy, _
                           Nothing, _
                           "xAddresses.Insert" _
                           ), _
@@ -232,7 +232,7 @@ Namespace WorkItems
                           "Refresh", _
                           Deklarit.Resources.Resources.toolRefresh, _
                           Me.Site & ".Tasks", _
-                          3, _
+                          Deklarit.Practices.CompositeUI.DeklaritCommands.ReLoad, _
                           Keys.F5, _
                           "xAddresses.Select" _
                           ), _
@@ -240,7 +240,7 @@ Namespace WorkItems
                           "FillAll", _
                           Deklarit.Resources.Resources.toolLoadAll, _
                           Me.Site & ".Tasks", _
-                          9, _
+                          Deklarit.Practices.CompositeUI.DeklaritCommands.FillAll, _
                           Keys.F6, _
                           "xAddresses.Select" _
                           ), _
@@ -248,7 +248,7 @@ Namespace WorkItems
                           "Print", _
                           Deklarit.Resources.Resources.toolPrint, _
                           Me.Site & ".Tasks", _
-                          5, _
+                          Deklarit.Practices.CompositeUI.DeklaritCommands.Print, _
                           Keys.Control Or Keys.P, _
                           "xAddresses.Select" _
                           ), _
@@ -260,7 +260,7 @@ Namespace WorkItems
                           "ExportExcel", _
                           Deklarit.Resources.Resources.toolExportExcel, _
                           Me.Site & ".Export", _
-                          8, _
+                          Deklarit.Practices.CompositeUI.DeklaritCommands.ExportToExcel, _
                           Nothing, _
                           "xAddresses.Select" _
                           ), _

@@ -53,7 +53,7 @@ Public Class xAttachmentTypeSelectionListWorkItem
                     New UICommandDefinition( _
                         "ExportExcel", Deklarit.Resources.Resources.toolExportExcel, Site & ".Export", DeklaritCommands.ExportToExcel, Nothing, "xAttachmentType.Select"), _
                     New UICommandDefinition( _
-                        "xAttachment", "xAttachment", Site & ".Relationships", 11, Nothing, "xAttachment.Select"), _
+                        "xAttachment", "xAttachment", Site & ".Relationships", DeklaritCommands.RelatedTable, Nothing, "xAttachment.Select"), _
                     New UICommandDefinition( _
                         "Relationships", Deklarit.Resources.Resources.toolRelations, Site, False, True))
         End If

@@ -23,11 +23,11 @@ Public Class xAttachmentTypeWorkItem
         ' The related xAttachment commands get their permissions from the xAttachment keys through
         ' PermissionName, not from xAttachmentType keys.
         commandDef = New UICommandDefinition( _
-                    "NewxAttachment", "xAttachment", xAttachmentType.Site & ".New", 3, Nothing, DeklaritMode.EnableInDisplay)
+                    "NewxAttachment", "xAttachment", xAttachmentType.Site & ".New", DeklaritCommands.NewRelatedDataUserControl, Nothing, DeklaritMode.EnableInDisplay)
         commandDef.PermissionName = "xAttachment.Insert"
         xAttachmentType.UICommandDefinitionContainer.Add(commandDef)
         commandDef = New UICommandDefinition( _
-                    "ViewxAttachment", "xAttachment", xAttachmentType.Site & ".View", 3, Nothing, DeklaritMode.EnableInDisplay)
+                    "ViewxAttachment", "xAttachment", xAttachmentType.Site & ".View", DeklaritCommands.NewRelatedDataUserControl, Nothing, DeklaritMode.EnableInDisplay)
         commandDef.PermissionName = "xAttachment.Select"
         xAttachmentType.UICommandDefinitionContainer.Add(commandDef)
         ' The base initialization runs last, after the form and all its commands are registered.

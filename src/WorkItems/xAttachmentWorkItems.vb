@@ -23,7 +23,7 @@ Namespace WorkItems
                          "View", _
                           Deklarit.Resources.Resources.toolDisplay, _
                           Me.Site & ".Tasks", _
-                          15, _
+                          Deklarit.Practices.CompositeUI.DeklaritCommands.View, _
                           Nothing, _
                           "xAttachment.Select;!xAttachment.Update" _
                           ))
@@ -32,7 +32,7 @@ Namespace WorkItems
                          "Insert", _
                           Deklarit.Resources.Resources.toolInsert, _
                           Me.Site & ".Tasks", _
-                          0, _
+                          Deklarit.Practices.CompositeUI.DeklaritCommands.Insert, _
                           Keys.Insert, _
                           "xAttachment.Insert" _
                           ))
@@ -42,7 +42,7 @@ Namespace WorkItems
                           "Update", _
                           Deklarit.Resources.Resources.toolUpdate, _
                           Me.Site & ".Tasks", _
-                          1, _
+                          Deklarit.Practices.CompositeUI.DeklaritCommands.Update, _
                           Nothing, _
                           "xAttachment.Update" _
                           ))
@@ -51,7 +51,7 @@ Namespace WorkItems
                           "Delete", _
                           Deklarit.Resources.Resources.toolDelete, _
                           Me.Site & ".Tasks", _
-                          2, _
+                          Deklarit.Practices.CompositeUI.DeklaritCommands.Delete, _
                           Keys.Delete, _
                           "xAttachment.Delete" _
                           ))
@@ -61,7 +61,7 @@ Namespace WorkItems
                           "Copy", _
                           Deklarit.Resources.Resources.toolCopy, _
                           Me.Site & ".Tasks", _
-                          12, _
+                          Deklarit.Practices.CompositeUI.DeklaritCommands.Copy, _
                           Nothing, _
                           "xAttachment.Insert" _
                           ))
@@ -71,7 +71,7 @@ Namespace WorkItems
                          "Refresh", _
                          Deklarit.Resources.Resources.toolRefresh, _
                          Me.Site & ".Tasks", _
-                         3, _
+                         Deklarit.Practices.CompositeUI.DeklaritCommands.ReLoad, _
                          Keys.F5, _
                          "xAttachment.Select" _
                          ))
@@ -79,7 +79,7 @@ Namespace WorkItems
                        "FillAll", _
                         Deklarit.Resources.Resources.toolLoadAll, _
                         Me.Site & ".Tasks", _
-                        9, _
+                        Deklarit.Practices.CompositeUI.DeklaritCommands.FillAll, _
                         Keys.F6, _
                         "xAttachment.Select" _
                         ))
@@ -88,7 +88,7 @@ Namespace WorkItems
                          "Print", _
                          Deklarit.Resources.Resources.toolPrint, _
                          Me.Site & ".Tasks", _
-                         5, _
+                         Deklarit.Practices.CompositeUI.DeklaritCommands.Print, _
                          Keys.Control Or Keys.P, _
                          "xAttachment.Select" _
                          ))
@@ -104,7 +104,7 @@ Namespace WorkItems
                          "ExportExcel", _
                          Deklarit.Resources.Resources.toolExportExcel, _
                          Me.Site & ".Export", _
-                         8, _
+                         Deklarit.Practices.CompositeUI.DeklaritCommands.ExportToExcel, _
                          Nothing, _
                          "xAttachment.Select" _
                          ))
@@ -153,7 +153,7 @@ Namespace WorkItems
                           "View", _
                           Deklarit.Resources.Resources.toolDisplay, _
                           Me.Site & ".Tasks", _
-                          15, _
+                          Deklarit.Practices.CompositeUI.DeklaritCommands.View, _
                           Nothing, _
                           "xAttachment.Select;!xAttachment.Update" _
                           ), _
@@ -161,7 +161,7 @@ Namespace WorkItems
                           "Insert", _
                           Deklarit.Resources.Resources.toolInsert, _
                           Me.Site & ".Tasks", _
-                          0, _
+                          Deklarit.Practices.CompositeUI.DeklaritCommands.Insert, _
                           Keys.Insert, _
                           "xAttachment.Insert" _
                           ), _
@@ -169,7 +169,7 @@ Namespace WorkItems
                           "Update", _
                           Deklarit.Resources.Resources.toolUpdate, _
                           Me.Site & ".Tasks", _
-                          1, _
+                          Deklarit.Practices.CompositeUI.DeklaritCommands.Update, _
                           Nothing, _
                           "xAttachment.Update" _
                           ), _
@@ -177,7 +177,7 @@ Namespace WorkItems
                           "Delete", _
                           Deklarit.Resources.Resources.toolDelete, _
                           Me.Site & ".Tasks", _
-                          2, _
+                          Deklarit.Practices.CompositeUI.DeklaritCommands.Delete, _
                           Keys.Delete, _
                           "xAttachment.Delete" _
                           ), _
@@ -185,7 +185,7 @@ Namespace WorkItems
                           "Copy", _
                           Deklarit.Resources.Resources.toolCopy, _
                           Me.Site & ".Tasks", _
-                          12, _
+                          Deklarit.Practices.CompositeUI.DeklaritCommands.Copy, _
                           Nothing, _
                           "xAttachment.Insert" _
                           ), _
@@ -193,7 +193,7 @@ Namespace WorkItems
                           "Refresh", _
                           Deklarit.Resources.Resources.toolRefresh, _
                           Me.Site & ".Tasks", _
-                          3, _
+                          Deklarit.Practices.CompositeUI.DeklaritCommands.ReLoad, _
                           Keys.F5, _
                           "xAttachment.Select" _
                           ), _
@@ -201,7 +201,7 @@ Namespace WorkItems
                           "FillAll", _
                           Deklarit.Resources.Resources.toolLoadAll, _
                           Me.Site & ".Tasks", _
-                          9, _
+                          Deklarit.Practices.CompositeUI.DeklaritCommands.FillAll, _
                           Keys.F6, _
                           "xAttachment.Select" _
                           ), _
@@ -209,7 +209,7 @@ Namespace WorkItems
                           "Print", _
                           Deklarit.Resources.Resources.toolPrint, _
                           Me.Site & ".Tasks", _
-                          5, _
+                          Deklarit.Practices.CompositeUI.DeklaritCommands.Print, _
                           Keys.Control Or Keys.P, _
                           "xAttachment.Select" _
                           ), _
@@ -221,7 +221,7 @@ Namespace WorkItems
                           "ExportExcel", _
                           Deklarit.Resources.Resources.toolExportExcel, _
                           Me.Site & ".Export", _
-                          8, _
+                          Deklarit.Practices.CompositeUI.DeklaritCommands.ExportToExcel, _
                           Nothing, _
                           "xAttachment.Select" _
                           ), _

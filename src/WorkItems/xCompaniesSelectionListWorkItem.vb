@@ -51,11 +51,11 @@ Public Class xCompaniesSelectionListWorkItem
                     New UICommandDefinition( _
                         "ExportExcel", Deklarit.Resources.Resources.toolExportExcel, Site & ".Export", DeklaritCommands.ExportToExcel, Nothing, "xCompanies.Select"), _
                     New UICommandDefinition( _
-                        "aJobs", "aJobs", Site & ".Relationships", 11, Nothing, "aJobs.Select"), _
+                        "aJobs", "aJobs", Site & ".Relationships", DeklaritCommands.RelatedTable, Nothing, "aJobs.Select"), _
                     New UICommandDefinition( _
-                        "xAddresses", "xAddresses", Site & ".Relationships", 11, Nothing, "xAddresses.Select"), _
+                        "xAddresses", "xAddresses", Site & ".Relationships", DeklaritCommands.RelatedTable, Nothing, "xAddresses.Select"), _
                     New UICommandDefinition( _
-                        "xContacts", "xContacts", Site & ".Relationships", 11, Nothing, "xContacts.Select"), _
+                        "xContacts", "xContacts", Site & ".Relationships", DeklaritCommands.RelatedTable, Nothing, "xContacts.Select"), _
                     New UICommandDefinition( _
                         "Relationships", Deklarit.Resources.Resources.toolRelations, Site, False, True))
         End If

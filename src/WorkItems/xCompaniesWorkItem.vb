@@ -24,29 +24,29 @@ Public Class xCompaniesWorkItem
         ' replaces it. If an Add is moved below the next assignment, that command is lost.
         Dim commandDef As UICommandDefinition = Nothing
         commandDef = New UICommandDefinition( _
-                    "NewaJobs", "aJobs", xCompanies.Site & ".New", 3, Nothing, DeklaritMode.EnableInDisplay)
+                    "NewaJobs", "aJobs", xCompanies.Site & ".New", DeklaritCommands.NewRelatedDataUserControl, Nothing, DeklaritMode.EnableInDisplay)
         ' New commands need the related entity's Insert permission and View commands need its
         ' Select permission. The xCompanies keys are not used for these.
         commandDef.PermissionName = "aJobs.Insert"
         xCompanies.UICommandDefinitionContainer.Add(commandDef)
         commandDef = New UICommandDefinition( _
-                    "ViewaJobs", "aJobs", xCompanies.Site & ".View", 3, Nothing, DeklaritMode.EnableInDisplay)
+                    "ViewaJobs", "aJobs", xCompanies.Site & ".View", DeklaritCommands.NewRelatedDataUserControl, Nothing, DeklaritMode.EnableInDisplay)
         commandDef.PermissionName = "aJobs.Select"
         xCompanies.UICommandDefinitionContainer.Add(commandDef)
         commandDef = New UICommandDefinition( _
-                    "NewxAddresses", "xAddresses", xCompanies.Site & ".New", 3, Nothing, DeklaritMode.EnableInDisplay)
+                    "NewxAddresses", "xAddresses", xCompanies.Site & ".New", DeklaritCommands.NewRelatedDataUserControl, Nothing, DeklaritMode.EnableInDisplay)
         commandDef.PermissionName = "xAddresses.Insert"
         xCompanies.UICommandDefinitionContainer.Add(commandDef)
         commandDef = New UICommandDefinition( _
-                    "ViewxAddresses", "xAddresses", xCompanies.Site & ".View", 3, Nothing, DeklaritMode.EnableInDisplay)
+                    "ViewxAddresses", "xAddresses", xCompanies.Site & ".View", DeklaritCommands.NewRelatedDataUserControl, Nothing, DeklaritMode.EnableInDisplay)
         commandDef.PermissionName = "xAddresses.Select"
         xCompanies.UICommandDefinitionContainer.Add(commandDef)
         commandDef = New UICommandDefinition( _
-                    "NewxContacts", "xContacts", xCompanies.Site & ".New", 3, Nothing, DeklaritMode.EnableInDisplay)
+                    "NewxContacts", "xContacts", xCompanies.Site & ".New", DeklaritCommands.NewRelatedDataUserControl, Nothing, DeklaritMode.EnableInDisplay)
         commandDef.PermissionName = "xContacts.Insert"
         xCompanies.UICommandDefinitionContainer.Add(commandDef)
         commandDef = New UICommandDefinition( _
-                    "ViewxContacts", "xContacts", xCompanies.Site & ".View", 3, Nothing, DeklaritMode.EnableInDisplay)
+                    "ViewxContacts", "xContacts", xCompanies.Site & ".View", DeklaritCommands.NewRelatedDataUserControl, Nothing, DeklaritMode.EnableInDisplay)
         commandDef.PermissionName = "xContacts.Select"
         xCompanies.UICommandDefinitionContainer.Add(commandDef)
         ' The base initialization runs only after the form and all its commands are registered.

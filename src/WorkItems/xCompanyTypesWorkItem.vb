@@ -32,11 +32,11 @@ Public Class xCompanyTypesWorkItem
         Dim noShortcut As Global.System.Nullable(Of Keys) = Nothing
         ' The variable is reused, but each instance is added before it is replaced, so both
         ' commands stay registered.
-        sourceUICommand = New UICommandDefinition("NewxCompanies", "xCompanies", Me.xCompanyTypes.Site & ".New", 3, noShortcut, CType(2, DeklaritMode))
+        sourceUICommand = New UICommandDefinition("NewxCompanies", "xCompanies", Me.xCompanyTypes.Site & ".New", DeklaritCommands.NewRelatedDataUserControl, noShortcut, CType(2, DeklaritMode))
         sourceUICommand.PermissionName = "xCompanies.Insert"
         Me.xCompanyTypes.UICommandDefinitionContainer.Add(sourceUICommand)
 
-        sourceUICommand = New UICommandDefinition("ViewxCompanies", "xCompanies", Me.xCompanyTypes.Site & ".View", 3, noShortcut, CType(2, DeklaritMode))
+        sourceUICommand = New UICommandDefinition("ViewxCompanies", "xCompanies", Me.xCompanyTypes.Site & ".View", DeklaritCommands.NewRelatedDataUserControl, noShortcut, CType(2, DeklaritMode))
         sourceUICommand.PermissionName = "xCompanies.Select"
         Me.xCompanyTypes.UICommandDefinitionContainer.Add(sourceUICommand)
 

@@ -36,12 +36,12 @@ Namespace WorkItems
 
             ' This related-record command goes under Site & ".New" and checks xAddresses.Insert,
             ' not an xPostcodes permission.
-            _uiCommandDefinition = New UICommandDefinition("NewxAddresses", "xAddresses", xPostcodes.Site & ".New", 3, Nothing, CType(2, DeklaritMode))
+            _uiCommandDefinition = New UICommandDefinition("NewxAddresses", "xAddresses", xPostcodes.Site & ".New", DeklaritCommands.NewRelatedDataUserControl, Nothing, CType(2, DeklaritMode))
             _uiCommandDefinition.PermissionName = "xAddresses.Insert"
             xPostcodes.UICommandDefinitionContainer.Add(_uiCommandDefinition)
 
             ' The matching view command goes under Site & ".View" and needs xAddresses.Select.
-            _uiCommandDefinition = New UICommandDefinition("ViewxAddresses", "xAddresses", xPostcodes.Site & ".View", 3, Nothing, CType(2, DeklaritMode))
+            _uiCommandDefinition = New UICommandDefinition("ViewxAddresses", "xAddresses", xPostcodes.Site & ".View", DeklaritCommands.NewRelatedDataUserControl, Nothing, CType(2, DeklaritMode))
             _uiCommandDefinition.PermissionName = "xAddresses.Select"
             xPostcodes.UICommandDefinitionContainer.Add(_uiCommandDefinition)
 
